@@ -1,0 +1,89 @@
+namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
+{
+	/// <summary>
+	/// Sets the terminal clock from SystemTime, then moves on to rebooting the device.
+	/// </summary>
+	public class PreSettlementSetSysClock : MPIFlowState
+	{
+		private PreSettlementStateArgs zs;
+		public PreSettlementSetSysClock()
+		{
+		}
+		private PreSettlementStateArgs getOwnArgs()
+		{
+			return zs;
+		}
+		private void setOwnArgs(PreSettlementStateArgs input)
+		{
+			zs = input;
+		}
+		public override void SolicitedResponseDidReceive(EMVCore.TorvovanTerminal.TLVParser.Parser.ResponseData response)
+		{
+			CancelTimeout();
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			{
+				CancelStatusWait();
+			}
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			{
+				return;
+			}
+			// Recorded only after the device answered and no cancel happened.
+			getOwnArgs().SyncOfSystime = true;
+			FlowStateResult fB = Result;
+			fB.NextFlow = new PreSettlementRebootDevice();
+			fB.NextArgs = Args;
+			fB.Continuation = true;
+			RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
+		}
+		public override void Execute()
+		{
+			// Must be set before writing so the reply is routed as a solicited response.
+			this.TorvovanManager.receiveResponseType = EMVCore.TorvovanTerminal.TorvovanManager.EAManager.ReceiveResponseType.Solicited;
+			setOwnArgs((PreSettlementStateArgs)Args);
+			EMVCore.Common.CallBack.ShowIndicator(EMVCore.Common.CoreMessage.GetMessage(i.cj(-1296105574)), new EMVCore.Common.CallBack.CallCancelProcessingDelegate(cancel_callback));
+			State = FlowStateResult.RequestState.WaitResponse;
+			// The command is written before the timeout starts, so a write that blocks does not
+			// use up the timeout.
+			this.TorvovanManager.WriteData(sysclockData(getOwnArgs().SystemTime));
+			SetTimeout(EMVCore.Common.MPIConstant.MPI_TIMEOUT_SYSTEM_CLOCK);
+		}
+		/// <summary>
+		/// SystemTime must hold at least 12 hex digits: the first 6 go under tag 154 and the next 6
+		/// under tag 40737, both wrapped in tag 224. A shorter string makes Substring throw.
+		/// </summary>
+		private byte[] sysclockData(string input)
+		{
+			new EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater();
+			byte[] fD, fF;
+			byte[] fG = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(0, 6));
+			byte[] fH = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(154, fG);
+			fD = fH;
+			byte[] fI = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(6, 6));
+			fF = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(40737, fI);
+			// Appends the second TLV after the first, so the inner body is both TLVs in order.
+			System.Array.Resize<byte>(ref fD, fD.Length + fF.Length);
+			fF.CopyTo((System.Array)fD, fD.Length - fF.Length);
+			return EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater.CommandWithType(EMVCore.TorvovanTerminal.TorvovanManager.MPICommandType.SystemClock, null, null, EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(224, fD));
+		}
+		private void cancel_callback()
+		{
+			// WAIT holds any response that arrives while the dialog is open until the user
+			// decides.
+			FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
+			CancelTimeout();
+			EMVCore.Common.CallBack.CloseIndicator();
+			if (EMVCore.Common.ShowMessages.ShowMessage(EMVCore.Common.CoreMessage.GetMessage(i.cj(-1296106007)), EMVCore.Common.CoreMessage.GetMessage(i.cj(-1296106452)), System.Windows.MessageBoxButton.OKCancel) == System.Windows.MessageBoxResult.OK)
+			{
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
+				this.TorvovanManager.CloseSession();
+				EMVCore.Common.CallBack.BackToTerminal();
+				return;
+			}
+			// On Cancel the flow resumes and the indicator is shown again with the same cancel
+			// handler.
+			FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
+			EMVCore.Common.CallBack.ShowIndicator(EMVCore.Common.CoreMessage.GetMessage(i.cj(-1296105574)), new EMVCore.Common.CallBack.CallCancelProcessingDelegate(cancel_callback));
+		}
+	}
+}

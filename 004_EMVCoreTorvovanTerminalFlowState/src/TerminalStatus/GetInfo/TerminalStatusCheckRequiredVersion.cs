@@ -1,0 +1,287 @@
+using EMVCore.Common;
+using EMVCore.TorvovanTerminal.FlowState.Common.Update;
+using EMVCore.TorvovanTerminal.Others.Http;
+using EMVCore.TorvovanTerminal.Others.Utility;
+using EMVCore.Utility;
+using System.Collections.Generic;
+using System.Collections.Specialized;
+using System.Net;
+using System.Windows;
+namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
+{
+	/// <summary>
+	/// Last device-query step of the status check: asks the management server for system time,
+	/// required environment and configuration in that order, each request only after the previous
+	/// response reports status "OK".
+	/// </summary>
+	public class TerminalStatusCheckRequiredVersion : HttpFlowState
+	{
+		private TerminalStatusStateArgs stateArgs;
+
+		public TerminalStatusCheckRequiredVersion()
+		{
+		}
+
+		private TerminalStatusStateArgs GetStateArgs()
+		{
+			return this.stateArgs;
+		}
+
+		private void SetStateArgs(TerminalStatusStateArgs args)
+		{
+			this.stateArgs = args;
+		}
+
+		private void OnErrorMessageClosed(MessageBoxResult result)
+		{
+			base.Result.Treated = true;
+			this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
+		}
+
+		/// <summary>
+		/// Honours a pending cancel before the first HTTP call; if the user confirmed cancel, the
+		/// flow stops here without raising a result.
+		/// </summary>
+		private void RequestSystemTime()
+		{
+			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			{
+				base.CancelStatusWait();
+			}
+			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			{
+				return;
+			}
+			HttpCommunication httpCommunication = HttpCommunicationAPIUtil.httpCommunicationWithTMSGetSystime(this.GetStateArgs().TerminalSerial);
+			TypeResponseData typeResponseDatum = httpCommunication.ExecutePost();
+			if (!typeResponseDatum.Result)
+			{
+				CallBack.CloseIndicator();
+				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0001"), CoreMessage.GetMessage("E0001")));
+				return;
+			}
+			// A transport-level success can still carry a 408 status, so the timeout is treated
+			// the same as a failed request.
+			if (typeResponseDatum.StatusCode.Equals(HttpStatusCode.RequestTimeout))
+			{
+				CallBack.CloseIndicator();
+				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0001"), CoreMessage.GetMessage("E0001")));
+				return;
+			}
+			XMLParser xMLParser = new XMLParser();
+			Dictionary<string, string> strs = xMLParser.ParseXML(typeResponseDatum.Contents);
+			// CheckSystemTimeResponse reports its own error, so a false return just ends the chain
+			// here.
+			if (this.CheckSystemTimeResponse(strs))
+			{
+				this.RequestRequiredEnvironment();
+			}
+		}
+
+		private void RequestRequiredEnvironment()
+		{
+			HttpCommunication httpCommunication = HttpCommunicationAPIUtil.httpCommunicationWithTMSGetRequiredEnv(this.GetStateArgs().TerminalSerial);
+			TypeResponseData typeResponseDatum = httpCommunication.ExecutePost();
+			if (!typeResponseDatum.Result)
+			{
+				CallBack.CloseIndicator();
+				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
+				return;
+			}
+			if (typeResponseDatum.StatusCode.Equals(HttpStatusCode.RequestTimeout))
+			{
+				CallBack.CloseIndicator();
+				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
+				return;
+			}
+			XMLParser xMLParser = new XMLParser();
+			Dictionary<string, string> strs = xMLParser.ParseXML(typeResponseDatum.Contents);
+			if (this.CheckRequiredEnvironmentResponse(strs))
+			{
+				// The serial comes from the state args filled by TerminalStatusGetDevice, so this
+				// state must run after it.
+				this.RequestConfigCheck(this.GetStateArgs().TerminalSerial);
+			}
+		}
+
+		private void RequestConfigCheck(string terminalSerial)
+		{
+			HttpCommunication httpCommunication = HttpCommunicationAPIUtil.httpCommunicationWithTMSCheckConf(terminalSerial);
+			TypeResponseData typeResponseDatum = httpCommunication.ExecutePost();
+			if (!typeResponseDatum.Result)
+			{
+				CallBack.CloseIndicator();
+				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
+				return;
+			}
+			if (typeResponseDatum.StatusCode.Equals(HttpStatusCode.RequestTimeout))
+			{
+				CallBack.CloseIndicator();
+				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
+				return;
+			}
+			XMLParser xMLParser = new XMLParser();
+			Dictionary<string, string> strs = xMLParser.ParseXML(typeResponseDatum.Contents);
+			if (this.CheckConfigResponse(strs))
+			{
+				// The cancel check is repeated after the network calls because the user may have
+				// asked to cancel while they were running.
+				if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+				{
+					base.CancelStatusWait();
+				}
+				if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+				{
+					return;
+				}
+				// PrepareUpdateState must run before CheckBDKIndex and the result is raised last,
+				// because both fill state that the next flow reads.
+				this.PrepareUpdateState();
+				this.CheckBDKIndex();
+				this.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
+			}
+		}
+
+		public override void Execute()
+		{
+			base.TorvovanManager.SetAccessoryDidDisConnect(null);
+			base.TorvovanManager.SetSolicitedResponseDidReceive(null);
+			base.TorvovanManager.SetUnSolicitedResponseDidReceive(null);
+			this.SetStateArgs((TerminalStatusStateArgs)base.Args);
+			this.RequestSystemTime();
+		}
+
+		/// <summary>
+		/// Indexing throws KeyNotFoundException if the server reply lacks "status_cd" or, on
+		/// failure, "status_nm". The comparison ignores case, so "ok" also passes.
+		/// </summary>
+		private bool CheckSystemTimeResponse(Dictionary<string, string> response)
+		{
+			string statusCode = response["status_cd"];
+			if (statusCode.ToUpper().Equals("OK"))
+			{
+				return true;
+			}
+			string statusName = response["status_nm"];
+			CallBack.CloseIndicator();
+			this.OnErrorMessageClosed(ShowMessages.ShowApiErrorMessages("FT0001", statusName));
+			return false;
+		}
+
+		private bool CheckRequiredEnvironmentResponse(Dictionary<string, string> response)
+		{
+			string statusCode = response["status_cd"];
+			if (statusCode.ToUpper().Equals("OK"))
+			{
+				// The latest versions, download ids and BDK index are kept in AppDelegate globals;
+				// CheckBDKIndex and UpdateStateArgs read them later in the same run.
+				AppDelegate.Latest_OS_Version = response["os_version"];
+				AppDelegate.Latest_OS_Download_Id = response["os_download_id"];
+				AppDelegate.Latest_MPI_Version = response["mpi_version"];
+				AppDelegate.Latest_MPI_Download_Id = response["mpi_download_id"];
+				AppDelegate.Latest_BDK_Index = response["bdk_index"];
+				return true;
+			}
+			string statusName = response["status_nm"];
+			CallBack.CloseIndicator();
+			this.OnErrorMessageClosed(ShowMessages.ShowApiErrorMessages("FT0002", statusName));
+			return false;
+		}
+
+		private bool CheckConfigResponse(Dictionary<string, string> response)
+		{
+			string statusCode = response["status_cd"];
+			if (statusCode.ToUpper().Equals("OK"))
+			{
+				AppDelegate.Latest_Config_Version = response["config_version"];
+				AppDelegate.Latest_Config_Download_Id = response["config_download_id"];
+				return true;
+			}
+			string statusName = response["status_nm"];
+			CallBack.CloseIndicator();
+			this.OnErrorMessageClosed(ShowMessages.ShowApiErrorMessages("FT0003", statusName));
+			return false;
+		}
+
+		private void PrepareUpdateState()
+		{
+            // UpdateState is cleared first so that a failure part way through never leaves the
+            // previous run's state in place.
+            this.GetStateArgs().UpdateState = null;
+            TripleDes tripleDe = new TripleDes();
+            if (GetStateArgs().LatestConfigVersions == null)
+            {
+                GetStateArgs().LatestConfigVersions = new Dictionary<string, string>();
+            }
+            StringCollection last_Config_Versions = MPISettingsXML.Value.TermInfo.Last_Config_Versions;
+            foreach (string versions in last_Config_Versions)
+            {
+                // Each stored entry is Base64 of a TripleDes-encrypted "name,version" pair, for
+                // example "EMV,12" gives name "EMV" and version "12". An entry without a comma
+                // throws IndexOutOfRangeException, and a repeated name keeps the last version.
+                string item = tripleDe.Decryptor(System.Convert.FromBase64String(versions));
+                string configName = item.Split(',')[0];
+                string configVersion = item.Split(',')[1];
+                GetStateArgs().LatestConfigVersions[configName] = configVersion;
+            }
+            UpdateStateArgs updateStateArg = new UpdateStateArgs();
+			this.GetStateArgs().VersionConfirmDate = updateStateArg.VersionConfirmDateWithToday();
+			updateStateArg.SetDownloadFileInfoWithOSVersion(this.GetStateArgs().TerminalOSVersion, this.GetStateArgs().TerminalMPIVersion);
+			updateStateArg.SetDownloadFileInfoWithConfigVersions(this.GetStateArgs().TerminalConfigVersions);
+			// The confirm date is recorded only for components that need no update, so a pending
+			// update is checked again on the next run.
+			if (!updateStateArg.ExistsOSUpdate())
+			{
+				updateStateArg.SetLastOSConfirmDateWithTerminalSerial(this.GetStateArgs().TerminalSerial, this.GetStateArgs().VersionConfirmDate);
+			}
+			if (!updateStateArg.ExistsMPIUpdate())
+			{
+				updateStateArg.SetLastMPIConfirmDateWithTerminalSerial(this.GetStateArgs().TerminalSerial, this.GetStateArgs().VersionConfirmDate);
+			}
+			// Config_Updated is set only when neither the MPI nor the configuration needs an
+			// update; OS updates are not part of this test.
+			if (!updateStateArg.ExistsMPIUpdate() && !updateStateArg.ExistsConfigUpdate())
+			{
+				AppDelegate.Config_Updated = true;
+			}
+			this.GetStateArgs().UpdateState = updateStateArg;
+		}
+
+		private void CheckBDKIndex()
+		{
+			TripleDes tripleDe = new TripleDes();
+			string str = tripleDe.Decryptor(System.Convert.FromBase64String(MPISettingsXML.Value.TermInfo.Last_BDK_Index));
+            TerminalStatusInfo.BDKIndex = str;
+			// NeedsRKI may already be true from the P2PE status check; this comparison can only
+			// set it, never clear it.
+			if (!this.GetStateArgs().NeedsRKI)
+			{
+				this.GetStateArgs().NeedsRKI = !AppDelegate.Latest_BDK_Index.Equals(str);
+			}
+			base.Result.Continuation = true;
+		}
+
+		/// <summary>
+		/// Sets WAIT while the confirm dialog is open, so response handlers block in
+		/// CancelStatusWait until the user chooses. NONE resumes the flow and re-shows the
+		/// indicator; CANCEL closes the session.
+		/// </summary>
+		private void ConfirmCancel()
+		{
+			base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
+			this.CancelTimeout();
+			CallBack.CloseIndicator();
+			if (ShowMessages.ShowMessage(CoreMessage.GetMessage("MESG025"), CoreMessage.GetMessage("MESG05"), MessageBoxButton.OKCancel) != MessageBoxResult.OK)
+			{
+				base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
+				CallBack.ShowIndicator(CoreMessage.GetMessage("MESG018"), () => this.ConfirmCancel());
+			}
+			else
+			{
+				base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
+				base.TorvovanManager.CloseSession();
+				CallBack.ConfirmCardReaderInfo();
+			}
+		}
+	}
+}

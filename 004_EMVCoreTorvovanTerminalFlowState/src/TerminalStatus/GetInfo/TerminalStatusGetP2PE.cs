@@ -1,0 +1,83 @@
+using EMVCore.Common;
+using EMVCore.TorvovanTerminal.TorvovanManager;
+using EMVCore.TorvovanTerminal.TLVParser.Parser;
+namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
+{
+	/// <summary>
+	/// Reads the P2PE status and marks that key injection is needed when bit 0x04 is clear. For
+	/// example a status byte of 0x05 passes and 0x03 needs RKI.
+	/// </summary>
+	public class TerminalStatusGetP2PE : MPIFlowState
+	{
+		private TerminalStatusStateArgs stateArgs;
+
+		public TerminalStatusGetP2PE()
+		{
+		}
+
+		private TerminalStatusStateArgs GetStateArgs()
+		{
+			return this.stateArgs;
+		}
+
+		private void SetStateArgs(TerminalStatusStateArgs args)
+		{
+			this.stateArgs = args;
+		}
+
+		public override void SolicitedResponseDidReceive(ResponseData response)
+		{
+			byte[] item;
+			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.P2PE_Status);
+			if (tLVObject == null)
+			{
+				item = null;
+			}
+			else
+			{
+				item = tLVObject.RawData;
+			}
+			byte[] numArray = item;
+			if (numArray == null || numArray.Length == 0)
+			{
+				return;
+			}
+			base.CancelTimeout();
+			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			{
+				base.CancelStatusWait();
+			}
+			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			{
+				return;
+			}
+			if ((BinaryUtil.ByteWithBytes(numArray) & 4) != 4)
+			{
+				this.GetStateArgs().NeedsRKI = true;
+			}
+			base.State = FlowStateResult.RequestState.ReceivedResponse;
+			this.PrepareNextFlow();
+			base.RaiseResult();
+		}
+
+		public override void Execute()
+		{
+			base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Solicited;
+			this.SetStateArgs((TerminalStatusStateArgs)base.Args);
+			base.State = FlowStateResult.RequestState.WaitResponse;
+			byte[] numArray = MPICommandCreater.CommandWithType(MPICommandType.P2PEStatus);
+			base.TorvovanManager.WriteData(numArray);
+			base.SetTimeout(MPIConstant.MPI_TIMEOUT_P2PE_STATUS);
+		}
+
+		private void PrepareNextFlow()
+		{
+			// Published before the server check; CheckBDKIndex may still set NeedsRKI in the state
+			// args, but that later value is not copied back here.
+			TerminalStatusInfo.NeedsRKI = this.GetStateArgs().NeedsRKI;
+			base.Result.NextFlow = new TerminalStatusCheckRequiredVersion();
+			base.Result.NextArgs = this.Args;
+			base.Result.Continuation = true;
+		}
+	}
+}

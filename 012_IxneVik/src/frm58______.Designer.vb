@@ -1,0 +1,56 @@
+Partial Class frm58月間実績帳票
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblTITLE As System.Windows.Forms.Label
+    Public WithEvents btnCANCEL As System.Windows.Forms.Button
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblERRMSG As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents grpJYOKEN2 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlNENGETSU_TO As System.Windows.Forms.Panel
+    Friend WithEvents cmbYYMM2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbYYMM1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents btnEXPORT As System.Windows.Forms.Button
+    Friend WithEvents btnPREVIEW As System.Windows.Forms.Button
+    Friend WithEvents btnPRINT As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents pnlKIKAN As System.Windows.Forms.Panel
+    Friend WithEvents pnlKUBUN As System.Windows.Forms.Panel
+    Friend WithEvents radNENGETSU As System.Windows.Forms.RadioButton
+    Friend WithEvents radTOUJITSU As System.Windows.Forms.RadioButton
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblKUBUN As System.Windows.Forms.Label
+    Friend WithEvents chkTEST As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlDATE As System.Windows.Forms.Panel
+    Friend WithEvents lblDATE As System.Windows.Forms.Label
+    Friend WithEvents txtDATE1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkTOPSIZE As System.Windows.Forms.CheckBox
+    Friend WithEvents lblBAI1 As System.Windows.Forms.Label
+    Friend WithEvents lblBAI2 As System.Windows.Forms.Label
+    Friend WithEvents lblBAI3 As System.Windows.Forms.Label
+    Friend WithEvents picHELP As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlKURIKOSHI As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtKURIKOSHI As System.Windows.Forms.TextBox
+    Friend WithEvents pnlSHISETSU As System.Windows.Forms.Panel
+    Friend WithEvents lblSHISETSU As System.Windows.Forms.Label
+    Friend WithEvents cmbSHISETSU As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents radHIDUKE As System.Windows.Forms.RadioButton
+    Friend WithEvents radALL As System.Windows.Forms.RadioButton
+    Friend WithEvents Label10 As Label
+    Friend WithEvents txtDATE2 As DateTimePicker
+    Friend WithEvents pnlDATE2 As Panel
+    Friend WithEvents lblDATE1 As Label
+    Friend WithEvents lblDATE2 As Label
+    Friend WithEvents pnlJITEN As Panel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents cmbYYMM_MATSU As ComboBox
+    Friend WithEvents Label11 As Label
+End Class

@@ -1,0 +1,69 @@
+using System;
+using System.ComponentModel;
+
+namespace BelmeTia.Receipt
+{
+    public class BrandReceiptMessage
+    {
+        private BackgroundWorker backgroundWorker = new BackgroundWorker();
+        /// <summary>
+        /// <para><see cref="BrandReceiptMessage"/> クラスの新しいインスタンスを初期化します</para>
+        /// </summary>
+        public BrandReceiptMessage()
+        {
+            this.backgroundWorker.DoWork += new DoWorkEventHandler(BackgroundWorker_DoWork);
+        }
+
+        /// <summary>
+        /// <para>端末の加盟店ブランド画像取得用処理</para>
+        /// </summary>
+        public void GetBrandReceiptMessage()
+        {
+
+            if (this.backgroundWorker.IsBusy)
+            {
+                return;
+            }
+            this.backgroundWorker.RunWorkerAsync();
+        }
+
+        /// <summary>
+        /// <para>端末の加盟店ブランド画像取得用処理のメイン処理</para>
+        /// </summary>
+        private void BackgroundWorker_DoWork(Object sender, DoWorkEventArgs e)
+        {
+            Others.Http.TypeResultDataNest mResultData = null;
+            EMVCore.TorvovanTerminal.Others.Http.TypeResponseData mResponse;
+            Utility.TripleDesEx tripleDes = new Utility.TripleDesEx();
+            tripleDes.Decryptor(Convert.FromBase64String(Common.SettingsXML.Value.TermInfo.TermSerialCd));
+
+            Others.Http.HttpCommunicationEx httpCommunication =
+                Others.Http.HttpCommunicationAPIUtilEx.HttpCommunicationWithGetBrandReceiptMsgCPT(string.Empty, string.Empty);
+
+            mResponse = httpCommunication.ExecutePost();
+
+            if (!mResponse.Result || mResponse.StatusCode == System.Net.HttpStatusCode.RequestTimeout)
+            {
+                return;
+            }
+
+            Utility.XMLParserEx xmlParserEx = new Utility.XMLParserEx();
+            mResultData = xmlParserEx.GetResponseDataNest(mResponse.Contents);
+
+            if (mResultData.ListData.Tables["LIST_DATA"] != null)
+            {
+                foreach (System.Data.DataRow dr in mResultData.ListData.Tables["LIST_DATA"].Rows)
+                {
+                    if (dr["TYPE"].ToString() == "0")
+                    {
+                        Common.PawAppDelegate.MessageImageData = Utility.DataFormatUtility.NullOrEmptyToEmpty(dr["BASE64_DATA"]).ToString();
+                    }
+                    else
+                    {
+                        Common.PawAppDelegate.MessageImageDataAc = Utility.DataFormatUtility.NullOrEmptyToEmpty(dr["BASE64_DATA"]).ToString();
+                    }
+                }
+            }
+        }
+    }
+}
