@@ -9,11 +9,11 @@ namespace AxOposCAT_SO
     /// </summary>
     [System.ComponentModel.DesignTimeVisible(true)]
     [System.Windows.Forms.AxHost.ClsidAttribute("{7dd012f2-e69e-4eb7-b64f-833b27bf87b5}")]
-    public class AxOPOSCAT : System.Windows.Forms.AxHost
+    public partial class AxOPOSCAT : System.Windows.Forms.AxHost
     {
         
         /// <summary>
-        /// This is null until AttachInterfaces succeeds. Every member checks it first, so a call
+        /// This is null until AttachInterfaces (AttachStandIn without COM) succeeds. Every member checks it first, so a call
         /// made before the control exists, or after a failed attach, raises
         /// InvalidActiveXStateException naming that member.
         /// </summary>
@@ -27,6 +27,7 @@ namespace AxOposCAT_SO
         public AxOPOSCAT() : 
                 base("7dd012f2-e69e-4eb7-b64f-833b27bf87b5")
         {
+            if (NoCom) AttachStandIn();
         }
         
         /// <summary>
@@ -455,7 +456,7 @@ namespace AxOposCAT_SO
         }
         
         /// <summary>
-        /// AxHost calls this once the ActiveX control has been created, and it is the only place in
+        /// AxHost calls this once the ActiveX control has been created, and with COM it is the only place in
         /// this class that sets ocx. Exceptions are swallowed, so a failed GetOcx, or a control
         /// that does not implement IOPOSCAT_IXROLIX, leaves ocx null instead of stopping the form from
         /// loading.

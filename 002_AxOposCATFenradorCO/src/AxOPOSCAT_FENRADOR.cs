@@ -12,16 +12,16 @@ namespace AxOposCAT_FenradorCO {
     /// instead of returning a default.
     /// </summary>
     [DesignTimeVisible(true), AxHost.ClsidAttribute("{bcd90052-b81e-11d2-ab74-0040054c3719}")]
-    public class AxOPOSCAT_FENRADOR : AxHost {
+    public partial class AxOPOSCAT_FENRADOR : AxHost {
         
         /// <summary>
-        /// Typed view of the hosted control, assigned only in AttachInterfaces. It is null before
+        /// Typed view of the hosted control, assigned in AttachInterfaces (AttachStandIn without COM). It is null before
         /// the control is created and stays null if the cast there fails.
         /// </summary>
         private OposCAT_FenradorCO.IOposCAT_CO_FENRADOR_API ocx;
         
         /// <summary>
-        /// Forwards the control's events to the RaiseOn methods. It is created in CreateSink.
+        /// Forwards the control's events to the RaiseOn methods. It is created in CreateSink (AttachStandIn without COM).
         /// </summary>
         private AxOPOSCAT_FENRADOREventMulticaster eventMulticaster;
         
@@ -37,6 +37,7 @@ namespace AxOposCAT_FenradorCO {
         /// </summary>
         public AxOPOSCAT_FENRADOR() : 
                 base("bcd90052-b81e-11d2-ab74-0040054c3719") {
+            if (NoCom) AttachStandIn();
         }
 
         /// <summary>
@@ -2124,7 +2125,7 @@ namespace AxOposCAT_FenradorCO {
         }
         
         /// <summary>
-        /// This is the only place that assigns ocx. CreateSink passes ocx as the event source, so
+        /// With COM, this is the only place that assigns ocx. CreateSink passes ocx as the event source, so
         /// events can only be connected once this has set it.
         /// </summary>
         protected override void AttachInterfaces() {

@@ -106,5 +106,6 @@ namespace OposCAT_SO
         int CloseService();
         [DispId(0x3e9), MethodImpl(MethodImplOptions.InternalCall)]
         int GetPropertyNumber([In] int PropIndex);
+        bool CoFreezeEvents { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
     }
 }

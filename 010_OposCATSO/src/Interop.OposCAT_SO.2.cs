@@ -278,6 +278,12 @@ namespace OposCAT_SO
         [DispId(0x3e9)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern int GetPropertyNumber([In] int PropIndex);
+        public virtual extern bool CoFreezeEvents { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        public virtual extern event _IOPOSCATEvents_DirectIOEventEventHandler DirectIOEvent;
+        public virtual extern event _IOPOSCATEvents_ErrorEventEventHandler ErrorEvent;
+        public virtual extern event _IOPOSCATEvents_OutputCompleteEventEventHandler OutputCompleteEvent;
+        public virtual extern event _IOPOSCATEvents_StatusUpdateEventEventHandler StatusUpdateEvent;
+        public virtual extern event _IOPOSCATEvents_ContinueEventEventHandler ContinueEvent;
     }
 
     /// <summary>

@@ -374,7 +374,7 @@ namespace OposCAT_SO
 
         public void Dispose()
         {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(this, null);
             // This stops the garbage collector from finalizing the object again after the explicit
             // call above.
             System.GC.SuppressFinalize(this);
