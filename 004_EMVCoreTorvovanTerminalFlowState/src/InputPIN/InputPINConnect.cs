@@ -108,7 +108,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.InputPIN
 
             // Only the first run sets the state and starts the overall timeout; retries reuse the
             // timer that is already running.
-            if (State == FlowStateResult.RequestState.RequestNone)
+            if (State == FlowStateResult.RequestState.None)
             {
                 // 机ID設定
                 stateTransArgs.TerminalIdentify = TorvovanManager.PriorityDeviceIdentify;

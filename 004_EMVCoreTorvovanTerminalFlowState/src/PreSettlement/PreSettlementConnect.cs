@@ -1,4 +1,4 @@
-using EMVCore.TorvovanTerminal.TorvovanManager.EAManager;
+using EMVCore.TorvovanTerminal.TorvovanManager;
 using System.Windows;
 using EMVCore.Common;
 using EMVCore.TorvovanTerminal.FlowState.Common;

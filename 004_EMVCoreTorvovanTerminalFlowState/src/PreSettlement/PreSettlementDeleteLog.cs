@@ -1,4 +1,4 @@
-using EMVCore.TorvovanTerminal.TorvovanManager.EAManager;
+using static EMVCore.TorvovanTerminal.TorvovanManager.EAManager;
 using EMVCore.Common;
 using EMVCore.TorvovanTerminal.TorvovanManager;
 using EMVCore.TorvovanTerminal.TLVParser.Parser;

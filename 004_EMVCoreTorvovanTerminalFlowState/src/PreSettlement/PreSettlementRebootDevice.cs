@@ -61,7 +61,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 
             State = FlowStateResult.RequestState.WaitResponse;
 
-            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, TLVTag.PARAM_DEV_DLMPI));
+            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, "1"));
 
             // During a clock sync the flow moves on at once, without waiting for the device to
             // disconnect.

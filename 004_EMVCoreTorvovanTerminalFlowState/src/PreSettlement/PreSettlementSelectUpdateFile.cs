@@ -83,7 +83,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
                 TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, String.Format(CoreMessage.GetMessage(CoreMessage.MPI_XML_UPDATING_FILE), _displayText)));
 
                 /* selectFile */
-                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.SelectFile, TLVTag.PARAM_DEV_DLMPI, null, Path.GetFileName(updateState.UpdateFilePath())));
+                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.SelectFile, "1", null, Path.GetFileName(updateState.UpdateFilePath())));
 
                 SetTimeout(MPIConstant.MPI_TIMEOUT_SELECT_FILE);
             }

@@ -89,7 +89,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			// Only types at or above CONFIG carry a revision; the check depends on the enum's
 			// numeric order.
-			if ((uint)getOwnArgs().UpdateState.UpdateFileType < (uint)EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs.UpdateFileTypes.CONFIG)
+			if ((uint)getOwnArgs().UpdateState.UpdateFileType < (uint)EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs.UpdateStateUpdateFileType.Configs)
 			{
 				return;
 			}

@@ -49,7 +49,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 				base.CancelTimeout();
 				this.setIsAbortTransaction(false);
 				this.State = FlowStateResult.RequestState.WaitResponse;
-				this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, null, null, null));
+				this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, null, null, (string)null));
 				base.SetTimeout(MPIConstant.MPI_TIMEOUT_RESET_DEVICE);
 				return;
 			}
@@ -76,12 +76,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 			{
 				this.setIsAbortTransaction(true);
 				this.State = FlowStateResult.RequestState.WaitResponse;
-				this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.Abort, null, null, null));
+				this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.Abort, null, null, (string)null));
 				base.SetTimeout(MPIConstant.MPI_TIMEOUT_ABORT);
 				return;
 			}
 			this.State = FlowStateResult.RequestState.WaitResponse;
-			this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, null, null, null));
+			this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, null, null, (string)null));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_RESET_DEVICE);
 		}
 	}

@@ -46,7 +46,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 				base.CancelTimeout();
 				this.setIsAbortTransaction(false);
 				this.State = FlowStateResult.RequestState.WaitResponse;
-				this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, null, null, null));
+				this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice, null, null, (string)null));
 				base.SetTimeout(MPIConstant.MPI_TIMEOUT_RESET_DEVICE);
 				return;
 			}
@@ -70,7 +70,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 			this.setIsAbortTransaction(true);
 			CallBack.ShowIndicator(CoreMessage.GetMessage(CoreMessageType.MANAGER_TRANSACTION_CANCELING), false);
 			this.State = FlowStateResult.RequestState.WaitResponse;
-			this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.Abort, null, null, null));
+			this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.Abort, null, null, (string)null));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_ABORT);
 		}
 	}

@@ -135,7 +135,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                         result.NextArgs = this.Args;
                         result.Continuation = false;
 
-                        this.RaiseResultWithLastState(EMVCore.Common.FlowStateResult.RequestState.Error);
+                        this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
                         return;
                     }
                 }
@@ -169,7 +169,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                             //> Wait Card
                             if (!ownArgs.TransactionState.IsFallback)
                             {
-                                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, text: "Insert or Swipe Card"));
+                                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "Insert or Swipe Card"));
                                 CallBack.SwipeOrInsertNotificationCallback(true);
                                 SetTimeout(MPIConstant.MPI_TIMEOUT_CHANGE_CARD_STATUS);
                             }
@@ -228,7 +228,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 
                                 SetOperationStatus(OperationStatusType.AlertFallback);
 
-                                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, text: "Insert your chip card"));
+                                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "Insert your chip card"));
                                 SetTimeout(MPIConstant.MPI_TIMEOUT_CHANGE_CARD_STATUS);
                                 ShowMessages.ShowMessage(CoreMessage.GetMessage("FallbackDisabled"), CoreMessage.GetMessage("Caution"), MessageBoxButton.OK, MessageBoxImage.Exclamation);
                             }
@@ -269,7 +269,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                 if (GetIsRetryServerCall())
                 {
                     CallBack.CloseIndicator();
-                    TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, text: "02"));
+                    TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, null, null, "02"));
                 }
 
             }
@@ -293,7 +293,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                 SetIsReaded(true);
                 SetOperationStatus(OperationStatusType.AlertFallback);
 
-                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, text: "Insert your chip card"));
+                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "Insert your chip card"));
                 SetTimeout(MPIConstant.MPI_TIMEOUT_CHANGE_CARD_STATUS);
                 ShowMessages.ShowMessage(CoreMessage.GetMessage("FallbackDisabled"), CoreMessage.GetMessage("Caution"), MessageBoxButton.OK, MessageBoxImage.Exclamation);
             }
@@ -301,8 +301,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             // Clears earlier transaction data before polling; the fallback flags read above are
             // used first.
             ownArgs.TransactionState.ClearTransaction();
-            this.State = EMVCore.Common.FlowStateResult.RequestState.WaitResponse;
-            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, text: "02"));
+            this.State = FlowStateResult.RequestState.WaitResponse;
+            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, null, null, "02"));
             SetTimeout(MPIConstant.MPI_TIMEOUT_CHANGE_CARD_STATUS);
         }
 
@@ -460,21 +460,21 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             {
                 case TransactionStateArgs.CardTypes.IC_IC:
                     //> Start Transaction
-                    this.State = EMVCore.Common.FlowStateResult.RequestState.ReceivedResponse;
+                    this.State = FlowStateResult.RequestState.ReceivedResponse;
                     result.NextFlow = new SwipeOrInsertStartTransaction();
                     result.Continuation = true;
                     break;
                 case TransactionStateArgs.CardTypes.IC_MS:
                 case TransactionStateArgs.CardTypes.MS_MS:
-                    this.State = EMVCore.Common.FlowStateResult.RequestState.ReceivedResponse;
+                    this.State = FlowStateResult.RequestState.ReceivedResponse;
                     // The authorization flow is created from a configured type name rather than
                     // built directly.
-                    var parameter = base.GetParameter("EMVCore.SwipeOrInsert.SwipeOrInsertSendAuth");
+                    var parameter = this.GetParameter("EMVCore.SwipeOrInsert.SwipeOrInsertSendAuth");
                     result.NextFlow = AssemblyClass.AssemblyInfo.CreateInstance(parameter);
                     result.Continuation = true;
                     break;
                 default:
-                    this.State = EMVCore.Common.FlowStateResult.RequestState.Error;
+                    this.State = FlowStateResult.RequestState.Error;
                     result.Continuation = false;
                     break;
             }

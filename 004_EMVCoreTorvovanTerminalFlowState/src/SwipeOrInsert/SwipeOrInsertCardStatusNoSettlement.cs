@@ -153,7 +153,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                         flowResult.NextArgs = this.Args;
                         flowResult.Continuation = false;
 
-                        this.RaiseResultWithLastState(EMVCore.Common.FlowStateResult.RequestState.Error);
+                        this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
                     }
                     break;
                 case MsgTypes.None:
@@ -192,7 +192,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                         result.NextArgs = this.Args;
                         result.Continuation = false;
 
-                        this.RaiseResultWithLastState(EMVCore.Common.FlowStateResult.RequestState.Error);
+                        this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
                         return;
                     }
                 }
@@ -224,7 +224,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                             //> Wait Card
                             if (!OwnArgs.TransactionState.IsFallback)
                             {
-                                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, text: "Insert or Swipe Card"));
+                                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "Insert or Swipe Card"));
                                 CallBack.SwipeOrInsertNotificationCallback(true);
                             }
                             // The timeout is set again even during fallback, so the wait keeps
@@ -269,7 +269,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                 if (GetIsRetryServerCall())
                 {
                     CallBack.CloseIndicator();
-                    TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, text: "02"));    //>  Not End Key Wait
+                    TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, null, null, "02"));    //>  Not End Key Wait
                 }
 
             }
@@ -290,7 +290,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             {
                 SetIsReaded(true);
                 SetMessageType(MsgTypes.AlertFallback);
-                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, text: "Insert your chip card"));
+                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "Insert your chip card"));
                 SetTimeout(MPIConstant.MPI_TIMEOUT_CHANGE_CARD_STATUS);
 
                 // Blocks on the message box, then resets the state to waiting before polling
@@ -299,8 +299,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             }
 
             OwnArgs.TransactionState.ClearTransaction();
-            this.State = EMVCore.Common.FlowStateResult.RequestState.WaitResponse;
-            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, text: "02"));
+            this.State = FlowStateResult.RequestState.WaitResponse;
+            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus, null, null, "02"));
             SetTimeout(MPIConstant.MPI_TIMEOUT_CHANGE_CARD_STATUS);
         }
 
@@ -433,15 +433,15 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             {
                 case TransactionStateArgs.CardTypes.IC_IC:
                     //> Start Transaction
-                    this.State = EMVCore.Common.FlowStateResult.RequestState.ReceivedResponse;
+                    this.State = FlowStateResult.RequestState.ReceivedResponse;
                     navigation.NextFlow = new SwipeOrInsertStartTransaction();
                     navigation.Continuation = true;
                     break;
                 case TransactionStateArgs.CardTypes.IC_MS:
                 case TransactionStateArgs.CardTypes.MS_MS:
                     {
-                        var parameter = base.GetParameter("EMVCore.SwipeOrInsert.SwipeOrInsertSendAuth");
-                        this.State = EMVCore.Common.FlowStateResult.RequestState.ReceivedResponse;
+                        var parameter = this.GetParameter("EMVCore.SwipeOrInsert.SwipeOrInsertSendAuth");
+                        this.State = FlowStateResult.RequestState.ReceivedResponse;
                         navigation.NextFlow = AssemblyClass.AssemblyInfo.CreateInstance(parameter);
                         navigation.Continuation = true;
                     }

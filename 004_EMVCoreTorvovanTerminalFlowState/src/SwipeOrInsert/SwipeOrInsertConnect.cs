@@ -101,7 +101,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             }
             // Only the first pass arms the timeout and sets the state; retries from the interval
             // timer keep the original deadline.
-            if (State == RequestState.Init)
+            if (State == RequestState.None)
             {
                 _transactionState.TerminalIdentify = TorvovanManager.PriorityDeviceIdentify;
                 TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Unsolicited;
@@ -372,7 +372,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                         if (StateArgs().TransactionState.CanFallback == true)
                         {
                             StateArgs().TransactionState.IsFallback = true;
-                            StateArgs().TransactionState.CardInputMode = TransactionStateArgs.TagCardInputMode.Insert;
+                            StateArgs().TransactionState.CardInputMode = "1492804364";
                             StateArgs().TransactionState.ShowFallbackMsg = true;
                             TorvovanManager.CloseSession();
                             var result = Result;

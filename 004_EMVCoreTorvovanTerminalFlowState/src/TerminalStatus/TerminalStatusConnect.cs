@@ -110,7 +110,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus
 		{
 			// Does nothing while a cancel is pending or confirmed; a retry tick that arrives then
 			// does not reopen the session.
-			if (Common.FlowState.CancelStatus != Common.FlowState.FlowStateCancelStatus.NONE)
+			if (FlowState.CancelStatus != FlowState.FlowStateCancelStatus.NONE)
 			{
 				return;
 			}
@@ -265,12 +265,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus
 
 			// If the cancel dialog is still open, CancelStatusWait runs first; a confirmed cancel
 			// then drops this response.
-			if (Common.FlowState.CancelStatus == Common.FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				this.CancelStatusWait();
 			}
 
-			if (Common.FlowState.CancelStatus == Common.FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}
@@ -308,7 +308,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus
 		private void cancelProcessing()
 		{
 			// WAIT makes Execute and receiveConnectStatus hold back while the user decides.
-			Common.FlowState.CancelStatus = Common.FlowState.FlowStateCancelStatus.WAIT;
+			FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
 			this.cancelTimeoutConnect();
 			this.CancelTimeout();
 
@@ -317,14 +317,14 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus
 			if (ShowMessages.ShowMessage(CoreMessage.GetMessage(CoreMessageDefinitions.APP_FAILED_UPDATE_TERMINAL_CONNECTION),
 				CoreMessage.GetMessage(CoreMessageDefinitions.APP_PROCESSING_A_CANCEL), MessageBoxButton.OKCancel) == MessageBoxResult.OK)
 			{
-				Common.FlowState.CancelStatus = Common.FlowState.FlowStateCancelStatus.CANCEL;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
 
 				this.TorvovanManager.CloseSession();
 				CallBack.ConfirmCardReaderInfo();
 			}
 			else
 			{
-				Common.FlowState.CancelStatus = Common.FlowState.FlowStateCancelStatus.NONE;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
 
 				// Declining the cancel restarts the timeout and retries only when no session is
 				// open yet.

@@ -81,7 +81,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
 
             // Only the first attempt records the device and starts the overall timeout; retries
             // leave them as they are.
-            if (State == FlowStateResult.RequestState.Initiate) {
+            if (State == FlowStateResult.RequestState.None) {
                 this.OwnArgs.TerminalIdentify = TorvovanManager.PriorityDeviceIdentify;
                 TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Unsolicited;
                 State = FlowStateResult.RequestState.WaitResponse;

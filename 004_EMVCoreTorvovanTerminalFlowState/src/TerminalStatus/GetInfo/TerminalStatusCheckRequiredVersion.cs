@@ -44,11 +44,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 		/// </summary>
 		private void RequestSystemTime()
 		{
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				base.CancelStatusWait();
 			}
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}
@@ -126,11 +126,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				// The cancel check is repeated after the network calls because the user may have
 				// asked to cancel while they were running.
-				if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+				if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 				{
 					base.CancelStatusWait();
 				}
-				if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+				if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 				{
 					return;
 				}
@@ -268,17 +268,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 		/// </summary>
 		private void ConfirmCancel()
 		{
-			base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
+			FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
 			this.CancelTimeout();
 			CallBack.CloseIndicator();
 			if (ShowMessages.ShowMessage(CoreMessage.GetMessage("MESG025"), CoreMessage.GetMessage("MESG05"), MessageBoxButton.OKCancel) != MessageBoxResult.OK)
 			{
-				base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
 				CallBack.ShowIndicator(CoreMessage.GetMessage("MESG018"), () => this.ConfirmCancel());
 			}
 			else
 			{
-				base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
 				base.TorvovanManager.CloseSession();
 				CallBack.ConfirmCardReaderInfo();
 			}

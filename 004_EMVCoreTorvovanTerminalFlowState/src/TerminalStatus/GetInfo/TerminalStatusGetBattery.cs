@@ -82,11 +82,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 				return;
 			}
 			base.CancelTimeout();
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				base.CancelStatusWait();
 			}
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}
@@ -131,12 +131,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 
 		private void ConfirmCancel()
 		{
-			base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
+			FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
 			this.CancelTimeout();
 			CallBack.CloseIndicator();
 			if (ShowMessages.ShowMessage(CoreMessage.GetMessage("MESG025"), CoreMessage.GetMessage("MESG05"), MessageBoxButton.OKCancel) != MessageBoxResult.OK)
 			{
-				base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
 				// The timeout is restarted here because ConfirmCancel cancelled it before showing
 				// the dialog.
 				this.SetTimeout(MPIConstant.MPI_TIMEOUT_BATTERY_STATUS);
@@ -144,7 +144,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			}
 			else
 			{
-				base.FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
 				base.TorvovanManager.CloseSession();
 				CallBack.ConfirmCardReaderInfo();
 			}

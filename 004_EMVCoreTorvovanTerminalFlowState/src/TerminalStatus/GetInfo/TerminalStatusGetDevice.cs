@@ -82,11 +82,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 				return;
 			}
 			base.CancelTimeout();
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				base.CancelStatusWait();
 			}
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}

@@ -23,11 +23,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 				return;
 			}
 			base.CancelTimeout();
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				base.CancelStatusWait();
 			}
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}

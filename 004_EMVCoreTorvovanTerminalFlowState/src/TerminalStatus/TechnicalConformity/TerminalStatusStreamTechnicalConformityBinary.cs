@@ -55,11 +55,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 		public override void SolicitedResponseDidReceive(EMVCore.TorvovanTerminal.TLVParser.Parser.ResponseData response)
 		{
 			base.CancelTimeout();
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				base.CancelStatusWait();
 			}
-			if (base.FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}

@@ -79,12 +79,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
 
 			this.CancelTimeout();
 
-			if (Common.FlowState.CancelStatus == Common.FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				this.CancelStatusWait();
 			}
 
-			if (Common.FlowState.CancelStatus == Common.FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}
@@ -139,7 +139,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
 		
 		private void cancelProcessing()
 		{
-			Common.FlowState.CancelStatus = Common.FlowState.FlowStateCancelStatus.WAIT;
+			FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
 			this.CancelTimeout();
 
 			CallBack.CloseIndicator();
@@ -147,14 +147,14 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
 			if (ShowMessages.ShowMessage(CoreMessage.GetMessage(CoreMessageDefinitions.APP_FAILED_UPDATE_TERMINAL_CONNECTION),
 				CoreMessage.GetMessage(CoreMessageDefinitions.APP_PROCESSING_A_CANCEL), MessageBoxButton.OKCancel) == MessageBoxResult.OK)
 			{
-				Common.FlowState.CancelStatus = Common.FlowState.FlowStateCancelStatus.CANCEL;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
 				
 				this.TorvovanManager.CloseSession();
 				CallBack.ConfirmCardReaderInfo();
 			}
 			else
 			{
-				Common.FlowState.CancelStatus = Common.FlowState.FlowStateCancelStatus.NONE;
+				FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
 
 				// Declining the cancel starts the battery timeout again, because it was stopped
 				// when the cancel dialog opened.

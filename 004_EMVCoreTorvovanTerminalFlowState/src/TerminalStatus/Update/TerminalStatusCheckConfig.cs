@@ -45,12 +45,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
 
 			this.CancelTimeout();
 
-			if (Common.FlowState.CancelStatus == Common.FlowState.FlowStateCancelStatus.WAIT)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
 			{
 				this.CancelStatusWait();
 			}
 
-			if (Common.FlowState.CancelStatus == Common.FlowState.FlowStateCancelStatus.CANCEL)
+			if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.CANCEL)
 			{
 				return;
 			}

@@ -141,7 +141,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
         {
             // Only file types ordered at or after ConfigEMV carry revision lines; earlier types
             // are sent without parsing.
-            if (args.UpdateState.UpdateFileType < UpdateFileType.ConfigEMV)
+            if (args.UpdateState.UpdateFileType < UpdateStateArgs.UpdateStateUpdateFileType.Configs)
             {
                 return;
             }
