@@ -5,9 +5,11 @@ cd "$(dirname "$0")"
 dotnet build IxneVik.sln -v q -clp:ErrorsOnly -nologo || { echo "0 passed, 1 failed"; exit 1; }
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 2>/dev/null)/xunit.console.exe
 passed=0; failed=0
+# Mono's SerialPort sets modem lines that a pseudo-terminal refuses: the card-reader stand-in's shim answers them.
+shim=$PWD/stubs/EmvReader/bin/Debug/libptymodem.so
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   [ -f "$dll" ] || continue
-  out=$( (cd "$(dirname "$dll")" && timeout 1200 mono "$runner" "$(basename "$dll")" -noshadow -parallel none) 2>&1 ); rc=$?
+  out=$( (cd "$(dirname "$dll")" && LD_PRELOAD=$shim timeout 1200 mono "$runner" "$(basename "$dll")" -noshadow -parallel none) 2>&1 ); rc=$?
   echo "$out" | grep -vE '^\s*$' | tail -40
   line=$(echo "$out" | grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' | tail -1)
   if [ -z "$line" ]; then failed=$((failed+1)); echo "no result from $dll (exit $rc)"; continue; fi

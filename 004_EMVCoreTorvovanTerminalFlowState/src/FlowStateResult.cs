@@ -17,7 +17,8 @@ namespace EMVCore.TorvovanTerminal.FlowState
 			Error,
 			Cancel,
 			Disconnect,
-			Timeout
+			Timeout,
+			Http
 		}
 
 		private FlowStateResult.RequestState lastState;

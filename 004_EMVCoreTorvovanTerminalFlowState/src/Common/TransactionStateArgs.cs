@@ -897,7 +897,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common
             /// <summary>
             /// MS-MS
             /// </summary>
-            MS_MS = 4
+            MS_MS = 4,
+            CardContactless = 5
         }
     }
 }

@@ -342,5 +342,95 @@ namespace BelmeTia.Common
         /// 受領書番号印字フラグ 加盟店処理通番
         /// </summary>
         public static readonly string SHOP_SLIP_NO_FLG_ON_2 = "2";
+
+        // ---- API request/response keys and values used by the module. Where the code itself
+        // implies the value (the payCard reply keys read as literals elsewhere: "session", "RcptNo",
+        // "TransactionYMD"; "0"/"1" flags as SHOP_SLIP_NO_FLG_*), that value is used; the other
+        // values are not in the repository and each constant holds its own name.
+        public static readonly string AAC_INFO = "AAC_INFO";
+        public static readonly string AC_REMARKS = "AC_REMARKS";
+        public static readonly string AMONT_MAX = "AMONT_MAX";
+        public static readonly string AMONT_MIN = "AMONT_MIN";
+        public static readonly string AMOUNT = "AMOUNT";
+        public static readonly string ARQC_INFO = "ARQC_INFO";
+        public static readonly string BILLING_COUNT = "BILLING_COUNT";
+        public static readonly string BILLING_INTERVAL_MONTHS = "BILLING_INTERVAL_MONTHS";
+        public static readonly string BRAND_CD = "BRAND_CD";
+        public static readonly string CERTIFICATION_CD = "CERTIFICATION_CD";
+        public static readonly string COMMIT_STATUS = "COMMIT_STATUS";
+        public static readonly string COMMIT_STATUS_COMMIT = "COMMIT_STATUS_COMMIT";
+        public static readonly string CONTINUOUS_CHARGE_FLG = "CONTINUOUS_CHARGE_FLG";
+        public static readonly string CONTINUOUS_CHARGE_FLG_IS_ON = "1";
+        public static readonly string DEVICE_NAME = "DEVICE_NAME";
+        public static readonly string DIGITAL_MONEY_TYPE = "DIGITAL_MONEY_TYPE";
+        public static readonly string END_DATE = "END_DATE";
+        public static readonly string ETRACK2 = "ETRACK2";
+        public static readonly string EXPIRY_TIME = "EXPIRY_TIME";
+        public static readonly string FALLBACK = "FALLBACK";
+        public static readonly string FILE_EXTENSION = "FILE_EXTENSION";
+        public static readonly string FIRST_BILLING_DATE = "FIRST_BILLING_DATE";
+        public static readonly string IC_FLG = "IC_FLG";
+        public static readonly string JOB = "JOB";
+        public static readonly string JOB_CHG = "JOB_CHG";
+        public static readonly string JOB_CPT_AUTH = "JOB_CPT_AUTH";
+        public static readonly string LATITUDE = "LATITUDE";
+        public static readonly string LONGITUDE = "LONGITUDE";
+        public static readonly string MAIL_ADDRESS = "MAIL_ADDRESS";
+        public static readonly string MAIL_BODY = "MAIL_BODY";
+        public static readonly string MEMBER_MAIL = "MEMBER_MAIL";
+        public static readonly string MEMBER_NAME = "MEMBER_NAME";
+        public static readonly string MEMBER_NAME_KANA = "MEMBER_NAME_KANA";
+        public static readonly string MEMBER_TEL = "MEMBER_TEL";
+        public static readonly string MESSAGE_CATEGORY = "MESSAGE_CATEGORY";
+        public static readonly string MESSAGE_TYPE = "MESSAGE_TYPE";
+        public static readonly string NEW_PASSWORD = "NEW_PASSWORD";
+        public static readonly string ORDER_ID_PREFIX = "ORDER_ID_PREFIX";
+        public static readonly string PARAM_BELMETIA_SESSION_ID = "PARAM_BELMETIA_SESSION_ID";
+        public static readonly string PARAM_PROCESS_DAY = "PARAM_PROCESS_DAY";
+        public static readonly string PASSWORD = "PASSWORD";
+        public static readonly string PAY_METHOD = "PAY_METHOD";
+        public static readonly string PAY_TIMES = "PAY_TIMES";
+        public static readonly string PROCESSING_DT = "TransactionYMD";
+        public static readonly string READER_ID_LIST = "READER_ID_LIST";
+        public static readonly string RECEIPT_COUNT = "RECEIPT_COUNT";
+        public static readonly string RECEIPT_NO = "RECEIPT_NO";
+        public static readonly string RECEIPT_NR = "RcptNo";
+        public static readonly string RECEIPT_NUM = "RECEIPT_NUM";
+        public static readonly string RECEIPT_STATUS = "RECEIPT_STATUS";
+        public static readonly string RECURRING_AMOUNT = "RECURRING_AMOUNT";
+        public static readonly string RECURRING_STOP_DATE = "RECURRING_STOP_DATE";
+        public static readonly string REMARKS = "REMARKS";
+        public static readonly string RESPONSE_BCD = "RESPONSE_BCD";
+        public static readonly string RESPONSE_CERTIFICATION_CD = "RESPONSE_CERTIFICATION_CD";
+        public static readonly string RESPONSE_SCD = "RESPONSE_SCD";
+        public static readonly string RESPONSE_TCD = "RESPONSE_TCD";
+        public static readonly string SESSION_ID = "session";
+        public static readonly string SETTING_KEYS = "SETTING_KEYS";
+        public static readonly string SHOP_CD = "SHOP_CD";
+        public static readonly string SHOP_OPT1 = "SHOP_OPT1";
+        public static readonly string SHOP_OPT2 = "SHOP_OPT2";
+        public static readonly string SHOP_OPT3 = "SHOP_OPT3";
+        public static readonly string SHOP_OPT4 = "SHOP_OPT4";
+        public static readonly string SHOP_OPT5 = "SHOP_OPT5";
+        public static readonly string SHOP_SLIP_NO = "SHOP_SLIP_NO";
+        public static readonly string SIGN_DATA = "SIGN_DATA";
+        public static readonly string SIGN_REQUIREMENT = "SIGN_REQUIREMENT";
+        public static readonly string START_DATE = "START_DATE";
+        public static readonly string STATUS = "STATUS";
+        public static readonly string TC_INFO = "TC_INFO";
+        public static readonly string TERMINAL_SERIAL = "TERMINAL_SERIAL";
+        public static readonly string TERM_CD = "TERM_CD";
+        public static readonly string TERM_ERR_CD = "TERM_ERR_CD";
+        public static readonly string TERM_SERIAL_CD = "TERM_SERIAL_CD";
+        public static readonly string TERM_TRAN_ID = "TERM_TRAN_ID";
+        public static readonly string TITLE = "TITLE";
+        public static readonly string TMS_ERROR_LOG = "TMS_ERROR_LOG";
+        public static readonly string TO_ADDRESS = "TO_ADDRESS";
+        public static readonly string TRAN_CLASS = "TRAN_CLASS";
+        public static readonly string TRAN_TYPE = "TRAN_TYPE";
+        public static readonly string USER_ID = "USER_ID";
+        public static readonly string USE_PAY_ID_FLG = "USE_PAY_ID_FLG";
+        public static readonly string USE_PAY_ID_FLG_OFF = "0";
+        public static readonly string USE_PAY_ID_FLG_ON = "1";
     }
 }

@@ -88,6 +88,11 @@ namespace BelmeTia.Common
         private static string _messageImageDataAc = string.Empty;
 
         /// <summary>
+        /// Format of appVer in every API post: {0} entry assembly title, {1} its version.
+        /// </summary>
+        public static readonly string AppVersion = "{0} {1}";
+
+        /// <summary>
         /// ユーザ名E
         /// </summary>
         public static string UserId

@@ -41,6 +41,14 @@ namespace BelmeTia.Common
         public static readonly string MSI_FILE_NAME = "Update.msi";
         public static readonly string EXE_FILE_NAME = "Update.exe";
         public static readonly string DOWNLOAD_ADD_DIRECTORY = @"PAW_Update";
+        /// <summary>
+        /// Result codes, support address and financial institution name: their values are not in
+        /// the repository, so each holds its own name.
+        /// </summary>
+        public static readonly string DEFAULT_RESULT_OK = "DEFAULT_RESULT_OK";
+        public static readonly string DEFAULT_RESULT_OK_NET = "DEFAULT_RESULT_OK_NET";
+        public static readonly string SUPPORT_MAIL = "SUPPORT_MAIL";
+        public static readonly string financialOrgName = "financialOrgName";
 
         /// <summary>
         /// Fills the map on the first call only. Keys are enum member names from Enum.GetName, not

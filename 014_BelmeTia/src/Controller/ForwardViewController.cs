@@ -132,7 +132,7 @@ namespace BelmeTia.Controller
             try
             {
                 // 端末のカード読取設定を行う
-                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.MPI_SET__CARD_READ_INHIBIT,
+                TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.CardStatus,
                                                                         null,   // data
                                                                         null,   // host_key_type
                                                                         Pism.CARD_TYPE__ALL_IN_HIBIT));
@@ -143,7 +143,7 @@ namespace BelmeTia.Controller
                 {
                     // ICカードタッチステート
                     CurrentFlow = new ForwardMonitoringTerminalStatus();
-                    CurrentFlow.InitWithDelegate(DidReceiveResult, TorvovanManager, null, GetForwardArgs(ForwardStateArgs.ForwardFlowType.MonitoringTerminalStatus));
+                    CurrentFlow.InitWithDelegate(DidReceiveResult, TorvovanManager, null, GetForwardArgs(ForwardStateArgs.ForwardFlowType.Monitoring));
                     CurrentFlow.Execute();
                 }
 
@@ -309,7 +309,7 @@ namespace BelmeTia.Controller
             // the type of flowState.
             switch (FlowArgs.FlowType)
             {
-                case ForwardStateArgs.ForwardFlowType.MonitoringTerminalStatus:
+                case ForwardStateArgs.ForwardFlowType.Monitoring:
                     {
                         if (checkCancel == false)
                         {
@@ -352,7 +352,7 @@ namespace BelmeTia.Controller
             // SendLog, so a monitoring flow ending late is handled as log sending.
             switch (FlowArgs.FlowType)
             {
-                case ForwardStateArgs.ForwardFlowType.MonitoringTerminalStatus:
+                case ForwardStateArgs.ForwardFlowType.Monitoring:
                     {
                         if (checkCancel == true)
                         {
@@ -433,7 +433,7 @@ namespace BelmeTia.Controller
             FlowArgs.FlowType = flowType;
             switch (flowType)
             {
-                case ForwardStateArgs.ForwardFlowType.MonitoringTerminalStatus:
+                case ForwardStateArgs.ForwardFlowType.Monitoring:
                     {
                         FlowArgs.TransactionState = TransactionState;
                     }

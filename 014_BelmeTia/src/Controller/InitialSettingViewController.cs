@@ -66,7 +66,7 @@ namespace BelmeTia.Controller
             _CurrentFlow = flowState.InitWithDelegate(DidReceiveResult, TorvovanManager, null, GetAuthTerminalArgs());
 
             //初期化してEXE処理を実行
-            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NOT;
+            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
             _CurrentFlow.Execute();
         }
 
@@ -130,7 +130,7 @@ namespace BelmeTia.Controller
             ParseResult();
 
             //--- キャンセル押下後のスルーのための処理 ---
-            if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT_CANCEL)
+            if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
             {
                 CancelStatusWait();
             }
@@ -211,7 +211,7 @@ namespace BelmeTia.Controller
             _FlowArgs = null;
 
             //途中でコマンドを送れなかった場合は、メッセージ表示を行わない。
-            if (flowState.Result.LastState == FlowStateResult.RequestState.ADMIN_COMMAND)
+            if (flowState.Result.LastState == FlowStateResult.RequestState.Disconnect)
             {
                 return;
             }
@@ -221,7 +221,7 @@ namespace BelmeTia.Controller
         protected virtual void CurrentFlowDidFinished(FlowState flowState)
         {
             //--- キャンセル押下後のスルーのための処理 ---
-            if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT_CANCEL)
+            if (FlowState.CancelStatus == FlowState.FlowStateCancelStatus.WAIT)
             {
                 CancelStatusWait();
             }
@@ -265,14 +265,14 @@ namespace BelmeTia.Controller
             CallBack.CloseIndicator();
             // WAIT_CANCEL holds back completion handling while the dialog is open. OK changes it
             // to CANCEL, and Cancel restores NOT and shows the indicator again.
-            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT_CANCEL;
+            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
             if (ShowMessages.ShowMessage(CoreMessage.GetMessage("M_A_0006"), CoreMessage.GetMessage("M_A_0008"), MessageBoxButton.OKCancel) == MessageBoxResult.OK)
             {
                 FlowState.CancelStatus = FlowState.FlowStateCancelStatus.CANCEL;
             }
             else
             {
-                FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NOT;
+                FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
                 CallBack.ShowIndicator(CoreMessage.GetMessage("M_A_0001"), CancelProcessingReceived);
             }
         }

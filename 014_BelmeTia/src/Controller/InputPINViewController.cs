@@ -126,7 +126,7 @@ namespace BelmeTia.Controller
       this.LogFlowState.InitWithDelegate(new FlowState.DelegateDidReceiveResult(this.DidReceiveResult), this.m_TorvovanManager, null, this.GetLogStateArgs(InputPINStateArgs.InputPINFlowType.InputPIN));
       // The shared cancel status is cleared before Execute so a cancel left over from an earlier
       // flow cannot stop this one.
-      FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NoCancel;
+      FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
       this.LogFlowState.Execute();
     }
     finally
@@ -277,13 +277,13 @@ namespace BelmeTia.Controller
                         CallBack.BackToTerminal();
                         
                         return;
-                    case InputPINStateArgs.InputPINAfterType.Retry:
+                    case InputPINStateArgs.InputPINAfterType.PreSettlement:
                         this.CloseManager();
                         CallBack.RetryPayment();
                         return;
                     // The session is kept open here, because the settlement controller takes over
                     // the same manager after the command is written.
-                    case InputPINStateArgs.InputPINAfterType.CutoverProcess:
+                    case InputPINStateArgs.InputPINAfterType.Settlement:
                         {
                             this.m_TorvovanManager.WriteData(MPICommandCreater.CommandWithType(unchecked((MPICommandType)(-771686271)), null, null, "2"));
                             SettlementViewController l_SettlementViewController = new SettlementViewController();
@@ -293,7 +293,7 @@ namespace BelmeTia.Controller
                             l_SettlementViewController.Execute();
                             return;
                         }
-                    case InputPINStateArgs.InputPINAfterType.SignArea:
+                    case InputPINStateArgs.InputPINAfterType.Sign:
                         {
                             // The manager is closed here, so the signature controller gets only
                             // values copied from the transaction state, never the reader session.
@@ -312,7 +312,7 @@ namespace BelmeTia.Controller
 
                         }
 
-                    case InputPINStateArgs.InputPINAfterType.EndAuth:
+                    case InputPINStateArgs.InputPINAfterType.Receipt:
                         {
                             // The command is written before the completion notice is shown, so the
                             // reader is told before the user sees the dialog.

@@ -78,11 +78,11 @@ namespace BelmeTia.Controller
       checkResult();
       // If the user asked to cancel while the request ran, wait for that to settle; when the
       // service was cancelled, return without closing the indicator or reporting the result.
-      if (LoginViewController.CancelStatus == LoginViewController.FlowStateCancelStatus.NetworkWaiting)
+      if (LoginViewController.CancelStatus == LoginViewController.FlowStateCancelStatus.WAIT)
       {
         this.CancelStatusWait();
       }
-      if (LoginViewController.CancelStatus == FlowStateCancelStatus.ServiceCanceled)
+      if (LoginViewController.CancelStatus == FlowStateCancelStatus.CANCEL)
       {
         return;
       }
@@ -163,7 +163,7 @@ namespace BelmeTia.Controller
     this.m_LoginFlowState = l_FlowState.InitWithDelegate(new FlowState.DelegateDidReceiveResult(this.DidReceiveResult), this.TorvovanManager, null, this.GetLoginStateArgs()
     );
     // The static cancel status is shared across flows, so it is reset before starting.
-    LoginViewController.CancelStatus = LoginViewController.FlowStateCancelStatus.NoCancel;
+    LoginViewController.CancelStatus = LoginViewController.FlowStateCancelStatus.NONE;
     this.m_LoginFlowState.Execute();
   }
 
@@ -202,11 +202,11 @@ namespace BelmeTia.Controller
 
   protected virtual void CurrentFlowDidFinished(FlowState flowState)
   {
-    if (LoginViewController.CancelStatus == LoginViewController.FlowStateCancelStatus.NetworkWaiting)
+    if (LoginViewController.CancelStatus == LoginViewController.FlowStateCancelStatus.WAIT)
     {
       this.CancelStatusWait();
     }
-    if (LoginViewController.CancelStatus == FlowStateCancelStatus.ServiceCanceled)
+    if (LoginViewController.CancelStatus == FlowStateCancelStatus.CANCEL)
     {
       return;
     }
@@ -238,15 +238,15 @@ namespace BelmeTia.Controller
   private void CancelProcessingWhenTorvovanDisConnect()
   {
     CallBack.CloseIndicator();
-    LoginViewController.CancelStatus = LoginViewController.FlowStateCancelStatus.NetworkWaiting;
+    LoginViewController.CancelStatus = LoginViewController.FlowStateCancelStatus.WAIT;
      
       if (ShowMessages.ShowMessage(CoreMessage.GetMessage(1686479891), CoreMessage.GetMessage(1686485520), MessageBoxButton.OKCancel) == MessageBoxResult.OK)
     {
-      LoginViewController.CancelStatus = FlowStateCancelStatus.ServiceCanceled;
+      LoginViewController.CancelStatus = FlowStateCancelStatus.CANCEL;
       return;
     }
 
-    LoginViewController.CancelStatus = LoginViewController.FlowStateCancelStatus.NoCancel;
+    LoginViewController.CancelStatus = LoginViewController.FlowStateCancelStatus.NONE;
     CallBack.ShowIndicator(CoreMessage.GetMessage(1686480891), new CallBack.CallCancelProcessingDelegate(this.CancelProcessingWhenTorvovanDisConnect));
   }
   }

@@ -82,13 +82,13 @@ namespace BelmeTia.Controller
   private void CancelProcessingWhenTorvovanDisConnect()
   {
     CallBack.CloseIndicator();
-    PasswordViewController.CancelStatus = PasswordViewController.FlowStateCancelStatus.NetworkWaiting;
+    PasswordViewController.CancelStatus = PasswordViewController.FlowStateCancelStatus.WAIT;
       if(ShowMessages.ShowMessage(CoreMessage.GetMessage(1686479891), CoreMessage.GetMessage(1686485520), System.Windows.MessageBoxButton.OKCancel) == System.Windows.MessageBoxResult.OK)
     {
-      PasswordViewController.CancelStatus = PasswordViewController.FlowStateCancelStatus.ServiceCanceled;
+      PasswordViewController.CancelStatus = PasswordViewController.FlowStateCancelStatus.CANCEL;
       return;
     }
-    PasswordViewController.CancelStatus = PasswordViewController.FlowStateCancelStatus.NoCancel;
+    PasswordViewController.CancelStatus = PasswordViewController.FlowStateCancelStatus.NONE;
     CallBack.ShowIndicator(CoreMessage.GetMessage(1686480891), new CallBack.CallCancelProcessingDelegate(this.CancelProcessingWhenTorvovanDisConnect));
   }
   }

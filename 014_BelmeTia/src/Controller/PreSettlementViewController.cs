@@ -200,11 +200,11 @@ namespace BelmeTia.Controller
             // CreateArgsValue runs here, before the location code below, because it creates
             // TransactionState when it is null. The Latitude/Longitude writes further down depend
             // on that.
-            _CurrentFlowState = preSettlementConnect.InitWithDelegate(DidReceiveResult, TorvovanManager, null, CreateArgsValue(PreSettlementStateArgs.PreSettlementFlowTypes.Settlement));
+            _CurrentFlowState = preSettlementConnect.InitWithDelegate(DidReceiveResult, TorvovanManager, null, CreateArgsValue(PreSettlementStateArgs.PreSettlementFlowTypes.UpdateDevice));
 
             // Reset before the first flow runs so that a cancel left over from an earlier run does
             // not carry into this one.
-            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.Wait;
+            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
             watcher = new GeoCoordinateWatcher(GeoPositionAccuracy.Default);
             watcher.PositionChanged += watcher_PositionChanged;
             // Waits at most 1000 ms. If the position is still unknown, only PositionChanged fills
@@ -323,7 +323,7 @@ namespace BelmeTia.Controller
             // flow is started.
             switch (ValueState.FlowType)
             {
-                case PreSettlementStateArgs.PreSettlementFlowTypes.Settlement:
+                case PreSettlementStateArgs.PreSettlementFlowTypes.UpdateDevice:
                     // When the flow result is treated, the pending log is resent straight away.
                     // Otherwise a message is shown first. StartNextFlow then resends the log
                     // whatever button was pressed.
@@ -340,7 +340,7 @@ namespace BelmeTia.Controller
                     }
                     return;
 
-                case PreSettlementStateArgs.PreSettlementFlowTypes.LastTransaction:
+                case PreSettlementStateArgs.PreSettlementFlowTypes.SendLog:
                     CallBack.BackToTerminal();
                     break;
             }
@@ -351,7 +351,7 @@ namespace BelmeTia.Controller
             CallBack.CloseIndicator();
             switch (ValueState.FlowType)
             {
-                case PreSettlementStateArgs.PreSettlementFlowTypes.Settlement:
+                case PreSettlementStateArgs.PreSettlementFlowTypes.UpdateDevice:
                     DirectoryInfo di = new DirectoryInfo(Directory.GetCurrentDirectory() + @"\" + MPIConstant.DOWNLOAD_FILE_TEMP_PATH);
                     if (di.Exists)
                     {
@@ -379,7 +379,7 @@ namespace BelmeTia.Controller
                     SIorAW.Execute();
                     break;
 
-                case PreSettlementStateArgs.PreSettlementFlowTypes.LastTransaction:
+                case PreSettlementStateArgs.PreSettlementFlowTypes.SendLog:
                     TorvovanManager.CloseSession();
                     TorvovanManager = null;
                     CallBack.BackToTerminal();
@@ -409,7 +409,7 @@ namespace BelmeTia.Controller
             FlowState preSettlementSendLog = new PreSettlementSendLog();
             // Only FlowType changes for LastTransaction. The existing ValueState and its
             // TransactionState are reused as they are.
-            _CurrentFlowState = preSettlementSendLog.InitWithDelegate(DidReceiveResult, TorvovanManager, null, CreateArgsValue(PreSettlementStateArgs.PreSettlementFlowTypes.LastTransaction));
+            _CurrentFlowState = preSettlementSendLog.InitWithDelegate(DidReceiveResult, TorvovanManager, null, CreateArgsValue(PreSettlementStateArgs.PreSettlementFlowTypes.SendLog));
             _CurrentFlowState.Execute();
         }
 
@@ -426,7 +426,7 @@ namespace BelmeTia.Controller
             ValueState.FlowType = flowType;
             switch (((PreSettlementStateArgs)ValueState).FlowType)
             {
-                case PreSettlementStateArgs.PreSettlementFlowTypes.Settlement:
+                case PreSettlementStateArgs.PreSettlementFlowTypes.UpdateDevice:
                     if (TransactionState == null)
                     {
                         TransactionState = new TransactionStateArgs();
@@ -507,7 +507,7 @@ namespace BelmeTia.Controller
                     ((PreSettlementStateArgs)ValueState).TransactionState = TransactionState;
                     break;
 
-                case PreSettlementStateArgs.PreSettlementFlowTypes.LastTransaction:
+                case PreSettlementStateArgs.PreSettlementFlowTypes.SendLog:
 
                     break;
             }

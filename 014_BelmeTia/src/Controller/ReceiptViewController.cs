@@ -103,11 +103,11 @@ namespace BelmeTia.Controller
             Dictionary<string, string> receiptDic = new Dictionary<string, string>();
             // Dictionary.Add throws on a duplicate key. Null values such as a missing PayId are
             // accepted.
-            receiptDic.Add(TransactionStateArgs.ResponseCode, CallBack.PayStatus.Success.ToString());
-            receiptDic.Add(TransactionStateArgs.ReceiptNum, ReceiptNum);
-            receiptDic.Add(TransactionStateArgs.PayId, PayId);
-            receiptDic.Add(TransactionStateArgs.ProcessedDay, ProcessDay.ToString(MPIConstant.TIMESHEET_FORMAT4));
-            receiptDic.Add(TransactionStateArgs.SessionId, AppDelegate.SessionId);
+            receiptDic.Add("ResponseCode", CallBack.PayStatus.Success.ToString());
+            receiptDic.Add("ReceiptNum", ReceiptNum);
+            receiptDic.Add("PayId", PayId);
+            receiptDic.Add("ProcessedDay", ProcessDay.ToString(MPIConstant.TIMESHEET_FORMAT4));
+            receiptDic.Add("SessionId", AppDelegate.SessionId);
             CallBack.BackToTerminal(receiptDic);
             return;
         }

@@ -183,7 +183,7 @@ namespace BelmeTia.Controller
                     FlowArgs.TransactionState = TransactionState;
                     break;
                 // Send keeps whatever TransactionState an earlier IC or MS call left in FlowArgs.
-                case SettlementStateArgs.SettlementFlowType.Send:
+                case SettlementStateArgs.SettlementFlowType.SendLog:
                     break;
             }
 
@@ -212,7 +212,7 @@ namespace BelmeTia.Controller
             TorvovanManager.CloseSession();
 
             mFlowState = new SettlementSendLog();
-            mFlowState.InitWithDelegate(DidReceiveResult, TorvovanManager, flowState == null ? string.Empty : flowState.ClassName(), FlowStateArgsWithFlowType(SettlementStateArgs.SettlementFlowType.Send));
+            mFlowState.InitWithDelegate(DidReceiveResult, TorvovanManager, flowState == null ? string.Empty : flowState.ClassName(), FlowStateArgsWithFlowType(SettlementStateArgs.SettlementFlowType.SendLog));
             mFlowState.Execute();
         }
 
@@ -279,7 +279,7 @@ namespace BelmeTia.Controller
 
                 // Even when sending the log fails, the user still moves on as chosen, so a log
                 // error never blocks leaving.
-                case SettlementStateArgs.SettlementFlowType.Send:
+                case SettlementStateArgs.SettlementFlowType.SendLog:
                     switch (SendLogAfterType)
                     {
                         case SendLogAfterTypes.TopMenu:
@@ -316,7 +316,7 @@ namespace BelmeTia.Controller
 
                 // The session is closed and the manager dropped. A later
                 // SendLogWithCallerFlowState builds a new one.
-                case SettlementStateArgs.SettlementFlowType.Send:
+                case SettlementStateArgs.SettlementFlowType.SendLog:
                     if (TorvovanManager != null)
                     {
                         TorvovanManager.CloseSession();
@@ -346,17 +346,17 @@ namespace BelmeTia.Controller
         {
             switch (FlowArgs.AfterType)
             {
-                case SettlementStateArgs.SettlementAfterType.ShowReceipt:
+                case SettlementStateArgs.SettlementAfterType.TopMenu:
                     CloseTorvovanManagerSession();
                     CallBack.BackToTerminal();
                     break;
 
-                case SettlementStateArgs.SettlementAfterType.RetryPayment:
+                case SettlementStateArgs.SettlementAfterType.PreSettlement:
                     CloseTorvovanManagerSession();
                     CallBack.RetryPayment();
                     break;
 
-                case SettlementStateArgs.SettlementAfterType.PaySign:
+                case SettlementStateArgs.SettlementAfterType.Sign:
                     CloseTorvovanManagerSession();
                     TransactionStateArgs args = this.TransactionState;
                     SignViewController svc = new SignViewController();
@@ -373,9 +373,9 @@ namespace BelmeTia.Controller
 
                 // Here the terminal is written to before the session closes, so this order must
                 // stay.
-                case SettlementStateArgs.SettlementAfterType.PaySigh:
+                case SettlementStateArgs.SettlementAfterType.Receipt:
                     CallBack.CloseIndicator();
-                    TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.MPIOP_CHECK_EMV_MODE_PLUS, null, null, "1"));
+                    TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "1"));
                     // With a configured time, the message closes itself after that many seconds.
                     // For example, "5" waits 5000 ms and then closes the dialog. Without a time,
                     // the user must press OK.
@@ -414,17 +414,17 @@ namespace BelmeTia.Controller
         {
             switch (FlowArgs.AfterType)
             {
-                case SettlementStateArgs.SettlementAfterType.ShowReceipt:
+                case SettlementStateArgs.SettlementAfterType.TopMenu:
                     CloseTorvovanManagerSession();
                     CallBack.BackToTerminal();
                     break;
 
-                case SettlementStateArgs.SettlementAfterType.RetryPayment:
+                case SettlementStateArgs.SettlementAfterType.PreSettlement:
                     CloseTorvovanManagerSession();
                     CallBack.RetryPayment();
                     break;
 
-                case SettlementStateArgs.SettlementAfterType.PaySign:
+                case SettlementStateArgs.SettlementAfterType.Sign:
                     TorvovanManager.CloseSession();
                     TransactionStateArgs args = this.TransactionState;
                     SignViewController svc = new SignViewController();

@@ -375,16 +375,16 @@ namespace BelmeTia.Controller
 
             switch (_SwipeOrInsertStateArgs.AfterType)
             {
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Done:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.TopMenu:
                     ReleaseTorvovanManager();
                     CallBack.BackToTerminal();
                     break;
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Retry:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.PreSettlement:
                     ReleaseTorvovanManager();
                     CallBack.RetryPayment();
                     break;
                 // Runs the card status flow again with the shared args, still as a settlement.
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.CardStatus:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.SwipeOrInsert:
                     SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes flowType = SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Settlement;
                     FlowState flowState = new SwipeOrInsertCardStatus();
                     SetFlowState(flowState.InitWithDelegate(DidReceiveResult, TorvovanManager, null, InitStateArgs(flowType)));
@@ -392,7 +392,7 @@ namespace BelmeTia.Controller
                     break;
                 // The open manager is passed on instead of released, because the forward screen
                 // keeps using the reader.
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.CompleteSwipeManualForward:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Forward:
                     forwardViewController = new ForwardViewController();
                     forwardViewController.TorvovanManager = TorvovanManager;
                     forwardViewController.TransactionState = TransactionState;
@@ -432,7 +432,7 @@ namespace BelmeTia.Controller
             // The sale is voided by its card type (IC or magnetic stripe), Base64 track data,
             // amount, serial and receipt number. A longitude or latitude of exactly 0 is sent as
             // an empty string instead of a formatted number.
-            HttpCommunicationEx hce = HttpCommunicationAPIUtilEx.HttpCommunicationWithVoid(st.CardType == TransactionStateArgs.CardTypes.IC ? EMVCore.Common.MPIConstant.CARDTYPE_IC : EMVCore.Common.MPIConstant.CARDTYPE_MS, Convert.ToBase64String(st.eTrack2), st.Amount.ToString(), st.TerminalSerial, st.AuthMode, st.ReceiptNum, st.Longitude == 0 ? string.Empty : st.Longitude.ToString(StringUtility.NUMBER_FORMAT_0000000000), st.Latitude == 0 ? string.Empty : st.Latitude.ToString(StringUtility.NUMBER_FORMAT_0000000000), st.Opt1, st.Opt2, st.Opt3, st.Opt4, st.Opt5);
+            HttpCommunicationEx hce = HttpCommunicationAPIUtilEx.HttpCommunicationWithVoid(st.CardType == TransactionStateArgs.CardTypes.IC_IC ? EMVCore.Common.MPIConstant.CARDTYPE_IC : EMVCore.Common.MPIConstant.CARDTYPE_MS, Convert.ToBase64String(st.eTrack2), st.Amount.ToString(), st.TerminalSerial, st.AuthMode, st.ReceiptNum, st.Longitude == 0 ? string.Empty : st.Longitude.ToString(StringUtility.NUMBER_FORMAT_0000000000), st.Latitude == 0 ? string.Empty : st.Latitude.ToString(StringUtility.NUMBER_FORMAT_0000000000), st.Opt1, st.Opt2, st.Opt3, st.Opt4, st.Opt5);
             ReceivedResponse(hce.ExecutePost());
         }
 
@@ -526,22 +526,22 @@ namespace BelmeTia.Controller
         {
             switch (_SwipeOrInsertStateArgs.AfterType)
             {
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Done:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.TopMenu:
                     ReleaseTorvovanManager();
                     CallBack.BackToTerminal();
                     break;
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Retry:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.PreSettlement:
                     ReleaseTorvovanManager();
                     CallBack.RetryPayment();
                     break;
                 // Runs the card status flow again, this time without settlement.
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.CardStatus:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.SwipeOrInsert:
                     SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes flowType = SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Cancel;
                     FlowState flowState = new SwipeOrInsertCardStatusNoSettlement();
                     SetFlowState(flowState.InitWithDelegate(DidReceiveResult, TorvovanManager, null, InitStateArgs(flowType)));
                     GetFlowState().Execute();
                     break;
-                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.EditTransaction:
+                case SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.NoSettlement:
                     // The void request runs before the manager is released. The reader session
                     // therefore stays open until the post has returned.
                     ExecStartupTransactionEdit();

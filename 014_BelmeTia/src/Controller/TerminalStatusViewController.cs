@@ -105,7 +105,7 @@ namespace BelmeTia.Controller
                 directory.Delete(true);
 
             TerminalStatusInfo.InitializeStatus();
-            TerminalStatusInfo.TerminalStatusFlow = TerminalStatusInfo.TerminalStatusFlows.TerminalStatusInfoUpdate;
+            TerminalStatusInfo.TerminalStatusFlow = TerminalStatusInfo.TerminalStatusFlows.GetStatus;
 
             //MIURAインスタンスを作成する
             this.TorvovanManager = new EAManager();
@@ -114,13 +114,13 @@ namespace BelmeTia.Controller
             var terminalStatusConnect = new TerminalStatusConnect();
             // Passing Initialize clears UpdateState in the shared args, so the version check
             // builds it again.
-            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowInitialize);
+            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo);
 
             setFlow(terminalStatusConnect.InitWithDelegate(DidReceiveResult, this.TorvovanManager, null, args));
 
             // CancelStatus is static on FlowState and shared by all flows. It must be reset before
             // Execute, or a cancel left over from an earlier run could stop this one.
-            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.TERMINALSTATUS_CANCEL_NON;
+            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.NONE;
 
             getFlow().Execute();
         }
@@ -134,7 +134,7 @@ namespace BelmeTia.Controller
         public
         void UpdateTerminal()
         {
-            TerminalStatusInfo.TerminalStatusFlow = TerminalStatusInfo.TerminalStatusFlows.TerminalStatusInfoDownloadUpdate;
+            TerminalStatusInfo.TerminalStatusFlow = TerminalStatusInfo.TerminalStatusFlows.UpdateTerminal;
             TerminalStatusInfo.IsCompleted = false;
 
             this.TorvovanManager = new EAManager();
@@ -143,9 +143,9 @@ namespace BelmeTia.Controller
             // SettingsDisplay keeps the UpdateState built by the earlier check, because
             // createTMLStatusArgs clears it only for Initialize. The finish handler reads that
             // UpdateState.
-            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowSettingsDisplay);
+            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.UpdateDevice);
             setFlow(terminalStatusDownloadUpdate.InitWithDelegate(DidReceiveResult, this.TorvovanManager, null, args));
-            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.TERMINALSTATUS_CANCEL_NON;
+            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.NONE;
 
             getFlow().Execute();
         }
@@ -161,16 +161,16 @@ namespace BelmeTia.Controller
         public
         void ShowTechnicalConformity()
         {
-            TerminalStatusInfo.TerminalStatusFlow = TerminalStatusInfo.TerminalStatusFlows.TerminalStatusShowTechnicalConformity;
+            TerminalStatusInfo.TerminalStatusFlow = TerminalStatusInfo.TerminalStatusFlows.TechnicalConformity;
             TerminalStatusInfo.IsCompleted = false;
             //MIURAインスタンスを作成する
             this.TorvovanManager = new EAManager();
 
             //1）接続処理	※共通処理
             var terminalStatusConnect = new TerminalStatusConnect();
-            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowUpdate);
+            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.TechnicalConformity);
             setFlow(terminalStatusConnect.InitWithDelegate(DidReceiveResult, this.TorvovanManager, null, args));
-            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.TERMINALSTATUS_CANCEL_NON;
+            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.NONE;
 
             getFlow().Execute();
         }
@@ -244,7 +244,7 @@ namespace BelmeTia.Controller
             // state.
             switch (aData.FlowType)
             {
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowInitialize:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo:
                     {
                         // A treated result has already been handled by the flow, so the card
                         // reader info is confirmed directly without the retry message.
@@ -263,7 +263,7 @@ namespace BelmeTia.Controller
                         }
                         break;
                     }
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowUpdate:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.TechnicalConformity:
                     {
                         if (flowState.Result.IsTreated)
                         {
@@ -274,11 +274,11 @@ namespace BelmeTia.Controller
                         }
                         break;
                     }
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowSettingsDisplay:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.UpdateDevice:
                     {
                         // Any non-treated result still sends the status to the server, and the
                         // chain continues through the TmlStatusSend branches.
-                        if (flowState.State != FlowStateResult.RequestState.Treated)
+                        if (!flowState.Result.Treated)
                         {
                             //[PL]ステータス情報送信 - H5返信受信ファイル(FlowState＝REQ_STATE_TREATED)以外の場合
                             FlowTerminalStatusSend(flowState);
@@ -287,7 +287,7 @@ namespace BelmeTia.Controller
                         }
                         break;
                     }
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowTmlStatusSend:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.SendLog:
                     {
                         // Once an update has completed, a failed status send still reconnects with
                         // Initialize so the versions are checked again.
@@ -297,9 +297,9 @@ namespace BelmeTia.Controller
                             this.TorvovanManager = new EAManager();
                             var terminalStatusConnect = new TerminalStatusConnect();
 
-                            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowInitialize);
+                            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo);
                             setFlow(terminalStatusConnect.InitWithDelegate(DidReceiveResult, this.TorvovanManager, null, args));
-                            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.TERMINALSTATUS_CANCEL_NON;
+                            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.NONE;
                             getFlow().Execute();
                             return;
                         }
@@ -342,7 +342,7 @@ namespace BelmeTia.Controller
             switch (flow)
             {
 
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowInitialize:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo:
                     {
                         if (!getTMLStatusArgs().IsCompletedUpdate)
                         {
@@ -399,13 +399,13 @@ namespace BelmeTia.Controller
                         CallBack.ConfirmCardReaderInfo();
                         break;
                     }
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowUpdate:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.TechnicalConformity:
                     {
                         TerminalStatusInfo.IsCompleted = true;
                         CallBack.ConfirmCardReaderInfo();
                         break;
                     }
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowSettingsDisplay:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.UpdateDevice:
                     {
                         //一時ダウンロードファイルがあれば削除
                         var directory = new DirectoryInfo(Directory.GetCurrentDirectory() + @"\" + MPIConstant.DOWNLOAD_FILE_TEMP_PATH);
@@ -471,9 +471,9 @@ namespace BelmeTia.Controller
                                 this.TorvovanManager = new EAManager();
                                 var terminalStatusConnect = new TerminalStatusConnect();
 
-                                var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowInitialize);
+                                var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo);
                                 setFlow(terminalStatusConnect.InitWithDelegate(DidReceiveResult, this.TorvovanManager, null, args));
-                                EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.TERMINALSTATUS_CANCEL_NON;
+                                EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.NONE;
                                 getFlow().Execute();
 
                                 return;
@@ -481,7 +481,7 @@ namespace BelmeTia.Controller
                         }
                         break;
                     }
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowTmlStatusSend:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.SendLog:
                     {
                         if (getTMLStatusArgs().IsCompletedUpdate)
                         {
@@ -489,9 +489,9 @@ namespace BelmeTia.Controller
                             this.TorvovanManager = new EAManager();
                             var terminalStatusConnect = new TerminalStatusConnect();
 
-                            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowInitialize);
+                            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo);
                             setFlow(terminalStatusConnect.InitWithDelegate(DidReceiveResult, this.TorvovanManager, null, args));
-                            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.TERMINALSTATUS_CANCEL_NON;
+                            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.NONE;
                             getFlow().Execute();
                         }
                         break;
@@ -513,10 +513,10 @@ namespace BelmeTia.Controller
                 getFlow().Cancel();
 
             var terminalStatusConnect = new TerminalStatusConnect();
-            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowTmlStatusSend);
+            var args = createTMLStatusArgs(TerminalStatusStateArgs.TerminalStatusFlowType.SendLog);
             setFlow(terminalStatusConnect.InitWithDelegate(DidReceiveResult, TorvovanManager, null, args));
 
-            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.TERMINALSTATUS_CANCEL_NON;
+            EMVCore.TorvovanTerminal.FlowState.FlowState.CancelStatus = EMVCore.TorvovanTerminal.FlowState.FlowState.FlowStateCancelStatus.NONE;
 
             getFlow().Execute();
         }
@@ -538,16 +538,16 @@ namespace BelmeTia.Controller
 
             switch (this.getTMLStatusArgs().FlowType)
             {
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowInitialize:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo:
                     this.getTMLStatusArgs().UpdateState = null;
                     break;
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowUpdate:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.TechnicalConformity:
 
                     break;
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowSettingsDisplay:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.UpdateDevice:
 
                     break;
-                case TerminalStatusStateArgs.TerminalStatusFlowType.terminalStatusFlowTmlStatusSend:
+                case TerminalStatusStateArgs.TerminalStatusFlowType.SendLog:
                     break;
                 default:
                     break;

@@ -37,6 +37,13 @@ namespace EMVCore.Common
         public static string TmsID { get; set; }
 
         /// <summary>
+        /// Session of the payment server (set at login, renewed by its replies) and the support
+        /// mail address shown to the user.
+        /// </summary>
+        public static string SessionId { get; set; }
+        public static string SUPPORT_MAIL { get; set; }
+
+        /// <summary>
         /// Seconds after which a warning dialog closes by itself; empty means it stays open.
         /// </summary>
         public static string DialogCloseTimeWarning { get; set; }

@@ -71,10 +71,18 @@ namespace EMVCore.Common
         }
 
         /// <summary>
-        /// Returns to the host's terminal (top) screen; called as CallBack.BackToTerminal().
+        /// Returns to the host's terminal (top) screen; called as CallBack.BackToTerminal(), or with
+        /// the payment's result (receipt values) when one was made.
         /// </summary>
-        private static Action _backToTerminal = () => { };
-        public static Action BackToTerminal
+        public delegate void BackToTerminalDelegate(Dictionary<string, string> result = null);
+
+        public enum PayStatus
+        {
+            Success
+        }
+
+        private static BackToTerminalDelegate _backToTerminal = (result) => { };
+        public static BackToTerminalDelegate BackToTerminal
         {
             get { return _backToTerminal; }
             set { _backToTerminal = value; }
@@ -88,6 +96,46 @@ namespace EMVCore.Common
         {
             get { return _isRunAdmin; }
             set { _isRunAdmin = value; }
+        }
+
+        /// <summary>
+        /// Logs the user out in the host; called as CallBack.Logout().
+        /// </summary>
+        public static Action Logout { get; set; } = () => { };
+
+        /// <summary>
+        /// Host handlers: start the payment again, enable the reset button, and receive the
+        /// controller's reset handler and pay-method handler (the host calls them).
+        /// </summary>
+        public static Action RetryPaymentProcessing { get; set; }
+        public static Action<bool> ResetButtonEnableProcessing { get; set; }
+        public static Func<bool> CallResetProcessing { get; set; }
+        public static Action<Dictionary<string, string>> SelectedPayMethodProcessing { get; set; }
+
+        public static void RetryPayment()
+        {
+            if (RetryPaymentProcessing != null)
+            {
+                RetryPaymentProcessing();
+            }
+        }
+
+        public static void SetResetButtonEnable(bool enable)
+        {
+            if (ResetButtonEnableProcessing != null)
+            {
+                ResetButtonEnableProcessing(enable);
+            }
+        }
+
+        public static void SetResetProcessing(Func<bool> processing)
+        {
+            CallResetProcessing = processing;
+        }
+
+        public static void SetSelectedPayMethodProcessing(Action<Dictionary<string, string>> processing)
+        {
+            SelectedPayMethodProcessing = processing;
         }
 
         public static void ShowIndicator(string message, CallCancelProcessingDelegate cancelProcessing)

@@ -29,6 +29,29 @@ namespace EMVCore.Common
         {
             return key;
         }
+
+        /// <summary>
+        /// Messages named by a number: the id is returned as text.
+        /// </summary>
+        public static string GetMessage(uint id)
+        {
+            return id.ToString();
+        }
+    }
+
+    /// <summary>
+    /// Message keys for card reading and settlement messages.
+    /// </summary>
+    public static class Resources
+    {
+        public const string CardReadFailure = "CardReadFailure";
+        public const string CardReadingWait = "CardReadingWait";
+        public const string ChargeCancelQuestion = "ChargeCancelQuestion";
+        public const string CommunicationErr = "CommunicationErr";
+        public const string CommunicationErrSettlement = "CommunicationErrSettlement";
+        public const string ErrTitleSettlement = "ErrTitleSettlement";
+        public const string LogOffWait = "LogOffWait";
+        public const string ReadFailure = "ReadFailure";
     }
 
     /// <summary>
@@ -42,6 +65,10 @@ namespace EMVCore.Common
         public const string MPI_ERROR_OPERATION_IN_PROGRESS = "MPI_ERROR_OPERATION_IN_PROGRESS";
         public const string MPI_ERROR_USER_CANCEL = "MPI_ERROR_USER_CANCEL";
         public const string REQUEST_AUTH_CODE = "REQUEST_AUTH_CODE";
+        public const string M1601 = "M1601";
+        public const string M2007 = "M2007";
+        public const string M3006 = "M3006";
+        public const string M5003 = "M5003";
     }
 
     /// <summary>

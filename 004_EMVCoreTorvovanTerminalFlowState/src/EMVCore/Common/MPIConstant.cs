@@ -90,6 +90,54 @@ namespace EMVCore.Common
         public const string no_tip_amount = "00";
         #endregion
 
+        #region Payment server values
+        /// <summary>
+        /// Card media sent with void and fault posts.
+        /// </summary>
+        public const string CARDTYPE_IC = "IC";
+        public const string CARDTYPE_MS = "MS";
+
+        /// <summary>
+        /// Keys of the setTransactionState reply (the same keys as the payCard reply).
+        /// </summary>
+        public const string HTT_USE_PROCESSDATE = "TransactionYMD";
+        public const string HTT_USE_SESSION_ID = "session";
+
+        /// <summary>
+        /// Transaction states posted to setTransactionState.
+        /// </summary>
+        public const string ONLINE_SUCCESS_APPROVE = "ONLINE_SUCCESS_APPROVE";
+        public const string ONLINE_SUCCESS_DECLINE = "ONLINE_SUCCESS_DECLINE";
+        public const string ONLINE_FAILURE_DECLINE = "ONLINE_FAILURE_DECLINE";
+        public const string OFFLINE_FAILURE_DECLINE = "OFFLINE_FAILURE_DECLINE";
+
+        public const string SIGNREQUIREMENT_YES = "1";
+        public const string SIGNREQUIREMENT_NO = "0";
+
+        /// <summary>
+        /// Recurring billing unit for months (any other unit counts days).
+        /// </summary>
+        public const string RECURRING_BILLINGUNIT_MONTH = "M";
+        #endregion
+
+        #region Date formats of the payment data
+        public const string TIMESHEET_FORMAT4 = "yyyy/MM/dd";
+
+        /// <summary>
+        /// Card expiry date (YYMM).
+        /// </summary>
+        public const string TIMESHEET_FORMAT5 = "yyMM";
+        public const string RECURRING_FIRST_BILLINGDATE = "yyyyMMdd";
+        #endregion
+
+        #region Reader status codes (DF4B / status code)
+        /// <summary>
+        /// Both are taken as a communication timeout.
+        /// </summary>
+        public const byte MPI_CODE_0A = 0x0A;
+        public const byte MPI_CODE_0B = 0x0B;
+        #endregion
+
         #region Reader display texts (message keys)
         public const string SuspiciousCard = "SuspiciousCard";
         public const string TransactionDecline = "TransactionDecline";

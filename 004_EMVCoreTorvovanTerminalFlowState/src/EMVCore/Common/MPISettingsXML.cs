@@ -71,12 +71,24 @@ namespace EMVCore.Common
             _Value.TermInfo.Last_BDK_Index = Convert.ToBase64String(des.Encryptor(string.Empty));
             _Value.TermInfo.Last_Config_Version = Convert.ToBase64String(des.Encryptor(string.Empty));
             _Value.TermInfo.Last_Config_Versions = new StringCollection();
+            _Value.AppConfig = new MPIAppConfig();
+            _Value.AppConfig.App_Config_Key_Fallback = Convert.ToBase64String(des.Encryptor(string.Empty));
         }
     }
 
     public class MPISettingsValue
     {
         public MPITermInfo TermInfo { get; set; }
+
+        public MPIAppConfig AppConfig { get; set; }
+    }
+
+    public class MPIAppConfig
+    {
+        /// <summary>
+        /// "True" (encrypted) when a magnetic-stripe fallback is allowed.
+        /// </summary>
+        public string App_Config_Key_Fallback { get; set; }
     }
 
     public class MPITermInfo

@@ -186,6 +186,7 @@ namespace EMVCore.TorvovanTerminal.TLVParser
             Issuer_script_size_limit = 0xdfdf16,
             Log_DOL = 0xdfdf17,
             Partial_AID_Selection_Allowed = 0xe001,
+            TAG_DF4B = 0xdf4b,
         }
     }
 }

@@ -256,6 +256,25 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
                     port.DataReceived += this.ReceivedData;
                     port.ErrorReceived += this.configPort_ErrorReceived;
                     port.PinChanged += configPort_PinChanged;
+
+                    // Mono path: Mono's SerialPort never raises DataReceived, so off Windows a
+                    // background thread hands what arrives to ReceivedData until this opening of
+                    // the port is closed.
+                    if (Environment.OSVersion.Platform == PlatformID.Unix)
+                    {
+                        System.IO.Stream opened = port.BaseStream;
+                        new System.Threading.Thread(() =>
+                        {
+                            try
+                            {
+                                while (port.IsOpen && port.BaseStream == opened)
+                                {
+                                    if (port.BytesToRead > 0) ReceivedData(port, null); else System.Threading.Thread.Sleep(10);
+                                }
+                            }
+                            catch (Exception) { }
+                        }) { IsBackground = true }.Start();
+                    }
                 }
                 catch (Exception)
                 {

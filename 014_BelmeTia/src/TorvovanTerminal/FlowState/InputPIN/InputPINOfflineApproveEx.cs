@@ -39,11 +39,11 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
         void Execute()
         {
             // Set before sending so the manager treats the reader's replies as IC card reads.
-            TorvovanManager.receiveResponseType = EMVCore.TorvovanTerminal.TorvovanManager.EAManager.ReceiveResponseType.CardReadTypeIc;
+            TorvovanManager.receiveResponseType = EMVCore.TorvovanTerminal.TorvovanManager.EAManager.ReceiveResponseType.NoneOrError;
 
             this.OwnArgs = (InputPINStateArgs)this.Args;
             // PinOb gates both response handlers. Replies arriving in any other state are ignored.
-            this.State = FlowStateResult.RequestState.PinOb;
+            this.State = FlowStateResult.RequestState.WaitResponse;
             this.SendPINOfflineTransactionApprove();
         }
 
@@ -91,16 +91,16 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
                 // A signature transaction moves on to log sending only; otherwise the LED step and
                 // the log send both run.
                 if (OwnArgs.TransactionState.NeedsSign == true)
-                    OwnArgs.AfterType = InputPINStateArgs.InputPINAfterType.ledSendLogOnly;
+                    OwnArgs.AfterType = InputPINStateArgs.InputPINAfterType.Sign;
                 else
-                    OwnArgs.AfterType = InputPINStateArgs.InputPINAfterType.ledSendLog;
+                    OwnArgs.AfterType = InputPINStateArgs.InputPINAfterType.Receipt;
 
                 result.NextFlow = new InputPINSendLog();
                 result.NextArgs = this.Args;
 
                 result.Continuation = true;
 
-                this.RaiseResultWithLastState(FlowStateResult.RequestState.Sent);
+                this.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
             }
         }
 
@@ -142,7 +142,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
         void SolicitedResponseDidReceive(ResponseData response)
         {
             // Ignores replies outside the PIN step.
-            if (this.State != FlowStateResult.RequestState.PinOb)
+            if (this.State != FlowStateResult.RequestState.WaitResponse)
                 return;
 
             if (!response.IsSuccess())
@@ -167,10 +167,10 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
         public override
         void UnSolicitedResponseDidReceive(ResponseData response)
         {
-            if (this.State != FlowStateResult.RequestState.PinOb)
+            if (this.State != FlowStateResult.RequestState.WaitResponse)
                 return;
             //  SCR-026
-            var tlvObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.APKTagsCardDataInputCapability);
+            var tlvObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Terminal_Capabilities);
             // A missing tag passes null to ByteWithBytes.
             var code = tlvObject == null ? null : tlvObject.RawData;
 
@@ -205,7 +205,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
             result.Treated = true;
 
             // 通知発生
-            this.RaiseResultWithLastState(FlowStateResult.RequestState.SendFailed);
+            this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
         }
         #endregion "領収書印字へ遷移する"
     }

@@ -70,13 +70,13 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
         /// </summary>
         public override void Execute()
         {
-            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.RECV_LOCAL_COMPLETE;
+            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
             // The cast throws InvalidCastException if the flow was started with arguments that are
             // not InputPINStateArgs, before any state is changed.
             this.OwnArgs = (InputPINStateArgs)base.Args;
 
             //実行状態を更新
-            this.State = FlowStateResult.RequestState.IN_PROCESS;
+            this.State = FlowStateResult.RequestState.WaitResponse;
 
             // The request is sent synchronously on the calling thread; the state is set to
             // IN_PROCESS first so the reply handling sees a running state.
@@ -150,7 +150,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
                 rt.Continuation = true;
                 // Continuation with FINISH lets the flow run InputPINSendLog at once with the same
                 // arguments.
-                base.RaiseResultWithLastState(FlowStateResult.RequestState.FINISH);
+                base.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
             }
         }
 
@@ -210,7 +210,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
             // Treated marks the result as handled, and the CANCEL state ends the flow with no next
             // state set here.
             rt.Treated = true;
-            base.RaiseResultWithLastState(FlowStateResult.RequestState.CANCEL);
+            base.RaiseResultWithLastState(FlowStateResult.RequestState.Cancel);
 
         }
 

@@ -93,7 +93,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         {
             // Once the flow is in ERROR, a message box closing late must not raise a second
             // result.
-            if (base.State == FlowStateResult.RequestState.ERROR)
+            if (base.State == FlowStateResult.RequestState.Error)
             {
                 return;
             }
@@ -109,7 +109,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                         FlowStateResult rt = base.Result;
                         rt.NextArgs = base.Args;
                         rt.Treated = true;
-                        base.RaiseResultWithLastState(FlowStateResult.RequestState.CANCEL);
+                        base.RaiseResultWithLastState(FlowStateResult.RequestState.Cancel);
                     }
                     break;
             }
@@ -126,11 +126,11 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             base.TorvovanManager.SetSolicitedResponseDidReceive(new EAManager.DelegateSolicitedResponseDidReceive(SolicitedResponseDidReceive));
             base.TorvovanManager.SetUnSolicitedResponseDidReceive(new EAManager.DelegateUnSolicitedResponseDidReceive(UnSolicitedResponseDidReceive));
 
-            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.RECV_LOCAL_COMPLETE;
+            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
             this.OwnArgs = (SettlementStateArgs)base.Args;
 
             //実行状態を更新
-            this.State = FlowStateResult.RequestState.IN_PROCESS;
+            this.State = FlowStateResult.RequestState.WaitResponse;
 
             //売上要求送信
             SendAuthRequest();
@@ -263,7 +263,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                 // fields set in GetAuthResult carry over.
                 rt.Continuation = true;
                 //自動続行
-                base.RaiseResultWithLastState(FlowStateResult.RequestState.FINISH);
+                base.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
             }
             else
             {
@@ -351,7 +351,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             rt.NextArgs = base.Args;
             rt.Continuation = true;
             //自動続行
-            base.RaiseResultWithLastState(FlowStateResult.RequestState.CANCEL);
+            base.RaiseResultWithLastState(FlowStateResult.RequestState.Cancel);
         }
 
         /// <summary>
@@ -371,7 +371,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             rt.NextArgs = base.Args;
             rt.Continuation = true;
             //自動続行
-            base.RaiseResultWithLastState(FlowStateResult.RequestState.CANCEL);
+            base.RaiseResultWithLastState(FlowStateResult.RequestState.Cancel);
         }
 
         #endregion
@@ -388,7 +388,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         public void SolicitedResponseDidReceive(EAManager torvovan, ResponseData response)
         {
             // Device events that come in after this state has left IN_PROCESS are ignored.
-            if (base.State != FlowStateResult.RequestState.IN_PROCESS)
+            if (base.State != FlowStateResult.RequestState.WaitResponse)
             {
                 return;
             }
@@ -423,7 +423,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// <param name="response"></param>
         public void UnSolicitedResponseDidReceive(EAManager torvovan, ResponseData response)
         {
-            if (base.State != FlowStateResult.RequestState.IN_PROCESS)
+            if (base.State != FlowStateResult.RequestState.WaitResponse)
             {
                 return;
             }

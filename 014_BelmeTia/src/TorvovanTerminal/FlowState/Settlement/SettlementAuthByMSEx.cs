@@ -91,7 +91,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         private new void AfterMessageBox(System.Windows.MessageBoxResult boxResult)
         {
             // A box closing after the flow has moved to ERROR is ignored.
-            if (base.State == FlowStateResult.RequestState.ERROR)
+            if (base.State == FlowStateResult.RequestState.Error)
             {
                 return;
             }
@@ -106,7 +106,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                         FlowStateResult rt = base.Result;
                         rt.NextArgs = base.Args;
                         rt.Treated = true;
-                        base.RaiseResultWithLastState(FlowStateResult.RequestState.CANCEL);
+                        base.RaiseResultWithLastState(FlowStateResult.RequestState.Cancel);
                     }
                     break;
 
@@ -115,12 +115,12 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                     if (boxResult == MessageBoxResult.Cancel)
                     {
                         //レシート印刷フラグを立てる
-                        OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.SKIP_AUTH_PROCESS;
+                        OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
                     }
                     else
                     {
                         //レシート印刷フラグをクリア
-                        OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.RE_AUTH_PROCESS;
+                        OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.PreSettlement;
                     }
                     //売上ログ送信へ
                     GoSendLogState();
@@ -128,7 +128,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 
                 case MsgTypes.ApiError:
                     //レシート印刷フラグを立てる
-                    OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.SKIP_AUTH_PROCESS;
+                    OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
                     //売上ログ送信へ
                     GoSendLogState();
                     break;
@@ -145,10 +145,10 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// </summary>
         public override void Execute()
         {
-            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.RECV_LOCAL_COMPLETE;
+            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
             this.OwnArgs = (SettlementStateArgs)base.Args;
             //実行状態を更新
-            this.State = FlowStateResult.RequestState.IN_PROCESS;
+            this.State = FlowStateResult.RequestState.WaitResponse;
 
             //売上要求送信
             SendAuthRequest();
@@ -260,14 +260,14 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             if (GetAuthResult(result))
             {
                 //売上成功メッセージ → 売上ログ送信へ
-                OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.NORMAL;
+                OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
 
                 FlowStateResult rt = base.Result;
                 rt.NextFlow = new EMVCore.TorvovanTerminal.FlowState.Settlement.SettlementSendLog();
                 rt.NextArgs = base.Args;
                 rt.Continuation = true;
                 //自動続行
-                base.RaiseResultWithLastState(FlowStateResult.RequestState.FINISH);
+                base.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
             }
         }
 
@@ -361,14 +361,14 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         private void GoInputAmountState()
         {
             // The retry path skips re-authorization, so the fault flow does not authorize again.
-            OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.SKIP_AUTH_PROCESS;
+            OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
 
             FlowStateResult rt = base.Result;
             rt.NextFlow = new SettlementFaultEx();
             rt.NextArgs = base.Args;
             rt.Continuation = true;
             //自動続行
-            base.RaiseResultWithLastState(FlowStateResult.RequestState.CANCEL);
+            base.RaiseResultWithLastState(FlowStateResult.RequestState.Cancel);
         }
 
         /// <summary>
@@ -381,7 +381,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             rt.NextArgs = base.Args;
             rt.Continuation = true;
             //自動続行
-            base.RaiseResultWithLastState(FlowStateResult.RequestState.CANCEL);
+            base.RaiseResultWithLastState(FlowStateResult.RequestState.Cancel);
         }
 
         #endregion

@@ -12,7 +12,7 @@ using EMVCore.TorvovanTerminal.FlowState;
 using EMVCore.TorvovanTerminal.FlowState.Settlement;
 using EMVCore.TorvovanTerminal.Others.Http;
 using EMVCore.TorvovanTerminal.Others.Utility;
-using EMVCore.TorvovanTerminal.TorvovanManager.EAManager;
+using EMVCore.TorvovanTerminal.TorvovanManager;
 using EMVCore.TorvovanTerminal.FlowState.Common;
 #endregion
 
@@ -87,13 +87,13 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 		public override void Execute(){
 
 			// 受信タイプを設定
-			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.RECEPT_TYPE_JAPANESE;
+			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.None;
 
 			// コンテキスト取得
 			this.OwnArgs = (SettlementStateArgs)this.Args;
 
 			// 実行状態
-			State = FlowStateResult.RequestState.EXECUTING;
+			State = FlowStateResult.RequestState.WaitResponse;
 
 			// オンライン処理
 			this.OnlineSuccessApi();
@@ -122,7 +122,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 			// -------------------------------------------
 			// 送信データセット
 			// -------------------------------------------
-			string media = (ownArgs.CardType == TransactionStateArgs.CardTypes.IC) ? MPIConstant.CARDTYPE_IC : MPIConstant.CARDTYPE_MS;
+			string media = (ownArgs.CardType == TransactionStateArgs.CardTypes.IC_IC) ? MPIConstant.CARDTYPE_IC : MPIConstant.CARDTYPE_MS;
 
 			// -------------------------------------------
 			// HTTP通信を実行
@@ -272,11 +272,11 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 			{
 				// Retry is reset to false at the start of every send, so this branch is taken only
 				// after an OK on the last prompt.
-				OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.RETRY_SERVER_INFOMATION;
+				OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.PreSettlement;
 			}
 			else
 			{
-				OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TERMINATION;
+				OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
 			}
 
 			// -------------------------------------------
@@ -290,7 +290,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 			result.Continuation = true;
 			// The state is always reported as EXECUTED, even after a failed send, so callers
 			// cannot tell failure from this state.
-			RaiseResultWithLastState(FlowStateResult.RequestState.EXECUTED);
+			RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
 		}
 		#endregion
 	}

@@ -12,7 +12,7 @@ using EMVCore.TorvovanTerminal.FlowState;
 using EMVCore.TorvovanTerminal.FlowState.Settlement;
 using EMVCore.TorvovanTerminal.Others.Http;
 using EMVCore.TorvovanTerminal.Others.Utility;
-using EMVCore.TorvovanTerminal.TorvovanManager.EAManager;
+using EMVCore.TorvovanTerminal.TorvovanManager;
 using EMVCore.TorvovanTerminal.FlowState.Common;
 #endregion
 
@@ -74,11 +74,11 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 			// request to retry.
 			if (res == MessageBoxResult.Cancel)
 			{
-				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TERMINATION;
+				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
 			}
 			else
 			{
-				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.RETRY_SERVER_INFOMATION;
+				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.PreSettlement;
 			}
 			// 後続処理
 			Next();
@@ -92,13 +92,13 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 		public override void Execute(){
 
 			// 受信タイプを設定
-			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.RECEPT_TYPE_JAPANESE;
+			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.None;
 
 			// コンテキスト取得
 			this.OwnArgs = (SettlementStateArgs)this.Args;
 
 			// 実行状態
-			State = FlowStateResult.RequestState.EXECUTING;
+			State = FlowStateResult.RequestState.WaitResponse;
 
 			// オンライン処理
 			this.OnlineSuccessApi();
@@ -162,7 +162,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 				// ApiErr and the ABNORMAL state are set before the message box, so both are in
 				// place while the operator reads it.
 				ApiErr = true;
-				State = FlowStateResult.RequestState.ABNORMAL;
+				State = FlowStateResult.RequestState.Error;
 
 				ShowMessages.ShowMessage(
 					string.Format("{0}{1}{2}", CoreMessage.GetMessage("IDS_ERR_ONLINE_INFO_NOTIFICATION"), Environment.NewLine, sendData.ErrMsg),
@@ -175,7 +175,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 			{
 				ApiErr = true;
 				// 実行状態
-				State = FlowStateResult.RequestState.ABNORMAL;
+				State = FlowStateResult.RequestState.Error;
 				ShowMessages.ShowMessage(
 					string.Format("{0}{1}{2}", CoreMessage.GetMessage("IDS_ERR_ONLINE_INFO_NOTIFICATION"), Environment.NewLine, sendData.ErrMsg),
 					CoreMessage.GetMessage("IDS_ERROR_TITLE"));
@@ -228,14 +228,14 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 				context.Add(node.Key.ToString(), node.Value.ToString());
 			}
 			// 実行状態
-			State = FlowStateResult.RequestState.EXECUTED;
+			State = FlowStateResult.RequestState.ReceivedResponse;
 			// -------------------------------------------
 			// 本体エラーコードをもとに制御する
 			// -------------------------------------------
 			if (!retCode[1].Equals(HttpPawConstant.DEFAULT_00))
 			{
 				// 実行状態
-				State = FlowStateResult.RequestState.ABNORMAL;
+				State = FlowStateResult.RequestState.Error;
                 // A non-00 server result stops the flow after showing the server's own error text,
                 // without offering a retry.
                 EMVCore.Common.ShowMessages.ShowMessage(resultData.ErrorMessage, CoreMessage.GetMessage("IDS_ERROR_STOP_TITLE"));
@@ -262,7 +262,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 				else
 				{
 					// 実行状態
-					State = FlowStateResult.RequestState.ABNORMAL;
+					State = FlowStateResult.RequestState.Error;
 
 					// State is set to ABNORMAL before the message box, so it is already recorded
 					// when the flow ends.

@@ -12,7 +12,7 @@ using EMVCore.TorvovanTerminal.FlowState;
 using EMVCore.TorvovanTerminal.FlowState.Settlement;
 using EMVCore.TorvovanTerminal.Others.Http;
 using EMVCore.TorvovanTerminal.Others.Utility;
-using EMVCore.TorvovanTerminal.TorvovanManager.EAManager;
+using EMVCore.TorvovanTerminal.TorvovanManager;
 using EMVCore.TorvovanTerminal.FlowState.Common;
 #endregion
 
@@ -69,13 +69,13 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 		/// </summary>
 		public override void Execute(){
 			// 受信タイプを設定
-			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.RECEPT_TYPE_JAPANESE;
+			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.None;
 
 			// コンテキスト取得
 			this.OwnArgs = (SettlementStateArgs)this.Args;
 
 			// 実行状態
-			State = FlowStateResult.RequestState.EXECUTING;
+			State = FlowStateResult.RequestState.WaitResponse;
 
 			// オンライン処理
 			this.OnlineSuccessApi();
@@ -165,8 +165,8 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                     // -------------------------------------------
 
                     this.OwnArgs.AfterType = (this.OwnArgs.TransactionState.NeedsSign)
-                        ? SettlementStateArgs.SettlementAfterType.SIGN_INFOMATION
-                        : SettlementStateArgs.SettlementAfterType.ONLINE_FAILURE_DECLINE_NOTICE;
+                        ? SettlementStateArgs.SettlementAfterType.Sign
+                        : SettlementStateArgs.SettlementAfterType.Receipt;
 
                     // -------------------------------------------
                     // ログ出力
@@ -180,7 +180,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 
                     // Only this path reports EXECUTED; every other path in this class reports
                     // ABNORMAL through Next.
-                    RaiseResultWithLastState(FlowStateResult.RequestState.EXECUTED);
+                    RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
                 }
                 else
                 {
@@ -241,7 +241,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 		{
 			// Every path through Next ends the transaction; only the success path above chooses a
 			// different AfterType.
-			this.OwnArgs.AfterType= SettlementStateArgs.SettlementAfterType.TERMINATION;
+			this.OwnArgs.AfterType= SettlementStateArgs.SettlementAfterType.TopMenu;
 
 			// -------------------------------------------
 			// ログ出力
@@ -253,7 +253,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 			
             // ABNORMAL is reported on every path through Next, including the one taken after the
             // operator dismisses an error.
-            RaiseResultWithLastState(FlowStateResult.RequestState.ABNORMAL);
+            RaiseResultWithLastState(FlowStateResult.RequestState.Error);
 		}
 
 		#endregion

@@ -12,7 +12,7 @@ using EMVCore.TorvovanTerminal.FlowState;
 using EMVCore.TorvovanTerminal.FlowState.Settlement;
 using EMVCore.TorvovanTerminal.Others.Http;
 using EMVCore.TorvovanTerminal.Others.Utility;
-using EMVCore.TorvovanTerminal.TorvovanManager.EAManager;
+using EMVCore.TorvovanTerminal.TorvovanManager;
 using EMVCore.TorvovanTerminal.FlowState.Common;
 #endregion
 
@@ -71,11 +71,11 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 
 			if (res == MessageBoxResult.Cancel)
 			{
-				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TERMINATION;
+				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
 			}
 			else
 			{
-				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.RETRY_SERVER_INFOMATION;
+				this.OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.PreSettlement;
 			}
 			// 後続処理
 			Next();
@@ -89,13 +89,13 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 		public override void Execute(){
 
 			// 受信タイプを設定
-			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.RECEPT_TYPE_JAPANESE;
+			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.None;
 
 			// コンテキスト取得
 			this.OwnArgs = (SettlementStateArgs)this.Args;
 
 			// 実行状態
-			State = FlowStateResult.RequestState.EXECUTING;
+			State = FlowStateResult.RequestState.WaitResponse;
 
 			// オンライン処理
 			this.OnlineSuccessApi();
@@ -158,7 +158,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 				ApiErr = true;
 				// The state is recorded as ABNORMAL before the message, and Cancel then forces
 				// TERMINATION without offering a retry.
-				State = FlowStateResult.RequestState.ABNORMAL;
+				State = FlowStateResult.RequestState.Error;
 				ShowMessages.ShowMessage(string.Format("{0}{1}{2}", CoreMessage.GetMessage("IDS_ERR_ONLINE_MAIL"), Environment.NewLine, sendData.ErrMsg), CoreMessage.GetMessage("IDS_ERROR_TITLE"));
 				this.OnlineApi(MessageBoxResult.Cancel);
 			}
@@ -167,7 +167,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 				ApiErr = true;
 
 				// 実行状態
-				this.State = FlowStateResult.RequestState.ABNORMAL;
+				this.State = FlowStateResult.RequestState.Error;
 
 				// A timeout is handled exactly like a transport failure.
 				ShowMessages.ShowMessage(string.Format("{0}{1}{2}", CoreMessage.GetMessage("IDS_ERR_ONLINE_MAIL"), Environment.NewLine, sendData.ErrMsg), CoreMessage.GetMessage("IDS_ERROR_TITLE"));
@@ -233,14 +233,14 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
 			if (retCode[1].Equals(HttpPawConstant.DEFAULT_00))
 			{
 				// 実行状態
-				this.State = FlowStateResult.RequestState.EXECUTED;
+				this.State = FlowStateResult.RequestState.ReceivedResponse;
 				// A missing session id key throws KeyNotFoundException after State has already
 				// been set to EXECUTED.
 				AppDelegate.SessionId = context[MPIConstant.HTT_USE_SESSION_ID];
 				return true;
 			}
 			// 実行状態
-			this.State = FlowStateResult.RequestState.ABNORMAL;
+			this.State = FlowStateResult.RequestState.Error;
 			// The ABNORMAL state set above is the one RaiseResult in Next reports.
 			return false;
 

@@ -67,7 +67,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
         {
             // A dialog closed while the flow is already in the EMV error state must not pick a
             // next flow a second time.
-            if (base.State == FlowStateResult.RequestState.EMVErrors)
+            if (base.State == FlowStateResult.RequestState.Error)
             {
                 return;
             }
@@ -77,7 +77,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             {
                 case EMVForwardFlow.withComTimeOut:
                 case EMVForwardFlow.withErrForward:
-                    this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Continue;
+                    this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.TopMenu;
                     this.GetSwipeOrInsertState().SendLog = true;  
                     gotoNextFlow();
                     return;
@@ -87,19 +87,19 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
                     // Cancel押下
                     if (mbResult == System.Windows.MessageBoxResult.Cancel)
                     {
-                        this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Continue;
+                        this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.TopMenu;
                         this.GetSwipeOrInsertState().SendLog = true;
                     }
                     else
                     {
                         // 特定有効期限切れエラー
-                        this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.SpecifileExpiredError;
+                        this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.TopMenu;
                         this.GetSwipeOrInsertState().SendLog = true;
                     }
                     gotoNextFlow();
                     return;
                 case EMVForwardFlow.emvError:
-                    this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Continue;
+                    this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.TopMenu;
                     this.GetSwipeOrInsertState().SendLog = true;
                     gotoNextFlow();
                     return;
@@ -116,7 +116,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
         {
             // Device responses that arrive before Execute sets the SwipeOrInsert state, or after
             // the flow has moved on, are ignored.
-            if (base.State != FlowStateResult.RequestState.SwipeOrInsert)
+            if (base.State != FlowStateResult.RequestState.WaitResponse)
             {
                 return;
             }
@@ -152,14 +152,14 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             EAManager torvovan,
             ResponseData response)
         {
-            if (base.State != FlowStateResult.RequestState.SwipeOrInsert)
+            if (base.State != FlowStateResult.RequestState.WaitResponse)
             {
                 return;
             }
 
             // If the result-code tag is absent, a null array goes to ByteWithBytes, and the
             // default error branch handles whatever byte comes back.
-            TLVObject obj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SUB_CMD_RESULT_CODE);
+            TLVObject obj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Status_Code);
 
             // エラー通知
             byte[] error = (obj == null) ? null : obj.RawData; 
@@ -200,23 +200,23 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             base.TorvovanManager.SetUnSolicitedResponseDidReceive(this.UnSolicitedResponse);
 
             // レスポンスを受け取る準備をする
-            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.ReceiveFrameAndDeviceException;
+            base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
 
             // 画面の遷移種別を判定する
             this.SetSwipeOrInsertState((SwipeOrInsertStateArgs)base.Args) ;
 
             // フォワードEMVのを判定する
-            if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.SettlementOnlyLog)
+            if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Cancel)
             {
                 // Forward連携なし
-                this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.NoForward;
+                this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.NoSettlement;
                 // SettlementOnlyLog skips the remote call entirely, and State stays unchanged, so
                 // later device responses are ignored.
                 gotoNextFlow();
             }
             else
             {
-                base.State = FlowStateResult.RequestState.SwipeOrInsert;
+                base.State = FlowStateResult.RequestState.WaitResponse;
                 // forward取得
                 doForwardApi();
             }
@@ -266,19 +266,19 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             {
                 // A successful Transaction goes straight to DoSplit without setting NextFlow,
                 // unlike gotoNextFlow, which may choose abort or log steps.
-                if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Transaction)
+                if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Settlement)
                 {
-                    this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.SwipeCompleted;
+                    this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.Forward;
                     FlowStateResult result = this.Result;
                     result.NextArgs = this.Args;
                     result.Continuation = true;
-                    this.RaiseResultWithLastState(FlowStateResult.RequestState.DoSplit);
+                    this.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
                     return;
                 }
                 // Success on any other flow type is reported as NoForward. Only SettlementOnlyLog
                 // requests log sending.
-                this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.NoForward;
-                if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.SettlementOnlyLog)
+                this.GetSwipeOrInsertState().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.NoSettlement;
+                if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Cancel)
                 {
                     this.GetSwipeOrInsertState().SendLog = true;
                 }
@@ -375,10 +375,10 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             FlowStateResult result = this.Result;
 
             // 取引種別
-            if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Transaction)
+            if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Settlement)
             {
                 // ICカードの場合
-                if (this.GetSwipeOrInsertState().TransactionState.CardType == TransactionStateArgs.CardTypes.IC)
+                if (this.GetSwipeOrInsertState().TransactionState.CardType == TransactionStateArgs.CardTypes.IC_IC)
                 {
                     // An IC card always goes to the abort step, whatever the value of SendLog.
                     result.NextFlow = new SwipeOrInsertAbortTransaction();
@@ -395,10 +395,10 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
                 }
             }
             // 取引種別
-            else if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.SettlementOnlyLog)
+            else if (this.GetSwipeOrInsertState().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Cancel)
             {
                 // ICカードの場合
-                if (this.GetSwipeOrInsertState().TransactionState.CardType == TransactionStateArgs.CardTypes.IC)
+                if (this.GetSwipeOrInsertState().TransactionState.CardType == TransactionStateArgs.CardTypes.IC_IC)
                 {
                     result.NextFlow = new SwipeOrInsertAbortTransactionNoSettlement();
                 }
@@ -415,7 +415,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             result.Continuation = true;
             // Each path ends by raising DoSplit with this step's Args, so AfterType must be set
             // before this call.
-            this.RaiseResultWithLastState(FlowStateResult.RequestState.DoSplit);
+            this.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
         }
     }
 }

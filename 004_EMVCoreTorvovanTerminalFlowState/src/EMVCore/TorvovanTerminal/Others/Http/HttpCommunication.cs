@@ -18,6 +18,19 @@ namespace EMVCore.TorvovanTerminal.Others.Http
         public HttpStatusCode StatusCode;
 
         public string Contents;
+
+        /// <summary>
+        /// Details a derived communication records about the exchange.
+        /// </summary>
+        public string PostData;
+        public string ProtocolVersion;
+        public string ContentEncoding;
+        public long ContentLength;
+        public string ContentType;
+        public string Header;
+        public string StatusDescription;
+        public string ErrMsg;
+        public long Time;
     }
 
     /// <summary>

@@ -54,7 +54,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Common.SendLog
             }
             else
             {
-                this.State = FlowStateResult.RequestState.Sent;
+                this.State = FlowStateResult.RequestState.ReceivedResponse;
                 this.Result.Continuation = true;
                 this.RaiseResult();
             }
@@ -75,12 +75,12 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Common.SendLog
             if (!responseData.Result)
             {
                 this.Result.Continuation = true;
-                this.RaiseResultWithLastState(FlowStateResult.RequestState.SendFailed);
+                this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
             }
             if (responseData.StatusCode == HttpStatusCode.RequestTimeout)
             {
                 this.Result.Continuation = true;
-                this.RaiseResultWithLastState(FlowStateResult.RequestState.SendFailed);
+                this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
             }
 
             CallBack.CloseIndicator();
@@ -93,7 +93,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Common.SendLog
             var results = result.Split('-');
             if (results.Length == 3 && results[1].Equals(HttpPawConstant.DEFAULT_00))
             {
-                this.State = FlowStateResult.RequestState.Sent;
+                this.State = FlowStateResult.RequestState.ReceivedResponse;
                 this.Result.Continuation = true;
                 this.RaiseResult();
             }
@@ -101,7 +101,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Common.SendLog
             {
                 // A server-side failure still continues the chain, after the error message has
                 // been shown.
-                State = FlowStateResult.RequestState.SendFailed;
+                State = FlowStateResult.RequestState.Error;
                 ShowMessages.ShowMessage(resultData.ErrorMessage, CoreMessage.GetMessage("MSG_CHECK_TITLE_BLACK_NET_ERROR"));
                 this.Result.Continuation = true;
                 this.RaiseResult();

@@ -1,0 +1,68 @@
+using System;
+using System.Diagnostics;
+using System.IO;
+using System.Threading;
+using EMVCore.Common;
+using EMVCore.TorvovanTerminal.FlowState;
+using EMVCore.TorvovanTerminal.FlowState.Login;
+using EMVCore.TorvovanTerminal.TorvovanManager;
+using Xunit;
+
+namespace EMVCore.Tests
+{
+    /// <summary>
+    /// Runs a flow through EAManager and Mono's SerialPort against the card-reader stand-in
+    /// (stubs/EmvReader) on a socat pseudo-terminal pair. Needs socat and the serial shim
+    /// (LD_PRELOAD of stubs/EmvReader's libptymodem.so, set by test.sh); without them the test fails.
+    /// </summary>
+    public class ReaderFlowTests
+    {
+        [Fact]
+        public void LoginConnectsToTheReaderAndReadsItsSerial()
+        {
+            string root = AppDomain.CurrentDomain.BaseDirectory;
+            while (!Directory.Exists(Path.Combine(root, "stubs")))
+            {
+                root = Path.GetDirectoryName(root.TrimEnd('/'));
+            }
+            string dir = Path.Combine(Path.GetTempPath(), "emvcore-tests-" + Process.GetCurrentProcess().Id);
+            Directory.CreateDirectory(dir);
+            string appPort = Path.Combine(dir, "app"), devPort = Path.Combine(dir, "dev");
+            Process socat = Process.Start(new ProcessStartInfo("socat", "pty,raw,echo=0,link=" + appPort + " pty,raw,echo=0,link=" + devPort) { UseShellExecute = false });
+            Process reader = null;
+            EAManager manager = new EAManager();
+            try
+            {
+                for (int i = 0; i < 50 && !File.Exists(devPort); i++) Thread.Sleep(100);
+                reader = Process.Start(new ProcessStartInfo("mono", Path.Combine(root, "stubs/EmvReader/bin/Debug/EmvReader.exe") + " --port " + devPort + " --serial TST-0042") { UseShellExecute = false, RedirectStandardOutput = true });
+                reader.OutputDataReceived += (s, e) => { };
+                reader.BeginOutputReadLine();
+
+                // The host's device choice: the program side of the pair.
+                CallBack.SelectPriorityDeviceProcessing = (System.Collections.Generic.List<PortInfo> devices, ref string port, ref string id) => { port = appPort; id = appPort; return true; };
+                LoginStateArgs args = new LoginStateArgs();
+                ManualResetEvent done = new ManualResetEvent(false);
+                FlowStateResult last = null;
+                FlowState.DelegateDidReceiveResult next = null;
+                next = (flow, result) =>
+                {
+                    last = result;
+                    if (result.NextFlow == null) { done.Set(); return; }
+                    result.NextFlow.InitWithDelegate(next, manager, flow.ClassName(), result.NextArgs).Execute();
+                };
+                new LoginConnect().InitWithDelegate(next, manager, null, args).Execute();
+
+                Assert.True(done.WaitOne(30000), "no result from the login flow (is LD_PRELOAD set to stubs/EmvReader/bin/Debug/libptymodem.so?)");
+                Assert.Equal(FlowStateResult.RequestState.ReceivedResponse, last.LastState);
+                Assert.Equal("TST-0042", args.TerminalSerial);
+            }
+            finally
+            {
+                manager.CloseSession();
+                if (reader != null && !reader.HasExited) reader.Kill();
+                if (!socat.HasExited) socat.Kill();
+                Directory.Delete(dir, true);
+            }
+        }
+    }
+}
