@@ -115,7 +115,7 @@ Partial Public Class frm58月間実績帳票
             ' The first six characters of iSDay are read as yyyyMM. The first of that month minus
             ' one month gives the previous month's key, so a January report looks up December of
             ' the year before.
-            workDate = DateAdd(DateInterval.Month, -1, Mid(iSDay, 1, 4) & "/" & Mid(iSDay, 5, 2) & "/01")
+            workDate = DateAdd(DateInterval.Month, -1, CDate(Mid(iSDay, 1, 4) & "/" & Mid(iSDay, 5, 2) & "/01"))
 
             ' M_YSAN_GET loads into M_YSAN, so the previous month must be copied to Z_YSAN before
             ' the target month is fetched and overwrites it. Z_YSAN supplies the opening stock

@@ -449,7 +449,7 @@ Partial Public Class frm00MAIN
                     Call TraceOut("シャットダウン", 0)
                     SYS_RSVR_KEIJO = 9
                     Call RENKEI_FILE_WRITE()
-                    Call SYS_Shutdown()
+                    Call SHUTDOWN()
 
                 Case "レジ集計表"
                     SYS_BLACKBACK_FORM = "frm40点検精算_レジ集計表"

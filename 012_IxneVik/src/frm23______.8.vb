@@ -112,8 +112,8 @@ Partial Public Class frm23処方せん照会
                     ' Right(" " & n, 2) pads month and day to two characters, e.g. "20240405"
                     ' gives " 4月 5日". A non-numeric part makes CInt throw, and the outer Catch
                     ' then stops filling the remaining rows.
-                    CYODT_STRING = CYODT_STRING & Right(Space(1) & CStr(CInt(Mid(D_MISYU_TB(intWk).CHDAT, 5, 2))), 2) & "月"
-                    CYODT_STRING = CYODT_STRING & Right(Space(1) & CStr(CInt(Mid(D_MISYU_TB(intWk).CHDAT, 7, 2))), 2) & "日"
+                    CYODT_STRING = CYODT_STRING & Microsoft.VisualBasic.Right(Space(1) & CStr(CInt(Mid(D_MISYU_TB(intWk).CHDAT, 5, 2))), 2) & "月"
+                    CYODT_STRING = CYODT_STRING & Microsoft.VisualBasic.Right(Space(1) & CStr(CInt(Mid(D_MISYU_TB(intWk).CHDAT, 7, 2))), 2) & "日"
                     UKENO_STRING = D_MISYU_TB(intWk).UKENO
                     BADAY_STRING = ""
                     BADAY_STRING = BADAY_STRING & Mid(D_MISYU_TB(intWk).BADAY, 1, 4) & "年" & vbCrLf

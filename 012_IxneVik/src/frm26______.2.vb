@@ -14,7 +14,7 @@ Partial Public Class frm26処方せん履歴
 
             Dim SQL As String
             Dim reader As ADODB.Recordset
-            Dim D_KANJYA1 As D_KANJYA
+            Dim D_KANJYA1 As D_MISYU_REC
 
             D_KANJYA1 = D_KANJYA_RIREKI_TB(D_KANJYA_RIREKI_SEL)
 

@@ -409,12 +409,12 @@ Partial Public Class frm58月間実績帳票
                             ' SYS_PRINT_JYOKEN2 keeps its value between exports. The suffix is
                             ' added only when the text does not already end in "）", so repeated
                             ' exports do not stack the month twice.
-                            If Right(SYS_PRINT_JYOKEN2, 1) <> "）" Then
+                            If Microsoft.VisualBasic.Right(SYS_PRINT_JYOKEN2, 1) <> "）" Then
                                 SYS_PRINT_JYOKEN2 = SYS_PRINT_JYOKEN2 & "（" & cmbYYMM_MATSU.Text & "）"
                             End If
                             ' All patients are loaded before the "ALL" aggregation with the month
                             ' from cmbYYMM_MATSU.
-                            Call MISYU_KANJYA_GETALL(True)
+                            Call MISYU_KANJYA_GETALL(True, False, False, "")
 
                             WK_SYM_F = "ALL"
                             If 未収金一覧表_集計(SYS_PRINT_SDATE, SYS_PRINT_EDATE, WK_SYM_F, cmbYYMM_MATSU.Text) <> 0 Then

@@ -878,7 +878,7 @@ Partial Public Class frm70MNT_KIHON
         M_SYSF_TB(154).PARA1 = txtTAB5.Text
 
         '時間帯設定　営業切換時間つくる
-        M_SYSF_TB(33).PARA1 = Right("0" & txtKIRIKAE.Text, 2) & "00"
+        M_SYSF_TB(33).PARA1 = Microsoft.VisualBasic.Right("0" & txtKIRIKAE.Text, 2) & "00"
         '時間帯設定 営業時間1、営業時間2
         M_SYSF_TB(34).PARA1 = txtTIME1.Text
         M_SYSF_TB(35).PARA1 = txtTIME2.Text

@@ -51,7 +51,7 @@ Public Class frm73MNT_企画商品
                     STR = STR & Mid(M_KIK1_TB(I).D0040, 1, 4) & "/" & Mid(M_KIK1_TB(I).D0040, 5, 2) & "/" & Mid(M_KIK1_TB(I).D0040, 7, 2)
 
                     '企画コード
-                    STR = STR & "【 " & Left(M_KIK1_TB(I).D0010 & Space(10), 10) & " 】"
+                    STR = STR & "【 " & Microsoft.VisualBasic.Left(M_KIK1_TB(I).D0010 & Space(10), 10) & " 】"
 
                     STR = STR & M_KIK1_TB(I).D0020
 

@@ -18,9 +18,9 @@ Partial Public Class frm74MNT_商品
         ' are cut to 16. For example, "4901234" becomes "0000004901234". The same rule is applied
         ' to txtBARA below but not to txtHAKO.
         If txtCODE.Text.Length < 13 Then
-            txtCODE.Text = Right("0000000000000" & txtCODE.Text, 13)
+            txtCODE.Text = Microsoft.VisualBasic.Right("0000000000000" & txtCODE.Text, 13)
         ElseIf txtCODE.Text.Length > 16 Then
-            txtCODE.Text = Left(txtCODE.Text, 16)
+            txtCODE.Text = Microsoft.VisualBasic.Left(txtCODE.Text, 16)
         End If
 
         If lblUPDKBN.Text = "新規登録" Then
@@ -32,7 +32,7 @@ Partial Public Class frm74MNT_商品
                 ' padded code and compared with its last character. An already registered code is
                 ' rejected before this.
                 lblCD.Text = CALC_CHECK_DIGIT(txtCODE.Text)
-                If lblCD.Text <> Right(txtCODE.Text, 1) Then
+                If lblCD.Text <> Microsoft.VisualBasic.Right(txtCODE.Text, 1) Then
                     Call SPKBEEP(4)
                     Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "チェックディジットが違います。", True)
                     txtCODE.Focus()
@@ -75,9 +75,9 @@ Partial Public Class frm74MNT_商品
         If txtBARA.Text <> "" Then
 
             If txtBARA.Text.Length < 13 Then
-                txtBARA.Text = Right("0000000000000" & txtBARA.Text, 13)
+                txtBARA.Text = Microsoft.VisualBasic.Right("0000000000000" & txtBARA.Text, 13)
             ElseIf txtBARA.Text.Length > 16 Then
-                txtBARA.Text = Left(txtBARA.Text, 16)
+                txtBARA.Text = Microsoft.VisualBasic.Left(txtBARA.Text, 16)
             End If
 
             If txtBARA.Text = txtCODE.Text Then

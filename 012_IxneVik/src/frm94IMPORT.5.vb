@@ -13,7 +13,7 @@ Partial Public Class frm94IMPORT
         Dim RTN As Boolean
 
         Try
-            RTN = BEGIN_TRANS()
+            BEGIN_TRANS()
 
             ' Encoding.Default is the system ANSI code page, so the file must be saved in that
             ' encoding.
@@ -203,7 +203,7 @@ Partial Public Class frm94IMPORT
             Loop
             ObjReader.Close()
 
-            RTN = COMMIT_TRANS()
+            COMMIT_TRANS()
 
             frm91KAKUNIN_TITLE = "処理完了"
             frm91KAKUNIN_MSG1 = "施設患者に外部データをインポートしました。"
@@ -213,7 +213,7 @@ Partial Public Class frm94IMPORT
         Catch ex As Exception
             ' Reached only for errors outside the per-line Try, such as the file failing to open.
             ' The transaction is rolled back.
-            RTN = ROLLBACK_TRANS()
+            ROLLBACK_TRANS()
         End Try
     End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class frm94IMPORT
         Dim ERR_KENSUU As Integer
 
         Try
-            RTN = BEGIN_TRANS()
+            BEGIN_TRANS()
 
             ' Drops the last four characters of the input path and appends "_err.txt".
             ' "members.csv" becomes "members_err.txt", while "data.json" becomes "data._err.txt".
@@ -409,7 +409,7 @@ Partial Public Class frm94IMPORT
             ObjReader.Close()
             objWriter.Close()
 
-            RTN = COMMIT_TRANS()
+            COMMIT_TRANS()
 
             ' The count includes lines that failed and were skipped. It is the lines read less the
             ' title line, so 101 lines with a title give 100.
@@ -426,7 +426,7 @@ Partial Public Class frm94IMPORT
 
 
         Catch ex As Exception
-            RTN = ROLLBACK_TRANS()
+            ROLLBACK_TRANS()
         End Try
 
     End Sub

@@ -551,7 +551,7 @@ Module mod20COMMON
 		End Try
 	End Function
 	
-	Private Declare Ansi Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
+	Public Declare Ansi Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 	'-----------------------------------------------------------------------------
 	'関数名　：SPKBEEP
 	'機能　　：ブザー発音
@@ -654,7 +654,7 @@ Module mod20COMMON
 		
 		' The file is already opened, and may have been emptied, even when this check stops the
 		' write.
-		If SYS_PROGRAM_NO = "ＯＮレジ" Then
+		If SYS_ProductName = "ＯＮレジ" Then
 			PrintLine(wFREE, wstrMSG)
 		End If
 		

@@ -1,9 +1,4 @@
 Partial Module mod32点検精算_レポート印刷
-    Public Structure REPORT_PRINT_FLAG_REC
-        Public Name As String '1;		' ﾌｧｲﾙ名（印刷中帳票フラグ）
-        Public FLG1 As String '2;		' 印刷中フラグ
-        Public FLG2 As String '3;		' プレビュー時レシートフラグ
-    End Structure
     Public Sub TENKEN_REPORT_CHUBUN(Optional ByRef iMODE As String = "0", Optional iNEBKBN As Integer = 0) '点検帳票（中分類）＆保守釣り銭追加
 
         Try

@@ -11,6 +11,9 @@ Partial Module mod32点検精算_レポート印刷
         Dim REPORT_PRINT_FLAG As Short     '印刷フラグ
         Dim REPORT_START_NO As Short      '印刷開始No
         Dim REPORT_END_NO As Short        '印刷終了No
+        Public Name As String '1;		' ﾌｧｲﾙ名（印刷中帳票フラグ）
+        Public FLG1 As String '2;		' 印刷中フラグ
+        Public FLG2 As String '3;		' プレビュー時レシートフラグ
     End Structure
     '構造体を配列化
     Public REPORT_PRINT_FLAG(6) As REPORT_PRINT_FLAG_REC

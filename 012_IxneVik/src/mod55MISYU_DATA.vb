@@ -128,6 +128,8 @@ Module mod55MISYU_DATA
         Public PAID As Integer 'Ｃ／入金額
         Public TORI As Integer    '取消額
         Public KAKE As Integer
+        Public SHINKI As String
+        Public SOLN As String
         Public KPAY As Integer '過入金額
         Public TECYO As Integer
         '院内未収（最古／請求書NO）

@@ -152,7 +152,7 @@ Partial Module mod70MPOSMST
                             ' never overlap. An old end on the last day of a month gives a start
                             ' on the first of the next. The stored text is converted to a date
                             ' under the current culture.
-                            DM_KNJS.D0420 = DateAdd(DateInterval.Day, 1, DM_KNJS.D0430).ToString("yyyy/MM/dd")
+                            DM_KNJS.D0420 = DateAdd(DateInterval.Day, 1, CDate(DM_KNJS.D0430)).ToString("yyyy/MM/dd")
                             DM_KNJS.D0430 = "2999/12/31"
                             DM_KNJS.D0440 = DM_KNJA.D0120
                             If DM_KNJS_INS() = False Then

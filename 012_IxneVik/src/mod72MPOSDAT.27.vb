@@ -309,7 +309,7 @@ Partial Module mod72MPOSDAT
                     Dim today As DateTime = Now.ToString("yyyy/MM/dd")
                     ' days is KIGEN minus today. It is 10 when the contract ends in ten days and
                     ' negative once it has ended.
-                    Dim days As Integer = DateDiff(DateInterval.Day, today, M_ONPOSUSR.KIGEN)
+                    Dim days As Integer = DateDiff(DateInterval.Day, today, CDate(M_ONPOSUSR.KIGEN))
 
                     ' The notice also appears for any expired contract, because every negative
                     ' days value is below 32.
@@ -342,7 +342,7 @@ Partial Module mod72MPOSDAT
                 If SYS_KAIHATSU_MODE = True Then
                     ' Counts whole days from ADDDATE to now. This check runs only when
                     ' SYS_KAIHATSU_MODE is True.
-                    Dim days As Integer = DateDiff(DateInterval.Day, M_ONPOSUSR.ADDDATE, Now)
+                    Dim days As Integer = DateDiff(DateInterval.Day, CDate(M_ONPOSUSR.ADDDATE), Now)
 
                     If days > 1460 Then  '1460日=4年
                         If M_ONPOSUSR.INFO2 = "0" Or M_ONPOSUSR.INFO2 = "1" Then

@@ -82,7 +82,7 @@ namespace ADODB
             return Execute(CommandText, ref affected);
         }
 
-        public Recordset Execute(string CommandText, ref object RecordsAffected, int Options = -1)
+        public Recordset Execute(string CommandText, [System.Runtime.InteropServices.Optional] ref object RecordsAffected, int Options = -1)
         {
             using (var cmd = CreateCommand(CommandText))
                 return Run(cmd, ref RecordsAffected);
