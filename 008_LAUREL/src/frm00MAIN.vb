@@ -872,9 +872,9 @@ HANDLE_ERROR:
     End Function
 #End Region
     Private Sub ErrorDisp(name As String, code As String, result As Integer, Optional extended As Integer = 0)
-        TextBoxResult.Text = name & vbNewLine & code & " ： " & CodeResult(result) & "（" & result.ToString & "）"
+        TextBoxResult.Text = name & vbNewLine & code & " ： " & OPOSCash_ResultCode(result) & "（" & result.ToString & "）"
         If extended <> Nothing Then
-            TextBoxResult.Text &= "＆ " & CodeExtended(extended) & "（" & extended.ToString & "）"
+            TextBoxResult.Text &= "＆ " & OPOSCash_ResultCodeExtended(extended) & "（" & extended.ToString & "）"
         End If
     End Sub
     Private Function ChangeCounts(counts As String) As Dictionary(Of Integer, Integer)

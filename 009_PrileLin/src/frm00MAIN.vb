@@ -18,7 +18,7 @@ Public Class frm00MAIN
                 Case SYS_CompanyName_RENNORIO
                     SYS_ProductName = "ＯＮレジ"
                     SYS_SYS_PATH = "C:\IxneVik"
-                    SYS_DBM_NAME = "ixnevik"
+                    SYS_DBM_NAME = "IxneVik"
                     PROGRAM_NAME = "PrileLin"
 
                 Case SYS_CompanyName_JALRAVIA
@@ -27,6 +27,8 @@ Public Class frm00MAIN
                     SYS_DBM_NAME = "SYTANOR"
                     PROGRAM_NAME = "KPOSup"
             End Select
+            ' 012's OPEN_MSTDB, shared, finds the database file by SYS_SYS_NAME.
+            SYS_SYS_NAME = SYS_DBM_NAME
 
             Select Case SYS_ProductName
                 Case "ＯＮレジ"

@@ -29,7 +29,7 @@ Public Class frm00MAIN
                     SYS_SYS_NAME = "IxneVik"
                     SYS_DBM_NAME = "IxneVik"
 
-                    PROGRAM_NAME = "ONRegicc"
+                    PROGRAM_NAME = "IxneVikcc"
 
 
                 Case Is = SYS_CompanyName_JALRAVIA
@@ -44,7 +44,7 @@ Public Class frm00MAIN
 
             End Select
 
-            SYS_BIN_PATH = SYS_SYS_PATH & "\BIN"
+            SYS_BIN_PATH = SYS_SYS_PATH & "\Bin"
             SYS_DBM_PATH = SYS_SYS_PATH & "\DBM"
             SYS_LOG_PATH = SYS_SYS_PATH & "\LOG"
 

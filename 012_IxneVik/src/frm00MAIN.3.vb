@@ -775,6 +775,9 @@ Partial Public Class frm00MAIN
             If SYS_SIPS_VAL = True Then
                 M_SYSF_TB(282).PARA1 = "C:\NSIPS\SIPS1"
             End If
+            NSIPS_PATH = M_SYSF_TB(282).PARA1
+            NSIPS_INDEX_PATH = NSIPS_PATH & IO.Path.DirectorySeparatorChar & "INDEX"
+            NSIPS_DATA_PATH = NSIPS_PATH & IO.Path.DirectorySeparatorChar & "DATA"
 
             SYS_GYOTAI = M_SYSF_TB(6).PARA1
             Select Case SYS_GYOTAI

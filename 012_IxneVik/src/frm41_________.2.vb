@@ -40,7 +40,7 @@ Partial Public Class Frm41点検精算_現金在高
     Public WithEvents Label6 As System.Windows.Forms.Label
     Public WithEvents Label26 As System.Windows.Forms.Label
 
-    Private Sub frm41点検精算_現金在高_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frm41点検精算_現金在高_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Save the previous form name before overwriting it, so FormClosing can restore it.
             SYS_FORM_NAME_SAV2 = SYS_FORM_NAME
@@ -180,7 +180,7 @@ Partial Public Class Frm41点検精算_現金在高
         End Try
     End Sub
 
-    Private Sub ME_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub ME_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Hand the current-form name back to the value saved at load, so it points at the previous
         ' screen again.
         SYS_FORM_NAME = SYS_FORM_NAME_SAV2

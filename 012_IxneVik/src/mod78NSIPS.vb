@@ -449,10 +449,10 @@ Module mod78NSIPS
                     Dim NSIPS_FILES As String() = System.IO.Directory.GetFiles(NSIPS_INDEX_PATH, "*.txt")
                     For index = 0 To NSIPS_FILES.Length - 1
                         NSIPS_FILES(index) = System.IO.Path.GetFileName(NSIPS_FILES(index))
-                        If System.IO.File.Exists(NSIPS_DATA_PATH & "\" & NSIPS_FILES(index)) Then
+                        If System.IO.File.Exists(NSIPS_DATA_PATH & IO.Path.DirectorySeparatorChar & NSIPS_FILES(index)) Then
                         Else
                             Call TraceOut("NSIPS_WATCH_MAIN:★INDEX有／DATA無( " & NSIPS_FILES(index) & " )", 8)
-                            Call subJob.sFileDel(NSIPS_INDEX_PATH & "\" & NSIPS_FILES(index))
+                            Call subJob.sFileDel(NSIPS_INDEX_PATH & IO.Path.DirectorySeparatorChar & NSIPS_FILES(index))
                             Continue For
                         End If
                         'NSIPSファイル
@@ -467,7 +467,7 @@ Module mod78NSIPS
                     If child_cnt > 0 Then
                         ReDim FILE_DATE(child_cnt - 1)
                         For index = 0 To child_cnt - 1
-                            FILE_DATE(index) = System.IO.File.GetLastWriteTime(NSIPS_DATA_PATH & "\" & FILE_LIST(index)).ToString("yyyyMMddHHmmssffff")
+                            FILE_DATE(index) = System.IO.File.GetLastWriteTime(NSIPS_DATA_PATH & IO.Path.DirectorySeparatorChar & FILE_LIST(index)).ToString("yyyyMMddHHmmssffff")
                             If FILE_LIST(index).Substring(0, 1) = "A" Then
                                 FILE_DATE(index) = FILE_DATE(index) & "0"
                             End If
@@ -479,6 +479,11 @@ Module mod78NSIPS
                             End If
                         Next
                         Array.Sort(FILE_DATE, FILE_LIST)
+                        ReDim NSIPS_FILE_LIST(child_cnt - 1)
+                        For index = 0 To child_cnt - 1
+                            NSIPS_FILE_LIST(index).FILE_NAME = FILE_LIST(index)
+                            NSIPS_FILE_LIST(index).FILE_PATH = NSIPS_DATA_PATH & IO.Path.DirectorySeparatorChar & FILE_LIST(index)
+                        Next
 
                         For index = 0 To child_cnt - 1
 
@@ -499,14 +504,14 @@ Module mod78NSIPS
                             RS_D_SIPS.Close()
 
                             If REC_CNT = 0 Then
-                                If READ_NSIPS_FILE(NSIPS_DATA_PATH & "\" & FILE_LIST(index)) = False Then
+                                If READ_NSIPS_FILE(NSIPS_DATA_PATH & IO.Path.DirectorySeparatorChar & FILE_LIST(index)) = False Then
                                     Call TraceOut("NSIPS_WATCH_MAIN:★読み込みＮＧ( " & FILE_LIST(index) & " )", 8)
                                     Call COPY_BACKUP_FOLDER(index)
                                 End If
                             End If
 
-                            Call subJob.sFileDel(NSIPS_INDEX_PATH & "\" & FILE_LIST(index))
-                            Call subJob.sFileDel(NSIPS_DATA_PATH & "\" & FILE_LIST(index))
+                            Call subJob.sFileDel(NSIPS_INDEX_PATH & IO.Path.DirectorySeparatorChar & FILE_LIST(index))
+                            Call subJob.sFileDel(NSIPS_DATA_PATH & IO.Path.DirectorySeparatorChar & FILE_LIST(index))
                         Next
                     End If
                 End If
@@ -1026,7 +1031,7 @@ Module mod78NSIPS
             Dim WK_KUBUN5_ZAI As Integer = 0
             NSIPS_DATA_DATETIME = System.IO.File.GetCreationTime(iFilePath)
 
-            objSR = New System.IO.StreamReader(iFilePath, System.Text.Encoding.Default)
+            objSR = New System.IO.StreamReader(iFilePath, System.Text.Encoding.GetEncoding("shift_jis"))
 
             Dim File_Name As String = System.IO.Path.GetFileName(iFilePath)
             Dim textLine As String = objSR.ReadLine()

@@ -24,7 +24,7 @@ Public Class frm00MAIN
                     SYS_SYS_PATH = "C:\IxneVik"
                     SYS_SYS_NAME = "IxneVik"
                     SYS_DBM_NAME = "IxneVik"
-                    PROGRAM_NAME = "ONRegins"
+                    PROGRAM_NAME = "IxneVikns"
 
                     Me.Icon = My.Forms.frm01IxneVik.Icon
                     Me.Text = "IxneVik NSIPS LINK"
@@ -400,7 +400,7 @@ Public Class frm00MAIN
 
         Dim NSIPSFNAM As String
 
-        ' This is the same file that Load deletes at startup: "IxneVik" & "ns" gives "ONRegins",
+        ' This is the same file that Load deletes at startup: "IxneVik" & "ns" gives "IxneVikns",
         ' and "KPOS" & "ns" gives "KPOSns". It is deleted before closing so that the next start
         ' does not quit at once.
         If File.Exists(SYS_BIN_PATH & "\" & SYS_SYS_NAME & "ns.end") Then
@@ -708,15 +708,15 @@ Public Class frm00MAIN
                 ' This gets the parent's system folder from the DBM path. "D:\IxneVik\DBM" gives
                 ' "D:\IxneVik", and "D:\IxneVik\DBM\SHOP1" (the \DBM plus 6 characters at the end)
                 ' also gives "D:\IxneVik". Any other shape keeps SYS_SYS_PATH.
-                If Right(SVR_DBM_PATH, 4) = "\DBM" Then
-                    SVR_SYS_PATH = Left(SVR_DBM_PATH, SVR_DBM_PATH.Length - 4)
-                ElseIf Left(Right(SVR_DBM_PATH, 10), 4) = "\DBM" Then
-                    SVR_SYS_PATH = Left(SVR_DBM_PATH, SVR_DBM_PATH.Length - 10)
+                If Microsoft.VisualBasic.Right(SVR_DBM_PATH, 4) = "\DBM" Then
+                    SVR_SYS_PATH = Microsoft.VisualBasic.Left(SVR_DBM_PATH, SVR_DBM_PATH.Length - 4)
+                ElseIf Microsoft.VisualBasic.Left(Microsoft.VisualBasic.Right(SVR_DBM_PATH, 10), 4) = "\DBM" Then
+                    SVR_SYS_PATH = Microsoft.VisualBasic.Left(SVR_DBM_PATH, SVR_DBM_PATH.Length - 10)
                 End If
 
                 ' This strips one more trailing \DBM, so "D:\X\DBM\DBM" gives "D:\X".
-                If Right(SVR_SYS_PATH, 4) = "\DBM" Then
-                    SVR_SYS_PATH = Left(SVR_SYS_PATH, SVR_SYS_PATH.Length - 4)
+                If Microsoft.VisualBasic.Right(SVR_SYS_PATH, 4) = "\DBM" Then
+                    SVR_SYS_PATH = Microsoft.VisualBasic.Left(SVR_SYS_PATH, SVR_SYS_PATH.Length - 4)
                 End If
 
 

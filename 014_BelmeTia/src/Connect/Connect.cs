@@ -11,6 +11,8 @@ namespace BelmeTia.Connect
 
 		public Connect ()
 		{
+			SettingsXML.Read();
+			PawAppDelegate.FrameworkURL = new TripleDesEx().Decryptor(Convert.FromBase64String(SettingsXML.Value.TermInfo.FrameworkURL));
 		}
 
 		public void StartSettlement(ulong amount)

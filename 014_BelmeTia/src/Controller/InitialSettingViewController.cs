@@ -94,7 +94,7 @@ namespace BelmeTia.Controller
                 SettingDefinition.TypeInitialData initialData = SettingDefinition.GetBrandCdFromIdentifier(Identifier);
                 PawAppDelegate.AppId = initialData.appId;
                 PawAppDelegate.AppPass = initialData.appPass;
-                PawAppDelegate.FrameworkURL = initialData.frameworkURL;
+                PawAppDelegate.FrameworkURL = string.IsNullOrEmpty(PawAppDelegate.FrameworkURL) ? initialData.frameworkURL : PawAppDelegate.FrameworkURL;
                 PawAppDelegate.DownloadURL = initialData.downloadURL;
                 PawAppDelegate.BrandCd = initialData.brandCd;
 
