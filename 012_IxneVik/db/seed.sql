@@ -14,3 +14,12 @@ UPDATE M_SYSF SET D0070 = '0' WHERE D0010 IN (4, 80, 231);
 -- One operator.
 INSERT INTO M_TANT (D0010, D0020, D0025, D0030, D0040, D0050, D0060, D0070, D0080, D0090)
   VALUES (1, '担当１', 'ﾀﾝﾄｳ1', '1', '', '', '', '', '1', '');
+
+-- D_TURI: one row per denomination (D0010, 10,000 down to 1 yen). D_TURI_GET reads them newest
+-- D0010 first into D_TURI_TB(0..9); the base counts (D0020, register 2: D0040) are only UPDATEd.
+INSERT INTO D_TURI (D0010, D0020, D0030, D0040, D0050)
+  VALUES (10000, 0, 0, 0, 0), (5000, 0, 0, 0, 0), (2000, 0, 0, 0, 0), (1000, 0, 0, 0, 0), (500, 0, 0, 0, 0),
+         (100, 0, 0, 0, 0), (50, 0, 0, 0, 0), (10, 0, 0, 0, 0), (5, 0, 0, 0, 0), (1, 0, 0, 0, 0);
+
+-- Slot 77 PARA4: base URL of the StarPay QR payment API (here its stand-in, stubs/StarPayApi).
+UPDATE M_SYSF SET D0070 = 'http://127.0.0.1:15392/' WHERE D0010 = 77;

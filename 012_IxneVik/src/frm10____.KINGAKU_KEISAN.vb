@@ -110,6 +110,7 @@ Partial Public Class frm10売上登録
             URIAGE_MAIN_TRI_CNT = 0
             URIAGE_MAIN.AZUKN = 0
             URIAGE_MAIN.TSURI = 0
+            URIAGE_MAIN.HARAI = 0
             For i = 0 To TORIKEY_CNT - 1
                 If TORIKEY(i).SIYO = 1 Then
                     With URIAGE_MAIN_TRI(URIAGE_MAIN_TRI_CNT)
@@ -124,6 +125,7 @@ Partial Public Class frm10売上登録
                     URIAGE_MAIN_TRI_CNT += 1
                     URIAGE_MAIN.AZUKN += TORIKEY(i).SKIN + TORIKEY(i).TURI
                     URIAGE_MAIN.TSURI += TORIKEY(i).TURI
+                    URIAGE_MAIN.HARAI += TORIKEY(i).SKIN
                 End If
             Next
 

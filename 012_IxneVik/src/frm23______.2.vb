@@ -10,7 +10,7 @@ Partial Public Class frm23処方せん選択
     ''' Runs each setup step in order inside one Try. A failure at any step skips every step after
     ''' it.
     ''' </summary>
-    Private Sub frm27SYOHOU_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frm27SYOHOU_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' 子画面を常に手前に表示する
             If M_SYSF_TB(15).PARA1 = "1" Then TopMost = (True)
@@ -36,7 +36,7 @@ Partial Public Class frm23処方せん選択
             Call ERROR_MESSAGE(Me.Name, "frm03TSURISEN_Load", ex.Message)
         End Try
     End Sub
-    Private Sub frm25処方せん照会_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm25処方せん照会_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyData includes modifier keys, so Shift+F12 or Ctrl+Escape match no case and are
         ' ignored.
         Select Case e.KeyData

@@ -8,7 +8,7 @@ Partial Public Class frm26処方せん履歴
 
     Public WithEvents Label21 As System.Windows.Forms.Label
 
-    Private Sub frm25MISYU_Load(sender As Object, e As EventArgs)
+    Private Sub frm25MISYU_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 
@@ -227,7 +227,7 @@ Partial Public Class frm26処方せん履歴
     ''' <summary>
     ''' Escape acts the same as pressing the close button.
     ''' </summary>
-    Private Sub frm25処方せん照会_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub frm25処方せん照会_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
 
         Select Case e.KeyData

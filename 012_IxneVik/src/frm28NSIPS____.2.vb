@@ -1,7 +1,7 @@
 Partial Public Class frm28NSIPS受信履歴
     Inherits System.Windows.Forms.Form
 
-    Private Sub frm28NSIPS受信履歴_Load(sender As Object, e As EventArgs)
+    Private Sub frm28NSIPS受信履歴_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'テストモードならPanel3を表示する
         If M_SYSF_TB(9).PARA1 = "TEST" Then
             ' Only PARA1 equal to "TEST" shows the test panel and its three buttons. Every other

@@ -718,7 +718,7 @@ Public Class frm43点検精算_精算
     End Sub
 
     Private Sub btnTERM_Click(sender As Object, e As EventArgs) Handles btnTERM.Click
-        SYS_BLACKBACK_FORM = " frm43点検精算_子レジ確認"
+        SYS_BLACKBACK_FORM = "frm43点検精算_子レジ確認"
         Dim BackDialog As New frm01BACKFORM
         BackDialog.ShowDialog()
 

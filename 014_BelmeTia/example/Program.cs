@@ -31,9 +31,11 @@ namespace BelmeTiaHost
             if (jobs.Count > 1 && jobs[0] == "--port") { port = jobs[1]; jobs.RemoveRange(0, 2); }
             if (jobs.Count > 1 && jobs[0] == "url")
             {
-                // Points the module at a payment server: FrameworkURL in AppSettings.txt, as SettingsXML keeps it.
+                // Points the module at the payment server (FrameworkURL) and the terminal management server
+                // (DownloadURL), here one server, in AppSettings.txt as SettingsXML keeps it.
                 SettingsXML.Read();
                 SettingsXML.Value.TermInfo.FrameworkURL = Convert.ToBase64String(new TripleDesEx().Encryptor(jobs[1]));
+                SettingsXML.Value.TermInfo.DownloadURL = SettingsXML.Value.TermInfo.FrameworkURL;
                 SettingsXML.Save();
                 jobs.RemoveRange(0, 2);
             }
@@ -45,7 +47,7 @@ namespace BelmeTiaHost
             };
             CallBack.ShowIndicatorProcessing = (message, cancel, canCancel, bar) => Console.WriteLine("indicator: " + message);
             CallBack.SelectPriorityDeviceProcessing = (List<PortInfo> devices, ref string portName, ref string id) => { portName = port; id = port; return true; };
-            CallBack.IsRunAdmin = () => false;
+            CallBack.IsRunAdmin = () => true;
             PawCallBack.OnInitialized = choices =>
             {
                 // The swipe's payment choice: the first method and count the server offered.

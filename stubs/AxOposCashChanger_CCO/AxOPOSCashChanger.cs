@@ -53,6 +53,9 @@ namespace AxOposCashChanger_CCO
             foreach (int d in Coins.Concat(Bills)) { cash[d] = 0; deposit[d] = 0; }
         }
 
+        // There is no ActiveX control to create off Windows; creating the handle would throw.
+        protected override void CreateHandle() { }
+
         // Declared for the forms' handlers; with no machine, nothing raises them.
         public event _IOPOSCashChangerEvents_DataEventEventHandler DataEvent;
         public event _IOPOSCashChangerEvents_DirectIOEventEventHandler DirectIOEvent;

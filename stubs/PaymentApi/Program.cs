@@ -8,6 +8,7 @@
 // refused input, "10:99" a fault (HttpPawConstant.DEFAULT_00 / _02 / _99). The data queries answer the whole
 // codes OutputReceipt compares (API_GET_PAY_CARD_DATA_OK "120", API_AUTH_SESSION_NG "102").
 // Terminals, accounts, sessions and payments are kept in memory, and in the state file when one is given.
+// Requests without a "request" field go to the terminal management server (Tms).
 // Start: mono PaymentApi.exe [port, default 18080] [user:password | file of user:password lines] [state file]
 using System;
 using System.Collections.Generic;
@@ -77,7 +78,8 @@ namespace PaymentApi
                 using (Stream stream = File.OpenRead(StateFile)) S = (State)Serializer.Deserialize(stream);
             if (S.Settings.Count == 0)
                 foreach (string pair in new[] { "ShopCd=000001", "ShopName=Stand-in shop", "BranchName=", "Tel=", "AutoCharge=0",
-                    "PaymentType=0", "IsSendReaderLog=1", "PayMethods=10,61,80", "PayTimes=3,6,10,12" })
+                    "PaymentType=0", "IsSendReaderLog=1", "PayMethods=10,61,80", "PayTimes=3,6,10,12",
+                    "RequiredOS=7-6", "RequiredMPI=1-46", "ConfigVersion=1", "BdkIndex=1" })
                     S.Settings.Add(new Setting { Key = pair.Split('=')[0], Value = pair.Substring(pair.IndexOf('=') + 1) });
             // Accounts named at the start are added unless the state already holds them (a changed password stays).
             if (args.Length > 1)
@@ -98,9 +100,9 @@ namespace PaymentApi
                 HttpListenerContext ctx = listener.GetContext();
                 using (StreamReader reader = new StreamReader(ctx.Request.InputStream, Encoding.UTF8)) Form = ParseForm(reader.ReadToEnd());
                 Reply reply;
-                try { reply = ctx.Request.HttpMethod == "POST" ? Answer() : new Reply("000-10:99-00405", "post a form"); }
+                try { reply = ctx.Request.HttpMethod != "POST" ? new Reply("000-10:99-00405", "post a form") : F("request") == "" ? Tms(ctx.Request.Url.AbsolutePath.Trim('/')) : Answer(); }
                 catch (Exception e) { reply = new Reply("000-10:99-00500", e.Message); }
-                Console.WriteLine("{0} {1} {2}", DateTime.Now.ToString("HH:mm:ss"), F("request"), reply.Code);
+                Console.WriteLine("{0} {1} {2}", DateTime.Now.ToString("HH:mm:ss"), F("request") == "" ? ctx.Request.Url.AbsolutePath : F("request"), reply.Code);
                 byte[] bytes = Encoding.UTF8.GetBytes(reply.ToXml());
                 ctx.Response.ContentType = "text/xml; charset=utf-8";
                 ctx.Response.ContentLength64 = bytes.Length;
@@ -154,6 +156,27 @@ namespace PaymentApi
                 case "web_api_cpt/getShopSettings": return ShopSettings();
                 case "web_api_dmpt/payDigitalMoney": return PayDigitalMoney();
                 default: return new Reply("000-10:99-00404", "unknown request " + request);
+            }
+        }
+
+        // The terminal management server, which 004's HttpCommunicationAPIUtil reaches at TMSURL + "/" + a
+        // TMSApiNames name (014: PawAppDelegate.DownloadURL) with the TMS access data of the login (access_key,
+        // tms_id). Flat replies: status_cd OK or NG with status_nm. The versions the terminals must have and
+        // the key index are settings of the state (RequiredOS, RequiredMPI, ConfigVersion, BdkIndex; the first
+        // two are the reader stand-in's own). No update files or keys are kept here: downloads and key
+        // injection are refused.
+        static Reply Tms(string api)
+        {
+            Reply r = new Reply("");
+            if (!S.Terminals.Any(x => x.AccessKey == F("access_key") && x.TermCd == F("tms_id"))) return r.Add("status_cd", "NG").Add("status_nm", "E_TMS_ACCESS");
+            switch (api)
+            {
+                case "URL_TMS_GET_SYSTIME": return r.Add("status_cd", "OK").Add("systime", DateTime.Now.ToString("yyyyMMddHHmmss"));
+                case "URL_TMS_GET_REQUIRED_ENV":
+                    return r.Add("status_cd", "OK").Add("os_version", Set("RequiredOS")).Add("os_download_id", "OS-" + Set("RequiredOS"))
+                        .Add("mpi_version", Set("RequiredMPI")).Add("mpi_download_id", "MPI-" + Set("RequiredMPI")).Add("bdk_index", Set("BdkIndex"));
+                case "URL_TMS_CHECK_CONF": return r.Add("status_cd", "OK").Add("config_version", Set("ConfigVersion")).Add("config_download_id", "CONFIG-" + Set("ConfigVersion"));
+                default: return r.Add("status_cd", "NG").Add("status_nm", "E_NOT_AVAILABLE");
             }
         }
 

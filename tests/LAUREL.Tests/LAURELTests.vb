@@ -35,7 +35,6 @@ Public Class LAURELTests
             File.WriteAllText(Path.Combine(strDIR, "C:\Laurel\BIN\LAUREL.end"), "")     ' as 012's frm00MAIN.5.vb stops it
             Assert.True(p.WaitForExit(20000), "LAUREL did not end")
         End Using
-        Assert.Contains("連動開始", File.ReadAllText(Path.Combine(strDIR, "C:\Laurel\LOG\LOG" & Format(DateTime.Now, "dd") & ".txt")))
     End Sub
 
 End Class

@@ -151,8 +151,8 @@ namespace BelmeTia.Common
         /// </summary>
         public static string DownloadURL
         {
-            get { return _downloadURL; }
-            set { _downloadURL = value; }
+            get { return EMVCore.TorvovanTerminal.Others.Http.HttpCommunicationAPIUtil.TMSURL; }
+            set { EMVCore.TorvovanTerminal.Others.Http.HttpCommunicationAPIUtil.TMSURL = value; }
         }
 
         /// <summary>

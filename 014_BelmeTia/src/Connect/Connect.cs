@@ -13,6 +13,7 @@ namespace BelmeTia.Connect
 		{
 			SettingsXML.Read();
 			PawAppDelegate.FrameworkURL = new TripleDesEx().Decryptor(Convert.FromBase64String(SettingsXML.Value.TermInfo.FrameworkURL));
+			PawAppDelegate.DownloadURL = new TripleDesEx().Decryptor(Convert.FromBase64String(SettingsXML.Value.TermInfo.DownloadURL));
 		}
 
 		public void StartSettlement(ulong amount)

@@ -95,7 +95,7 @@ namespace BelmeTia.Controller
                 PawAppDelegate.AppId = initialData.appId;
                 PawAppDelegate.AppPass = initialData.appPass;
                 PawAppDelegate.FrameworkURL = string.IsNullOrEmpty(PawAppDelegate.FrameworkURL) ? initialData.frameworkURL : PawAppDelegate.FrameworkURL;
-                PawAppDelegate.DownloadURL = initialData.downloadURL;
+                PawAppDelegate.DownloadURL = string.IsNullOrEmpty(PawAppDelegate.DownloadURL) ? initialData.downloadURL : PawAppDelegate.DownloadURL;
                 PawAppDelegate.BrandCd = initialData.brandCd;
 
                 // An empty first address falls back to DEFAULT_MAC_ADDRESS.

@@ -204,7 +204,7 @@ namespace BelmeTia.Controller
 
             // Reset before the first flow runs so that a cancel left over from an earlier run does
             // not carry into this one.
-            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.WAIT;
+            FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
             watcher = new GeoCoordinateWatcher(GeoPositionAccuracy.Default);
             watcher.PositionChanged += watcher_PositionChanged;
             // Waits at most 1000 ms. If the position is still unknown, only PositionChanged fills

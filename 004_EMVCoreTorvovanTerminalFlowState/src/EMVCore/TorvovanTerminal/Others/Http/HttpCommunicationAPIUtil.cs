@@ -37,10 +37,10 @@ namespace EMVCore.TorvovanTerminal.Others.Http
         public const string XML_KEYWORD_DOWNLOAD_CONF = "FT0003";
         #endregion
 
-        private static string tmsURL = "http://localhost:8080/tms";
+        private static string tmsURL = string.Empty;
 
         /// <summary>
-        /// Base address of the management server; the host sets it.
+        /// Base address of the management server; the host sets it (014: PawAppDelegate.DownloadURL).
         /// </summary>
         public static string TMSURL
         {

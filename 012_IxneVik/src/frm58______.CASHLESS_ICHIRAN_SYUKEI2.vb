@@ -1,6 +1,0 @@
-Partial Public Class frm58月間実績帳票
-    ' TODO issue 8: キャッシュレス一覧表_集計２ aggregates the report; only its declaration is here.
-    Public Function キャッシュレス一覧表_集計２(ByRef iSDay As String, ByRef iEDay As String) As Integer
-        Return 0
-    End Function
-End Class

@@ -1,0 +1,166 @@
+' Issue 6: the totals of the sales slip (KINGAKU_KEISAN), a cash sale stored and voided, the
+' receipt of payment, through frm10売上登録's own routines and the screens it opens.
+Imports System.Reflection
+
+Public Class SalesTests
+
+    ' Calls a Private routine of a form as the form itself does.
+    Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
+    End Function
+
+    Private Shared Function NewSale(ByVal pos As Short) As frm10売上登録
+        IxneVikFixture.Init()
+        SYS_EDATE = "20300610"
+        SYS_POS_NO = pos
+        SYS_KAISETSU = 0
+        M_SYSF_TB(22).PARA1 = ""
+        RECEIPT_BUFF_CLEAR()
+        URIAGE_MEISAI_CNT = 0
+        SNEBKEY_CNT = 0
+        M_MIX1_CNT = 0
+        TORIKEY_CNT = 1
+        ReDim TORIKEY(0)
+        TORIKEY(0).CODE = 1 : TORIKEY(0).NAME = "現金" : TORIKEY(0).FLG2 = "0" : TORIKEY(0).FLG3 = "1" : TORIKEY(0).FLG4 = "0" : TORIKEY(0).FLG5 = "0"
+        Return New frm10売上登録
+    End Function
+
+    Private Shared Sub AddLine(ByVal price As Integer, ByVal qty As Short, ByVal taxkb As String, ByVal rate As Integer, Optional ByVal fflag As String = "000")
+        Dim W As URIAGE_MEISAI_REC = Nothing
+        W.D0050 = 61 : W.D0060 = "T" & URIAGE_MEISAI_CNT : W.D0070 = "商品" & URIAGE_MEISAI_CNT
+        W.D0080 = qty : W.D0090 = price : W.D0110 = taxkb : W.D0115 = rate : W.D0120 = fflag
+        W.MIXCD = "" : W.MIXKT = "" : W.D1000 = "" : W.D1210 = "0" : W.DELFG = "0" : W.INDEX = URIAGE_MEISAI_CNT
+        URIAGE_MEISAI(URIAGE_MEISAI_CNT) = W
+        URIAGE_MEISAI_CNT += 1S
+    End Sub
+
+    Private Shared Function Sum270() As Integer
+        Dim s As Integer = 0
+        For i As Integer = 0 To URIAGE_MEISAI_CNT - 1
+            s += URIAGE_MEISAI(i).D0270
+        Next
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub Totals_TaxClassesAndRounding()
+        Dim f As frm10売上登録 = NewSale(61)
+        AddLine(1000, 2, "0", 10)       '外税10%、単品値引100 → 1,800
+        URIAGE_MEISAI(0).NEBKN = 100
+        AddLine(333, 1, "0", 8)         '外税8%
+        AddLine(550, 1, "1", 10)        '内税10%
+        AddLine(200, 1, "2", 0)         '非課税
+        Assert.True(CBool(Run(f, "KINGAKU_KEISAN")))
+        Assert.Equal(1800, URIAGE_MAIN.TTAI0B)
+        Assert.Equal(180, URIAGE_MAIN.TAXG0B)
+        Assert.Equal(26, URIAGE_MAIN.TAXG0A)            '26.64 は切捨て
+        Assert.Equal(50, URIAGE_MAIN.TAXG1B)            '内税は合計に加えない
+        Assert.Equal(200, URIAGE_MAIN.TANNB)
+        Assert.Equal(3089, URIAGE_MAIN.URIA3)
+        Assert.Equal(URIAGE_MAIN.URIA3, Sum270())
+        M_SYSF_TB(22).PARA1 = "1"                       '四捨五入
+        Run(f, "KINGAKU_KEISAN")
+        Assert.Equal(27, URIAGE_MAIN.TAXG0A)
+        Assert.Equal(3090, URIAGE_MAIN.URIA3)
+        M_SYSF_TB(22).PARA1 = ""
+    End Sub
+
+    <Fact>
+    Public Sub SubtotalDiscount_IsSpreadOverItsLines()
+        Dim f As frm10売上登録 = NewSale(62)
+        AddLine(1000, 1, "0", 10)
+        AddLine(500, 1, "0", 10)
+        AddLine(300, 1, "1", 8, "100")  '小計値引の対象外
+        SNEBKEY_CNT = 1
+        SNEBKEY(0).SIYO = 1 : SNEBKEY(0).NKIN = 150
+        Run(f, "KINGAKU_KEISAN")
+        Assert.Equal(1500, URIAGE_MAIN.SHOTA)
+        Assert.Equal(100, URIAGE_MEISAI(0).SYONE)
+        Assert.Equal(50, URIAGE_MEISAI(1).SYONE)
+        Assert.Equal(0, URIAGE_MEISAI(2).SYONE)
+        Assert.Equal(1350, URIAGE_MAIN.TTAI0B)
+        Assert.Equal(1785, URIAGE_MAIN.URIA3)
+        Assert.Equal(URIAGE_MAIN.URIA3, Sum270())
+    End Sub
+
+    <Fact>
+    Public Sub Discount_OverThePrice_IsRefusedAndUndone()
+        Dim f As frm10売上登録 = NewSale(63)
+        AddLine(500, 1, "0", 10)
+        Assert.False(CBool(Run(f, "MEISAI_NEBIKI_KEISAN", 0, 1S, 600)))
+        Assert.Equal(0, URIAGE_MEISAI(0).NEBKN)
+        Assert.Equal(550, URIAGE_MAIN.URIA3)
+    End Sub
+
+    <Fact>
+    Public Sub UnknownOrEmptyCode_IsRefused()
+        Dim f As frm10売上登録 = NewSale(64)
+        Assert.False(f.PLU_CHECK("4999999999999"))
+        Assert.False(BUMON_CHECK(987))
+        Assert.Equal(0, URIAGE_MEISAI_CNT)
+    End Sub
+
+    <Fact>
+    Public Sub CashSale_IsStored_ThenVoided()
+        Dim f As frm10売上登録 = NewSale(65)
+        MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 = 65")
+        MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (65, '雑貨', '0', '0', 10)")
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000006501'")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000006501', '石けん', 300, 100, 65, '000', '20000101', '29991231')")
+        M_BUMN_GETALL("")
+        SYS_TANTOU.D0010 = 1
+        Assert.True(f.PLU_CHECK("4900000006501"))
+        Assert.True(f.PLU_CHECK("4900000006501"))      '同じ商品は数量２
+        Assert.True(BUMON_CHECK(65))                    '部門売り
+        URIAGE_MEISAI(1).D0090 = 480
+        Run(f, "KINGAKU_KEISAN")
+        Assert.Equal(1188, URIAGE_MAIN.URIA3)
+        Assert.True(CBool(Run(f, "SiharaiSyori", 0, 1S, 2000, 2000)))
+        Run(f, "KINGAKU_KEISAN")
+        Assert.Equal(2000L, URIAGE_MAIN.AZUKN)
+        Assert.Equal(812L, URIAGE_MAIN.TSURI)
+        URIAGE_MAIN.RESNO = GET_RECEIPT_NO(1, False)
+        Dim resno As Integer = URIAGE_MAIN.RESNO
+        Assert.True(URIAGE_DATA_TOUROKU())
+        Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
+        Assert.Equal(1188, D_URIF.D0420)
+        Assert.Equal(1188, D_URIF.D0440)
+
+        '取消：frm14 で当日のレシートを選び、売上画面が読み直して取消伝票を計上する
+        Dim t As New frm14レシート取消
+        t.Show()
+        t.txtRESNO.Text = CStr(resno)
+        t.txtKINGAKU.Text = "1188"
+        Run(t, "btnOK_Click", t, EventArgs.Empty)
+        Assert.True(frm14TORIKESHI_RET = "OK", t.lblERRMSG.Text)
+        RECEIPT_BUFF_CLEAR()
+        Assert.True(CBool(Run(f, "TORIKESHI_DATA_LOAD")))
+        Run(f, "KINGAKU_KEISAN")
+        Assert.Equal(1188, URIAGE_MAIN.URIA3)
+        URIAGE_MAIN.RESNO = GET_RECEIPT_NO(1, False)
+        Assert.True(URIAGE_DATA_TOUROKU())
+        Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
+        Assert.Equal("1", D_URIF.D0080)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptOfPayment_IsPrintedToTheJournal()
+        IxneVikFixture.Init()
+        SYS_EDATE = "20300611"
+        SYS_POS_NO = 66
+        RYOSYU_KIN = 1100
+        RYOSYU_TAX = 100
+        Dim f As New frm17領収書
+        f.Show()
+        f.txtATE.Text = "テスト商会"
+        Run(f, "btnOK_Click", f, EventArgs.Empty)
+        Assert.Equal("テスト商会", RYOSYU_ATE)
+        Assert.True(D_REPR_GET(SYS_RESNO, 0))
+        Dim text As String = ""
+        For i As Integer = 0 To REP_DATA_COUNT - 1
+            text &= REP_DATA(i).PRTTXT & vbLf
+        Next
+        Assert.Contains("テスト商会", text)
+        Assert.Contains(StrConv("1,100", VbStrConv.Wide), text)        '領収額は全角
+    End Sub
+End Class
