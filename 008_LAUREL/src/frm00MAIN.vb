@@ -15,6 +15,7 @@ Public Class frm00MAIN
     Dim strERRMSG As String
     Private Sub frm00MAIN_Load(sender As Object, e As EventArgs) Handles Me.Load
         SYS_CompanyName = My.Application.Info.CompanyName
+        SYS_ProductName = "ＯＮレジ"     ' 012's TraceOut writes the log only for this product (as 012's Load sets it)
         SYS_FORM_NAME = "釣銭機連動"
 
         SYS_SYS_PATH = "C:\Laurel"

@@ -23,3 +23,6 @@ INSERT INTO D_TURI (D0010, D0020, D0030, D0040, D0050)
 
 -- Slot 77 PARA4: base URL of the StarPay QR payment API (here its stand-in, stubs/StarPayApi).
 UPDATE M_SYSF SET D0070 = 'http://127.0.0.1:15392/' WHERE D0010 = 77;
+
+-- Slot 7 PARA3/PARA4: the screen width and height the main menu is laid out for (Load reads PARA3 as a number).
+UPDATE M_SYSF SET D0060 = '1366', D0070 = '768' WHERE D0010 = 7;

@@ -314,7 +314,7 @@ Partial Public Class frm00MAIN
             Dim MSG As String           '※画面情報でもあり、トレースにも動機させます。
 
             '営業日処理
-            EDateW = SYS_EDATE
+            EDateW = DateTime.ParseExact(SYS_EDATE, "yyyyMMdd", Nothing)
             Call EIGYOU_DATE_SYUTOKU()
 
             ' SYS_EDATE is expected as yyyyMMdd. The following day is formed with DateAdd, so

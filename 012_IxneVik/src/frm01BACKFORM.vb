@@ -223,6 +223,9 @@ Public Class frm01BACKFORM
             Case "frm68売掛_口座振替入金"
                 Dim frm68売掛_口座振替入金 As New frm68売掛_口座振替入金
                 frm68売掛_口座振替入金.ShowDialog()
+            Case "frm69オンライン決済一覧"
+                Dim frm69オンライン決済一覧 As New frm69オンライン決済一覧
+                frm69オンライン決済一覧.ShowDialog()
             Case "frm69自賠責管理"
                 Dim frm69自賠責管理 As New frm69自賠責管理
                 frm69自賠責管理.ShowDialog()
@@ -357,6 +360,9 @@ Public Class frm01BACKFORM
             Case "frmC4CTL入金セルフ"
                 Dim frmC4CTL入金セルフ As New frmC4CTL入金セルフ
                 frmC4CTL入金セルフ.ShowDialog()
+            Case "frmC5CTL金種数設定"     ' the changer's full / near-full / near-empty / remaining counts are system setting 96
+                Dim frmA1システム設定 As New frmA1システム設定
+                frmA1システム設定.ShowDialog()
             Case "frmD1LBM在高照会"
                 Dim frmD1LBM在高照会 As New frmD1LBM在高照会
                 frmD1LBM在高照会.ShowDialog()

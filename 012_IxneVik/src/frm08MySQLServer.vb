@@ -11,6 +11,7 @@ Public Class frm08MySQLServer
         Else
             WebURL = "http://server.example/" & "phpdev/" & "mysql.php?mode=" & MySQL_MODE & "&sql=" & MySQL_SQL
         End If
+        WebURL = Replace(WebURL, "server.example", If(Environment.GetEnvironmentVariable("IXNEVIK_SERVER"), "server.example"))
 
         WebBrowser1.Url = New Uri(WebURL)
 

@@ -177,6 +177,7 @@ Public Class frm36StarPay
         STARPAY_PAY_REQUEST.TradeNo = "27" & Mid(SYS_EDATE, 3) & SYS_POS_NO & URIAGE_MAIN.RESNO.ToString("D4")
         STARPAY_PAY_REQUEST.Detail = "調剤負担金・ＯＴＣ商品"
         STARPAY_PAY_REQUEST.Nonce = GeneratePassword(32)
+        STARPAY_PAY_RESULT = New STARPAY_PAY_RESULT_PARA
 
 
         Call SendJsonPost("pay")
@@ -191,10 +192,10 @@ Public Class frm36StarPay
 
     End Sub
     Private Sub REVOKE_SYORI()
-        STARPAY_PAYQUERY_REQUEST.DeviceId = STARPAY_SIGNIN_REQUEST.DeviceId
+        STARPAY_REVOKE_REQUEST.DeviceId = STARPAY_SIGNIN_REQUEST.DeviceId
         ' Revoke targets the TradeNo of the last pay request.
-        STARPAY_PAYQUERY_REQUEST.TradeNo = STARPAY_PAY_REQUEST.TradeNo
-        STARPAY_PAYQUERY_REQUEST.Nonce = GeneratePassword(32)
+        STARPAY_REVOKE_REQUEST.TradeNo = STARPAY_PAY_REQUEST.TradeNo
+        STARPAY_REVOKE_REQUEST.Nonce = GeneratePassword(32)
 
         Call SendJsonPost("revoke")
     End Sub
@@ -208,6 +209,7 @@ Public Class frm36StarPay
         STARPAY_REFUND_REQUEST.RefundNo = "27" & Mid(SYS_EDATE, 3) & SYS_POS_NO & URIAGE_MAIN.RESNO.ToString("D4")
         STARPAY_REFUND_REQUEST.RefundFee = CStr(D_QRPY.D0090)
         STARPAY_REFUND_REQUEST.Nonce = GeneratePassword(32)
+        STARPAY_REFUND_RESULT = New STARPAY_REFUND_RESULT_PARA
 
         Call SendJsonPost("refund")
     End Sub
@@ -541,8 +543,8 @@ Public Class frm36StarPay
                 TraceOut(result, 0)
             End If
             ' Only these endpoints update a result structure. When the POST or the read throws,
-            ' the catch below shows the message and nothing is parsed, so the STARPAY_*_RESULT
-            ' fields keep whatever the previous call left in them.
+            ' the catch below shows the message and nothing is parsed (pay and refund clear their
+            ' result before sending, so a failure leaves an empty Result).
             Select Case strKUBUN
                 Case "signin"
                     Call STARPAY_SIGNIN_RESULT_PARA_SET(result)

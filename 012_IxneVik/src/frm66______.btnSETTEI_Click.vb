@@ -1,5 +1,8 @@
 Partial Public Class frm66売掛_請求書
-    ' TODO issue 5: btnSETTEI_Click opens the invoice settings; only its declaration is here.
-    Private Sub btnSETTEI_Click(sender As Object, e As EventArgs)
+    '設定：請求明細の選択（Panel4）を出し入れする
+    Private Sub btnSETTEI_Click(sender As Object, e As EventArgs) Handles btnSETTEI.Click
+        btnFOCUS.Focus()
+        Panel4.Visible = Not Panel4.Visible
+        Panel4.BringToFront()
     End Sub
 End Class

@@ -1,5 +1,5 @@
 Partial Module mod57CashCommon
-    ' TODO issue 14: the deposit and dispense counts per denomination; only their declarations are here.
-    Public mlngDepositCount() As Long
-    Public mlngDispenseCount() As Long
+    ' The deposit and dispense counts per denomination, in the order of frm60_KINSYU (10000 down to 1).
+    Public mlngDepositCount(9) As Long
+    Public mlngDispenseCount(9) As Long
 End Module

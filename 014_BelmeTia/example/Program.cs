@@ -47,7 +47,7 @@ namespace BelmeTiaHost
             };
             CallBack.ShowIndicatorProcessing = (message, cancel, canCancel, bar) => Console.WriteLine("indicator: " + message);
             CallBack.SelectPriorityDeviceProcessing = (List<PortInfo> devices, ref string portName, ref string id) => { portName = port; id = port; return true; };
-            CallBack.IsRunAdmin = () => true;
+            CallBack.IsRunAdmin = () => false;
             PawCallBack.OnInitialized = choices =>
             {
                 // The swipe's payment choice: the first method and count the server offered.
@@ -71,6 +71,7 @@ namespace BelmeTiaHost
                 Done.Set();
             };
             CallBack.Logout = () => { Console.WriteLine("logout"); Done.Set(); };
+            CallBack.RetryPaymentProcessing = () => { Console.WriteLine("payment to be retried"); Done.Set(); };
             CallBack.ConfirmCardReaderInfoProcessing = () =>
             {
                 Console.WriteLine("reader: serial {0}, battery {1}%, OS {2}, MPI {3}, update {4}", TerminalStatusInfo.SerialNo,

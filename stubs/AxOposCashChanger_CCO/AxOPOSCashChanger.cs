@@ -1,162 +1,334 @@
-// Stand-in for the OPOS CashChanger ActiveX control (Common Control Object, OposCashChanger_CCO) and
-// its Windows Forms wrapper AxOposCashChanger_CCO.AxOPOSCashChanger, which 012_IxneVik (mod57CashCommon,
-// frmC1-C4/frmD1/D3 forms) and 008_LAUREL place on their forms. There is no COM and no cash machine here:
-// the control keeps the changer's cash in memory. Only the members those programs call are present.
-using System;
-using System.Collections.Generic;
-using System.Linq;
+// Stand-in for AxOposCashChanger_CCO, the outside Windows Forms wrapper (AxImp output) of the OPOS
+// CashChanger common control, which 012_IxneVik (frmC1-C4, frmD1/D3 and mod57CashCommon), 008_LAUREL
+// and 011_ONRegicc host. Written in the style of the project's own AxOposCAT_FenradorCO wrapper, with
+// only the members those programs use. There is no COM here: the constructor takes the control from
+// the class standing in for the control's CLSID, found by Microsoft.VisualBasic's CreateObject through
+// [ProgId("{3b1c4a5e-2d8f-4c61-9a7e-5f0b6d2c8e14}")] (stubs/CashChanger), and advises the event
+// multicaster on its connection point.
+namespace AxOposCashChanger_CCO {
+    using System;
+    using System.ComponentModel;
+    using System.Runtime.InteropServices.ComTypes;
+    using System.Windows.Forms;
 
-namespace AxOposCashChanger_CCO
-{
-    public class _IOPOSCashChangerEvents_DataEventEvent
-    {
-        public int status;
-        public _IOPOSCashChangerEvents_DataEventEvent(int status) { this.status = status; }
-    }
+    [DesignTimeVisible(true), AxHost.ClsidAttribute("{3b1c4a5e-2d8f-4c61-9a7e-5f0b6d2c8e14}")]
+    public class AxOPOSCashChanger : AxHost {
 
-    public class _IOPOSCashChangerEvents_DirectIOEventEvent
-    {
-        public int eventNumber;
-        public int pData;
-        public string pString;
-        public _IOPOSCashChangerEvents_DirectIOEventEvent(int eventNumber, int pData, string pString)
-        { this.eventNumber = eventNumber; this.pData = pData; this.pString = pString; }
-    }
+        private IOPOSCashChanger ocx;
 
-    public class _IOPOSCashChangerEvents_StatusUpdateEventEvent
-    {
-        public int data;
-        public _IOPOSCashChangerEvents_StatusUpdateEventEvent(int data) { this.data = data; }
-    }
+        private AxOPOSCashChangerEventMulticaster eventMulticaster;
 
-    public delegate void _IOPOSCashChangerEvents_DataEventEventHandler(object sender, _IOPOSCashChangerEvents_DataEventEvent e);
-    public delegate void _IOPOSCashChangerEvents_DirectIOEventEventHandler(object sender, _IOPOSCashChangerEvents_DirectIOEventEvent e);
-    public delegate void _IOPOSCashChangerEvents_StatusUpdateEventEventHandler(object sender, _IOPOSCashChangerEvents_StatusUpdateEventEvent e);
-
-    [System.Windows.Forms.AxHost.Clsid("{3b1c4a5e-2d8f-4c61-9a7e-5f0b6d2c8e14}")]
-    public class AxOPOSCashChanger : System.Windows.Forms.AxHost
-    {
-        // OPOS result codes and states used here.
-        const int OPOS_SUCCESS = 0, OPOS_E_CLOSED = 101, OPOS_E_CLAIMED = 102, OPOS_E_NOTCLAIMED = 103,
-                  OPOS_E_DISABLED = 105, OPOS_E_ILLEGAL = 106, OPOS_E_EXTENDED = 114, OPOS_ECHAN_OVERDISPENSE = 201;
-        const int OPOS_S_CLOSED = 1, OPOS_S_IDLE = 2;
-        static readonly int[] Coins = { 1, 5, 10, 50, 100, 500 };
-        static readonly int[] Bills = { 1000, 2000, 5000, 10000 };
-
-        readonly SortedDictionary<int, int> cash = new SortedDictionary<int, int>();
-        readonly SortedDictionary<int, int> deposit = new SortedDictionary<int, int>();
-        bool opened, depositing;
-        int resultCode, resultCodeExtended;
-
-        public AxOPOSCashChanger() : base("3b1c4a5e-2d8f-4c61-9a7e-5f0b6d2c8e14")
-        {
-            foreach (int d in Coins.Concat(Bills)) { cash[d] = 0; deposit[d] = 0; }
+        public AxOPOSCashChanger() :
+                base("3b1c4a5e-2d8f-4c61-9a7e-5f0b6d2c8e14") {
+            try {
+                this.ocx = ((IOPOSCashChanger)(Microsoft.VisualBasic.Interaction.CreateObject("{3b1c4a5e-2d8f-4c61-9a7e-5f0b6d2c8e14}")));
+                this.eventMulticaster = new AxOPOSCashChangerEventMulticaster(this);
+                Guid iid = typeof(_IOPOSCashChangerEvents).GUID;
+                ((IConnectionPointContainer)this.ocx).FindConnectionPoint(ref iid, out IConnectionPoint point);
+                point.Advise(this.eventMulticaster, out int connection);
+            }
+            catch (System.Exception ) {
+            }
         }
 
-        // There is no ActiveX control to create off Windows; creating the handle would throw.
-        protected override void CreateHandle() { }
-
-        // Declared for the forms' handlers; with no machine, nothing raises them.
         public event _IOPOSCashChangerEvents_DataEventEventHandler DataEvent;
         public event _IOPOSCashChangerEvents_DirectIOEventEventHandler DirectIOEvent;
         public event _IOPOSCashChangerEvents_StatusUpdateEventEventHandler StatusUpdateEvent;
 
-        public int ResultCode { get { return resultCode; } }
-        public int ResultCodeExtended { get { return resultCodeExtended; } }
-        public int AsyncResultCode { get { return 0; } }
-        public int AsyncResultCodeExtended { get { return 0; } }
-        public int CtlState { get { return opened ? OPOS_S_IDLE : OPOS_S_CLOSED; } }
-        public bool Claimed { get; private set; }
-        public bool DeviceEnabled { get; set; }
-        public bool DataEventEnabled { get; set; }
-        public bool FreezeEvents { get; set; }
-        public bool AsyncMode { get; set; }
-        public int CurrentExit { get; set; } = 1;
-        public int PowerNotify { get; set; }
-        public int PowerState { get { return opened ? 2001 : 2000; } }   // PS_ONLINE / PS_UNKNOWN
-        public int DepositAmount { get { return deposit.Sum(p => p.Key * p.Value); } }
-        public string DepositCounts { get { return Counts(deposit); } }
-
-        int Result(int code, int extended = 0) { resultCode = code; resultCodeExtended = extended; return code; }
-        int Ready()
-        {
-            if (!opened) return Result(OPOS_E_CLOSED);
-            if (!Claimed) return Result(OPOS_E_NOTCLAIMED);
-            if (!DeviceEnabled) return Result(OPOS_E_DISABLED);
-            return OPOS_SUCCESS;
+        /// <summary>
+        /// There is no control window to create (AxHost would throw, and a form holding this
+        /// control would never finish showing), so the control stays without a handle.
+        /// </summary>
+        protected override void CreateHandle() {
         }
 
-        public int Open(string deviceName) { opened = true; return Result(OPOS_SUCCESS); }
-        public int Close() { opened = false; Claimed = false; DeviceEnabled = false; depositing = false; return Result(OPOS_SUCCESS); }
-        public int ClaimDevice(int timeout) { if (!opened) return Result(OPOS_E_CLOSED); Claimed = true; return Result(OPOS_SUCCESS); }
-        public int ReleaseDevice() { if (!Claimed) return Result(OPOS_E_NOTCLAIMED); Claimed = false; DeviceEnabled = false; return Result(OPOS_SUCCESS); }
-        public int ClearInput() { return Result(opened ? OPOS_SUCCESS : OPOS_E_CLOSED); }
-
-        // No vendor commands exist here; the call succeeds and leaves pData/pString as given.
-        public int DirectIO(int command, ref int pData, ref string pString) { return Result(opened ? OPOS_SUCCESS : OPOS_E_CLOSED); }
-
-        public int ReadCashCounts(ref string cashCounts, ref bool discrepancy)
-        {
-            int r = Ready(); if (r != OPOS_SUCCESS) return r;
-            cashCounts = Counts(cash); discrepancy = false;
-            return Result(OPOS_SUCCESS);
-        }
-
-        public int BeginDeposit()
-        {
-            int r = Ready(); if (r != OPOS_SUCCESS) return r;
-            foreach (int d in deposit.Keys.ToList()) deposit[d] = 0;
-            depositing = true;
-            return Result(OPOS_SUCCESS);
-        }
-        public int PauseDeposit(int control) { return Result(depositing ? OPOS_SUCCESS : OPOS_E_ILLEGAL); }
-        public int FixDeposit() { return Result(depositing ? OPOS_SUCCESS : OPOS_E_ILLEGAL); }
-
-        // 1 = CHAN_DEPOSIT_CHANGE, 2 = NOCHANGE: the money goes into the changer; 3 = REPAY: it is handed back.
-        public int EndDeposit(int success)
-        {
-            if (!depositing) return Result(OPOS_E_ILLEGAL);
-            if (success != 3) foreach (var p in deposit) cash[p.Key] += p.Value;
-            depositing = false;
-            return Result(OPOS_SUCCESS);
-        }
-
-        // Pays out the amount with the largest denominations first, from what the changer holds.
-        public int DispenseChange(int amount)
-        {
-            int r = Ready(); if (r != OPOS_SUCCESS) return r;
-            var take = new Dictionary<int, int>();
-            foreach (int d in cash.Keys.Reverse())
-            {
-                int n = Math.Min(amount / d, cash[d]);
-                take[d] = n; amount -= n * d;
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int CtlState {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("CtlState", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.State;
             }
-            if (amount != 0) return Result(OPOS_E_EXTENDED, OPOS_ECHAN_OVERDISPENSE);
-            foreach (var p in take) cash[p.Key] -= p.Value;
-            return Result(OPOS_SUCCESS);
         }
 
-        // cashCounts as "1:n,5:n,...;1000:n,..." (coins before ';', bills after).
-        public int DispenseCash(string cashCounts)
-        {
-            int r = Ready(); if (r != OPOS_SUCCESS) return r;
-            var take = new Dictionary<int, int>();
-            foreach (string item in cashCounts.Split(',', ';'))
-            {
-                string[] kv = item.Split(':');
-                int d, n;
-                if (kv.Length != 2 || !int.TryParse(kv[0], out d) || !int.TryParse(kv[1], out n) || !cash.ContainsKey(d) || n < 0)
-                    return Result(OPOS_E_ILLEGAL);
-                take[d] = (take.ContainsKey(d) ? take[d] : 0) + n;
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual bool Claimed {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("Claimed", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.Claimed;
             }
-            if (take.Any(p => cash[p.Key] < p.Value)) return Result(OPOS_E_EXTENDED, OPOS_ECHAN_OVERDISPENSE);
-            foreach (var p in take) cash[p.Key] -= p.Value;
-            return Result(OPOS_SUCCESS);
         }
 
-        static string Counts(IDictionary<int, int> c)
-        {
-            return string.Join(",", Coins.Select(d => d + ":" + c[d])) + ";" + string.Join(",", Bills.Select(d => d + ":" + c[d]));
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int ResultCode {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("ResultCode", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.ResultCode;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int ResultCodeExtended {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("ResultCodeExtended", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.ResultCodeExtended;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int AsyncResultCode {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("AsyncResultCode", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.AsyncResultCode;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int AsyncResultCodeExtended {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("AsyncResultCodeExtended", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.AsyncResultCodeExtended;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int PowerState {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("PowerState", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.PowerState;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int DepositAmount {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("DepositAmount", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.DepositAmount;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual string DepositCounts {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("DepositCounts", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.DepositCounts;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual bool AsyncMode {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("AsyncMode", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.AsyncMode;
+            }
+            set {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("AsyncMode", AxHost.ActiveXInvokeKind.PropertySet);
+                }
+                ocx.AsyncMode = value;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int CurrentExit {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("CurrentExit", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.CurrentExit;
+            }
+            set {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("CurrentExit", AxHost.ActiveXInvokeKind.PropertySet);
+                }
+                ocx.CurrentExit = value;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual bool DataEventEnabled {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("DataEventEnabled", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.DataEventEnabled;
+            }
+            set {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("DataEventEnabled", AxHost.ActiveXInvokeKind.PropertySet);
+                }
+                ocx.DataEventEnabled = value;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual bool DeviceEnabled {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("DeviceEnabled", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.DeviceEnabled;
+            }
+            set {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("DeviceEnabled", AxHost.ActiveXInvokeKind.PropertySet);
+                }
+                ocx.DeviceEnabled = value;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual bool FreezeEvents {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("FreezeEvents", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.FreezeEvents;
+            }
+            set {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("FreezeEvents", AxHost.ActiveXInvokeKind.PropertySet);
+                }
+                ocx.FreezeEvents = value;
+            }
+        }
+
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public virtual int PowerNotify {
+            get {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("PowerNotify", AxHost.ActiveXInvokeKind.PropertyGet);
+                }
+                return ocx.PowerNotify;
+            }
+            set {
+                if ((this.ocx == null)) {
+                    throw new AxHost.InvalidActiveXStateException("PowerNotify", AxHost.ActiveXInvokeKind.PropertySet);
+                }
+                ocx.PowerNotify = value;
+            }
+        }
+
+        public virtual int Open(string deviceName) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("Open", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.Open(deviceName);
+        }
+
+        public virtual int Close() {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("Close", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.Close();
+        }
+
+        public virtual int ClaimDevice(int timeout) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("ClaimDevice", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.ClaimDevice(timeout);
+        }
+
+        public virtual int ReleaseDevice() {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("ReleaseDevice", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.ReleaseDevice();
+        }
+
+        public virtual int ClearInput() {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("ClearInput", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.ClearInput();
+        }
+
+        public virtual int DirectIO(int command, ref int pData, ref string pString) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("DirectIO", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.DirectIO(command, ref pData, ref pString);
+        }
+
+        public virtual int ReadCashCounts(ref string pCashCounts, ref bool pDiscrepancy) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("ReadCashCounts", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.ReadCashCounts(ref pCashCounts, ref pDiscrepancy);
+        }
+
+        public virtual int BeginDeposit() {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("BeginDeposit", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.BeginDeposit();
+        }
+
+        public virtual int PauseDeposit(int control) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("PauseDeposit", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.PauseDeposit(control);
+        }
+
+        public virtual int FixDeposit() {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("FixDeposit", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.FixDeposit();
+        }
+
+        public virtual int EndDeposit(int success) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("EndDeposit", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.EndDeposit(success);
+        }
+
+        public virtual int DispenseChange(int amount) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("DispenseChange", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.DispenseChange(amount);
+        }
+
+        public virtual int DispenseCash(string cashCounts) {
+            if ((this.ocx == null)) {
+                throw new AxHost.InvalidActiveXStateException("DispenseCash", AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return this.ocx.DispenseCash(cashCounts);
+        }
+
+        internal void RaiseOnDataEvent(object sender, _IOPOSCashChangerEvents_DataEventEvent e) {
+            this.DataEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnDirectIOEvent(object sender, _IOPOSCashChangerEvents_DirectIOEventEvent e) {
+            this.DirectIOEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnStatusUpdateEvent(object sender, _IOPOSCashChangerEvents_StatusUpdateEventEvent e) {
+            this.StatusUpdateEvent?.Invoke(sender, e);
         }
     }
 }

@@ -74,4 +74,100 @@ Public Class HandlerTests
         Raise(f, "DATE_Click", f.lblDATE02)
         Assert.Equal("20300101", SYS_CALEN_DATE)
     End Sub
+
+    <Fact>
+    Public Sub UnpaidReason_IsSaved()
+        IxneVikFixture.Init()
+        SYS_EDATE = "20300611"
+        MSTDB.Execute("INSERT INTO DM_KNJA (D0010, D0030) VALUES (9044, '未収　太郎')")
+        MSTDB.Execute("INSERT INTO DM_RZPT (D0010, D0020, D0060, D0065, D1120) VALUES (9044, 'SY9044', '20300611', 7, '')")
+        MSTDB.Execute("INSERT INTO D_KAIM (D0010, D0030, D0050, D0070, D0110) VALUES ('20300611', 9044, 'SY9044', 3000, 1200)")
+        Dim f As New frm44点検精算_未収理由
+        f.Show()
+        Assert.Equal("未収　太郎", f.lblKANJYA01.Text)
+        Assert.Equal("1,200", f.lblMISKIN01.Text)
+        f.cmbUPD_MIRIYU.Text = "持ち合わせ不足"
+        f.txtUPD_YOTEBI.Text = "20300620"
+        Raise(f, "btnKAKUTEI_Click")
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D1120, D1130 FROM DM_RZPT WHERE D0010 = 9044")
+        Assert.Equal("持ち合わせ不足", rs.Fields("D1120").Value)
+        Assert.Equal("2030/06/20", rs.Fields("D1130").Value)
+        rs.Close()
+        ' Only unset reasons are listed, so the saved one leaves the list.
+        Assert.Equal("", f.lblKANBAN01.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Receivables_FacilityBalanceIsRecomputed()
+        IxneVikFixture.Init()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0090, D0120) VALUES (960, '施設テスト', '月末', '0')")
+        MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0080, D0085, D0090, D0095) VALUES ('20300120', 96, 1, '0', '0', 0, ''), ('20300125', 96, 2, '0', '0', 0, '')")
+        MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0050, D0080, D0270, D1010, D1040, D1050, D1060) VALUES ('20300120', 96, 1, 1, 1, 5000, 960, '20300131', '0', 0), ('20300125', 96, 2, 999, 0, 2000, 960, '20300131', '0', 0)")
+        MSTDB.Execute("INSERT INTO D_KAKE (D0010, D0020, D0030, D0040, D0050) VALUES ('20291231', '2', 960, 0, 700)")
+        Dim f As New frm60売掛_施設
+        f.Show()
+        Dim simeym As ComboBox = CType(f.GetType().GetProperty("cmbSIMEYM", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), ComboBox)
+        f.cmbSIMEBI.SelectedItem = "月末"
+        simeym.SelectedItem = "2030/01/31"
+        Dim row As ListViewItem = f.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(r) r.SubItems(1).Text = "960")
+        Assert.Equal("3,000", row.SubItems(7).Text)
+        Assert.Equal("700", row.SubItems(8).Text)
+        ' A further payment: choosing the closing date again recomputes the balance.
+        MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0080, D0085, D0090, D0095) VALUES ('20300128', 96, 3, '0', '0', 0, '')")
+        MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0050, D0080, D0270, D1010, D1040, D1050, D1060) VALUES ('20300128', 96, 3, 999, 0, 1000, 960, '20300131', '0', 0)")
+        simeym.SelectedIndex = -1
+        simeym.SelectedItem = "2030/01/31"
+        row = f.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(r) r.SubItems(1).Text = "960")
+        Assert.Equal("2,000", row.SubItems(7).Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BasicSettings_SaveAChangedOption()
+        IxneVikFixture.Init()
+        Dim f As New frm70MNT_KIHON
+        f.Show()
+        f.TabControl1.SelectedTab = f.TabPage13
+        f.cmbSIWAKE.Text = KAIKEI_YAYOI
+        Assert.True(f.Panel6.Visible)
+        Raise(f, "btnUPDATE_Click")
+        Assert.Equal("", f.lblERRMSG.Text)
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0040 FROM M_SYSF WHERE D0010 = 113")
+        Assert.Equal(KAIKEI_YAYOI, rs.Fields("D0040").Value)
+        rs.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub StockHistory_ListsAProductsMovements()
+        IxneVikFixture.Init()
+        Dim kisyu As String = M_SYSF_TB(83).PARA1
+        M_SYSF_TB(83).PARA1 = "2021/04/01"
+        MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0030, D0070) VALUES (55, '在庫テスト', 10)")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0060, D0070, D0090) VALUES ('4900000005501', '在庫テスト品', 100, 55, '0000')")
+        MSTDB.Execute("INSERT INTO D_ZMEI (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0100) VALUES " &
+                      "('2021/04/01', '4900000005501', '2021/04/01', 0, 0, 10, 100, ''), " &
+                      "('2021/04/01', '4900000005501', '2021/04/05', 1, 1, 5, 100, 'SIRE-55'), " &
+                      "('2021/04/01', '4900000005501', '2021/04/06', 4, 0, -3, 100, '')")
+        Try
+            Dim f As New frm55在庫履歴
+            f.Show()
+            f.timSTART.Enabled = False
+            Raise(f, "timSTART_Tick")
+            Dim row As ListViewItem = f.lvwZaikoList.Items.Cast(Of ListViewItem).First(Function(r) r.Text = "4900000005501")
+            Assert.Equal({"10", "5", "3", "12"}, {row.SubItems(2).Text, row.SubItems(3).Text, row.SubItems(10).Text, row.SubItems(12).Text})
+            row.Selected = True
+            Raise(f, "lvwZaikoList_Click")
+            Raise(f, "timZAIKO_Tick")
+            Assert.Equal(3, f.lvwNYUSYUKKO.Items.Count)
+            Assert.Equal("12", f.lvwNYUSYUKKO.Items(2).SubItems(4).Text)
+            f.lvwNYUSYUKKO.Items(1).Selected = True
+            Raise(f, "lvwNYUSYUKKO_Click")
+            Assert.Equal("SIRE-55", f.lblBIKO.Text)
+            f.Close()
+        Finally
+            M_SYSF_TB(83).PARA1 = kisyu
+        End Try
+    End Sub
 End Class

@@ -30,7 +30,9 @@ Public Module IxneVikFixture
         Dim lockFile As String = Path.Combine(Path.GetTempPath(), "IxneVik.Tests.lock")
         Do
             Try
-                m_Lock = New FileStream(lockFile, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.None)
+                If m_Lock Is Nothing Then m_Lock = New FileStream(lockFile, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
+                ' A record lock (fcntl under Mono) holds across processes until this process ends.
+                m_Lock.Lock(0, 1)
                 Exit Do
             Catch ex As IOException
                 Threading.Thread.Sleep(500)

@@ -24,7 +24,7 @@ Public Class NsipsTests
         Dim rec1(48) As String, rec2(26) As String, rec5(15) As String
         rec1(0) = "1" : rec1(1) = kanja.ToString() : rec1(2) = name : rec1(3) = name : rec1(4) = "1" : rec1(5) = "19700101"
         rec1(12) = "1" : rec1(13) = "3" : rec1(48) = "A"
-        rec2(0) = "2" : rec2(2) = "1" : rec2(6) = today : rec2(7) = today
+        rec2(0) = "2" : rec2(2) = no.ToString() : rec2(6) = today : rec2(7) = today
         For i As Integer = 1 To 15 : rec5(i) = "0" : Next
         rec5(0) = "5" : rec5(13) = futan.ToString() : rec5(14) = youki.ToString()
         Dim text As String = String.Join(",", New String(11) {}) & vbCrLf & String.Join(",", rec1) & vbCrLf & String.Join(",", rec2) & vbCrLf & String.Join(",", rec5) & vbCrLf
@@ -45,6 +45,76 @@ Public Class NsipsTests
         rs.Close()
         Return v
     End Function
+
+    ' The operator at the screens that the program opens modally: each step waits until a screen of
+    ' its type is up (ShowDialog runs its own message loop, where this timer ticks) and acts on it.
+    Private Shared ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private Shared Clock As Timer
+
+    Private Shared Sub Answer(Of T As Form)(act As Action(Of T))
+        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(DirectCast(f, T))))
+        If Clock IsNot Nothing Then Return
+        Clock = New Timer With {.Interval = 100}
+        AddHandler Clock.Tick, Sub()
+                                   If Steps.Count = 0 Then Return
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is Steps.Peek().Key AndAlso x.Visible)
+                                   If f IsNot Nothing Then Steps.Dequeue().Value.Invoke(f)
+                               End Sub
+        Clock.Start()
+    End Sub
+
+    ' Calls a Private routine or handler of a screen as the screen itself does.
+    Private Shared Function Run(f As Object, name As String, ParamArray args() As Object) As Object
+        Return f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, args)
+    End Function
+
+    ' 処方せん照会: clicks the row of a patient, as the operator touches it.
+    Private Shared Sub ClickPatient(f As frm23処方せん照会, kanja As Integer)
+        For i As Integer = 1 To 10
+            Dim l As Label = DirectCast(f.Controls.Find("lblKANID" & i, True)(0), Label)
+            If l.Text = kanja.ToString() Then Run(f, "lblKANID_Click", l, EventArgs.Empty) : Return
+        Next
+        Throw New Xunit.Sdk.XunitException("patient " & kanja & " is not listed")
+    End Sub
+
+    ' The register as frm00MAIN leaves it for the sales screen: today's business date, one operator.
+    Private Shared Function SalesScreen(pos As Short) As frm10売上登録
+        IxneVikFixture.Init()
+        NsipsFolder()
+        SYS_EDATE = Now.ToString("yyyyMMdd")
+        SYS_EDATE2 = Now.ToString("yyyy/MM/dd")
+        SYS_POS_NO = pos
+        SVR_OYAKO_MODE = False
+        SYS_TANTOU.D0010 = 1
+        M_BUMN_GETALL("")
+        RECEIPT_BUFF_CLEAR()
+        URIAGE_MEISAI_CNT = 0
+        Return New frm10売上登録
+    End Function
+
+    <Fact>
+    Public Sub Nsips_Selection_TwoPatients_BecomeTheSaleLines()
+        Dim sale As frm10売上登録 = SalesScreen(71)
+        WriteNsips(7031, 31, "イトウ サブロウ", 1500, 0)
+        WriteNsips(7032, 32, "カトウ シロウ", 700, 30)
+        Receive()
+
+        Answer(Of frm23処方せん照会)(Sub(f)
+                                         ClickPatient(f, 7031)
+                                         ClickPatient(f, 7032)
+                                         Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Answer(Of frm23処方せん選択)(Sub(f) Run(f, "btnSENTAKU_Click", f, EventArgs.Empty))
+        Run(sale, "KINOU_CHOZAI_FUTANKIN")
+
+        Assert.Equal(2, URIAGE_MEISAI_CNT)
+        Dim lines = Enumerable.Range(0, 2).Select(Function(i) URIAGE_MEISAI(i)).OrderBy(Function(m) m.D1020).ToList()
+        Assert.Equal(7031, lines(0).D1020)
+        Assert.Equal(1500, lines(0).D1080)
+        Assert.Equal(730, lines(1).D1080)
+        Assert.Equal(2230, URIAGE_MAIN.URIA3)
+        Assert.Equal("1", CStr(Scalar("SELECT D0200 FROM DM_RZPT WHERE D0010 = 7032")))
+    End Sub
 
     <Fact>
     Public Sub Nsips_FilesOfTwoPatients_AreReceivedAndStored()
@@ -113,6 +183,111 @@ Public Class NsipsTests
             Assert.Equal("7021", frm.lblKANJA.Text)
             Assert.Equal("900", frm.lblFUTAN1.Text.Replace(",", ""))
         End Using
+    End Sub
+
+    ' The cash tender of the sales screen (TORIKEY as frm10 loads it from the payment-key master).
+    Private Shared Sub PayCash(sale As frm10売上登録, amount As Integer)
+        TORIKEY_CNT = 1
+        ReDim TORIKEY(0)
+        TORIKEY(0).CODE = 1 : TORIKEY(0).NAME = "現金" : TORIKEY(0).FLG2 = "0" : TORIKEY(0).FLG3 = "1" : TORIKEY(0).FLG4 = "0" : TORIKEY(0).FLG5 = "0"
+        Assert.True(CBool(Run(sale, "SiharaiSyori", 0, 1S, amount, amount)))
+        Run(sale, "KINGAKU_KEISAN")
+        Assert.True(CBool(Run(sale, "KESSAI_KANRYOU_SYORI")))
+    End Sub
+
+    <Fact>
+    Public Sub Nsips_CoPayment_PaidInFull_LeavesNothingOwed()
+        Dim sale As frm10売上登録 = SalesScreen(72)
+        WriteNsips(7041, 41, "ヤマモト ゴロウ", 1200, 0)
+        Receive()
+        Answer(Of frm23処方せん照会)(Sub(f)
+                                         ClickPatient(f, 7041)
+                                         Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Run(sale, "KINOU_CHOZAI_FUTANKIN")
+        Assert.Equal(1200, URIAGE_MAIN.URIA3)
+
+        PayCash(sale, 1200)
+
+        Assert.Equal(0, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 7041")))
+        Assert.Equal(1200, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7041")))
+        Assert.Equal("0", CStr(Scalar("SELECT D0200 FROM DM_RZPT WHERE D0010 = 7041")))
+    End Sub
+
+    <Fact>
+    Public Sub Nsips_CoPayment_PaidInPart_KeepsTheRestOwed()
+        Dim sale As frm10売上登録 = SalesScreen(73)
+        WriteNsips(7051, 51, "ハヤシ ロクロウ", 3000, 0)
+        Receive()
+        Answer(Of frm23処方せん照会)(Sub(f)
+                                         ClickPatient(f, 7051)
+                                         Run(f, "btnICHIBU_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Answer(Of frm34一部入金)(Sub(f)
+                                    f.txtINDATA.Text = "1000"
+                                    Run(f, "btnYES_Click", f, EventArgs.Empty)
+                                End Sub)
+        Run(sale, "KINOU_CHOZAI_FUTANKIN")
+        Assert.Equal(1000, URIAGE_MAIN.URIA3)
+
+        PayCash(sale, 1000)
+
+        Assert.Equal(2000, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 7051")))
+        Assert.Equal(1000, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7051")))
+    End Sub
+
+    <Fact>
+    Public Sub Nsips_DispensingReceipt_IsPrintedToTheSlot252Printer()
+        IxneVikFixture.Init()
+        NsipsFolder()
+        SYS_EDATE = Now.ToString("yyyyMMdd")
+        Dim fname As String = WriteNsips(7061, 61, "モリ シチロウ", 2400, 0)
+        Receive()
+        ' What the sales screen's completion hands the receipt (KESSAI_KANRYOU_SYORI).
+        DM_RZPT_PRT = GET_SYOHOU_TABLE_VALID("7061", Mid(fname, 2, 15))
+        DM_RZPT_PRT.FUTAN = 2400
+        Assert.True(DM_KNJA_GET(7061, ""))
+        M_SYSF_TB(252).PARA2 = "PDF"
+        M_SYSF_TB(252).PARA4 = "A4"
+        SYS_CHOZAIN_PRINT = "PRINT"
+        Dim ps As String = Path.Combine(IxneVikFixture.RunFolder, "chozai7061.ps")
+        With IxneVik.My.MyProject.Forms.frm25調剤領収証印刷.PrintDocument1.PrinterSettings
+            .PrintToFile = True
+            .PrintFileName = ps
+        End With
+
+        IxneVik.My.MyProject.Forms.frm25調剤領収証印刷.ShowDialog()
+
+        Assert.Equal("PDF", IxneVik.My.MyProject.Forms.frm25調剤領収証印刷.PrintDocument1.PrinterSettings.PrinterName)
+        Assert.True(File.Exists(ps))
+        Assert.Contains("%%Pages: 1", IO.File.ReadAllText(ps))
+    End Sub
+
+    <Fact>
+    Public Sub Nsips_CoPayment_IsCancelledFromTheHistory()
+        IxneVikFixture.Init()
+        NsipsFolder()
+        SYS_EDATE = Now.ToString("yyyyMMdd")
+        WriteNsips(7071, 71, "オカ ハチロウ", 900, 0)
+        Receive()
+        Dim look As New frm23処方せん照会
+        look.Show()
+        ClickPatient(look, 7071)
+        Answer(Of frm26処方せん履歴)(Sub(f) 
+                                         Run(f, "lblCYODT_Click", f.lblCYODT1, EventArgs.Empty)
+                                         Assert.True(f.btnRZPT_TORIKESHI.Visible)
+                                         Run(f, "btnRZPT_TORIKESHI_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Answer(Of frm27負担金取消)(Sub(f)
+                                      Run(f, "picTORIKESHI_OFF_Click", f, EventArgs.Empty)
+                                      Run(f, "btnKAKUTEI_Click", f, EventArgs.Empty)
+                                  End Sub)
+        Run(look, "btnRIREKI_Click", look, EventArgs.Empty)
+        look.Close()
+
+        Assert.Equal("OK", SYS_RZPT_DELRET)
+        Assert.Equal(0, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 7071")))
+        Assert.Equal(900, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7071")))
     End Sub
 
 End Class

@@ -6,10 +6,25 @@
 Imports System.Reflection
 
 Public Class PaymentTests
+    Implements IDisposable
 
-    Private Shared Sub Raise(ByVal f As Object, ByVal name As String)
-        f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {f, EventArgs.Empty})
+    ' The settings these tests change, put back after each test.
+    Private m_Saved As M_SYSF_REC()
+
+    Private Shared Sub Raise(ByVal f As Object, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {f, If(e, EventArgs.Empty)})
     End Sub
+
+    ''' <summary>Closes the message boxes and dialogs a screen opens over itself, as the cashier would.</summary>
+    Private Shared Function Dismiss() As Timer
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault()
+                               If top IsNot Nothing AndAlso top.Modal Then top.Close()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
 
     ''' <summary>Runs the message loop until done() holds or 20 seconds pass.</summary>
     Private Shared Function Pump(ByVal done As Func(Of Boolean)) As Boolean
@@ -28,14 +43,24 @@ Public Class PaymentTests
         Return p
     End Function
 
-    Private Shared Sub Register()
+    Private Sub Register()
         IxneVikFixture.Init()
+        m_Saved = {M_SYSF_TB(75), M_SYSF_TB(77), M_SYSF_TB(78)}
         SYS_EDATE = "20300412"
         SYS_POS_NO = 81
         SYS_CASHLESS_OFFLINE = ""
         ' frm00MAIN_Load: the Fenrador terminal over TCP (registry DevType 1) at the address of slot 78.
         FENRADOR_CONECT_MODE = 1
         M_SYSF_TB(78).PARA3 = "127.0.0.1"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If m_Saved Is Nothing Then Return
+        M_SYSF_TB(75) = m_Saved(0)
+        M_SYSF_TB(77) = m_Saved(1)
+        M_SYSF_TB(78) = m_Saved(2)
+        SYS_POS_MODE = ""
+        FENRADOR_CONECT_MODE = 0
     End Sub
 
     ' The credit sale as frm10 starts it with slot 75 = "2" (Fenrador) or "3" (Stera).
@@ -56,12 +81,19 @@ Public Class PaymentTests
         Pump(Function() f.IsDisposed OrElse f.Controls.Find("btnKAISHI", True)(0).Enabled)
     End Sub
 
-    ' URIAGE_DATA_TOUROKU's online branch for tender 2: the slip key, then D_VCAT_INS; read back.
-    Private Shared Sub StoreVcat(ByVal resno As Integer)
-        D_VCAT.D0010 = SYS_EDATE
-        D_VCAT.D0020 = SYS_POS_NO
-        D_VCAT.D0030 = resno
-        Assert.True(D_VCAT_INS())
+    ' Books the sale paid with one tender (code 2 card, 7 QR) as frm10 does once the payment
+    ' screen reported success, through the program's URIAGE_DATA_TOUROKU.
+    Private Shared Sub Book(ByVal resno As Short, ByVal code As Integer, ByVal amount As Integer)
+        URIAGE_MAIN = New URIAGE_MAIN_REC With {.RESNO = resno, .FLAG2 = "0", .HENNO = "", .URIA3 = amount, .HARAI = amount}
+        URIAGE_MEISAI_CNT = 0
+        URIAGE_MAIN_TRI_CNT = 1
+        URIAGE_MAIN_TRI(0) = New PRT_TRIBuf With {.CODE = code, .KING = amount}
+        Assert.True(URIAGE_DATA_TOUROKU(), ERROR_MESSAGE_DATA)
+    End Sub
+
+    ' The terminal's answer as stored with the slip: D_VCAT read back by the slip key.
+    Private Shared Sub StoreVcat(ByVal resno As Short)
+        Book(resno, 2, D_VCAT.D0090)
         D_VCAT = New D_VCAT_REC With {.D0010 = SYS_EDATE, .D0020 = SYS_POS_NO, .D0030 = resno}
         Assert.True(D_VCAT_GET())
     End Sub
@@ -69,6 +101,7 @@ Public Class PaymentTests
     <Fact>
     Public Sub Fenrador_CreditSale_IsStoredThenVoided()
         Register()
+        M_SYSF_TB(75).PARA1 = "2"
         CreditSale(3456)
         RunTerminal(New frm37Fenrador)
         Assert.Equal("KANRYO", frm37Fenrador_RET)
@@ -118,5 +151,206 @@ Public Class PaymentTests
         RunTerminal(New frm37Fenrador)
         Assert.Equal("KANRYO", frm37Fenrador_RET)
         Assert.Equal("マルチ決済端末日計処理", D_VCAT.D0040)
+    End Sub
+
+    <Fact>
+    Public Sub VescaSelf_CreditSale_StartsByItself()
+        Register()
+        M_SYSF_TB(75).PARA1 = "2"
+        SYS_POS_MODE = "S"
+        CreditSale(2200)
+        Dim f As New frm37Vescaセルフ決済
+        f.Show()
+        Assert.True(Pump(Function() f.IsDisposed))
+        Assert.Equal("KANRYO", frm37Fenrador_RET)
+        Assert.Equal(2200, D_VCAT.D0090)
+        StoreVcat(8102)
+        Assert.Equal(2200, D_VCAT.D0090)
+    End Sub
+
+    <Fact>
+    Public Sub Stera_CreditSale_IsStoredThenVoided()
+        Register()
+        M_SYSF_TB(75).PARA1 = "3"
+        CreditSale(5400)
+        RunTerminal(New frm38Stera)
+        Assert.Equal("KANRYO", frm37Fenrador_RET)
+        Assert.Equal(5400, D_VCAT.D0090)
+        Assert.Equal(10, D_VCAT.D0150)
+        StoreVcat(8103)
+        Assert.Equal(5400, D_VCAT.D0090)
+
+        FENRADOR_KESSAI_AMOUNT = D_VCAT.D0090
+        FENRADOR_KESSAI_KINOU = "取消"
+        frm37Fenrador_RET = "CANCEL"
+        RunTerminal(New frm38Stera)
+        Assert.Equal("KANRYO", frm37Fenrador_RET)
+        Assert.Equal(30, D_VCAT.D0150)
+
+        ' Nothing is left to void: the terminal answers 114-1060 and the screen shows it.
+        frm37Fenrador_RET = "CANCEL"
+        Dim f As New frm38Stera
+        RunTerminal(f)
+        Assert.Equal("ERROR", frm37Fenrador_RET)
+        Assert.Equal("1", frm37Fenrador_UNMACH)
+        Assert.StartsWith("【114-1060】", f.lblERRMSG.Text)
+        f.Close()
+    End Sub
+
+    ' pCAT: slot 75 = "1" with the certification code in PARA2 + PARA4; the connector stand-in on
+    ' the address frm33pCAT names (this machine), started afresh (its journal file removed).
+    Private Shared Function StartConnector() As Process
+        M_SYSF_TB(75).PARA1 = "1"
+        M_SYSF_TB(75).PARA2 = "PCAT"
+        M_SYSF_TB(75).PARA3 = "24"
+        M_SYSF_TB(75).PARA4 = "0001"
+        File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PCatConnector.tsv"))
+        Return StartServer("PCatConnector.exe", "http://127.0.0.1:15390/")
+    End Function
+
+    Private Shared Function RunPCat(ByVal job As String, ByVal amount As Integer, ByVal pre As String) As frm33pCAT
+        DRANONOR_AMOUNT = amount
+        DRANONOR_JOB = job
+        DRANONOR_PRERECEIPT_NUM = pre
+        frm33pCAT_RET = "CANCEL"
+        Dim f As New frm33pCAT
+        f.Show()
+        If job = "売上" Then Raise(f, "btnNEXT_Click")
+        Pump(Function() f.IsDisposed OrElse DRANONOR_METHOD_RET = "ERROR")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PCat_CheckThenCapture_IsStoredPrintedAndVoided()
+        Register()
+        Using server As Process = StartConnector()
+            Try
+                ' The check starts by itself (frm70's test button); D_DRANONOR holds an online sale's method.
+                D_DRANONOR.D0060 = 10
+                RunPCat("有効性判定", 19800, "")
+                Assert.Equal("KANRYO", frm33pCAT_RET)
+                Dim checkNo As String = DRANONOR_ONSUCCESS_RET.ReceiptNum
+
+                RunPCat("売上", 4321, "")
+                Assert.Equal("KANRYO", frm33pCAT_RET)
+                Assert.Equal("OK", DRANONOR_SUCCESS)
+                Dim receipt As String = DRANONOR_ONSUCCESS_RET.ReceiptNum
+                Assert.NotEqual(checkNo, receipt)
+                Assert.EndsWith("1111", DRANONOR_ONSUCCESS_RET.Card)
+                Book(8104, 2, 4321)
+                URIAGE_RECEIPT_PRINT()
+                Assert.Contains(PRT_DATA.Take(PRT_DATA_COUNT), Function(l) l.PRTTXT.EndsWith(receipt))
+                D_DRANONOR = New D_DRANONOR_REC With {.D0010 = SYS_EDATE, .D0020 = SYS_POS_NO, .D0030 = 8104}
+                Assert.True(D_DRANONOR_GET())
+                Assert.Equal(receipt, D_DRANONOR.D0090)
+                Assert.Equal(4321, D_DRANONOR.D0040)
+
+                ' frm30's cancel of the slip: the stored amount and receipt number, started by itself.
+                RunPCat("取消", D_DRANONOR.D0040, D_DRANONOR.D0090)
+                Assert.Equal("KANRYO", frm33pCAT_RET)
+                Assert.NotEqual(receipt, DRANONOR_ONSUCCESS_RET.ReceiptNum)
+                ' The same slip cannot be voided twice: the connector refuses, the screen shows it.
+                Dim f As frm33pCAT = RunPCat("取消", 4321, receipt)
+                Assert.Equal("ERROR", DRANONOR_METHOD_RET)
+                Assert.Equal("803", DRANONOR_ONERROR_RET.errorcd)
+                f.Close()
+            Finally
+                server.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PCat_ConnectorDown_OffersRetry()
+        Register()
+        StartConnector().Kill()
+        Dim f As frm33pCAT = RunPCat("売上", 1500, "")
+        Assert.Equal("ERROR", DRANONOR_METHOD_RET)
+        Assert.Equal("997", DRANONOR_ONERROR_RET.errorcd)
+        Assert.True(f.btnRETRY.Visible)
+        Raise(f, "btnCANCEL_Click")
+        Assert.Equal("CANCEL", frm33pCAT_RET)
+    End Sub
+
+    ' StarPay: slot 77 PARA1 "1" with the licence in PARA3; PARA4 (seed) points at the stand-in.
+    Private Shared Function StartStarPay() As Process
+        M_SYSF_TB(75).PARA1 = "1"
+        M_SYSF_TB(77).PARA1 = "1"
+        M_SYSF_TB(77).PARA3 = "LIC-81"
+        Return StartServer("StarPayApi.exe", M_SYSF_TB(77).PARA4)
+    End Function
+
+    ' frm10's QR payment: the amount, 支払, then the code scanned into the screen (Enter sends it).
+    Private Shared Function PayStarPay(ByVal amount As Integer, ByVal code As String) As frm36StarPay
+        STARPAY_PAY_REQUEST.OrderAmount = amount
+        frm36StarPay_KUBUN = "支払"
+        frm36StarPay_RET = "CANCEL"
+        Dim f As New frm36StarPay
+        f.Show()
+        If Not f.IsDisposed Then
+            f.txtCARD.Text = code
+            Raise(f, "txtCARD_KeyPress", New KeyPressEventArgs(ControlChars.Cr))
+        End If
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub StarPay_Payment_IsStoredPrintedAndRefunded()
+        Register()
+        Using server As Process = StartStarPay()
+            Try
+                ' The first opening without a key signs in and closes; the cashier starts again.
+                STARPAY_SIGNIN_RESULT = Nothing
+                PayStarPay(2750, "281234567890123456")
+                Assert.Equal("CANCEL", frm36StarPay_RET)
+                Assert.Equal("SUCCESS", STARPAY_SIGNIN_RESULT.Result)
+                Dim f As frm36StarPay = PayStarPay(2750, "281234567890123456")
+                Assert.True(f.IsDisposed)
+                Assert.Equal("OK", frm36StarPay_RET)
+                Assert.Equal("PayPay", STARPAY_PAY_RESULT.TradeType)
+                Dim outNo As String = STARPAY_PAY_RESULT.OutTradeNo
+                Book(8105, 7, 2750)
+                URIAGE_RECEIPT_PRINT()
+                Assert.Contains(PRT_DATA.Take(PRT_DATA_COUNT), Function(l) l.PRTTXT.EndsWith(outNo))
+
+                ' frm30's refund of the slip: the stored QR row, 返金, confirmed with the send button.
+                D_QRPY = New D_QRPY_REC With {.D0010 = SYS_EDATE, .D0020 = SYS_POS_NO, .D0030 = 8105}
+                Assert.True(D_QRPY_GET())
+                Assert.Equal(outNo, D_QRPY.D0050)
+                Assert.Equal(2750, D_QRPY.D0090)
+                frm36StarPay_KUBUN = "返金"
+                frm36StarPay_RET = "CANCEL"
+                Dim r As New frm36StarPay
+                r.Show()
+                Raise(r, "btnSEND_Click")
+                Assert.Equal("OK", frm36StarPay_RET)
+                Assert.Equal(2750, STARPAY_REFUND_RESULT.RefundAmount)
+                ' Refunded in full: a second refund is refused and the screen stays open with the answer.
+                frm36StarPay_RET = "CANCEL"
+                r = New frm36StarPay
+                r.Show()
+                Raise(r, "btnSEND_Click")
+                Assert.Equal("CANCEL", frm36StarPay_RET)
+                Assert.StartsWith("EXCEED_MAX_LIMIT", r.lblERRMSG2.Text)
+                r.Close()
+            Finally
+                server.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StarPay_ServerDown_IsNotPaid()
+        Register()
+        StartStarPay().Kill()
+        ' A key is held and the last payment succeeded; this one cannot reach the server.
+        STARPAY_SIGNIN_RESULT.SecretKey = "held"
+        STARPAY_PAY_RESULT.Result = "SUCCESS"
+        Dim t As Timer = Dismiss()
+        PayStarPay(990, "281234567890123456")
+        t.Stop()
+        Assert.Equal("CANCEL", frm36StarPay_RET)
+        Assert.Equal("", STARPAY_PAY_RESULT.Result & "")
+        Assert.Equal("モバイル決済センター側でエラーが発生しました。", frm91KAKUNIN_MSG1)
     End Sub
 End Class

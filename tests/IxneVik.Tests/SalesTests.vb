@@ -9,11 +9,49 @@ Public Class SalesTests
         Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
     End Function
 
+    ' The operator at the screens the program opens modally: each step waits until a screen of its
+    ' type is up (ShowDialog runs its own message loop, where this timer ticks) and acts on it.
+    Private Shared ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private Shared Clock As Timer
+
+    Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(x) act(DirectCast(x, T))))
+        If Clock IsNot Nothing Then Return
+        Clock = New Timer With {.Interval = 100}
+        AddHandler Clock.Tick, Sub()
+                                   If Steps.Count = 0 Then Return
+                                   Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is Steps.Peek().Key AndAlso x.Visible)
+                                   If w IsNot Nothing Then Steps.Dequeue().Value.Invoke(w)
+                               End Sub
+        Clock.Start()
+    End Sub
+
+    ' A department of the master (M_BUMN), read back as the sales screen reads it.
+    Private Shared Sub Dept(ByVal code As Integer, ByVal name As String)
+        MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 = " & code)
+        MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (" & code & ", '" & name & "', '0', '0', 10)")
+        M_BUMN_GETALL("")
+    End Sub
+
+    ' A cash sale of one department line, completed as the payment screen completes it
+    ' (receipt printed, journal written, D_URIF stored); returns its receipt number.
+    Private Shared Function CashSale(ByVal f As frm10売上登録, ByVal dept As Integer, ByVal price As Integer, ByVal paid As Integer) As Integer
+        Assert.True(BUMON_CHECK(dept))
+        URIAGE_MEISAI(URIAGE_MEISAI_CNT - 1).D0090 = price
+        Run(f, "KINGAKU_KEISAN")
+        Assert.True(CBool(Run(f, "SiharaiSyori", 0, 1S, paid, paid)))
+        Run(f, "KINGAKU_KEISAN")
+        Assert.True(CBool(Run(f, "KESSAI_KANRYOU_SYORI")))
+        f.timMODORU.Enabled = False
+        Return RYOSYU_RESNO
+    End Function
+
     Private Shared Function NewSale(ByVal pos As Short) As frm10売上登録
         IxneVikFixture.Init()
         SYS_EDATE = "20300610"
         SYS_POS_NO = pos
         SYS_KAISETSU = 0
+        SVR_OYAKO_MODE = False             '単独レジ（子機の取引待ちなし）
         M_SYSF_TB(22).PARA1 = ""
         RECEIPT_BUFF_CLEAR()
         URIAGE_MEISAI_CNT = 0
@@ -162,5 +200,22 @@ Public Class SalesTests
         Next
         Assert.Contains("テスト商会", text)
         Assert.Contains(StrConv("1,100", VbStrConv.Wide), text)        '領収額は全角
+    End Sub
+
+    <Fact>
+    Public Sub PrintedSale_IsFoundByTheJournalSearch()
+        Dim f As frm10売上登録 = NewSale(67)
+        SYS_EDATE = "20300620" : SYS_EDATE2 = "2030/06/20"
+        SYS_USERID = 10000 + M_SYSF_TB(1).PARA2         'frm00MAIN_Load
+        Dept(67, "ジャーナル部門")
+        Dim resno As Integer = CashSale(f, 67, 700, 1000)
+        Dim j As New frm49ジャーナル検索
+        j.Show()                                        'Load searches the business day
+        j.txtRES1.Text = CStr(resno)
+        Run(j, "btnKENSAKU_Click", j, EventArgs.Empty)
+        Dim text As String = String.Join(vbLf, j.lvwJNLDSP.Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(2).Text))
+        j.Close()
+        Assert.Contains("ジャーナル部門", text)
+        Assert.Contains(resno.ToString("0000"), text)
     End Sub
 End Class

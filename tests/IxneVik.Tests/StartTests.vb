@@ -1,7 +1,65 @@
 Public Class StartTests
-    <Fact>
-    Public Sub Fixture_OpensTheStandAloneDatabase()
+
+    ''' <summary>The program's own one-launch offline start: the marker, then frm00MAIN as main form.</summary>
+    Private Function START() As frm00MAIN
         IxneVikFixture.Init()
-        Assert.Equal("mdb", SYS_DBM_TYPE)
+        Call CLOSE_MSTDB()
+        File.WriteAllText("C:\IxneVik\DBM\offline.txt", "")
+        SYS_TANTOU = New M_TANT_REC
+        Dim f As frm00MAIN = Global.IxneVik.My.MyProject.Forms.frm00MAIN
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub OfflineStart_ShowsTheTopMenuBehindTheChecks()
+        Dim f As frm00MAIN = START()
+        Try
+            Assert.Equal("OPEN SUCCESS", SYS_DBM_OPEN)
+            Assert.True(SYS_OFFLINE_MODE)
+            Assert.False(File.Exists("C:\IxneVik\DBM\offline.txt"))
+            Assert.Equal("業務選択", f.lblMENU_TITLE.Text)
+            Assert.Equal("レジ登録", f.btnFKEY01.Text)
+            Assert.Equal("操作開始", f.btnFKEY09.Text)
+            Assert.Equal("終　了", f.btnESC.Text)
+            Assert.True(f.lblOFFLINE.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub F9_LogsAnOperatorInAgainstM_TANT()
+        Dim f As frm00MAIN = START()
+        Dim strMSG As String = ""
+        ' Answers the login screen once it is up: an unknown code first, then operator 1 of the seed.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim frm05 As frm05REGIOPEN = Application.OpenForms.OfType(Of frm05REGIOPEN)().FirstOrDefault()
+                               If frm05 Is Nothing Then Exit Sub
+                               t.Stop()
+                               frm05.txtTANTOU.Text = "999"
+                               frm05.btnKAKUTEI.PerformClick()
+                               strMSG = frm05.lblERRMSG.Text
+                               frm05.txtTANTOU.Text = "1"
+                               frm05.btnKAKUTEI.PerformClick()
+                           End Sub
+        Try
+            t.Start()
+            f.btnFKEY02.PerformClick()
+            Assert.Equal("業務選択", f.lblMENU_TITLE.Text)
+            f.btnFKEY09.PerformClick()
+            Assert.Equal("担当者コードが未登録です。", strMSG)
+            Assert.Equal(1, SYS_TANTOU.D0010)
+            Assert.Equal("担当１", f.lblHEAD_OPENAME.Text)
+            Assert.Equal("操作停止", f.btnFKEY09.Text)
+            f.btnFKEY02.PerformClick()
+            Assert.Equal("レジ点検・精算", f.lblMENU_TITLE.Text)
+            Assert.Equal("レジ集計表", f.btnFKEY01.Text)
+        Finally
+            t.Dispose()
+            f.Dispose()
+        End Try
     End Sub
 End Class

@@ -897,8 +897,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common
             /// <summary>
             /// MS-MS
             /// </summary>
-            MS_MS = 4,
-            CardContactless = 5
+            MS_MS = 4
         }
     }
 }

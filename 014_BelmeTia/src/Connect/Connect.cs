@@ -14,6 +14,8 @@ namespace BelmeTia.Connect
 			SettingsXML.Read();
 			PawAppDelegate.FrameworkURL = new TripleDesEx().Decryptor(Convert.FromBase64String(SettingsXML.Value.TermInfo.FrameworkURL));
 			PawAppDelegate.DownloadURL = new TripleDesEx().Decryptor(Convert.FromBase64String(SettingsXML.Value.TermInfo.DownloadURL));
+			EMVCore.AssemblyClass.AssemblyInfo.Types["SwipeOrInsertInputPW"] = typeof(TorvovanTerminal.FlowState.SwipeOrInsert.SwipeOrInsertGetForwardEx);
+			EMVCore.AssemblyClass.AssemblyInfo.Types["EMVCore.SwipeOrInsert.SwipeOrInsertSendAuth"] = typeof(TorvovanTerminal.FlowState.SwipeOrInsert.SwipeOrInsertGetForwardEx);
 		}
 
 		public void StartSettlement(ulong amount)

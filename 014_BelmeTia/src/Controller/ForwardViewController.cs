@@ -139,7 +139,7 @@ namespace BelmeTia.Controller
 
                 // Only contactless cards start terminal monitoring here. Other card types go to
                 // swipe settlement later, in SelectedPayment.
-                if (TransactionState.CardType == TransactionStateArgs.CardTypes.CardContactless)
+                if (TransactionState.CardType == TransactionStateArgs.CardTypes.IC_IC)
                 {
                     // ICカードタッチステート
                     CurrentFlow = new ForwardMonitoringTerminalStatus();
@@ -205,7 +205,7 @@ namespace BelmeTia.Controller
                 TransactionState.SelectedPayTimes = expireDate;
             }
 
-            if (TransactionState.CardType == TransactionStateArgs.CardTypes.CardContactless)
+            if (TransactionState.CardType == TransactionStateArgs.CardTypes.IC_IC)
             {
                 // Cancelling the monitoring flow with checkCancel false makes it finish into
                 // InputPINViewController rather than log sending.

@@ -260,7 +260,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             if (GetAuthResult(result))
             {
                 //売上成功メッセージ → 売上ログ送信へ
-                OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.TopMenu;
+                OwnArgs.AfterType = SettlementStateArgs.SettlementAfterType.Sign;
 
                 FlowStateResult rt = base.Result;
                 rt.NextFlow = new EMVCore.TorvovanTerminal.FlowState.Settlement.SettlementSendLog();
