@@ -922,6 +922,7 @@ Partial Public Class frm00MAIN
             Me.picOSHIRASE.Visible = True
             SYS_MOTO_TENPO = M_SYSF_TB(1).PARA2
             SYS_USERID = 10000 + SYS_MOTO_TENPO
+            GenerateKeyFromPassword() '---電子ジャーナルの暗号キー作成
             ' The user ID from slot 1 is kept as a fallback when the saved value is 0.
             If SYS_USERID_BACK = 0 Then
                 SYS_USERID_BACK = M_SYSF_TB(1).PARA2

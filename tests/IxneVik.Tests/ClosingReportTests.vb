@@ -198,4 +198,18 @@ Public Class ClosingReportTests
         Assert.Equal("保守料", f.lvwOLSK.Items(0).SubItems(5).Text)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub DailyReport_ShowsTheDaysSales()
+        Register("20310421", 89)
+        Open("20310421", 89)
+        Sale("20310421", 89, 1, 4400, 0)
+        Dim f As New frm45日報
+        f.Show()
+        f.timSTART.Enabled = False
+        Invoke(f, "timSTART_Tick", f, EventArgs.Empty)
+        Dim lv As ListView = f.lvwNIPOU
+        Assert.Contains(lv.Items.Cast(Of ListViewItem)(), Function(x) x.SubItems(3).Text = "4,400")
+        f.Close()
+    End Sub
 End Class

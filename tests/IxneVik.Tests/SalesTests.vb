@@ -206,7 +206,8 @@ Public Class SalesTests
     Public Sub PrintedSale_IsFoundByTheJournalSearch()
         Dim f As frm10売上登録 = NewSale(67)
         SYS_EDATE = "20300620" : SYS_EDATE2 = "2030/06/20"
-        SYS_USERID = 10000 + M_SYSF_TB(1).PARA2         'frm00MAIN_Load
+        SYS_USERID = 10000 + M_SYSF_TB(1).PARA2         'frm00MAIN_Load: user ID and journal key
+        GenerateKeyFromPassword()
         Dept(67, "ジャーナル部門")
         Dim resno As Integer = CashSale(f, 67, 700, 1000)
         Dim j As New frm49ジャーナル検索

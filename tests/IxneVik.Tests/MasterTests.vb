@@ -1,0 +1,128 @@
+' Issue 11: the master screens of 基礎情報設定 (list, add, change, delete through each screen's own
+' buttons) and the system setting edit of frmA1/frmA2, with the sales routines reading what they store.
+Imports System.Reflection
+
+Public Class MasterTests
+
+    Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, args)
+    End Function
+    Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal name As String) As T
+        Return DirectCast(f.Controls.Find(name, True)(0), T)
+    End Function
+    Private Shared Function Listed(ByVal f As Form, ByVal code As String) As String
+        For Each it As ListViewItem In Ctl(Of ListView)(f, "lvwICHIRAN").Items
+            If it.SubItems(1).Text = code Then Return it.SubItems(2).Text
+        Next
+        Return Nothing
+    End Function
+
+    ' The operator at one master screen: code (and its 区分) shown, name and extra field entered and
+    ' stored (new), the listed row clicked, the name changed and stored, then the row deleted with
+    ' the YES of the confirmation prompt. Between the steps, check() sees the stored master.
+    Private Shared Sub Maintain(ByVal f As Form, ByVal kubun As String, ByVal code As String, ByVal extra As String, Optional ByVal check As Action = Nothing)
+        f.Show()
+        Ctl(Of TextBox)(f, "txtSUB").Text = kubun
+        Ctl(Of TextBox)(f, "txtCODE").Text = code
+        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Assert.Equal("新規登録", Ctl(Of Label)(f, "lblUPDKBN").Text)
+        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)                ' the name is required
+        Assert.Contains("未入力", Ctl(Of StatusStrip)(f, "StatusStrip1").Items(0).Text)
+        Assert.Null(Listed(f, code))
+        Ctl(Of TextBox)(f, "txtNAME").Text = "試験" & code
+        Ctl(Of TextBox)(f, "txtSUB2").Text = extra.Split("|"c)(0)
+        Ctl(Of TextBox)(f, "txtSUB3").Text = If(extra.Contains("|"), extra.Split("|"c)(1), "")
+        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Assert.Equal("試験" & code, Listed(f, code))
+        If check IsNot Nothing Then check()
+        Dim lvw As ListView = Ctl(Of ListView)(f, "lvwICHIRAN")
+        For Each it As ListViewItem In lvw.Items
+            it.Selected = (it.SubItems(1).Text = code)
+        Next
+        Run(f, "lvwICHIRAN_Click", f, EventArgs.Empty)
+        Assert.Equal("変更", Ctl(Of Label)(f, "lblUPDKBN").Text)
+        Assert.Equal(extra.Split("|"c)(0), Ctl(Of TextBox)(f, "txtSUB2").Text)
+        Ctl(Of TextBox)(f, "txtNAME").Text = "変更" & code
+        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Assert.Equal("変更" & code, Listed(f, code))
+        Ctl(Of TextBox)(f, "txtSUB").Text = kubun
+        Ctl(Of TextBox)(f, "txtCODE").Text = code
+        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
+        t.Stop()
+        Assert.Null(Listed(f, code))
+        f.Close()
+    End Sub
+
+    <Fact> Public Sub Staff()
+        IxneVikFixture.Init()
+        Maintain(New frm71MNT_担当, "", "9711", "1234", Sub()
+                                                           Assert.True(M_TANT_GET("9711"))
+                                                           Assert.Equal("1234", M_TANT.D0070)
+                                                       End Sub)
+    End Sub
+
+    ' A new department sells: BUMON_CHECK puts it on the slip, KINGAKU_KEISAN adds its 10% tax
+    ' (tax class 0 = added on top).
+    <Fact> Public Sub Department()
+        IxneVikFixture.Init()
+        Maintain(New frm72MNT_部門, "", "9712", "0|10", Sub()
+                                                           URIAGE_MEISAI_CNT = 0
+                                                           SNEBKEY_CNT = 0
+                                                           M_MIX1_CNT = 0
+                                                           RECEIPT_BUFF_CLEAR()
+                                                           Dim s As New frm10売上登録
+                                                           Assert.True(BUMON_CHECK(9712))
+                                                           URIAGE_MEISAI(0).D0090 = 1000
+                                                           Run(s, "KINGAKU_KEISAN")
+                                                           Assert.Equal(1100, URIAGE_MEISAI(0).D0270)
+                                                       End Sub)
+    End Sub
+
+    <Fact> Public Sub Category()
+        IxneVikFixture.Init()
+        Maintain(New frm72MNT_分類, "", "9713", "")
+    End Sub
+
+    <Fact> Public Sub DepartmentGroup()
+        IxneVikFixture.Init()
+        Maintain(New frm72MNT_部門集計区分, "", "9714", "")
+    End Sub
+
+    <Fact> Public Sub Reason()
+        IxneVikFixture.Init()
+        Maintain(New frm75MNT_理由, "7", "9715", "")
+    End Sub
+
+    <Fact> Public Sub Facility()
+        IxneVikFixture.Init()
+        Maintain(New frm76MNT_施設, "", "971", "")
+    End Sub
+
+    <Fact> Public Sub Discount()
+        IxneVikFixture.Init()
+        Maintain(New frm77MNT_値引, "1", "9717", "50")
+    End Sub
+
+    <Fact> Public Sub Partner()
+        IxneVikFixture.Init()
+        Maintain(New frm78MNT_取引, "", "9718", "ｼｹﾝ")
+    End Sub
+
+    <Fact> Public Sub Supplier()
+        IxneVikFixture.Init()
+        Maintain(New frm79MNT_仕入, "", "9719", "")
+    End Sub
+
+    <Fact> Public Sub Patient()
+        IxneVikFixture.Init()
+        Maintain(New frm89MNT_患者, "", "97110", "ｼｹﾝ")
+    End Sub
+End Class

@@ -1,0 +1,375 @@
+' Issue 10: accounts receivable for facilities and patients. Sales on account are stored as the
+' sales posting writes them (D_URIF + D_UMEI, closing day by SHIMEBI_SANTEI from the facility's
+' setting); the screens of the receivables chain are then driven through their own handlers.
+' Facilities 901 (two patients), 902 (bank transfer) and 903 (payment) are this file's own.
+Imports System.Reflection
+
+Public Class ReceivablesTests
+
+    Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
+    End Function
+
+    Private Shared Function Click(ByVal f As Object, ByVal name As String) As Object
+        Return Run(f, name, f, EventArgs.Empty)
+    End Function
+
+    ' The operator at the screens the program opens modally: each step waits until a screen of its
+    ' type is up (ShowDialog runs its own message loop, where this timer ticks) and acts on it.
+    Private Shared ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private Shared Clock As Timer
+
+    Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(x) act(DirectCast(x, T))))
+        If Clock IsNot Nothing Then Return
+        Clock = New Timer With {.Interval = 100}
+        AddHandler Clock.Tick, Sub()
+                                   If Steps.Count = 0 Then Return
+                                   Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is Steps.Peek().Key AndAlso x.Visible)
+                                   If w IsNot Nothing Then Steps.Dequeue().Value.Invoke(w)
+                               End Sub
+        Clock.Start()
+    End Sub
+
+    Private Shared Function Scalar(ByVal sql As String) As Object
+        Dim rs As ADODB.Recordset = MSTDB.Execute(sql)
+        Dim v As Object = If(rs.EOF, Nothing, rs.Fields(0).Value)
+        rs.Close()
+        Return v
+    End Function
+
+    ' A sale on account of one line, as the posting stores it.
+    Private Shared Sub Sale(ByVal day As String, ByVal res As Integer, ByVal fac As Integer, ByVal patient As Integer, ByVal kin As Integer)
+        Assert.True(M_SSET_GET(fac))
+        Dim sime As String = SHIMEBI_SANTEI(day, M_SSET.D0090)
+        MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0060, D0080, D0085, D0090, D0095, D0440, D1010, D1020, D1030, D1040)" &
+                      " VALUES ('" & day & "', 86, " & res & ", '1', '0', '0', 0, '', " & kin & ", " & fac & ", " & patient & ", '" & sime & "', '" & sime & "')")
+        MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0070, D0080, D0090, D0270, D1000, D1010, D1020, D1030, D1040, D1050, D1060, D1130, D1200)" &
+                      " VALUES ('" & day & "', 86, " & res & ", 1, 61, '調剤一部負担金', 1, " & kin & ", " & kin & ", '', " & fac & ", " & patient & ", '" & sime & "', '" & sime & "', '', 0, '" & sime & "', '')")
+    End Sub
+
+    Private Shared Sub Patient(ByVal code As Integer, ByVal fac As Integer, ByVal name As String, Optional ByVal koufuri As String = "0")
+        DM_KNJA = New KANJA_TBL_REC
+        DM_KNJA.D0010 = code : DM_KNJA.D0020 = "ｶﾝｼﾞｬ" : DM_KNJA.D0021 = CStr(code) : DM_KNJA.D0030 = name
+        DM_KNJA.D0120 = fac : DM_KNJA.D0170 = "0" : DM_KNJA.D0290 = koufuri
+        DM_KNJA.D0300 = "0001" : DM_KNJA.D0310 = "001" : DM_KNJA.D0320 = "1" : DM_KNJA.D0330 = "1234567" : DM_KNJA.D0340 = "ｶﾝｼﾞｬ"
+        Assert.True(DM_KNJA_INS())
+    End Sub
+
+    Private Shared m_Booked As Boolean
+
+    ' Facilities closing on the 25th, their patients and their sales of March 2031.
+    Private Shared Sub Book()
+        IxneVikFixture.Init()
+        SYS_EDATE = "20310410"
+        SYS_POS_NO = 86
+        SYS_KAKE_DISP = "売上計上日"
+        SYS_KAKE_MODE = ""
+        SYS_SEIKYU_KBN = ""
+        If m_Booked Then Return
+        For Each f As String() In {New String() {"901", "南ケアホーム"}, New String() {"902", "北ケアホーム"}, New String() {"903", "東ケアホーム"}}
+            MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                          " VALUES (" & f(0) & ", '" & f(1) & "', '" & f(1) & "', '', '', '', '25日', '0', '0', '1', '0', '0')")
+        Next
+        MSTDB.Execute("INSERT INTO M_RIYU (D0010, D0020, D0030) VALUES ('3', 8, '売掛入金')")
+        Patient(91011, 901, "南　一郎")
+        Patient(91012, 901, "南　二郎")
+        Patient(92021, 902, "北　三郎", "1")
+        Patient(92022, 902, "北　四郎", "1")
+        Patient(93031, 903, "東　五郎")
+        Patient(93032, 903, "東　六郎")
+        Sale("20310310", 9101, 901, 91011, 3000)     '締日 2031/03/25
+        Sale("20310328", 9102, 901, 91011, 1000)     '締日 2031/04/25
+        Sale("20310320", 9103, 901, 91012, 2000)
+        Sale("20310305", 9201, 902, 92021, 5000)
+        Sale("20310306", 9202, 902, 92022, 4000)
+        Sale("20310311", 9301, 903, 93031, 2500)
+        Sale("20310312", 9302, 903, 93032, 1500)
+        m_Booked = True
+    End Sub
+
+    Private Shared Function Facility(ByVal code As Integer) As M_SSET_REC
+        For i As Integer = 0 To M_SSET_CNT - 1
+            If M_SSET_TB(i).D0010 = code Then Return M_SSET_TB(i)
+        Next
+        Throw New Xunit.Sdk.XunitException("facility " & code & " not listed")
+    End Function
+
+    ' The facility of 売掛管理 on a closing day, as frm60 selects it.
+    Private Shared Sub SelectFacility(ByVal code As Integer, ByVal simebi As String)
+        SYS_KAKE_SIMEBI = simebi
+        SYS_KAKE_SIME_SELECT = Mid(simebi, 1, 4) & "/" & Mid(simebi, 5, 2) & "/" & Mid(simebi, 7, 2)
+        Assert.True(M_SSET_GETALL_URIKAKE("25日", simebi))
+        KAKE_SSET = Facility(code)
+        KAKE_KNJA = New KANJA_TBL_REC
+    End Sub
+
+    Private Shared Function Balance(ByVal fac As Integer, ByVal patient As Integer, ByVal simebi As String) As Integer
+        Assert.True(DM_KNJA_GETALL_URIKAKE(simebi, fac, False, "", ""))
+        For i As Integer = 0 To DM_KNJA_CNT - 1
+            If DM_KNJA_TB(i).D0010 = patient Then Return DM_KNJA_TB(i).売掛残高
+        Next
+        Return 0
+    End Function
+
+    Private Shared Function PrintFile(ByVal name As String) As String
+        Dim ps As String = Path.Combine(IxneVikFixture.RunFolder, name)
+        If File.Exists(ps) Then File.Delete(ps)
+        Return ps
+    End Function
+
+    Private Shared Sub ToFile(ByVal doc As Drawing.Printing.PrintDocument, ByVal ps As String)
+        doc.PrinterSettings.PrintToFile = True
+        doc.PrinterSettings.PrintFileName = ps
+    End Sub
+
+    <Fact>
+    Public Sub FacilityList_ShowsEachFacilitysSalesOnAccountOfTheClosingDay()
+        Book()
+        Dim f As New frm60売掛_施設
+        f.Show()
+        f.cmbSIMEBI.SelectedItem = "25日"
+        DirectCast(f.GetType().GetField("_cmbSIMEYM", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), ComboBox).SelectedItem = "2031/03/25"
+        Dim row As ListViewItem = f.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(1).Text = "901")
+        Assert.Equal("2", row.SubItems(4).Text)              '患者数
+        Assert.Equal("5,000", row.SubItems(5).Text)          '売掛金額
+        Assert.Equal("5,000", row.SubItems(7).Text)          '売掛残高
+        row = f.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(1).Text = "902")
+        Assert.Equal("9,000", row.SubItems(5).Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StatementLines_AreThePatientsSalesOfTheClosingDay()
+        Book()
+        SelectFacility(901, "20310425")
+        Assert.True(D_UMEI_KAKE_MEISAI(901, 91011, "20310325", "1", "1", ""))
+        Assert.Equal(1, D_KMEI_CNT)
+        Assert.Equal(3000, D_KMEI_TB(0).売掛金額)
+        Assert.Equal("20310310", D_KMEI_TB(0).計上日付)
+        Assert.True(D_UMEI_KAKE_MEISAI(901, 91011, "20310425", "1", "1", ""))
+        Assert.Equal(1, D_KMEI_CNT)
+        Assert.Equal(1000, D_KMEI_TB(0).売掛金額)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingDay_IsTheNextClosingOnOrAfterTheSale()
+        IxneVikFixture.Init()
+        Assert.Equal("20310325", SHIMEBI_SANTEI("20310325", "25日"))
+        Assert.Equal("20310425", SHIMEBI_SANTEI("20310326", "25日"))
+        Assert.Equal("20320125", SHIMEBI_SANTEI("20311227", "25日"))
+        Assert.Equal("20310228", SHIMEBI_SANTEI("20310210", "月末"))
+        Assert.Equal("203103", SHIMEBI_SANTEI("20310315", ""))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingDays_OfAFacility_AreListedWithTheirTotals()
+        Book()
+        SelectFacility(901, "20310325")
+        Dim f As New frm65売掛_締日
+        f.Show()
+        Dim rows As List(Of String) = f.lvwICHIRAN.Items.Cast(Of ListViewItem).Select(Function(x) x.Text & " " & x.SubItems(1).Text & " " & x.SubItems(3).Text).ToList()
+        Assert.Equal({"2031/04/25 1,000 1,000", "2031/03/25 5,000 5,000"}, rows)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ClosingDays_OfAPatient_GiveItsBalanceBeforeTheSelectedDay()
+        Book()
+        SelectFacility(901, "20310425")
+        Assert.True(DM_KNJA_GETALL_URIKAKE("20310425", 901, False, "", ""))
+        KAKE_KNJA = DM_KNJA_TB.First(Function(x) x.D0010 = 91011)
+        SYS_KAKE_ZANGAKU = -1
+        Dim f As New frm65売掛_締日
+        f.Show()
+        Assert.Equal(2, f.lvwICHIRAN.Items.Count)
+        Assert.Equal(3000, SYS_KAKE_ZANGAKU)
+        ' Each closing day's balance is carried in D_KAKE, where the past balance is read from.
+        Assert.True(D_KAKE_GET("20310325", 901, 91011))
+        Assert.Equal(3000, D_KAKE.D0050)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Recalculation_CarriesEachClosingDaysBalanceIntoTheNext()
+        Book()
+        SelectFacility(901, "20310425")
+        ' A stale carry is replaced.
+        MSTDB.Execute("DELETE FROM D_KAKE WHERE D0030 = 901")
+        MSTDB.Execute("INSERT INTO D_KAKE (D0010, D0020, D0030, D0040, D0050, D0060) VALUES ('20310325', '2', 901, 91011, 9999, '')")
+        Run(New frm60売掛_施設, "SAIKEISAN_SYORI", "20310425", 901)
+        Assert.Equal(3000, CInt(Scalar("SELECT D0050 FROM D_KAKE WHERE D0010 = '20310325' AND D0030 = 901 AND D0040 = 91011")))
+        Assert.Equal(2000, CInt(Scalar("SELECT D0050 FROM D_KAKE WHERE D0010 = '20310325' AND D0030 = 901 AND D0040 = 91012")))
+        Assert.True(M_SSET_GETALL_URIKAKE("25日", "20310425"))
+        Assert.Equal(1000, Facility(901).S1010)
+        Assert.Equal(5000, Facility(901).S1040)              '過去売掛残高
+        Assert.True(M_SSET_GETALL_URIKAKE("25日", "20310325"))
+        Assert.Equal(0, Facility(901).S1040)
+    End Sub
+
+    <Fact>
+    Public Sub Invoice_IsPrintedForTheFacilityAndEachPatient()
+        Book()
+        SelectFacility(901, "20310325")
+        Dim saved As M_SYSF_REC() = {M_SYSF_TB(71), M_SYSF_TB(293)}
+        M_SYSF_TB(71).PARA1 = "PDF"
+        M_SYSF_TB(293).PARA2 = "1"          '患者毎の請求書
+        M_SYSF_TB(293).PARA3 = ""
+        Dim ps As String = PrintFile("seikyu901.ps")
+        Dim opened As Boolean = False
+        Answer(Of frm66売掛_請求書)(Sub(x)
+                                   opened = True
+                                   ToFile(x.PrintDocument1, ps)
+                                   Click(x, "btnPRINT_Click")
+                                   x.Close()
+                               End Sub)
+        Try
+            Click(New frm60売掛_施設, "btnSEIKYU_Click")       '→ frm03BACKFRM2 "frm66KAK_SEIKYU"
+        Finally
+            M_SYSF_TB(71) = saved(0) : M_SYSF_TB(293) = saved(1)
+        End Try
+        Assert.True(opened)
+        Assert.Equal(2, SEIKYU_KNJA_CNT)
+        ' The summary page, then one invoice for each patient with its statement lines.
+        Assert.Contains("%%Pages: 3", File.ReadAllText(ps))
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryNote_IsPrintedForASaleOnAccount()
+        Book()
+        SelectFacility(901, "20310325")
+        RECEIPT_BUFF_CLEAR()
+        URIAGE_MAIN.SSETU = 901
+        URIAGE_MEISAI_CNT = 0
+        For i As Integer = 1 To 7
+            Dim W As URIAGE_MEISAI_REC = Nothing
+            W.D0050 = 61 : W.D0060 = "T" & i : W.D0070 = "商品" & i : W.D0080 = 1 : W.D0090 = 100 * i : W.D0270 = 100 * i
+            W.D0110 = "1" : W.D0120 = "000" : W.D1000 = "" : W.D1210 = "0" : W.DELFG = "0" : W.MIXCD = "" : W.MIXKT = ""
+            URIAGE_MEISAI(URIAGE_MEISAI_CNT) = W
+            URIAGE_MEISAI_CNT += 1S
+        Next
+        SYS_DEN_NAME = "納品書"
+        SYS_FORM_NAME_KUBUN = ""
+        SYS_CANCEL_KUBUN = 0
+        Dim saved As M_SYSF_REC = M_SYSF_TB(71)
+        M_SYSF_TB(71).PARA3 = "PDF"
+        Dim ps As String = PrintFile("nouhin901.ps")
+        Dim f As New frm64売掛_納品書
+        Try
+            f.Show()
+            ToFile(f.PrintDocument1, ps)
+            Click(f, "btnPRINT_Click")
+        Finally
+            M_SYSF_TB(71) = saved
+        End Try
+        Assert.Equal("OK", frm64納品書印刷_RET)
+        Assert.Contains("%%Pages: 2", File.ReadAllText(ps))      '5 lines a slip
+    End Sub
+
+    <Fact>
+    Public Sub Payment_ClearsThePatientsBalanceOnly()
+        Book()
+        SelectFacility(903, "20310325")
+        Assert.Equal(2500, Balance(903, 93031, "20310325"))
+        KAKE_KNJA = DM_KNJA_TB.First(Function(x) x.D0010 = 93031)
+        Answer(Of frm68売掛_入金)(Sub(x)
+                                  x.txtNYUKIN.Text = "2500"
+                                  Click(x, "btnUPDATE_Click")
+                              End Sub)
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        SYS_NYUKIN_RET = ""
+        SYS_BLACK1100_FORM = "frm68KAK_NYUKIN"
+        Call New frm03BACKFRM2().ShowDialog()
+        Assert.Equal("OK", SYS_NYUKIN_RET)
+        Assert.Equal(0, Balance(903, 93031, "20310325"))
+        Assert.Equal(1500, Balance(903, 93032, "20310325"))
+        SelectFacility(903, "20310325")
+        Assert.Equal(2500, Facility(903).S1020)               '入金金額
+    End Sub
+
+    <Fact>
+    Public Sub BankTransfer_PaysTheDebitedPatientsOnly()
+        Book()
+        SelectFacility(902, "20310325")
+        ' The bank's result of the transfer data: 92021 debited ("0"), 92022 short of funds ("1").
+        Dim rec = Function(code As Integer, kin As Integer, kekka As String) "2" & "0001" & Space(15) & "001" & Space(15) & Space(4) & "1" & "1234567" &
+                                                                             Left("ｶﾝｼﾞｬ" & Space(30), 30) & kin.ToString("D10") & "1" & code.ToString("D10") & Space(10) & kekka & Space(8)
+        Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "furikae902.txt")
+        File.WriteAllLines(fname, {"1" & Space(119), rec(92021, 5000, "0"), rec(92022, 4000, "1"), "8" & Space(119), "9" & Space(119)}, Text.Encoding.GetEncoding("shift_jis"))
+        Dim f As New frm68売掛_口座振替入金
+        f.Show()
+        f.txtFILE.Text = fname
+        Click(f, "btnYOMIKOMI_Click")
+        Assert.Equal(2, f.lvwICHIRAN.Items.Count)
+        Click(f, "btnNYUKIN_Click")
+        Assert.Equal("済", f.lvwICHIRAN.Items(0).SubItems(5).Text)
+        Assert.Equal("", f.lvwICHIRAN.Items(1).SubItems(5).Text)
+        f.Dispose()
+        Assert.Equal(0, Balance(902, 92021, "20310325"))
+        Assert.Equal(4000, Balance(902, 92022, "20310325"))
+        Assert.Equal(20, CInt(Scalar("SELECT T.D0040 FROM D_UTRI T INNER JOIN D_URIF F ON T.D0010 = F.D0010 AND T.D0020 = F.D0020 AND T.D0030 = F.D0030 WHERE F.D1020 = 92021 AND F.D0060 = '3'")))
+    End Sub
+
+    <Fact>
+    Public Sub MotorInsuranceClaim_IsPrintedAndStamped()
+        Book()
+        MSTDB.Execute("INSERT INTO DM_RZPT (D0010, D0020, D0030, D0060, D0065, D0130, D1290) VALUES (94041, '0420310312001', '4', '20310312', 0, 1200, 0), (94041, '0420310319001', '4', '20310319', 0, 800, 0)")
+        Patient(94041, 0, "西　七郎")
+        MSTDB.Execute("INSERT INTO D_JBSK (D0010, D0020, D0030, D0040) VALUES (41, '西日本損保', '5300001', '大阪市北区')")
+        MSTDB.Execute("INSERT INTO D_JBST (D0010, D0020, D0030) VALUES (41, 41, '保険　太郎')")
+        ' The claim as frm69自賠責請求先設定 saves it.
+        D_JBAI = New D_JBAI_REC
+        D_JBAI.D0010 = "2031/03" : D_JBAI.D0020 = 94041 : D_JBAI.D0025 = 0 : D_JBAI.D0030 = 41 : D_JBAI.D0040 = 20000 : D_JBAI.D0050 = 3000 : D_JBAI.D0060 = ""
+        Assert.True(D_JBAI_INS())
+        Dim saved As M_SYSF_REC = M_SYSF_TB(71)
+        M_SYSF_TB(71).PARA1 = "PDF"
+        Dim ps As String = PrintFile("jibai94041.ps")
+        Answer(Of frm69自賠責請求書印刷)(Sub(x)
+                                       ToFile(x.PrintDocument1, ps)
+                                       Click(x, "btnPRINT_Click")
+                                   End Sub)
+        Dim f As New frm69自賠責管理
+        Try
+            f.Show()
+            f.cmbSIMEBI.SelectedItem = "2031/03"
+            Dim row As ListViewItem = f.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(1).Text = "94041")
+            Assert.Equal("2", row.SubItems(4).Text)
+            Assert.Equal("西日本損保", row.SubItems(7).Text)
+            row.Checked = True
+            Click(f, "btnPRINT_Click")
+        Finally
+            M_SYSF_TB(71) = saved
+            f.Dispose()
+        End Try
+        Assert.Equal(1, D_JBAI_PRINT_CNT)
+        Assert.Contains("%%Pages: 1", File.ReadAllText(ps))
+        Assert.True(D_JBAI_GET("2031/03", 94041, 0))
+        Assert.Equal(Now.ToString("yyyy/MM/dd"), D_JBAI.D0060)
+    End Sub
+
+    <Fact>
+    Public Sub Import_ListsItsBadRowInTheImportErrors()
+        IxneVikFixture.Init()
+        Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "nyuko.csv")
+        File.WriteAllLines(fname, {"JAN,数量", "4999999999991,5"}, Text.Encoding.Default)
+        SYS_IMP_TITLE = "入庫データインポート"
+        SYS_IMP_SYSFKEY = 215
+        SYS_IMP_KOMOKU_CNT = 3
+        SYS_IMP_KOMOKU = {"", "ＪＡＮコード", "入出庫数"}
+        SYS_IMP_HABA = {0, 0, 0}
+        M_SYSF_TB(215).PARA1 = fname & ",1"
+        M_SYSF_TB(215).PARA3 = "0,1,2"
+        M_SYSF_TB(215).PARA4 = ",,"
+        Dim listed As String() = Nothing
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        Answer(Of frm94IMPORT_ERROR)(Sub(x)
+                                      listed = x.lvwICHIRAN.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(1).Text & "|" & r.SubItems(2).Text).ToArray()
+                                      x.Close()
+                                  End Sub)
+        Dim f As New frm94IMPORT
+        f.Show()
+        Click(f, "btnHOZON_Click")
+        f.Dispose()
+        Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
+    End Sub
+End Class
