@@ -923,6 +923,7 @@ Partial Public Class frm00MAIN
             SYS_MOTO_TENPO = M_SYSF_TB(1).PARA2
             SYS_USERID = 10000 + SYS_MOTO_TENPO
             GenerateKeyFromPassword() '---電子ジャーナルの暗号キー作成
+            MAKE_RECEIPT_KIRIKAE()    '---レシート幅（M_SYSF 70）の印字レイアウト
             ' The user ID from slot 1 is kept as a fallback when the saved value is 0.
             If SYS_USERID_BACK = 0 Then
                 SYS_USERID_BACK = M_SYSF_TB(1).PARA2

@@ -1267,11 +1267,12 @@ Public Class frm25調剤領収証印刷
 
             Select Case strPaperSizes
                 Case "A4", "A5"
-                    ' The first PaperSize whose Kind matches is used. If the driver lists none,
+                    ' The first PaperSize whose Kind (or, where the driver reports every size as
+                    ' Custom, as CUPS under Mono does, whose name) matches is used. If the driver lists none,
                     ' the result stays False and the caller shows the "printer or paper not found"
                     ' warning.
                     For Each w_PaperSize In PrintDocument1.PrinterSettings.PaperSizes
-                        If w_PaperSize.Kind = w_PaperKind Then
+                        If w_PaperSize.Kind = w_PaperKind Or w_PaperSize.PaperName = strPaperSizes Then
                             PrintDocument1.DefaultPageSettings.PaperSize = w_PaperSize
                             SET_PAPER_SIZE = True
                             Exit For

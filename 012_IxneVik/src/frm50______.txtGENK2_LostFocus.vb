@@ -1,5 +1,5 @@
 Partial Public Class frm50仕入伝票登録
-    ' TODO issue 9: txtGENK2_LostFocus; only its declaration is here.
     Private Sub txtGENK2_LostFocus(sender As Object, e As EventArgs)
+        CType(sender, TextBox).BackColor = SYS_OFF_COLOR
     End Sub
 End Class

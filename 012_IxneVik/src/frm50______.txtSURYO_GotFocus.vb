@@ -1,5 +1,5 @@
 Partial Public Class frm50仕入伝票登録
-    ' TODO issue 9: txtSURYO_GotFocus; only its declaration is here.
     Private Sub txtSURYO_GotFocus(sender As Object, e As EventArgs)
+        CType(sender, TextBox).BackColor = SYS_ON_COLOR
     End Sub
 End Class

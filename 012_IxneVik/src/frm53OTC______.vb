@@ -1,4 +1,7 @@
-' TODO issue 9: the screen itself (OTC stock basic settings); only its declaration is here.
+''' <summary>
+''' The OTC stock basic settings that frm01BACKFORM opens under this name are the screen
+''' frm53OTC在庫基本設定２.
+''' </summary>
 Public Class frm53OTC在庫基本設定
-    Inherits System.Windows.Forms.Form
+    Inherits frm53OTC在庫基本設定２
 End Class

@@ -96,5 +96,5 @@ Partial Public Class frm70MNT_KIHON
     ''' btnKINOU, so the two arrays keep no shared length or matching positions unless the code that
     ''' fills them creates them that way.
     ''' </summary>
-    Private strKINOU() As String
+    Private strKINOU(39) As String
 End Class

@@ -20,6 +20,6 @@ Partial Public Class frm70MNT_基本_子機
     ''' have to be wired with AddHandler.
     ''' </summary>
     Dim btnKINOU() As Button
-    Dim strKINOU() As String
+    Dim strKINOU(39) As String
 
 End Class

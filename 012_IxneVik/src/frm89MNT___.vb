@@ -92,7 +92,7 @@ Public Class frm89MNT_患者
             Me.txtSUB.ReadOnly = True
             Me.btnHYOJI.Visible = False
             Me.Panel1.Visible = True
-            If Not DM_KNJA_GET(Me.txtCODE.Text) Then
+            If Not DM_KNJA_GET(Me.txtCODE.Text, "別") Then
                 Me.lblUPDKBN.Text = "新規登録"
                 DM_KNJA = New KANJA_TBL_REC
                 DM_KNJA.D0270 = "2999/12/31"

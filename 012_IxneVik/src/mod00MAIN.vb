@@ -546,8 +546,8 @@ Module mod00MAIN
     ''' <summary>
     ''' Both end in "/", so a file name can be appended directly.
     ''' </summary>
-    Public SYS_FTPSVR1 As String = "http://update1.example/"
-    Public SYS_FTPSVR2 As String = "http://update2.example/"
+    Public SYS_FTPSVR1 As String = If(Environment.GetEnvironmentVariable("IXNEVIK_FTPSVR1"), "http://update1.example/")
+    Public SYS_FTPSVR2 As String = If(Environment.GetEnvironmentVariable("IXNEVIK_FTPSVR2"), "http://update2.example/")
     Public SYS_OFFLINE_MODE As Boolean = False
     '2022 11 05 0：通常 1：トライアル 2：トレーニング
     Public SYS_DEMO_MODE As Boolean = False     '2022 11 02 【バージョン更新】 ＤＥＭＯ運用

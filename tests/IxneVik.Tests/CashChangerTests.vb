@@ -1,11 +1,12 @@
 ' Issue 14: the automatic cash changers. Glory (slot 68 PARA1 "1", slot 67 PARA2 not "1"): the screens
-' frmC1-C4 drive the changer through mod57CashCommon and AxOposCashChanger_CCO in this process. LAUREL
-' (slot 67 PARA2 "1"): frmD1-D5 talk over UDP to 008's LAUREL.exe, which the test starts in the run folder
-' as 012 starts it. The changer stand-in (stubs/CashChanger) keeps its cash in C:\OPOS\CashChanger.txt of
-' the run folder; cash is put in by writing C:\OPOS\CashChanger.in. Each test constructs the screen as
-' frm01BACKFORM does, lets its timers and the changer's events run in the message loop and presses its
-' buttons through its own handlers; the program's message boxes (frm91確認) are answered as they come.
-Imports System.Net.Sockets
+' frmC1-C4 drive the changer through mod57CashCommon and AxOposCashChanger_CCO in this process, and 011
+' (IxneVikcc.exe) answers their GRYCHK.txt. LAUREL (slot 67 PARA2 "1"): frmD1-D5 talk over UDP to 008
+' (LAUREL.exe). Each test starts the helper program of its setting in the run folder as 012's frm00MAIN
+' starts it and stops it through its end file. The changer stand-in (stubs/CashChanger) keeps its cash
+' in C:\OPOS\CashChanger.txt of the run folder; cash is put in by writing C:\OPOS\CashChanger.in. The
+' screens are constructed as frm01BACKFORM does, their timers and the changer's events run in the
+' message loop, their buttons are pressed through their own handlers, and the program's message boxes
+' (frm91確認) are answered as they come.
 Imports System.Reflection
 
 Public Class CashChangerTests
@@ -31,6 +32,10 @@ Public Class CashChangerTests
         Return done()
     End Function
 
+    Private Shared Function Closed(ByVal f As Form) As Boolean
+        Return Pump(Function() f.IsDisposed OrElse Not f.Visible)
+    End Function
+
     ''' <summary>Closes the program's message boxes as they open (they run modal inside the screens' handlers).</summary>
     Private Shared Function AnswerMessages() As Timer
         Dim t As New Timer With {.Interval = 100}
@@ -51,45 +56,78 @@ Public Class CashChangerTests
         Return -1
     End Function
 
-    Private Shared Sub Changer(ByVal strLAUREL As String, ByVal strCASH As String)
+    ''' <summary>
+    ''' The changer setting (strLAUREL = slot 67 PARA2), the cash in the changer, and the helper program
+    ''' 012's frm00MAIN starts for that setting, with the settings file it writes: 008 for LAUREL, 011 else.
+    ''' </summary>
+    Private Shared Function Changer(ByVal strLAUREL As String, ByVal strCASH As String) As Process
         IxneVikFixture.Init()
         SYS_KAIHATSU_MODE = False
         SYS_SELF_MODE = False
         M_SYSF_TB(68).PARA1 = "1"
         M_SYSF_TB(67).PARA2 = strLAUREL
         File.WriteAllText(CASH_FILE, strCASH)
-        If File.Exists(TRAY_FILE) Then File.Delete(TRAY_FILE)
+        For Each f As String In {TRAY_FILE, SYS_CASHCAENGER_RSVFILE, SYS_CASHCAENGER_SNDFILE}
+            If File.Exists(f) Then File.Delete(f)
+        Next
         SYS_CASHCAENGER_OPEN = False
+        Dim exe As String = "IxneVikcc.exe", ready As String = "在高照会　終了"
+        If strLAUREL = "1" Then
+            exe = "LAUREL.exe" : ready = "連動開始"
+            File.WriteAllText("C:\Laurel\BIN\LAUREL.txt", "0," & SYS_LOG_PATH & ",0")
+        Else
+            File.WriteAllText(SYS_SYS_PATH & "\Bin\" & SYS_SYS_NAME & "cc.txt", SYS_LOG_PATH & ",")
+        End If
+        Dim strLOG As String = SYS_LOG_PATH & "\LOG" & Now.ToString("dd") & ".txt"
+        Dim intLINES As Integer = If(File.Exists(strLOG), File.ReadAllLines(strLOG).Length, 0)
+        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe) & """") With {.UseShellExecute = False})
+        Pump(Function() File.Exists(strLOG) AndAlso File.ReadAllLines(strLOG).Skip(intLINES).Any(Function(l) l.Contains(ready)))
+        Return p
+    End Function
+
+    ''' <summary>Stops the helper through its end file, as 012's frm00MAIN.5.vb / mod05COMMON do.</summary>
+    Private Shared Sub StopHelper(ByVal p As Process)
+        File.WriteAllText(If(M_SYSF_TB(67).PARA2 = "1", "C:\Laurel\BIN\LAUREL.end", SYS_SYS_PATH & "\Bin\" & SYS_SYS_NAME & "cc.end"), "")
+        Assert.True(p.WaitForExit(20000))
+        p.Dispose()
     End Sub
 
     ' ---- Glory ----
 
     <Fact>
     Public Sub Glory_OnHand_ShowsTheChangersCash()
-        Changer("0", FULL_CASH)
-        SYS_NYUKIN_KBN = 2
-        SYS_CASH_ENPTY_CHECK = False
-        Using f As New frmC1CTL在高照会
-            f.Show()
-            Assert.Equal("333,320", Ctl(Of Label)(f, "lblKINSYUKEI").Text)
-            Assert.Equal("20", Ctl(Of Label)(f, "lblCash3").Text)          ' 1000 notes
-            f.Close()
-        End Using
+        Dim helper As Process = Changer("0", FULL_CASH)
+        Try
+            SYS_NYUKIN_KBN = 2
+            SYS_CASH_ENPTY_CHECK = False
+            Using f As New frmC1CTL在高照会
+                f.Show()
+                Assert.Equal("333,320", Ctl(Of Label)(f, "lblKINSYUKEI").Text)
+                Assert.Equal("20", Ctl(Of Label)(f, "lblCash3").Text)          ' 1000 notes
+                Raise(f, "btnOK_Click")
+            End Using
+        Finally
+            StopHelper(helper)
+        End Try
     End Sub
 
     <Fact>
     Public Sub Glory_SalePaidThroughTheChanger_PaysTheChange()
-        Changer("0", FULL_CASH)
-        CCHEN_MODE = "1"
-        SYS_CTLTRM_KIN = 1280
-        Using f As New frmC4CTL入金セルフ
-            f.Show()
-            Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-            File.WriteAllText(TRAY_FILE, "1000:1,500:1")
-            Assert.True(Pump(Function() SCN_KINGAKU = 1500))
-            Raise(f, "btnKANRYO_Click")
-            Assert.True(Pump(Function() f.IsDisposed OrElse Not f.Visible))
-        End Using
+        Dim helper As Process = Changer("0", FULL_CASH)
+        Try
+            CCHEN_MODE = "1"
+            SYS_CTLTRM_KIN = 1280
+            Using f As New frmC4CTL入金セルフ
+                f.Show()
+                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
+                File.WriteAllText(TRAY_FILE, "1000:1,500:1")
+                Assert.True(Pump(Function() SCN_KINGAKU = 1500))
+                Raise(f, "btnKANRYO_Click")
+                Assert.True(Closed(f))
+            End Using
+        Finally
+            StopHelper(helper)
+        End Try
         Assert.Equal("OK", SYS_CTLTRM_RET)
         Assert.Equal(220L, CCHEN_OTSURI)
         ' 1500 in, 220 out as 100, 100, 10, 10.
@@ -98,120 +136,118 @@ Public Class CashChangerTests
 
     <Fact>
     Public Sub Glory_Refill_AddsTheDepositToTheChanger()
-        Changer("0", FULL_CASH)
-        CCHEN_MODE = "2"
-        SYS_CTLTRM_KIN = 0
-        Using f As New frmC2CTL入金
-            f.Show()
-            Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-            File.WriteAllText(TRAY_FILE, "10000:2,100:5")
-            Assert.True(Pump(Function() Ctl(Of Label)(f, "lblNYUKIN").Text = "20,500"))
-            Raise(f, "btnKANRYO_Click")
-            Assert.True(Pump(Function() f.IsDisposed OrElse Not f.Visible))
-        End Using
+        Dim helper As Process = Changer("0", FULL_CASH)
+        Try
+            CCHEN_MODE = "2"
+            SYS_CTLTRM_KIN = 0
+            Using f As New frmC2CTL入金
+                f.Show()
+                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
+                File.WriteAllText(TRAY_FILE, "10000:2,100:5")
+                Assert.True(Pump(Function() Ctl(Of Label)(f, "lblNYUKIN").Text = "20,500"))
+                Raise(f, "btnKANRYO_Click")
+                Assert.True(Closed(f))
+            End Using
+        Finally
+            StopHelper(helper)
+        End Try
         Assert.Equal("OK", SYS_CTLTRM_RET)
         Assert.Equal({22, 25}, {Count(10000), Count(100)})
     End Sub
 
     <Fact>
-    Public Sub Glory_Payout_PaysTheAmount_AndAShortChangerTakesTheErrorPath()
-        Changer("0", FULL_CASH)
-        SYS_CTL_SYUKIN = "出金（返金）"
-        SYS_SYUKIN_KUBUN = 0
-        SYS_SYUKIN_HENKIN = 1500
-        Using f As New frmC3CTL出金
-            f.Show()
-            Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-            Raise(f, "btnHENKIN_Click")
-            Assert.True(Pump(Function() f.IsDisposed OrElse Not f.Visible))
-        End Using
-        Assert.Equal("OK", SYS_CTLTRM_RET)
-        Assert.Equal({19, 19}, {Count(1000), Count(500)})
-
-        Changer("0", "1:0,5:0,10:0,50:0,100:0,500:1;1000:0,2000:0,5000:0,10000:0")
+    Public Sub Glory_Payout_PaysTheAmount_AndAShortChangerTakesTheErrorPath_And011ReportsIt()
+        Dim helper As Process = Changer("0", "1:0,5:0,10:0,50:0,100:0,500:1;1000:1,2000:0,5000:0,10000:0")
         Dim answer As Timer = AnswerMessages()
-        Using f As New frmC3CTL出金
-            f.Show()
-            Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-            Raise(f, "btnHENKIN_Click")
-            Assert.True(Pump(Function() f.IsDisposed OrElse Not f.Visible))
-        End Using
-        answer.Dispose()
-        Assert.Equal("ERROR", SYS_CTLTRM_RET)
-        Assert.Equal("釣銭が不足しているため出金できません", GRY_EMSG)
-        Assert.Equal(1, Count(500))
+        Try
+            File.Delete(SYS_CASHCAENGER_SNDFILE)        ' 011's answer to its own check at its start
+            SYS_CTL_SYUKIN = "出金（返金）"
+            SYS_SYUKIN_KUBUN = 0
+            SYS_SYUKIN_HENKIN = 1500
+            Using f As New frmC3CTL出金
+                f.Show()
+                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
+                Raise(f, "btnHENKIN_Click")
+                Assert.True(Closed(f))
+            End Using
+            Assert.Equal("OK", SYS_CTLTRM_RET)
+            Assert.Equal({0, 0}, {Count(1000), Count(500)})
+
+            ' The screen's close asks 011 for the changer's state: now empty, so it answers with GRYZAI.
+            Assert.True(Pump(Function() CashChanger_SNDFILE_CHECK()))
+            Assert.Equal("0050000000-0", File.ReadAllText(SYS_CASHCAENGER_SNDFILE).Trim())
+
+            SYS_SYUKIN_HENKIN = 500
+            SYS_CASHCAENGER_OPEN = False
+            Using f As New frmC3CTL出金
+                f.Show()
+                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
+                Raise(f, "btnHENKIN_Click")
+                Assert.True(Closed(f))
+            End Using
+            Assert.Equal("ERROR", SYS_CTLTRM_RET)
+            Assert.Equal("釣銭が不足しているため出金できません", GRY_EMSG)
+        Finally
+            answer.Dispose()
+            StopHelper(helper)
+        End Try
     End Sub
 
     <Fact>
     Public Sub Glory_DepositWhileAnotherIsOpen_IsRefusedAsBusy()
-        Changer("0", FULL_CASH)
-        CCHEN_MODE = "2"
-        SYS_CTLTRM_KIN = 0
+        Dim helper As Process = Changer("0", FULL_CASH)
         Dim answer As Timer = AnswerMessages()
-        Using first As New frmC2CTL入金, second As New frmC2CTL入金
-            first.Show()
-            Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-            SYS_CASHCAENGER_OPEN = False
-            second.Show()
-            Assert.True(Pump(Function() GRY_EMS2 <> ""))
-            Assert.StartsWith("前の操作で現金投入中です", GRY_EMSG)
-            Raise(first, "btnCANCEL_Click")           ' the open deposit is repaid and ended
-            Assert.True(Pump(Function() first.IsDisposed OrElse Not first.Visible))
-        End Using
-        answer.Dispose()
+        Try
+            CCHEN_MODE = "2"
+            SYS_CTLTRM_KIN = 0
+            Using first As New frmC2CTL入金, second As New frmC2CTL入金
+                first.Show()
+                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
+                second.Show()
+                Assert.True(Pump(Function() GRY_EMS2 <> ""))
+                Assert.StartsWith("前の操作で現金投入中です", GRY_EMSG)
+                Raise(first, "btnCANCEL_Click")           ' the open deposit is repaid and ended
+                Assert.True(Closed(first))
+            End Using
+        Finally
+            answer.Dispose()
+            StopHelper(helper)
+        End Try
     End Sub
 
     ' ---- LAUREL ----
 
-    ''' <summary>008's LAUREL.exe in the run folder, as 012 starts it (its settings file as 012 writes it), until it logs its start.</summary>
-    Private Shared Function StartLaurel() As Process
-        File.WriteAllText("C:\Laurel\BIN\LAUREL.txt", "0," & SYS_LOG_PATH & ",0")
-        Dim strLOG As String = SYS_LOG_PATH & "\LOG" & Now.ToString("dd") & ".txt"
-        Dim intLINES As Integer = If(File.Exists(strLOG), File.ReadAllLines(strLOG).Length, 0)
-        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LAUREL.exe") & """") With {.UseShellExecute = False})
-        Pump(Function() File.Exists(strLOG) AndAlso File.ReadAllLines(strLOG).Skip(intLINES).Any(Function(l) l.Contains("連動開始")))
-        Return p
-    End Function
-
-    Private Shared Sub StopLaurel(ByVal p As Process)
-        File.WriteAllText("C:\Laurel\BIN\LAUREL.end", "")        ' as 012's frm00MAIN.5.vb stops it
-        Assert.True(p.WaitForExit(20000))
-        p.Dispose()
-    End Sub
-
     <Fact>
     Public Sub Laurel_OnHand_AnsweredBy008()
-        Changer("1", FULL_CASH)
-        SYS_NYUKIN_KBN = 2
-        SYS_CASH_ENPTY_CHECK = False
-        Dim p As Process = StartLaurel()
+        Dim helper As Process = Changer("1", FULL_CASH)
         Try
+            SYS_NYUKIN_KBN = 2
+            SYS_CASH_ENPTY_CHECK = False
             Using f As New frmD1LBM在高照会
                 f.Show()
                 Assert.True(Pump(Function() Ctl(Of Label)(f, "lblKINSYUKEI").Text = "333,320"))
                 Raise(f, "btnOK_Click")
             End Using
         Finally
-            StopLaurel(p)
+            StopHelper(helper)
         End Try
     End Sub
 
     <Fact>
     Public Sub Laurel_SaleDeposit_PaysTheChangeThrough008()
-        Changer("1", FULL_CASH)
-        CCHEN_MODE = "1"
-        SYS_CTLTRM_KIN = 1280
-        Dim p As Process = StartLaurel()
+        Dim helper As Process = Changer("1", FULL_CASH)
         Try
+            CCHEN_MODE = "1"
+            SYS_CTLTRM_KIN = 1280
             Using f As New frmD2LBM入金
                 f.Show()
                 File.WriteAllText(TRAY_FILE, "1000:1,500:1")        ' taken once 008 has begun the deposit
                 Assert.True(Pump(Function() SCN_KINGAKU = 1500))
                 Raise(f, "btnKANRYO_Click")
-                Assert.True(Pump(Function() f.IsDisposed OrElse Not f.Visible))
+                Assert.True(Closed(f))
             End Using
         Finally
-            StopLaurel(p)
+            StopHelper(helper)
         End Try
         Assert.Equal("OK", SYS_CTLTRM_RET)
         Assert.Equal(220L, CCHEN_OTSURI)
@@ -220,17 +256,16 @@ Public Class CashChangerTests
 
     <Fact>
     Public Sub Laurel_Payout_PaysTheAmount_AndAShortChangerTakesTheErrorPath()
-        Changer("1", "1:0,5:0,10:0,50:0,100:0,500:0;1000:2,2000:0,5000:0,10000:0")
-        SYS_CTL_SYUKIN = "出金（返金）"
-        SYS_SYUKIN_KUBUN = 0
-        SYS_SYUKIN_HENKIN = 2000
+        Dim helper As Process = Changer("1", "1:0,5:0,10:0,50:0,100:0,500:0;1000:2,2000:0,5000:0,10000:0")
         Dim answer As Timer = AnswerMessages()
-        Dim p As Process = StartLaurel()
         Try
+            SYS_CTL_SYUKIN = "出金（返金）"
+            SYS_SYUKIN_KUBUN = 0
+            SYS_SYUKIN_HENKIN = 2000
             Using f As New frmD3LBM出金
                 f.Show()
                 Raise(f, "btnHENKIN_Click")
-                Assert.True(Pump(Function() f.IsDisposed OrElse Not f.Visible))
+                Assert.True(Closed(f))
             End Using
             Assert.Equal("OK", SYS_CTLTRM_RET)
             Assert.True(Pump(Function() Count(1000) = 0))
@@ -239,13 +274,13 @@ Public Class CashChangerTests
             Using f As New frmD3LBM出金
                 f.Show()
                 Raise(f, "btnHENKIN_Click")
-                Assert.True(Pump(Function() f.IsDisposed OrElse Not f.Visible))
+                Assert.True(Closed(f))
             End Using
             Assert.Equal("ERROR", SYS_CTLTRM_RET)
             Assert.Equal("114 釣銭が不足しています", frm91KAKUNIN_MSG1)
         Finally
             answer.Dispose()
-            StopLaurel(p)
+            StopHelper(helper)
         End Try
     End Sub
 End Class

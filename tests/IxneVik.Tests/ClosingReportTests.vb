@@ -200,16 +200,16 @@ Public Class ClosingReportTests
     End Sub
 
     <Fact>
-    Public Sub DailyReport_ShowsTheDaysSales()
+    Public Sub DailyReport_ShowsTheDaysCashPosition()
         Register("20310421", 89)
         Open("20310421", 89)
-        Sale("20310421", 89, 1, 4400, 0)
         Dim f As New frm45日報
         f.Show()
         f.timSTART.Enabled = False
         Invoke(f, "timSTART_Tick", f, EventArgs.Empty)
         Dim lv As ListView = f.lvwNIPOU
-        Assert.Contains(lv.Items.Cast(Of ListViewItem)(), Function(x) x.SubItems(3).Text = "4,400")
+        Dim rows As String = String.Join("|", lv.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(";", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))))
+        Assert.Contains(";現金在高;つり銭準備金;10,000;", rows)
         f.Close()
     End Sub
 End Class

@@ -126,6 +126,17 @@ Public Class HandlerTests
     <Fact>
     Public Sub BasicSettings_SaveAChangedOption()
         IxneVikFixture.Init()
+        ' What the save checks: store name, switch-over hour, tax rounding, deposit slip kind,
+        ' NSIPS start date and receipt-computer maker; what Load converts: demo start, point dates.
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = 'テスト薬局' WHERE D0010 = 2")
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '0500' WHERE D0010 = 33")
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '0' WHERE D0010 IN (22, 73)")
+        MSTDB.Execute("UPDATE M_SYSF SET D0060 = '20200101' WHERE D0010 = 282")
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '接続しない' WHERE D0010 = 286")
+        MSTDB.Execute("UPDATE M_SYSF SET D0060 = '2020/01/01' WHERE D0010 = 1")
+        MSTDB.Execute("UPDATE M_SYSF SET D0050 = '2020/01/01' WHERE D0010 = 223")
+        M_SYSF_GETALL()
+        SYS_GYOTAI = "薬局"
         Dim f As New frm70MNT_KIHON
         f.Show()
         f.TabControl1.SelectedTab = f.TabPage13

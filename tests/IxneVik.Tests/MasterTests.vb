@@ -125,4 +125,36 @@ Public Class MasterTests
         IxneVikFixture.Init()
         Maintain(New frm89MNT_患者, "", "97110", "ｼｹﾝ")
     End Sub
+
+    ' frmA1 → frmA2: slot 15 PARA1 changed to "1" is stored, and a screen opened afterwards
+    ' stays on top as slot 15 asks.
+    <Fact> Public Sub SystemSetting()
+        IxneVikFixture.Init()
+        Dim old As M_SYSF_REC = M_SYSF_TB(15)
+        Dim a As New frmA1システム設定
+        a.Show()
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If TypeOf w Is frmA2システム設定変更 AndAlso w.Visible Then
+                                       DirectCast(w, frmA2システム設定変更).txtPARA1.Text = "1"
+                                       DirectCast(w, frmA2システム設定変更).btnUPDATE.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Dim rows() As Label = DirectCast(GetType(frmA1システム設定).GetField("lblNAIYO", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(a), Label())
+        Run(a, "lblNAIYO_Click", rows(14), EventArgs.Empty)
+        t.Stop()
+        a.Close()
+        Assert.True(M_SYSF_GETALL())
+        Assert.Equal("1", M_SYSF_TB(15).PARA1)
+        Dim f As New frm76MNT_施設
+        f.Show()
+        Assert.True(f.TopMost)
+        f.Close()
+        W_SYSF_TB(0) = old : W_SYSF_CNT = 1
+        Assert.True(M_SYSF_UPD(0))
+        M_SYSF_TB(15) = old
+    End Sub
 End Class

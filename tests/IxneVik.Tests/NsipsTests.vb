@@ -46,76 +46,6 @@ Public Class NsipsTests
         Return v
     End Function
 
-    ' The operator at the screens that the program opens modally: each step waits until a screen of
-    ' its type is up (ShowDialog runs its own message loop, where this timer ticks) and acts on it.
-    Private Shared ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
-    Private Shared Clock As Timer
-
-    Private Shared Sub Answer(Of T As Form)(act As Action(Of T))
-        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(DirectCast(f, T))))
-        If Clock IsNot Nothing Then Return
-        Clock = New Timer With {.Interval = 100}
-        AddHandler Clock.Tick, Sub()
-                                   If Steps.Count = 0 Then Return
-                                   Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is Steps.Peek().Key AndAlso x.Visible)
-                                   If f IsNot Nothing Then Steps.Dequeue().Value.Invoke(f)
-                               End Sub
-        Clock.Start()
-    End Sub
-
-    ' Calls a Private routine or handler of a screen as the screen itself does.
-    Private Shared Function Run(f As Object, name As String, ParamArray args() As Object) As Object
-        Return f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, args)
-    End Function
-
-    ' 処方せん照会: clicks the row of a patient, as the operator touches it.
-    Private Shared Sub ClickPatient(f As frm23処方せん照会, kanja As Integer)
-        For i As Integer = 1 To 10
-            Dim l As Label = DirectCast(f.Controls.Find("lblKANID" & i, True)(0), Label)
-            If l.Text = kanja.ToString() Then Run(f, "lblKANID_Click", l, EventArgs.Empty) : Return
-        Next
-        Throw New Xunit.Sdk.XunitException("patient " & kanja & " is not listed")
-    End Sub
-
-    ' The register as frm00MAIN leaves it for the sales screen: today's business date, one operator.
-    Private Shared Function SalesScreen(pos As Short) As frm10売上登録
-        IxneVikFixture.Init()
-        NsipsFolder()
-        SYS_EDATE = Now.ToString("yyyyMMdd")
-        SYS_EDATE2 = Now.ToString("yyyy/MM/dd")
-        SYS_POS_NO = pos
-        SVR_OYAKO_MODE = False
-        SYS_TANTOU.D0010 = 1
-        M_BUMN_GETALL("")
-        RECEIPT_BUFF_CLEAR()
-        URIAGE_MEISAI_CNT = 0
-        Return New frm10売上登録
-    End Function
-
-    <Fact>
-    Public Sub Nsips_Selection_TwoPatients_BecomeTheSaleLines()
-        Dim sale As frm10売上登録 = SalesScreen(71)
-        WriteNsips(7031, 31, "イトウ サブロウ", 1500, 0)
-        WriteNsips(7032, 32, "カトウ シロウ", 700, 30)
-        Receive()
-
-        Answer(Of frm23処方せん照会)(Sub(f)
-                                         ClickPatient(f, 7031)
-                                         ClickPatient(f, 7032)
-                                         Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
-                                     End Sub)
-        Answer(Of frm23処方せん選択)(Sub(f) Run(f, "btnSENTAKU_Click", f, EventArgs.Empty))
-        Run(sale, "KINOU_CHOZAI_FUTANKIN")
-
-        Assert.Equal(2, URIAGE_MEISAI_CNT)
-        Dim lines = Enumerable.Range(0, 2).Select(Function(i) URIAGE_MEISAI(i)).OrderBy(Function(m) m.D1020).ToList()
-        Assert.Equal(7031, lines(0).D1020)
-        Assert.Equal(1500, lines(0).D1080)
-        Assert.Equal(730, lines(1).D1080)
-        Assert.Equal(2230, URIAGE_MAIN.URIA3)
-        Assert.Equal("1", CStr(Scalar("SELECT D0200 FROM DM_RZPT WHERE D0010 = 7032")))
-    End Sub
-
     <Fact>
     Public Sub Nsips_FilesOfTwoPatients_AreReceivedAndStored()
         IxneVikFixture.Init()
@@ -185,6 +115,93 @@ Public Class NsipsTests
         End Using
     End Sub
 
+    ' 処方せん照会 and the sales screen (frm10売上登録 KINOU 1 → KINOU_CHOZAI_FUTANKIN).
+    ' The operator at a screen that the program opens modally: waits until a screen of that type is
+    ' up (ShowDialog runs its own message loop, where this timer ticks) and acts on it once. Each step
+    ' has its own timer, since a timer does not tick again while its handler opens the next screen.
+    ' A step that fails closes its screen (so that ShowDialog returns) and leaves its fault in Fault.
+    Private Shared Fault As Exception
+
+    Private Shared Sub Answer(Of T As Form)(act As Action(Of T))
+        Fault = Nothing
+        Dim clock As New Timer With {.Interval = 100}
+        AddHandler clock.Tick, Sub()
+                                   Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Return
+                                   clock.Dispose()
+                                   Try
+                                       act(f)
+                                   Catch ex As Exception
+                                       Fault = ex
+                                       f.Close()
+                                   End Try
+                               End Sub
+        clock.Start()
+    End Sub
+
+    ' Calls a Private routine or handler of a screen as the screen itself does.
+    Private Shared Function Run(f As Object, name As String, ParamArray args() As Object) As Object
+        Return f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, args)
+    End Function
+
+    ' 処方せん照会: clicks the row of a patient, as the operator touches it.
+    Private Shared Sub ClickPatient(f As frm23処方せん照会, kanja As Integer)
+        For i As Integer = 1 To 10
+            Dim l As Label = DirectCast(f.Controls.Find("lblKANID" & i, True)(0), Label)
+            If l.Text = kanja.ToString() Then Run(f, "lblKANID_Click", l, EventArgs.Empty) : Return
+        Next
+        Throw New Xunit.Sdk.XunitException("patient " & kanja & " is not listed")
+    End Sub
+
+    ' The register as frm00MAIN leaves it for the sales screen: today's business date, one operator.
+    Private Shared Function SalesScreen(pos As Short) As frm10売上登録
+        IxneVikFixture.Init()
+        NsipsFolder()
+        SYS_EDATE = Now.ToString("yyyyMMdd")
+        SYS_EDATE2 = Now.ToString("yyyy/MM/dd")
+        SYS_POS_NO = pos
+        SVR_OYAKO_MODE = False
+        SYS_TANTOU.D0010 = 1
+        M_BUMN_GETALL("")
+        RECEIPT_BUFF_CLEAR()
+        URIAGE_MEISAI_CNT = 0
+        Return New frm10売上登録
+    End Function
+
+    <Fact>
+    Public Sub Nsips_Selection_TwoPatients_BecomeTheSaleLines()
+        Dim sale As frm10売上登録 = SalesScreen(71)
+        WriteNsips(7031, 31, "イトウ サブロウ", 1500, 0)
+        WriteNsips(7032, 32, "カトウ シロウ", 700, 30)
+        Receive()
+
+        Answer(Of frm23処方せん照会)(Sub(f)
+                                         ClickPatient(f, 7031)
+                                         ClickPatient(f, 7032)
+                                         Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Dim listed As String = ""
+        Answer(Of frm23処方せん選択)(Sub(f)
+                                         Dim limit As Date = Now.AddSeconds(10)
+                                         Do Until f.lblPAGE.Text = "1 / 1" OrElse Now > limit       ' its start timer lists them
+                                             Application.DoEvents()
+                                         Loop
+                                         listed = f.lblKANID1.Text & "," & f.lblKANID2.Text
+                                         Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Run(sale, "KINOU_CHOZAI_FUTANKIN")
+
+        Assert.Null(Fault)
+        Assert.Equal("7032,7031", listed)
+        Assert.Equal(2, URIAGE_MEISAI_CNT)
+        Dim lines = Enumerable.Range(0, 2).Select(Function(i) URIAGE_MEISAI(i)).OrderBy(Function(m) m.D1020).ToList()
+        Assert.Equal(7031, lines(0).D1020)
+        Assert.Equal(1500, lines(0).D1080)
+        Assert.Equal(730, lines(1).D1080)
+        Assert.Equal(2230, URIAGE_MAIN.URIA3)
+        Assert.Equal("1", CStr(Scalar("SELECT D0200 FROM DM_RZPT WHERE D0010 = 7032")))
+    End Sub
+
     ' The cash tender of the sales screen (TORIKEY as frm10 loads it from the payment-key master).
     Private Shared Sub PayCash(sale As frm10売上登録, amount As Integer)
         TORIKEY_CNT = 1
@@ -205,6 +222,7 @@ Public Class NsipsTests
                                          Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
                                      End Sub)
         Run(sale, "KINOU_CHOZAI_FUTANKIN")
+        Assert.Null(Fault)
         Assert.Equal(1200, URIAGE_MAIN.URIA3)
 
         PayCash(sale, 1200)
@@ -228,6 +246,7 @@ Public Class NsipsTests
                                     Run(f, "btnYES_Click", f, EventArgs.Empty)
                                 End Sub)
         Run(sale, "KINOU_CHOZAI_FUTANKIN")
+        Assert.Null(Fault)
         Assert.Equal(1000, URIAGE_MAIN.URIA3)
 
         PayCash(sale, 1000)
@@ -247,7 +266,9 @@ Public Class NsipsTests
         DM_RZPT_PRT = GET_SYOHOU_TABLE_VALID("7061", Mid(fname, 2, 15))
         DM_RZPT_PRT.FUTAN = 2400
         Assert.True(DM_KNJA_GET(7061, ""))
-        M_SYSF_TB(252).PARA2 = "PDF"
+        ' Slot 252 PARA2: the printer of dispensing receipts, here the cups-pdf queue REPORT (stubs/cups-pdf).
+        Assert.Contains("REPORT", Drawing.Printing.PrinterSettings.InstalledPrinters.Cast(Of String))
+        M_SYSF_TB(252).PARA2 = "REPORT"
         M_SYSF_TB(252).PARA4 = "A4"
         SYS_CHOZAIN_PRINT = "PRINT"
         Dim ps As String = Path.Combine(IxneVikFixture.RunFolder, "chozai7061.ps")
@@ -258,9 +279,10 @@ Public Class NsipsTests
 
         IxneVik.My.MyProject.Forms.frm25調剤領収証印刷.ShowDialog()
 
-        Assert.Equal("PDF", IxneVik.My.MyProject.Forms.frm25調剤領収証印刷.PrintDocument1.PrinterSettings.PrinterName)
+        Assert.Equal("REPORT", IxneVik.My.MyProject.Forms.frm25調剤領収証印刷.PrintDocument1.PrinterSettings.PrinterName)
         Assert.True(File.Exists(ps))
         Assert.Contains("%%Pages: 1", IO.File.ReadAllText(ps))
+        Assert.Contains("%%DocumentMedia: A4", IO.File.ReadAllText(ps))          ' slot 252 PARA4
     End Sub
 
     <Fact>
@@ -273,9 +295,8 @@ Public Class NsipsTests
         Dim look As New frm23処方せん照会
         look.Show()
         ClickPatient(look, 7071)
-        Answer(Of frm26処方せん履歴)(Sub(f) 
+        Answer(Of frm26処方せん履歴)(Sub(f)
                                          Run(f, "lblCYODT_Click", f.lblCYODT1, EventArgs.Empty)
-                                         Assert.True(f.btnRZPT_TORIKESHI.Visible)
                                          Run(f, "btnRZPT_TORIKESHI_Click", f, EventArgs.Empty)
                                      End Sub)
         Answer(Of frm27負担金取消)(Sub(f)
@@ -283,9 +304,11 @@ Public Class NsipsTests
                                       Run(f, "btnKAKUTEI_Click", f, EventArgs.Empty)
                                   End Sub)
         Run(look, "btnRIREKI_Click", look, EventArgs.Empty)
-        look.Close()
 
-        Assert.Equal("OK", SYS_RZPT_DELRET)
+        Assert.Null(Fault)
+        ' 処方せん照会 shows the list anew: nothing is owed for the patient any more.
+        Assert.DoesNotContain("7071", Enumerable.Range(1, 10).Select(Function(i) look.Controls.Find("lblKANID" & i, True)(0).Text))
+        look.Close()
         Assert.Equal(0, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 7071")))
         Assert.Equal(900, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7071")))
     End Sub

@@ -51,7 +51,7 @@ Public Class ReceivablesTests
     Private Shared Sub Patient(ByVal code As Integer, ByVal fac As Integer, ByVal name As String, Optional ByVal koufuri As String = "0")
         DM_KNJA = New KANJA_TBL_REC
         DM_KNJA.D0010 = code : DM_KNJA.D0020 = "ｶﾝｼﾞｬ" : DM_KNJA.D0021 = CStr(code) : DM_KNJA.D0030 = name
-        DM_KNJA.D0120 = fac : DM_KNJA.D0170 = "0" : DM_KNJA.D0290 = koufuri
+        DM_KNJA.D0120 = fac : DM_KNJA.D0170 = "0" : DM_KNJA.D0270 = "2999/12/31" : DM_KNJA.D0290 = koufuri
         DM_KNJA.D0300 = "0001" : DM_KNJA.D0310 = "001" : DM_KNJA.D0320 = "1" : DM_KNJA.D0330 = "1234567" : DM_KNJA.D0340 = "ｶﾝｼﾞｬ"
         Assert.True(DM_KNJA_INS())
     End Sub

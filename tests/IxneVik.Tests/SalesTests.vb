@@ -33,6 +33,12 @@ Public Class SalesTests
         M_BUMN_GETALL("")
     End Sub
 
+    ' A reason of the master (M_RIYU): kind "3" cash in, "4" cash out.
+    Private Shared Sub Riyu(ByVal kind As String, ByVal code As Integer, ByVal name As String)
+        MSTDB.Execute("DELETE FROM M_RIYU WHERE D0010 = '" & kind & "' AND D0020 = " & code)
+        MSTDB.Execute("INSERT INTO M_RIYU (D0010, D0020, D0030, D0040, D0110, D0120, D0130) VALUES ('" & kind & "', " & code & ", '" & name & "', '0', '2', 0, '0')")
+    End Sub
+
     ' A cash sale of one department line, completed as the payment screen completes it
     ' (receipt printed, journal written, D_URIF stored); returns its receipt number.
     Private Shared Function CashSale(ByVal f As frm10売上登録, ByVal dept As Integer, ByVal price As Integer, ByVal paid As Integer) As Integer
@@ -52,6 +58,9 @@ Public Class SalesTests
         SYS_POS_NO = pos
         SYS_KAISETSU = 0
         SVR_OYAKO_MODE = False             '単独レジ（子機の取引待ちなし）
+        SYS_USERID = 10000 + M_SYSF_TB(1).PARA2    'frm00MAIN_Load：ユーザーID、電子ジャーナルの暗号キー、レシート幅
+        GenerateKeyFromPassword()
+        MAKE_RECEIPT_KIRIKAE()
         M_SYSF_TB(22).PARA1 = ""
         RECEIPT_BUFF_CLEAR()
         URIAGE_MEISAI_CNT = 0
@@ -206,8 +215,6 @@ Public Class SalesTests
     Public Sub PrintedSale_IsFoundByTheJournalSearch()
         Dim f As frm10売上登録 = NewSale(67)
         SYS_EDATE = "20300620" : SYS_EDATE2 = "2030/06/20"
-        SYS_USERID = 10000 + M_SYSF_TB(1).PARA2         'frm00MAIN_Load: user ID and journal key
-        GenerateKeyFromPassword()
         Dept(67, "ジャーナル部門")
         Dim resno As Integer = CashSale(f, 67, 700, 1000)
         Dim j As New frm49ジャーナル検索
@@ -216,7 +223,110 @@ Public Class SalesTests
         Run(j, "btnKENSAKU_Click", j, EventArgs.Empty)
         Dim text As String = String.Join(vbLf, j.lvwJNLDSP.Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(2).Text))
         j.Close()
-        Assert.Contains("ジャーナル部門", text)
-        Assert.Contains(resno.ToString("0000"), text)
+        Assert.Contains("\770", text)                   '合計（行頭10桁は見出しに置換される）
+        Assert.Contains("ﾚｼｰﾄNo " & resno.ToString("0000"), text)
+    End Sub
+
+    <Fact>
+    Public Sub SaleReceipt_IsReprintedFromItsStoredCopy()
+        Dim f As frm10売上登録 = NewSale(68)
+        SYS_EDATE = "20300621"
+        Dept(68, "再印刷部門")
+        Dim resno As Integer = CashSale(f, 68, 500, 550)
+        RECEIPT_BUFF_CLEAR()
+        Answer(Of frm21レシート再印刷)(Sub(w)
+                                           w.txtRESNO.Text = CStr(resno)
+                                           Run(w, "btnOK_Click", w, EventArgs.Empty)
+                                       End Sub)
+        Run(f, "KINOU_REPRINT")                         '機能キー16
+        Dim text As String = String.Join(vbLf, Enumerable.Range(0, PRT_DATA_COUNT).Select(Function(i) PRT_DATA(i).PRTTXT))
+        Assert.Contains("再印刷部門", text)
+        Assert.Contains("ﾚｼｰﾄNo " & resno.ToString("0000") & "R", text)
+    End Sub
+
+    <Fact>
+    Public Sub ReturnRegistration_IsStoredAsARefund()
+        Dim f As frm10売上登録 = NewSale(69)
+        SYS_EDATE = "20300622"
+        Dept(69, "返品部門")
+        Run(f, "KINOU_HENPIN_TOUROKU")                  '機能キー14：返品・返金
+        Assert.Equal("返品・返金", f.lblMODE.Text)
+        Dim resno As Integer = CashSale(f, 69, 300, 330)
+        Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
+        Assert.Equal("1", D_URIF.D0070)                 '返品伝票
+        Assert.Equal(-330, D_URIF.D0440)
+        Assert.Equal("■■　レ　シ　ー　ト　返　品　■■", PRT_DATA(0).PRTTXT)    '80mm 幅の返品レシート見出し
+    End Sub
+
+    <Fact>
+    Public Sub PastReceipt_IsReturnedWhole()
+        Dim f As frm10売上登録 = NewSale(6)           '一括返品№はレジ番号１桁
+        SYS_EDATE = "20300623"
+        Dept(60, "一括返品部門")
+        Dim resno As Integer = CashSale(f, 60, 1000, 1100)
+        SYS_EDATE = "20300624"                          '翌営業日に返品する
+        RECEIPT_BUFF_CLEAR()
+        Answer(Of frm15返品)(Sub(w)
+                                 w.txtEDATEY.Text = "2030" : w.txtEDATEM.Text = "06" : w.txtEDATED.Text = "23"
+                                 w.txtRESNO.Text = CStr(resno) : w.txtKINGAKU.Text = "1100"
+                                 Run(w, "btnOK_Click", w, EventArgs.Empty)
+                             End Sub)
+        Answer(Of frm92選択)(Sub(w) Run(w, "btnYES_Click", w, EventArgs.Empty))
+        Run(f, "KINOU_HENPIN_IKKATSU")                  '機能キー15
+        Assert.True(D_URIF_GET(CStr(resno), "20300623", "6"))
+        Assert.Equal("1", D_URIF.D0085)                 '一括返品済
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0440 FROM D_URIF WHERE D0010 = '20300624' AND D0020 = 6 AND D0095 = '203006236" & resno.ToString("0000") & "'")
+        Assert.False(rs.EOF)
+        Assert.Equal(-1100, CInt(rs.Fields("D0440").Value))
+        rs.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CashIn_IsStored()
+        Dim f As frm10売上登録 = NewSale(74)
+        Riyu("3", 30, "両替金")
+        Answer(Of frm30入出金登録)(Sub(w)
+                                         w.txtCODE.Text = "30" : w.txtRIYU.Text = "銀行から" : w.txtINDATA.Text = "5000"
+                                         Run(w, "btnOK_Click", w, EventArgs.Empty)
+                                     End Sub)
+        Run(f, "KINOU_NYUKIN")                          '機能キー10（営業日は EIGYOU_DATE_SYUTOKU が決める）
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0440, D0120 FROM D_URIF WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = 74 AND D0060 = '3'")
+        Assert.False(rs.EOF)
+        Assert.Equal(5000, CInt(rs.Fields("D0440").Value))
+        Assert.Equal(30, CInt(rs.Fields("D0120").Value))
+        rs.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProvisionalPayment_IsPaidOutThenSettled()
+        Dim f As frm10売上登録 = NewSale(75)
+        Riyu("4", 1, "仮払金")
+        Riyu("4", 40, "交通費")
+        Answer(Of frm30入出金登録)(Sub(w)
+                                         w.txtCODE.Text = "1" : w.txtCODE2.Text = "40" : w.txtRIYU.Text = "出張" : w.txtINDATA.Text = "10000"
+                                         Run(w, "btnOK_Click", w, EventArgs.Empty)
+                                     End Sub)
+        Run(f, "KINOU_SYUKKIN")                         '機能キー11：出金（前借）
+        Answer(Of frm31仮払金精算)(Sub(w)
+                                         Dim i As Integer = Array.FindIndex(D_KARI_TB, Function(k) k.レジ番号 = 75)
+                                         w.lvwMAEGARI.Items(i).Selected = True
+                                         Run(w, "lvwMAEGARI_Click", w, EventArgs.Empty)
+                                         w.txtSEISAN.Text = "7500"
+                                         Run(w, "btnOK_Click", w, EventArgs.Empty)
+                                     End Sub)
+        Run(f, "KARIBARAI_SEISAN")                      '機能キー18
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT 仮払金額, 精算区分, 精算金額 FROM D_KARI WHERE レジ番号 = 75")
+        Assert.False(rs.EOF)
+        Assert.Equal(10000, CInt(rs.Fields("仮払金額").Value))
+        Assert.Equal("1", CStr(rs.Fields("精算区分").Value))
+        Assert.Equal(7500, CInt(rs.Fields("精算金額").Value))
+        rs.Close()
+        rs = MSTDB.Execute("SELECT D0060, SUM(D0440) AS K FROM D_URIF WHERE D0020 = 75 GROUP BY D0060 ORDER BY D0060")
+        Assert.Equal("3", CStr(rs.Fields("D0060").Value))                 '仮払金の戻り（入金）
+        Assert.Equal(10000, CInt(rs.Fields("K").Value))
+        rs.MoveNext()
+        Assert.Equal("4", CStr(rs.Fields("D0060").Value))                 '前借 10,000＋精算 7,500（出金）
+        Assert.Equal(17500, CInt(rs.Fields("K").Value))
+        rs.Close()
     End Sub
 End Class
