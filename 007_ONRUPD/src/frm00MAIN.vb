@@ -160,12 +160,12 @@ Public Class frm00MAIN
 
                     TraceOut("更新ファイル　上書き開始", 0, 0)
 
-                    Dim strDOWNLOAD As String = SYS_SYS_PATH & "\" & "UPD\Down\" & SYS_SYS_NAME & "\"
+                    Dim strDOWNLOAD As String = SYS_SYS_PATH & "\" & "UPD\Down\" & SYS_SYS_NAME
                     Dim strSYSTEM As String = SYS_SYS_PATH & "\"
 
-                    If System.IO.Directory.Exists(strDOWNLOAD & "Bin") Then
+                    If System.IO.Directory.Exists(Path.Combine(strDOWNLOAD, "Bin")) Then
 
-                        For Each strFILE In System.IO.Directory.GetFiles(strDOWNLOAD & "Bin")
+                        For Each strFILE In System.IO.Directory.GetFiles(Path.Combine(strDOWNLOAD, "Bin"))
 
                             ' The updater executables are never overwritten by this copy.
                             If Not System.IO.Path.GetFileName(strFILE) = "ONRUPD2.exe" And
@@ -193,7 +193,7 @@ Public Class frm00MAIN
 
                         Dim strLAUREL As String = "C:\Laurel\"
 
-                        For Each strFILE In System.IO.Directory.GetFiles(strDOWNLOAD & "Laurel")
+                        For Each strFILE In System.IO.Directory.GetFiles(Path.Combine(strDOWNLOAD, "Laurel"))
 
                             System.IO.File.Copy(strFILE, strLAUREL & "Bin\" & System.IO.Path.GetFileName(strFILE), True)
                             TraceOut(strFILE, 0, 0)

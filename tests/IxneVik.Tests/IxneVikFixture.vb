@@ -1,4 +1,4 @@
-' Shared start of every 012_IxneVik test: call IxneVikFixture.Init() at the top of each test.
+﻿' Shared start of every 012_IxneVik test: call IxneVikFixture.Init() at the top of each test.
 ' Once per test run it takes the machine-wide lock of these tests (one database for all), makes a
 ' scratch working folder where the program's Windows paths (C:\IxneVik\DBM\...) resolve, recreates
 ' the MariaDB database ixnevik through 012_IxneVik/db/create.sh, places the stand-alone DB marker,
@@ -24,7 +24,14 @@ Public Module IxneVikFixture
         End Get
     End Property
 
+    Private m_Watchdog As Threading.Timer
+
     Public Sub Init()
+        ' Watchdog of the test that calls Init: a test left waiting on a modal dialog gets its open forms
+        ' closed after 90 s, and a run still stuck 150 s later ends, so that a hang fails instead of stalling.
+        If m_Watchdog Is Nothing Then m_Watchdog = New Threading.Timer(AddressOf Watchdog_Tick)
+        m_WatchdogTicks = 0
+        m_Watchdog.Change(90000, 50000)
         If m_Ready Then Return
         ' One run at a time on this machine: every run drops and recreates the database ixnevik.
         Dim lockFile As String = Path.Combine(Path.GetTempPath(), "IxneVik.Tests.lock")
@@ -115,5 +122,19 @@ Public Module IxneVikFixture
         If M_SYSF_GETALL() = False Then Throw New InvalidOperationException("M_SYSF_GETALL: " & ERROR_MESSAGE_DATA)
         SYS_USERID_BACK = M_SYSF_TB(1).PARA2
         m_Ready = True
+    End Sub
+
+    Private m_WatchdogTicks As Integer
+
+    Private Sub Watchdog_Tick(state As Object)
+        m_WatchdogTicks += 1
+        Console.Error.WriteLine("IxneVikFixture watchdog: a test is still running after " & (40 + 50 * m_WatchdogTicks) & " s; closing its forms")
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            Try
+                f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+            Catch
+            End Try
+        Next
+        If m_WatchdogTicks > 3 Then Environment.Exit(3)
     End Sub
 End Module

@@ -212,7 +212,7 @@ Public Class ReceivablesTests
         Book()
         SelectFacility(901, "20310325")
         Dim saved As M_SYSF_REC() = {M_SYSF_TB(71), M_SYSF_TB(293)}
-        M_SYSF_TB(71).PARA1 = "PDF"
+        M_SYSF_TB(71).PARA1 = "REPORT"
         M_SYSF_TB(293).PARA2 = "1"          '患者毎の請求書
         M_SYSF_TB(293).PARA3 = ""
         Dim ps As String = PrintFile("seikyu901.ps")
@@ -252,7 +252,7 @@ Public Class ReceivablesTests
         SYS_FORM_NAME_KUBUN = ""
         SYS_CANCEL_KUBUN = 0
         Dim saved As M_SYSF_REC = M_SYSF_TB(71)
-        M_SYSF_TB(71).PARA3 = "PDF"
+        M_SYSF_TB(71).PARA3 = "REPORT"
         Dim ps As String = PrintFile("nouhin901.ps")
         Dim f As New frm64売掛_納品書
         Try
@@ -322,7 +322,7 @@ Public Class ReceivablesTests
         D_JBAI.D0010 = "2031/03" : D_JBAI.D0020 = 94041 : D_JBAI.D0025 = 0 : D_JBAI.D0030 = 41 : D_JBAI.D0040 = 20000 : D_JBAI.D0050 = 3000 : D_JBAI.D0060 = ""
         Assert.True(D_JBAI_INS())
         Dim saved As M_SYSF_REC = M_SYSF_TB(71)
-        M_SYSF_TB(71).PARA1 = "PDF"
+        M_SYSF_TB(71).PARA1 = "REPORT"
         Dim ps As String = PrintFile("jibai94041.ps")
         Answer(Of frm69自賠責請求書印刷)(Sub(x)
                                        ToFile(x.PrintDocument1, ps)

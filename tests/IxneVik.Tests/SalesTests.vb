@@ -39,6 +39,38 @@ Public Class SalesTests
         MSTDB.Execute("INSERT INTO M_RIYU (D0010, D0020, D0030, D0040, D0110, D0120, D0130) VALUES ('" & kind & "', " & code & ", '" & name & "', '0', '2', 0, '0')")
     End Sub
 
+    ' An unpaid prescription the receipt computer hands over (NSIPS INDEX/DATA files, as NsipsTests
+    ' writes them), received by the link's NSIPS_WATCH_MAIN; the sales screen is then on today.
+    Private Shared Sub UnpaidPrescription(ByVal kanja As Integer, ByVal no As Integer, ByVal futan As Integer)
+        Dim root As String = Path.Combine(IxneVikFixture.RunFolder, "nsips", "SIPS1")
+        M_SYSF_TB(282).PARA1 = root : M_SYSF_TB(282).PARA3 = "20000101"
+        NSIPS_INDEX_PATH = Path.Combine(root, "INDEX") : NSIPS_DATA_PATH = Path.Combine(root, "DATA")
+        Directory.CreateDirectory(NSIPS_INDEX_PATH) : Directory.CreateDirectory(NSIPS_DATA_PATH)
+        SYS_EDATE = Now.ToString("yyyyMMdd") : SYS_EDATE2 = Now.ToString("yyyy/MM/dd")
+        Dim file As String = "A00" & SYS_EDATE & no.ToString("00000") & "00000.txt"
+        Dim rec1(48) As String, rec2(26) As String, rec5(15) As String
+        rec1(0) = "1" : rec1(1) = kanja.ToString() : rec1(2) = "ミシュウ" : rec1(3) = "ミシュウ" : rec1(4) = "1" : rec1(5) = "19700101"
+        rec1(12) = "1" : rec1(13) = "3" : rec1(48) = "A"
+        rec2(0) = "2" : rec2(2) = no.ToString() : rec2(6) = SYS_EDATE : rec2(7) = SYS_EDATE
+        For i As Integer = 1 To 15 : rec5(i) = "0" : Next
+        rec5(0) = "5" : rec5(13) = futan.ToString()
+        Dim text As String = String.Join(",", New String(11) {}) & vbCrLf & String.Join(",", rec1) & vbCrLf & String.Join(",", rec2) & vbCrLf & String.Join(",", rec5) & vbCrLf
+        For Each d As String In {NSIPS_DATA_PATH, NSIPS_INDEX_PATH}
+            IO.File.WriteAllText(Path.Combine(d, file), text, System.Text.Encoding.GetEncoding("shift_jis"))
+        Next
+        MAKE_WAREKI()
+        NSIPS_WATCH_MAIN()
+    End Sub
+
+    ' 処方せん照会: touches the row of a patient.
+    Private Shared Sub ClickPatient(ByVal w As frm23処方せん照会, ByVal kanja As Integer)
+        For i As Integer = 1 To 10
+            Dim l As Label = DirectCast(w.Controls.Find("lblKANID" & i, True)(0), Label)
+            If l.Text = kanja.ToString() Then Run(w, "lblKANID_Click", l, EventArgs.Empty) : Return
+        Next
+        Throw New Xunit.Sdk.XunitException("patient " & kanja & " is not listed")
+    End Sub
+
     ' A cash sale of one department line, completed as the payment screen completes it
     ' (receipt printed, journal written, D_URIF stored); returns its receipt number.
     Private Shared Function CashSale(ByVal f As frm10売上登録, ByVal dept As Integer, ByVal price As Integer, ByVal paid As Integer) As Integer
@@ -57,6 +89,7 @@ Public Class SalesTests
         SYS_EDATE = "20300610"
         SYS_POS_NO = pos
         SYS_KAISETSU = 0
+        SYS_EDATE_JYOTAI = "910"                     '営業中
         SVR_OYAKO_MODE = False             '単独レジ（子機の取引待ちなし）
         SYS_USERID = 10000 + M_SYSF_TB(1).PARA2    'frm00MAIN_Load：ユーザーID、電子ジャーナルの暗号キー、レシート幅
         GenerateKeyFromPassword()
@@ -327,6 +360,27 @@ Public Class SalesTests
         rs.MoveNext()
         Assert.Equal("4", CStr(rs.Fields("D0060").Value))                 '前借 10,000＋精算 7,500（出金）
         Assert.Equal(17500, CInt(rs.Fields("K").Value))
+        rs.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnpaidPrescription_GetsItsReason()
+        Dim f As frm10売上登録 = NewSale(76)
+        UnpaidPrescription(7601, 76, 1200)
+        Answer(Of frm23処方せん照会)(Sub(w)
+                                         ClickPatient(w, 7601)
+                                         Run(w, "btnMEMO_Click", w, EventArgs.Empty)
+                                     End Sub)
+        Answer(Of frm35未収理由)(Sub(w)
+                                    w.cmbRIYU.Text = "保険証確認待ち" : w.txtYOTEI.Text = "20300701"
+                                    Run(w, "btnOK_Click", w, EventArgs.Empty)
+                                End Sub)
+        Answer(Of frm23処方せん照会)(Sub(w) Run(w, "btnCLOSE_Click", w, EventArgs.Empty))
+        Run(f, "KINOU_CHOZAI_FUTANKIN")                 '機能キー1
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D1120, D1130 FROM DM_RZPT WHERE D0010 = 7601")
+        Assert.False(rs.EOF)
+        Assert.Equal("保険証確認待ち", CStr(rs.Fields("D1120").Value))
+        Assert.Equal("2030/07/01", CStr(rs.Fields("D1130").Value))
         rs.Close()
     End Sub
 End Class

@@ -31,19 +31,23 @@ Public Class StockTests
     Private Shared Function Stock(ByVal jan As String) As Integer
         Return If(GENZAI_ZAIKO_GET(Replace(M_SYSF_TB(83).PARA1, "/", ""), Now.ToString("yyyyMMdd"), 0, jan), D_TZAI_TB(0).ZAIKO, 0)
     End Function
-    Private Shared Sub Item(ByVal jan As String)
+    ' Puts item jan (department 59) in the master and opens OTC stock from 2021/04/01; returns the
+    ' stock setting to put back.
+    Private Shared Function Item(ByVal jan As String) As M_SYSF_REC
         IxneVikFixture.Init()
+        Item = M_SYSF_TB(83)
+        SYS_EDATE = Now.ToString("yyyyMMdd")
         M_SYSF_TB(83).PARA1 = "2021/04/01"
         M_SYSF_TB(83).PARA4 = "1"
         MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 = 59")
         MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0030, D0035, D0050, D0090) VALUES (59, '仕入テスト', '仕入テスト', '0', 10)")
         MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090) VALUES ('" & jan & "', '仕入テスト品', 300, 120, 59, '0000')")
-    End Sub
+    End Function
 
     ' A purchase slip of one line raises the item's stock and the supplier's payables; a payment
     ' through frm51 → frm52 reduces what is left to pay.
     <Fact> Public Sub PurchaseSlip_RaisesStockAndPayables_PaymentReducesThem()
-        Item("4900000009011")
+        Dim kisyu As M_SYSF_REC = Item("4900000009011")
         MSTDB.Execute("INSERT INTO M_SIRE (D0010, D0020, D0031, D0041) VALUES (901, '仕入先テスト', 1, 1)")
         Dim f As New frm50仕入伝票登録
         f.Show()
@@ -87,7 +91,55 @@ Public Class StockTests
         Run(k, "SIIRESAKI_LIST_SAKUSEI", Now.ToString("yyyy/MM"))
         Assert.Equal("200", k.lvwSIIRESAKI.Items.Cast(Of ListViewItem).First(Function(r) r.SubItems(1).Text = "901").SubItems(4).Text)
         k.Close()
+        M_SYSF_TB(83) = kisyu
     End Sub
+
+    ' Stock in and out (frm54OTC入出庫) and a stocktake (frm54OTC棚卸) change the stock list
+    ' (frm54OTC在庫一覧) and are booked in the stock history D_ZMEI.
+    <Fact> Public Sub StockInOutAndStocktake_ChangeStockListAndHistory()
+        Dim kisyu As M_SYSF_REC = Item("4900000009021")
+        Try
+            Dim io As New frm54OTC入出庫
+            io.Show()
+            For Each l As String() In {({"入庫", "8"}), ({"出庫", "3"})}
+                io.cmbKUBUN.Text = l(0)
+                io.txtJANCD.Text = "4900000009021"
+                Key(io, "txtJANCD_KeyPress", io.txtJANCD)
+                io.txtSURYO.Text = l(1)
+                Key(io, "txtSURYO_KeyPress", io.txtSURYO)
+            Next
+            io.btnTOUROKU.PerformClick()
+            io.Close()
+            Assert.Equal("5", Listed("4900000009021"))
+
+            Dim t As New frm54OTC棚卸
+            t.Show()
+            t.txtJANCD.Text = "4900000009021"
+            Key(t, "txtJANCD_KeyPress", t.txtJANCD)
+            t.txtSURYO.Text = "7"
+            Key(t, "txtSURYO_KeyPress", t.txtSURYO)
+            Assert.Equal(1, t.lvwTANA.Items.Count)
+            t.btnKAKUTEI.PerformClick()
+            t.Close()
+            Assert.Equal("7", Listed("4900000009021"))
+            Dim rs As ADODB.Recordset = PARAM_EXECUTE("SELECT D0040, D0050, D0060 FROM D_ZMEI WHERE D0020 = ? ORDER BY D0040, D0050", "4900000009021")
+            Dim h As New List(Of String)
+            Do Until rs.EOF
+                h.Add(rs.Fields("D0040").Value & "/" & rs.Fields("D0050").Value & ":" & rs.Fields("D0060").Value)
+                rs.MoveNext()
+            Loop
+            Assert.Equal({"3/1:8", "3/2:-3", "5/0:2"}, h.ToArray)
+        Finally
+            M_SYSF_TB(83) = kisyu
+        End Try
+    End Sub
+    Private Shared Function Listed(ByVal jan As String) As String
+        Dim f As New frm54OTC在庫一覧
+        f.Show()
+        Dim r As ListViewItem = f.lvwZAIKO.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.Text = jan)
+        f.Close()
+        Return r?.SubItems(2).Text
+    End Function
 
     ' An item code not in the master is refused on the slip line: message, no name, focus stays.
     <Fact> Public Sub PurchaseSlip_RefusesUnknownJan()

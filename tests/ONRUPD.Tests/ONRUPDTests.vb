@@ -63,8 +63,8 @@ Public Class ONRUPDTests
         Dim strDIR As String = NewWorkFolder()
         Dim strDOWN As String = Path.Combine(strDIR, "C:\IxneVik\UPD\Down\IxneVik")
         Directory.CreateDirectory(strDOWN)
-        Place(strDOWN & "\Bin", "IxneVik.exe", "updated", DateTime.Now)
-        Place(strDOWN & "\Bin", "ONRUPD2.exe", "skip", DateTime.Now)
+        Place(Path.Combine(strDOWN, "Bin"), "IxneVik.exe", "updated", DateTime.Now)
+        Place(Path.Combine(strDOWN, "Bin"), "ONRUPD2.exe", "skip", DateTime.Now)
         File.WriteAllText(Path.Combine(strDIR, "C:\IxneVik\UPD\Down\version.txt"), "2.0")
 
         RunONRUPD(strDIR, "UPDATE")
