@@ -22,6 +22,18 @@ mkdir -p run
 mysqladmin ping >/dev/null 2>&1 || service mariadb start
 mariadb -e 'USE ixnevik' 2>/dev/null || sh 012_IxneVik/db/create.sh ixnevik
 touch 'run/C:\IxneVik\DBM\IxneVik.mdb'
+# 012 starts its helpers as C:\IxneVik\Bin\<name>.exe (ONRUPD.exe REBOOT from the 終了 menu, IxneVikns.exe,
+# IxneVikup.exe), and ONRUPD restarts C:\IxneVik\Bin\IxneVik.exe. Under Mono Process.Start looks for
+# /IxneVik/Bin/<name>.exe and runs mono on the name as written, the file 'C:\IxneVik\Bin\<name>.exe' of the
+# working folder: the first is a link to the build, the second a copy (so ONRUPD's UPDATE installs over a
+# copy), and MONO_PATH finds 012's dlls for both.
+mkdir -p /IxneVik/Bin
+for f in 012_IxneVik/src/bin/Debug/IxneVik.exe 007_ONRUPD/src/bin/Debug/ONRUPD.exe 013_ONRegins/src/bin/Debug/IxneVikns.exe 009_PrileLin/src/bin/Debug/IxneVikup.exe; do
+  [ -f "$f" ] || dotnet build "${f%/bin/*}" -v q -clp:ErrorsOnly -nologo
+  ln -sf "$ROOT/$f" "/IxneVik/Bin/${f##*/}"
+  cp -f "$f" "run/C:\\IxneVik\\Bin\\${f##*/}"; cp -f "$f.config" "run/C:\\IxneVik\\Bin\\${f##*/}.config"
+done
+export MONO_PATH=$ROOT/012_IxneVik/src/bin/Debug
 
 PIDS=()
 trap 'for p in "${PIDS[@]}"; do kill "$p" 2>/dev/null || true; done' EXIT
@@ -35,3 +47,5 @@ if [ -z "${DISPLAY:-}" ]; then
 fi
 cd run
 mono "$ROOT/$EXE"
+# After 終了 (REBOOT) or a version-up, ONRUPD restarts the program: keep the servers while it runs.
+while pgrep -f 'C:\\IxneVik\\Bin\\(ONRUPD|IxneVik)\.exe' >/dev/null; do sleep 2; done

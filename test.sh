@@ -10,6 +10,7 @@ shim=$PWD/stubs/EmvReader/bin/Debug/libptymodem.so
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   [ -f "$dll" ] || continue
   out=$( (cd "$(dirname "$dll")" && LD_PRELOAD=$shim timeout 1200 mono "$runner" "$(basename "$dll")" -noshadow -parallel none) 2>&1 ); rc=$?
+  echo "$out" | grep -E '\[FAIL\]|watchdog' | head -40
   echo "$out" | grep -vE '^\s*$' | tail -40
   line=$(echo "$out" | grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' | tail -1)
   if [ -z "$line" ]; then failed=$((failed+1)); echo "no result from $dll (exit $rc)"; continue; fi

@@ -304,7 +304,7 @@ Public Class frm64売掛_納品書
             ' The last A4 entry the printer reports wins. If the printer lists no A4 size, nothing
             ' is printed or previewed and only the message appears.
             For Each s In PrintDocument1.PrinterSettings.PaperSizes
-                If s.Kind = kind Then
+                If s.Kind = kind Or s.PaperName = "A4" Then
                     PrintDocument1.DefaultPageSettings.PaperSize = s
                     paper_check = True
                 End If

@@ -89,7 +89,7 @@ Partial Public Class frm66売掛_請求書
             ' The last A4 size the printer reports is the one kept. Without any A4 size, nothing
             ' is printed.
             For Each ps In PrintDocument1.PrinterSettings.PaperSizes
-                If ps.Kind = pkind Then
+                If ps.Kind = pkind Or ps.PaperName = "A4" Then
                     PrintDocument1.DefaultPageSettings.PaperSize = ps
                     res = True
                 End If

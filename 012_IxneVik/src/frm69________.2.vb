@@ -319,7 +319,7 @@ Public Class frm69自賠責請求書印刷
 
       'プリンタの設定変更をプログラム中に行う方法
       For Each dps In PrintDocument1.PrinterSettings.PaperSizes
-        If (dps.Kind = mPaperKind) Then
+        If (dps.Kind = mPaperKind) Or dps.PaperName = strPaperSizes Then
           PrintDocument1.DefaultPageSettings.PaperSize = dps
           SET_PAPER_SIZE = True
         End If

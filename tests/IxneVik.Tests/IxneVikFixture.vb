@@ -128,8 +128,9 @@ Public Module IxneVikFixture
 
     Private Sub Watchdog_Tick(state As Object)
         m_WatchdogTicks += 1
-        Console.Error.WriteLine("IxneVikFixture watchdog: a test is still running after " & (40 + 50 * m_WatchdogTicks) & " s; closing its forms")
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+        Dim forms As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
+        Console.Error.WriteLine("IxneVikFixture watchdog: a test is still running after " & (40 + 50 * m_WatchdogTicks) & " s; closing its forms: " & String.Join(", ", forms.Select(Function(f) f.Name)))
+        For Each f As Form In forms
             Try
                 f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
             Catch

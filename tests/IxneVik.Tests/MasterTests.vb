@@ -17,6 +17,18 @@ Public Class MasterTests
         Return Nothing
     End Function
 
+    ' Answers YES at the confirmation prompt (frm92選択) the delete buttons open.
+    Private Shared Function ConfirmYes() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
     ' The operator at one master screen: code (and its 区分) shown, name and extra field entered and
     ' stored (new), the listed row clicked, the name changed and stored, then the row deleted with
     ' the YES of the confirmation prompt. Between the steps, check() sees the stored master.
@@ -48,13 +60,7 @@ Public Class MasterTests
         Ctl(Of TextBox)(f, "txtSUB").Text = kubun
         Ctl(Of TextBox)(f, "txtCODE").Text = code
         Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
-                               Next
-                           End Sub
-        t.Start()
+        Dim t As Timer = ConfirmYes()
         Run(f, "btnDELETE_Click", f, EventArgs.Empty)
         t.Stop()
         Assert.Null(Listed(f, code))
@@ -156,5 +162,28 @@ Public Class MasterTests
         W_SYSF_TB(0) = old : W_SYSF_CNT = 1
         Assert.True(M_SYSF_UPD(0))
         M_SYSF_TB(15) = old
+    End Sub
+
+    ' An image added to the customer display's folder is listed and is what GET_SUBDISP_GAZOU
+    ' hands frm98SUBDSP; deleted, it is gone.
+    <Fact> Public Sub DisplayImage()
+        IxneVikFixture.Init()
+        SYS_IMG_PATH = SYS_SYS_PATH & "\IMG"
+        Dim src As String = Path.Combine(RunFolder, "m11.png")
+        Using b As New Drawing.Bitmap(4, 4)
+            b.Save(src, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim f As New frm87MNT_サブモニター画像
+        f.Show()
+        Run(f, "GAZOU_TSUIKA", src)
+        Assert.Contains("m11.png", f.lstGAZOU.Items.Cast(Of String)())
+        GET_SUBDISP_GAZOU()
+        Assert.Contains(Path.Combine(SYS_IMG_PATH, "m11.png"), IMGFILE_NAME)
+        f.lstGAZOU.SelectedItem = "m11.png"
+        Dim t As Timer = ConfirmYes()
+        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
+        t.Stop()
+        Assert.DoesNotContain("m11.png", f.lstGAZOU.Items.Cast(Of String)())
+        f.Close()
     End Sub
 End Class

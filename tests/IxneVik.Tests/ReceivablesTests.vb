@@ -26,7 +26,11 @@ Public Class ReceivablesTests
         AddHandler Clock.Tick, Sub()
                                    If Steps.Count = 0 Then Return
                                    Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is Steps.Peek().Key AndAlso x.Visible)
-                                   If w IsNot Nothing Then Steps.Dequeue().Value.Invoke(w)
+                                   ' Acted on after the tick: a dialog the action opens must not run inside it.
+                                   If w IsNot Nothing Then
+                                       Dim todo As Action(Of Form) = Steps.Dequeue().Value
+                                       w.BeginInvoke(Sub() todo(w))
+                                   End If
                                End Sub
         Clock.Start()
     End Sub
@@ -217,10 +221,16 @@ Public Class ReceivablesTests
         M_SYSF_TB(293).PARA3 = ""
         Dim ps As String = PrintFile("seikyu901.ps")
         Dim opened As Boolean = False
+        Dim dots As Integer = 0
         Answer(Of frm66売掛_請求書)(Sub(x)
                                    opened = True
                                    ToFile(x.PrintDocument1, ps)
                                    Click(x, "btnPRINT_Click")
+                                   ' The same pages in preview: the first patient's statement lines.
+                                   x.PrintDocument1.PrintController = New Drawing.Printing.PreviewPrintController
+                                   x.PrintDocument1.Print()
+                                   Dim page As Drawing.Bitmap = DirectCast(DirectCast(x.PrintDocument1.PrintController, Drawing.Printing.PreviewPrintController).GetPreviewPageInfo()(1).Image, Drawing.Bitmap)
+                                   dots = Ink(page, 340, 357)
                                    x.Close()
                                End Sub)
         Try
@@ -232,7 +242,20 @@ Public Class ReceivablesTests
         Assert.Equal(2, SEIKYU_KNJA_CNT)
         ' The summary page, then one invoice for each patient with its statement lines.
         Assert.Contains("%%Pages: 3", File.ReadAllText(ps))
+        Assert.True(dots > 50, "statement line not printed: " & dots)
     End Sub
+
+    ' Dark pixels across the page between two heights given in hundredths of an inch.
+    Private Shared Function Ink(ByVal page As Drawing.Bitmap, ByVal top As Integer, ByVal bottom As Integer) As Integer
+        Dim k As Double = page.Width / 827.0
+        Dim n As Integer = 0
+        For y As Integer = CInt(top * k) To CInt(bottom * k)
+            For xx As Integer = CInt(100 * k) To CInt(720 * k)
+                If page.GetPixel(xx, y).GetBrightness() < 0.5 Then n += 1
+            Next
+        Next
+        Return n
+    End Function
 
     <Fact>
     Public Sub DeliveryNote_IsPrintedForASaleOnAccount()

@@ -1,5 +1,7 @@
 ' Issue 6: the totals of the sales slip (KINGAKU_KEISAN), a cash sale stored and voided, the
-' receipt of payment, through frm10売上登録's own routines and the screens it opens.
+' receipt of payment, the journal search, reprint, returns (in-screen and whole receipt), cash in,
+' the provisional payment and the unpaid prescriptions' reason and facility, through frm10売上登録's
+' own routines and the screens it opens.
 Imports System.Reflection
 
 Public Class SalesTests
@@ -10,20 +12,16 @@ Public Class SalesTests
     End Function
 
     ' The operator at the screens the program opens modally: each step waits until a screen of its
-    ' type is up (ShowDialog runs its own message loop, where this timer ticks) and acts on it.
-    Private Shared ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
-    Private Shared Clock As Timer
-
+    ' type is up (ShowDialog runs its own message loop, where its timer ticks) and acts on it once.
     Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
-        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(x) act(DirectCast(x, T))))
-        If Clock IsNot Nothing Then Return
-        Clock = New Timer With {.Interval = 100}
-        AddHandler Clock.Tick, Sub()
-                                   If Steps.Count = 0 Then Return
-                                   Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is Steps.Peek().Key AndAlso x.Visible)
-                                   If w IsNot Nothing Then Steps.Dequeue().Value.Invoke(w)
+        Dim clock As New Timer With {.Interval = 100}
+        AddHandler clock.Tick, Sub()
+                                   Dim w As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                   If w Is Nothing Then Return
+                                   clock.Dispose()
+                                   act(w)
                                End Sub
-        Clock.Start()
+        clock.Start()
     End Sub
 
     ' A department of the master (M_BUMN), read back as the sales screen reads it.
@@ -370,17 +368,39 @@ Public Class SalesTests
         Answer(Of frm23処方せん照会)(Sub(w)
                                          ClickPatient(w, 7601)
                                          Run(w, "btnMEMO_Click", w, EventArgs.Empty)
+                                         Run(w, "btnCLOSE_Click", w, EventArgs.Empty)
                                      End Sub)
         Answer(Of frm35未収理由)(Sub(w)
                                     w.cmbRIYU.Text = "保険証確認待ち" : w.txtYOTEI.Text = "20300701"
                                     Run(w, "btnOK_Click", w, EventArgs.Empty)
                                 End Sub)
-        Answer(Of frm23処方せん照会)(Sub(w) Run(w, "btnCLOSE_Click", w, EventArgs.Empty))
         Run(f, "KINOU_CHOZAI_FUTANKIN")                 '機能キー1
         Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D1120, D1130 FROM DM_RZPT WHERE D0010 = 7601")
         Assert.False(rs.EOF)
         Assert.Equal("保険証確認待ち", CStr(rs.Fields("D1120").Value))
         Assert.Equal("2030/07/01", CStr(rs.Fields("D1130").Value))
+        rs.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnpaidPrescription_IsBookedToAFacility()
+        Dim f As frm10売上登録 = NewSale(77)
+        UnpaidPrescription(7701, 77, 900)
+        MSTDB.Execute("DELETE FROM M_SSET WHERE D0010 = 77")
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0070, D0090, D0120) VALUES (77, '施設７７', '0', '31', '0')")
+        Answer(Of frm23処方せん照会)(Sub(w)
+                                         ClickPatient(w, 7701)
+                                         Run(w, "btnKAKESET_Click", w, EventArgs.Empty)
+                                         Run(w, "btnCLOSE_Click", w, EventArgs.Empty)
+                                     End Sub)
+        Answer(Of frm29売掛施設割付)(Sub(w)
+                                         w.lvwSISETSU.Items.Cast(Of ListViewItem).First(Function(x) x.Text = "077").Selected = True
+                                         Run(w, "btnOK_Click", w, EventArgs.Empty)
+                                     End Sub)
+        Run(f, "KINOU_CHOZAI_FUTANKIN")                 '機能キー1：処方せん照会の売掛設定
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0270 FROM D_UMEI WHERE D1020 = 7701 AND D1010 = 77")
+        Assert.False(rs.EOF)
+        Assert.Equal(900, CInt(rs.Fields("D0270").Value))
         rs.Close()
     End Sub
 End Class

@@ -94,7 +94,7 @@ Public Class StockTests
         M_SYSF_TB(83) = kisyu
     End Sub
 
-    ' Stock in and out (frm54OTC入出庫) and a stocktake (frm54OTC棚卸) change the stock list
+    ' Stock in and out (frm54OTC入出庫) and a stocktake (frm54OTC棚卸, counts typed and by phone) change the stock list
     ' (frm54OTC在庫一覧) and are booked in the stock history D_ZMEI.
     <Fact> Public Sub StockInOutAndStocktake_ChangeStockListAndHistory()
         Dim kisyu As M_SYSF_REC = Item("4900000009021")
@@ -116,9 +116,19 @@ Public Class StockTests
             t.Show()
             t.txtJANCD.Text = "4900000009021"
             Key(t, "txtJANCD_KeyPress", t.txtJANCD)
-            t.txtSURYO.Text = "7"
+            t.txtSURYO.Text = "4"
             Key(t, "txtSURYO_KeyPress", t.txtSURYO)
-            Assert.Equal(1, t.lvwTANA.Items.Count)
+            ' 3 more counted by phone arrive as a file (frm57スマホで棚卸).
+            Dim p As New frm57スマホで棚卸
+            p.Show()
+            File.WriteAllText(p.txtFILE.Text, "4900000009021,3" & vbCrLf)
+            p.btnYOMIKOMI.PerformClick()
+            Assert.Equal("1 件読み込みました", p.lblERRMSG.Text)
+            p.Close()
+            t.Close()
+            t = New frm54OTC棚卸
+            t.Show()
+            Assert.Equal(2, t.lvwTANA.Items.Count)
             t.btnKAKUTEI.PerformClick()
             t.Close()
             Assert.Equal("7", Listed("4900000009021"))
@@ -133,6 +143,73 @@ Public Class StockTests
             M_SYSF_TB(83) = kisyu
         End Try
     End Sub
+    ' Point-card barcode labels: the page frm83 prints holds the JAN bars of each label.
+    <Fact> Public Sub BarcodeLabels_PrintJanBars()
+        IxneVikFixture.Init()
+        frm83バーコードシール_KUBUN = "ポイント"
+        M_SYSF_TB(131).PARA1 = "0,15,158,1,100,1"
+        M_SYSF_TB(133).PARA1 = "0"
+        M_SYSF_TB(133).PARA2 = "29"
+        Dim f As New frm83バーコードシール
+        f.Show()
+        Using bmp As New Drawing.Bitmap(400, 200), g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
+            g.Clear(Drawing.Color.White)
+            Dim r As New Drawing.Rectangle(0, 0, 400, 200)
+            Run(f, "PrintDocument1_PrintPage", f.PrintDocument1, New Drawing.Printing.PrintPageEventArgs(g, r, r, Nothing))
+            ' Bars: dark columns along a line through the label's barcode (intTOP + 20 .. + 40).
+            Dim dark As Integer = Enumerable.Range(0, 400).Count(Function(x) bmp.GetPixel(x, 30).R < 128)
+            Assert.InRange(dark, 20, 200)
+        End Using
+        Assert.Equal("", f.lblERRMSG.Text)
+        f.Close()
+    End Sub
+
+    ' Ordering: an item at its order point (D0180) is listed with its order quantity (D0190) and
+    ' the order is written to a file.
+    <Fact> Public Sub Order_IsWrittenForItemsAtOrderPoint()
+        Dim kisyu As M_SYSF_REC = Item("4900000009031")
+        MSTDB.Execute("UPDATE M_ITEM SET D0150 = '901', D0180 = '3', D0190 = '12' WHERE D0010 = '4900000009031'")
+        MSTDB.Execute("INSERT INTO D_ZMEI (D0010, D0020, D0030, D0040, D0050, D0060) VALUES ('2021/04/01', '4900000009031', '2021/04/01', 0, 0, 2)")
+        Try
+            Dim f As New frm88発注
+            f.Show()
+            Dim r As ListViewItem = f.lvwHACYU.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "4900000009031")
+            Assert.Equal("12", r.SubItems(4).Text)
+            f.btnHACYU.PerformClick()
+            Assert.Contains("901,4900000009031,仕入テスト品,2,12", File.ReadAllText(f.lblERRMSG.Text, Text.Encoding.GetEncoding("shift_jis")))
+            f.Close()
+        Finally
+            M_SYSF_TB(83) = kisyu
+        End Try
+    End Sub
+
+    ' A transfer to another store (frm54OTC店間移動) is recorded in D_TIDO and takes the items out
+    ' of stock; the delivery note is printed and the completion message closed.
+    <Fact> Public Sub Transfer_IsRecordedAndLowersStock()
+        Dim kisyu As M_SYSF_REC = Item("4900000009041")
+        MSTDB.Execute("INSERT INTO D_ZMEI (D0010, D0020, D0030, D0040, D0050, D0060) VALUES ('2021/04/01', '4900000009041', '2021/04/01', 0, 0, 10)")
+        MSTDB.Execute("INSERT INTO M_TENP (D0010, D0020, D0040) VALUES (91, '自店テスト', '" & M_SYSF_TB(1).PARA2 & "'), (92, '移動先テスト', '')")
+        Try
+            Dim f As New frm54OTC店間移動
+            f.Show()
+            f.cmbTENPO.SelectedIndex = f.cmbTENPO.Items.IndexOf("移動先テスト")
+            f.txtJANCD.Text = "4900000009041"
+            Key(f, "txtJANCD_KeyPress", f.txtJANCD)
+            f.txtSURYO.Text = "4"
+            Key(f, "txtSURYO_KeyPress", f.txtSURYO)
+            Answer(Sub() Run(f, "btnTOUROKU_Click", f, EventArgs.Empty),
+                   Sub(w)
+                       If TypeOf w Is frm64売掛_納品書 Then DirectCast(w, frm64売掛_納品書).btnPRINT.PerformClick()
+                       If TypeOf w Is frm91確認 Then w.Close()
+                   End Sub)
+            f.Close()
+            Assert.Equal(1, CInt(PARAM_EXECUTE("SELECT COUNT(*) AS N FROM D_TIDO WHERE D0040 = ?", 92).Fields("N").Value))
+            Assert.Equal("6", Listed("4900000009041"))
+        Finally
+            M_SYSF_TB(83) = kisyu
+        End Try
+    End Sub
+
     Private Shared Function Listed(ByVal jan As String) As String
         Dim f As New frm54OTC在庫一覧
         f.Show()

@@ -9,7 +9,7 @@ Public Class VersionUpTests
     <Fact>
     Public Sub VersionUp_DownloadsFromUpdateServer_AndONRUPDInstallsIt()
         IxneVikFixture.Init()
-        Dim strBIN As String = Path.GetDirectoryName(GetType(VersionUpTests).Assembly.Location)
+        Dim strBIN As String = Path.GetDirectoryName(New Uri(GetType(VersionUpTests).Assembly.CodeBase).LocalPath)
         Dim strSVR As String = Path.Combine(RunFolder, "updates", "update", "IxneVik7")
         Directory.CreateDirectory(strSVR)
         Directory.CreateDirectory(Path.Combine(RunFolder, "v2", "Bin"))
@@ -43,7 +43,7 @@ Public Class VersionUpTests
             Assert.Equal("2", File.ReadAllText("C:\IxneVik\UPD\Down\version.old"))
             Assert.False(Directory.Exists("C:\IxneVik\UPD\Down\IxneVik"))
         Finally
-            svr.Kill() : svr.Dispose()
+            If Not svr.HasExited Then svr.Kill()
             M_SYSF_TB(286).PARA2 = strPARA2 : SYS_RSVR_KEIJO = intKEIJO
             File.Delete(SYS_BIN_PATH & "\" & SYS_SYS_NAME & "ns.end")
         End Try
