@@ -23,6 +23,9 @@ namespace AxWMPLib
 
         public AxWindowsMediaPlayer() : base("8c2a7f6e-4b1d-4e53-a0c9-2f6d1b7e3a58") { }
 
+        // There is no ActiveX control to create off Windows; creating the handle would throw.
+        protected override void CreateHandle() { }
+
         public string URL { get; set; } = "";
 
         public WMPLib.IWMPControls Ctlcontrols { get { return controls; } }

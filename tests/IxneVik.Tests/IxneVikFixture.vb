@@ -31,7 +31,7 @@ Public Module IxneVikFixture
         ' closed after 90 s, and a run still stuck 150 s later ends, so that a hang fails instead of stalling.
         If m_Watchdog Is Nothing Then m_Watchdog = New Threading.Timer(AddressOf Watchdog_Tick)
         m_WatchdogTicks = 0
-        m_Watchdog.Change(90000, 50000)
+        m_Watchdog.Change(If(m_Ready, 90000, Threading.Timeout.Infinite), 50000)
         If m_Ready Then Return
         ' One run at a time on this machine: every run drops and recreates the database ixnevik.
         Dim lockFile As String = Path.Combine(Path.GetTempPath(), "IxneVik.Tests.lock")
@@ -122,6 +122,7 @@ Public Module IxneVikFixture
         If M_SYSF_GETALL() = False Then Throw New InvalidOperationException("M_SYSF_GETALL: " & ERROR_MESSAGE_DATA)
         SYS_USERID_BACK = M_SYSF_TB(1).PARA2
         m_Ready = True
+        m_Watchdog.Change(90000, 50000)
     End Sub
 
     Private m_WatchdogTicks As Integer

@@ -210,6 +210,24 @@ Public Class StockTests
         End Try
     End Sub
 
+    ' Budget: the twelve months of a year are registered (M_YSAN_INS), then changed (M_YSAN_UPD);
+    ' the monthly report reads them by month.
+    <Fact> Public Sub Budget_IsRegisteredAndChanged()
+        IxneVikFixture.Init()
+        Dim f As New frm56管理予算
+        f.Show()
+        f.txtNENDO.Text = "2031"
+        f.btnHYOJI.PerformClick()
+        f.grdYOSAN.Rows(4).Cells(1).Value = "500000"
+        f.btnUPDATE.PerformClick()
+        f.grdYOSAN.Rows(4).Cells(3).Value = "300000"
+        f.btnUPDATE.PerformClick()
+        f.Close()
+        Assert.True(M_YSAN_GET("2031/05"))
+        Assert.Equal({500000, 300000}, {M_YSAN.D0040, M_YSAN.D0060})
+        Assert.Equal(12, CInt(PARAM_EXECUTE("SELECT COUNT(*) AS N FROM M_YSAN WHERE D0010 = ?", 2031).Fields("N").Value))
+    End Sub
+
     Private Shared Function Listed(ByVal jan As String) As String
         Dim f As New frm54OTC在庫一覧
         f.Show()
