@@ -163,6 +163,7 @@ Partial Public Class frm10売上登録
             M_PTAB_SEL = 1     '**
             Call PRETAB_KEY_SET()
             M_NEBI_GETALL(0)
+            Call M_MIX1_GETALL()
             Call TANPIN_NEBIKI_KEY_SET()
             Call SYOKEI_NEBIKI_KEY_SET()
             Call TORIHIKI_KEY_SET()

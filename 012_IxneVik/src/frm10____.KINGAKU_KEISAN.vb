@@ -67,7 +67,7 @@ Partial Public Class frm10売上登録
                         .SYONE = 0 : .KINNB = 0 : .D0240 = 0
                     End If
                     .INTAX = 0 : .INTNB = 0
-                    .D0250 = .D0240 : .D0260 = 0 : .D0270 = .D0240
+                    .D0250 = 0 : .D0260 = 0 : .D0270 = .D0240
                 End With
             Next
             URIAGE_MAIN.URIA2 = URIAGE_MAIN.URIA0
@@ -77,8 +77,8 @@ Partial Public Class frm10売上登録
             URIAGE_MAIN.TAXG0B = ZEI_KEISAN(0, URIAGE_MAIN.TTAI0B, 10)
             URIAGE_MAIN.TAXG1A = ZEI_KEISAN(1, URIAGE_MAIN.TTAI1A, 8)
             URIAGE_MAIN.TAXG1B = ZEI_KEISAN(1, URIAGE_MAIN.TTAI1B, 10)
-            Call SOTOZEI_ANBUN(URIAGE_MAIN.TTAI0A + URIAGE_MAIN.TAXG0A, 8)
-            Call SOTOZEI_ANBUN(URIAGE_MAIN.TTAI0B + URIAGE_MAIN.TAXG0B, 10)
+            Call SOTOZEI_ANBUN(URIAGE_MAIN.TAXG0A, 8)
+            Call SOTOZEI_ANBUN(URIAGE_MAIN.TAXG0B, 10)
             For Each wRATE As Integer In New Integer() {8, 10}
                 Call NEBIKIGO_UCHIZEI_KEISAN(wRATE)
                 Call NEBIKIMAE_UCHIZEI_KEISAN(wRATE)
@@ -88,10 +88,9 @@ Partial Public Class frm10売上登録
                     If .DELFG = "0" Then
                         Select Case .D0110
                             Case "0"
-                                .D0270 = .D0250 + .D0260
+                                .D0270 = .D0240 + .D0260
                             Case "1"
-                                .D0260 = .INTAX - .INTNB
-                                .D0250 = .D0240 - .D0260
+                                .D0250 = .INTAX - .INTNB
                         End Select
                         '処方せん（未収）明細
                         If .D1000 <> "" Then

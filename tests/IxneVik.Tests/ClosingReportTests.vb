@@ -199,10 +199,56 @@ Public Class ClosingReportTests
         f.Close()
     End Sub
 
+    ' The operator at the closing's dialogs: YES at the confirmation (frm92選択), OK at the message (frm91確認);
+    ' closes the auto-printed report (frm58), which under Mono stays up after its Close within Load.
+    Private Shared Function Cashier() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   Console.Error.WriteLine("DBG " & w.GetType().Name & " " & w.Visible & " " & w.Text & " " & CStr(If(w.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(w), "")))
+                                   If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
+                                   If (TypeOf w Is frm91確認 OrElse TypeOf w Is frm58月間実績帳票) AndAlso w.Visible Then w.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
     <Fact>
-    Public Sub DailyReport_ShowsTheDaysCashPosition()
-        Register("20310421", 89)
+    Public Sub ClosingButton_ClosesTheDayOfThePostedSales()
+        Dim s As frm10売上登録 = SalesTests.NewSale(78)
+        SYS_EDATE = "20310520" : SYS_EDATE2 = "2031/05/20" : SYS_KAISETSU = 1
+        Open("20310520", 78)
+        SalesTests.Dept(78, "精算部門")
+        SalesTests.CashSale(s, 78, 1000, 2000)
+        Dim kept As M_SYSF_REC() = {M_SYSF_TB(71), M_SYSF_TB(149), M_SYSF_TB(200)}
+        M_SYSF_TB(71).PARA1 = "REPORT"      'A4 帳票プリンタ（cups-pdf）
+        M_SYSF_TB(149).PARA1 = "1"          '店舗会計明細を印刷
+        M_SYSF_TB(200).PARA1 = ""           '古い実績は消さない（他のテストのデータ）
+        Dim t As Timer = Cashier()
+        Try
+            Dim f As New frm43点検精算_精算
+            f.Show()
+            f.btnSEISAN.PerformClick()
+        Finally
+            t.Dispose()
+            M_SYSF_TB(71) = kept(0) : M_SYSF_TB(149) = kept(1) : M_SYSF_TB(200) = kept(2)
+        End Try
+        Assert.Equal("KANRYO", SYS_SEISAN_KEKKA)
+        Assert.True(D_UREG_GET("20310520", 78, "1"))
+        Assert.Equal(Now.ToString("yyyyMMdd"), D_UREG.D0070)
+        Assert.Equal("1,100", PRT_PRTDATA(PRT_PRTDATA_CNT - 1, 8))
+    End Sub
+
+    <Fact>
+    Public Sub DailyReport_ShowsTheDaysCashPositionAndSales()
+        Dim s As frm10売上登録 = SalesTests.NewSale(89)
+        SYS_EDATE = "20310421" : SYS_EDATE2 = "2031/04/21" : SYS_KAISETSU = 1
         Open("20310421", 89)
+        SalesTests.Dept(79, "日報部門")
+        Exec("DELETE FROM M_TORI WHERE D0010 = 1")
+        Exec("INSERT INTO M_TORI (D0010, D0020) VALUES (1, '現金')")
+        SalesTests.CashSale(s, 79, 800, 1000)
         Dim f As New frm45日報
         f.Show()
         f.timSTART.Enabled = False
@@ -210,6 +256,7 @@ Public Class ClosingReportTests
         Dim lv As ListView = f.lvwNIPOU
         Dim rows As String = String.Join("|", lv.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(";", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))))
         Assert.Contains(";現金在高;つり銭準備金;10,000;", rows)
+        Assert.Contains("880", rows)
         f.Close()
     End Sub
 End Class

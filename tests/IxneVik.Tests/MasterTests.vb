@@ -186,4 +186,84 @@ Public Class MasterTests
         Assert.DoesNotContain("m11.png", f.lstGAZOU.Items.Cast(Of String)())
         f.Close()
     End Sub
+    ' A bundle (mix & match: any 2 for 500) entered at frm73MNT_バンドル and its two items at
+    ' frm73MNT_バンドル商品; the sales screen, opened afterwards, sells the two at 500 plus 10%.
+    <Fact> Public Sub Bundle()
+        IxneVikFixture.Init()
+        SYS_EDATE = Now.ToString("yyyyMMdd")
+        MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 = 9720")
+        MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (9720, '試験', '0', '0', 10)")
+        MSTDB.Execute("DELETE FROM M_MIX1 WHERE D0010 = '9720'")
+        MSTDB.Execute("DELETE FROM M_MIX2 WHERE D0010 = '9720'")
+        For Each jan As String In {"4900000097201", "4900000097202"}
+            MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '" & jan & "'")
+            MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('" & jan & "', '試験品', " & If(jan.EndsWith("1"), 300, 400) & ", 100, 9720, '000', '20000101', '29991231')")
+        Next
+        Dim b As New frm73MNT_バンドル
+        b.Show()
+        b.txtBDL_CODE.Text = "9720"
+        Run(b, "btnHYOJI_Click", b, EventArgs.Empty)
+        b.txtBDL_NAME.Text = "試験バンドル" : b.txtBDL_KUBUN.Text = "1" : b.txtBDL_SUR.Text = "2" : b.txtBDL_KIN.Text = "500"
+        Run(b, "btnKIKAKU_UPDATE_Click", b, EventArgs.Empty)
+        b.Close()
+        Dim m As New frm73MNT_バンドル商品
+        m.Show()
+        m.cmbBDL_CODE.SelectedIndex = m.cmbBDL_CODE.Items.Cast(Of String)().ToList().FindIndex(Function(x) x.Contains("【 9720 "))
+        For Each jan As String In {"4900000097201", "4900000097202"}
+            m.txtCODE.Text = jan
+            Run(m, "btnHYOJI_Click", m, EventArgs.Empty)
+            Run(m, "btnUPDATE_Click", m, EventArgs.Empty)
+        Next
+        m.Close()
+        M_MIX1_CNT = 0
+        URIAGE_MEISAI_CNT = 0
+        SNEBKEY_CNT = 0
+        TORIKEY_CNT = 0
+        Dim s As New frm10売上登録
+        s.Show()
+        Assert.True(s.PLU_CHECK("4900000097201"))
+        Assert.True(s.PLU_CHECK("4900000097202"))
+        Run(s, "KINGAKU_KEISAN")
+        Assert.Equal(550, URIAGE_MAIN.URIA3)
+        s.Close()
+    End Sub
+    ' 仕訳基本: a sales row (partner 97, department 9722) entered, changed and deleted at frm80;
+    ' between the steps the daily report's journal (D_NIPO_SIWAKE_EDIT) takes its names.
+    <Fact> Public Sub JournalBasics()
+        IxneVikFixture.Init()
+        Dim f As New frm80MNT_仕訳基本
+        f.Show()
+        Dim listed As Func(Of Boolean) = Function() f.lvwICHIRAN.Items.Cast(Of ListViewItem)().Any(Function(x) x.SubItems(2).Text = "97" AndAlso x.SubItems(3).Text = "9722")
+        Dim journal As Func(Of String) = Function()
+                                             D_NIPO.D0015 = 1 : D_NIPO.D0020 = 97 : D_NIPO.D0025 = 0 : D_NIPO.D0030 = 9722
+                                             D_NIPO_SIWAKE_EDIT(1)
+                                             Return D_NIPO.D0070 & "|" & D_NIPO.D0105 & "|" & D_NIPO.D0125
+                                         End Function
+        f.txtSUB.Text = "1" : f.txtCODE.Text = "97" : f.txtBUMON.Text = "9722"
+        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Assert.Equal("新規登録", f.lblUPDKBN.Text)
+        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)                ' 摘要 is required
+        Assert.Contains("未入力", f.lblERRMSG.Text)
+        Assert.False(listed())
+        f.txtNAME.Text = "試験売上" : f.txtKARI.Text = "現金" : f.txtKASHI.Text = "売上高"
+        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Assert.True(listed())
+        Assert.Equal("試験売上|現金|売上高", journal())
+        For Each it As ListViewItem In f.lvwICHIRAN.Items
+            it.Selected = (it.SubItems(2).Text = "97" AndAlso it.SubItems(3).Text = "9722")
+        Next
+        Run(f, "lvwICHIRAN_Click", f, EventArgs.Empty)
+        Assert.Equal("変更", f.lblUPDKBN.Text)
+        f.txtNAME.Text = "変更売上"
+        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Assert.Equal("変更売上|現金|売上高", journal())
+        f.txtSUB.Text = "1" : f.txtCODE.Text = "97" : f.txtBUMON.Text = "9722"
+        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Dim t As Timer = ConfirmYes()
+        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
+        t.Stop()
+        Assert.False(listed())
+        Assert.NotEqual("変更売上|現金|売上高", journal())
+        f.Close()
+    End Sub
 End Class

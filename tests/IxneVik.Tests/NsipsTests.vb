@@ -1,4 +1,4 @@
-' Issue 7: dispensing co-payments from the receipt computer through the NSIPS file exchange.
+﻿' Issue 7: dispensing co-payments from the receipt computer through the NSIPS file exchange.
 ' The receipt computer's side is the INDEX/DATA file pair it writes into the NSIPS folder (M_SYSF slot 282
 ' PARA1), in the format mod78NSIPS.READ_NSIPS_FILE reads (Shift-JIS, comma separated).
 Public Class NsipsTests
@@ -9,6 +9,7 @@ Public Class NsipsTests
     Private Shared Function NsipsFolder() As String
         Dim root As String = Path.Combine(IxneVikFixture.RunFolder, "nsips", "SIPS1")
         M_SYSF_TB(282).PARA1 = root
+        SVR_POS_KBN1 = 1    ' the receipt-computer link, as a stand-alone start sets it (another test's start may have reset it)
         M_SYSF_TB(282).PARA3 = "20000101"
         NSIPS_INDEX_PATH = Path.Combine(root, "INDEX")
         NSIPS_DATA_PATH = Path.Combine(root, "DATA")

@@ -25,7 +25,7 @@ Public Class SalesTests
     End Sub
 
     ' A department of the master (M_BUMN), read back as the sales screen reads it.
-    Private Shared Sub Dept(ByVal code As Integer, ByVal name As String)
+    Friend Shared Sub Dept(ByVal code As Integer, ByVal name As String)
         MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 = " & code)
         MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (" & code & ", '" & name & "', '0', '0', 10)")
         M_BUMN_GETALL("")
@@ -71,7 +71,7 @@ Public Class SalesTests
 
     ' A cash sale of one department line, completed as the payment screen completes it
     ' (receipt printed, journal written, D_URIF stored); returns its receipt number.
-    Private Shared Function CashSale(ByVal f As frm10売上登録, ByVal dept As Integer, ByVal price As Integer, ByVal paid As Integer) As Integer
+    Friend Shared Function CashSale(ByVal f As frm10売上登録, ByVal dept As Integer, ByVal price As Integer, ByVal paid As Integer) As Integer
         Assert.True(BUMON_CHECK(dept))
         URIAGE_MEISAI(URIAGE_MEISAI_CNT - 1).D0090 = price
         Run(f, "KINGAKU_KEISAN")
@@ -82,7 +82,7 @@ Public Class SalesTests
         Return RYOSYU_RESNO
     End Function
 
-    Private Shared Function NewSale(ByVal pos As Short) As frm10売上登録
+    Friend Shared Function NewSale(ByVal pos As Short) As frm10売上登録
         IxneVikFixture.Init()
         SYS_EDATE = "20300610"
         SYS_POS_NO = pos
