@@ -200,14 +200,14 @@ Public Class ClosingReportTests
     End Sub
 
     ' The operator at the closing's dialogs: YES at the confirmation (frm92選択), OK at the message (frm91確認);
-    ' closes the auto-printed report (frm58), which under Mono stays up after its Close within Load, and
-    ' OKs its message when the printer offers no A4 paper.
+    ' closes the auto-printed report (frm58), which under Mono stays up after its Close within Load.
     Private Shared Function Cashier() As Timer
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   Console.Error.WriteLine("DBG " & w.GetType().Name & " " & w.Visible & " " & w.Text & " " & CStr(If(w.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(w), "")))
                                    If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
-                                   If (TypeOf w Is frm91確認 OrElse TypeOf w Is frm58月間実績帳票 OrElse w.GetType().Name = "MessageBoxForm") AndAlso w.Visible Then w.Close()
+                                   If (TypeOf w Is frm91確認 OrElse TypeOf w Is frm58月間実績帳票) AndAlso w.Visible Then w.Close()
                                Next
                            End Sub
         t.Start()
@@ -233,7 +233,6 @@ Public Class ClosingReportTests
         Finally
             t.Dispose()
             M_SYSF_TB(71) = kept(0) : M_SYSF_TB(149) = kept(1) : M_SYSF_TB(200) = kept(2)
-            SYS_NSIPS_CHECK = 0                 '精算で止めた処方せん受信を戻す
         End Try
         Assert.Equal("KANRYO", SYS_SEISAN_KEKKA)
         Assert.True(D_UREG_GET("20310520", 78, "1"))
