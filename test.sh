@@ -7,9 +7,19 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 2>/dev/n
 passed=0; failed=0
 # Mono's SerialPort sets modem lines that a pseudo-terminal refuses: the card-reader stand-in's shim answers them.
 shim=$PWD/stubs/EmvReader/bin/Debug/libptymodem.so
+# The 012 tests share the program's globals and forms: each of their classes runs in a process of its own.
+runs=()
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   [ -f "$dll" ] || continue
-  out=$( (cd "$(dirname "$dll")" && LD_PRELOAD=$shim timeout 1200 mono "$runner" "$(basename "$dll")" -noshadow -parallel none) 2>&1 ); rc=$?
+  if [ "$(basename "$dll")" = IxneVik.Tests.dll ]; then
+    for c in $(sed -n 's/^Public Class \([A-Za-z0-9_]*Tests\).*/\1/p' tests/IxneVik.Tests/*.vb); do runs+=("$dll|-class IxneVik.Tests.$c"); done
+  else
+    runs+=("$dll|")
+  fi
+done
+for run in "${runs[@]}"; do
+  dll=${run%%|*}; args=${run#*|}
+  out=$( (cd "$(dirname "$dll")" && LD_PRELOAD=$shim timeout 1200 mono "$runner" "$(basename "$dll")" -noshadow -parallel none $args) 2>&1 ); rc=$?
   echo "$out" | grep -E '\[FAIL\]|watchdog' | head -40
   echo "$out" | grep -vE '^\s*$' | tail -40
   line=$(echo "$out" | grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' | tail -1)
