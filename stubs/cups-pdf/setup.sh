@@ -7,8 +7,9 @@ set -e
 if ! [ -x /usr/sbin/cupsd ] || ! [ -e /usr/lib/cups/backend/cups-pdf ]; then
   apt-get install -y cups cups-pdf printer-driver-cups-pdf
 fi
-lpstat -r >/dev/null 2>&1 || service cups start || /usr/sbin/cupsd
-i=0; until lpstat -r >/dev/null 2>&1 || [ $i -ge 20 ]; do sleep 0.5; i=$((i+1)); done
+up() { lpstat -r 2>/dev/null | grep -q "is running"; }
+up || service cups start >/dev/null 2>&1 || /usr/sbin/cupsd
+i=0; until up || [ $i -ge 20 ]; do sleep 0.5; i=$((i+1)); done
 PPD=lsb/usr/cups-pdf/CUPS-PDF_noopt.ppd
 for Q in RECEIPT REPORT; do
   lpstat -p "$Q" >/dev/null 2>&1 || lpadmin -p "$Q" -E -v cups-pdf:/ -m "$PPD"
