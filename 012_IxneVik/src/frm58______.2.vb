@@ -374,7 +374,8 @@ Partial Public Class frm58月間実績帳票
         End Try
     End Sub
     ''' <summary>
-    ''' Returns True only when the printer lists a paper of the requested kind. Any exception, such
+    ''' Returns True only when the printer lists a paper of the requested kind (or, where the driver
+    ''' reports every size as Custom, as CUPS under Mono does, of the requested name). Any exception, such
     ''' as an unknown printer name, yields False. A size other than "A4" or "A5" leaves pkKind at 0,
     ''' which is PaperKind.Custom.
     ''' </summary>
@@ -404,7 +405,7 @@ Partial Public Class frm58月間実績帳票
             For Each pkSize In PrintDocument1.PrinterSettings.PaperSizes
                 ' Logs every paper kind the printer reports, which helps when a size is not found.
                 TraceOut(pkSize.Kind.ToString, 0)
-                If pkSize.Kind = pkKind Then
+                If pkSize.Kind = pkKind Or pkSize.PaperName = strPaperSizes Then
                     '用紙サイズを指定  
                     PrintDocument1.DefaultPageSettings.PaperSize = pkSize
                     bolFLG = True

@@ -868,7 +868,7 @@ Public Class frm59帳票印刷
 
             For Each SizeObject In PrintDocument1.PrinterSettings.PaperSizes
                 currentPageSettings = SizeObject
-                If (currentPageSettings.Kind = ppKind) Then
+                If (currentPageSettings.Kind = ppKind) Or currentPageSettings.PaperName = strPaperSizes Then
                     PrintDocument1.DefaultPageSettings.PaperSize = SizeObject
                     FindFlg = True
                 End If

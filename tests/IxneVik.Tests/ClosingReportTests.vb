@@ -205,7 +205,6 @@ Public Class ClosingReportTests
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   Console.Error.WriteLine("DBG " & w.GetType().Name & " " & w.Visible & " " & w.Text & " " & CStr(If(w.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(w), "")))
                                    If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
                                    If (TypeOf w Is frm91確認 OrElse TypeOf w Is frm58月間実績帳票) AndAlso w.Visible Then w.Close()
                                Next
