@@ -3,7 +3,7 @@ Partial Public Class frm00MAIN
     ''' <summary>
     ''' Runs once after Load has finished: the shop from the system settings, the business-day state
     ''' panel and the header, the usage log on the central server (not offline) and the customer
-    ''' display (slot 63 PARA1 "1").
+    ''' display (slot 63 PARA1 "1"), then the version check.
     ''' </summary>
     Private Sub timSTART_Tick(sender As Object, e As EventArgs) Handles timSTART.Tick
         timSTART.Enabled = False
@@ -22,6 +22,7 @@ Partial Public Class frm00MAIN
                 frm98SUBDSP.Show()
             End If
             Call TraceOut("起動処理　<終了>", 0)
+            Call VERSIONUP_CHECK()
         Catch ex As Exception
             Call ERROR_MESSAGE(Me.Name, "timSTART_Tick", ex.Message)
         End Try

@@ -1,5 +1,6 @@
 // Stand-in for the update servers of 012_IxneVik (SYS_FTPSVR1 / SYS_FTPSVR2 in mod00MAIN.vb), which cannot
-// be had. frm06VERSIONUP downloads <server>update/IxneVik<UPDKBN>/<file> with WebClient.DownloadFile; this
+// be had. 012's version check (frm00MAIN.VERSIONUP_CHECK) reads <server>update/IxneVik<UPDKBN>/version.txt, the
+// name of the newest update zip, and frm06VERSIONUP downloads <server>update/IxneVik<UPDKBN>/<zip>; this
 // serves the files of a folder by HTTP GET at the same relative paths (404 when a file is missing).
 // Start: mono UpdateServer.exe [folder, default ./updates] [http prefix, default http://127.0.0.1:18081/]
 // 012 finds it through IXNEVIK_FTPSVR1=http://127.0.0.1:18081/ (and IXNEVIK_FTPSVR2 for the second server).

@@ -1,20 +1,30 @@
 Imports System.IO.Compression
 Imports System.Reflection
 
-' Issue 15: a version-up. frm06VERSIONUP's download routine (Timer1_Tick) fetches the update zip from the
-' update server named by SYS_FTPSVR1 (here the stand-in stubs/UpdateServer on this machine) and unpacks it
-' into UPD\Down\IxneVik; 007_ONRUPD started with UPDATE installs it into Bin.
+' Issue 15: a version-up. The version check at the end of the start (frm00MAIN.VERSIONUP_CHECK) finds a new
+' update file named in version.txt of the update server (here the stand-in stubs/UpdateServer on this machine),
+' opens frm06VERSIONUP, which downloads and unpacks it into UPD\Down\IxneVik, and hands over to 007_ONRUPD
+' started with UPDATE, which installs it into Bin.
 Public Class VersionUpTests
 
     <Fact>
-    Public Sub VersionUp_DownloadsFromUpdateServer_AndONRUPDInstallsIt()
+    Public Sub VersionCheck_OpensFrm06_WhichDownloads_AndONRUPDInstalls()
         IxneVikFixture.Init()
         Dim strBIN As String = Path.GetDirectoryName(New Uri(GetType(VersionUpTests).Assembly.CodeBase).LocalPath)
         Dim strSVR As String = Path.Combine(RunFolder, "updates", "update", "IxneVik7")
         Directory.CreateDirectory(strSVR)
-        Directory.CreateDirectory(Path.Combine(RunFolder, "v2", "Bin"))
-        File.WriteAllText(Path.Combine(RunFolder, "v2", "Bin", "IxneVik.exe"), "version 2")
-        ZipFile.CreateFromDirectory(Path.Combine(RunFolder, "v2"), Path.Combine(strSVR, "IxneVik_v2.zip"))
+        Directory.CreateDirectory(Path.Combine(RunFolder, "v3", "Bin"))
+        File.WriteAllText(Path.Combine(RunFolder, "v3", "Bin", "IxneVik.exe"), "version 3")
+        ZipFile.CreateFromDirectory(Path.Combine(RunFolder, "v3"), Path.Combine(strSVR, "IxneVik_v3.zip"))
+        File.WriteAllText(Path.Combine(strSVR, "version.txt"), "IxneVik_v3.zip" & vbCrLf)
+        File.WriteAllText(SYS_UPD_PATH & "\Down\version.old", "IxneVik_v2.zip")
+        ' The program starts C:\IxneVik\Bin\ONRUPD.exe: under Mono the file of that name in the working folder,
+        ' once /IxneVik/Bin/ONRUPD.exe exists (start.sh links it there).
+        File.Copy(Path.Combine(strBIN, "ONRUPD.exe"), "C:\IxneVik\Bin\ONRUPD.exe", True)
+        If Not File.Exists("/IxneVik/Bin/ONRUPD.exe") Then
+            Directory.CreateDirectory("/IxneVik/Bin")
+            File.Copy(Path.Combine(strBIN, "ONRUPD.exe"), "/IxneVik/Bin/ONRUPD.exe")
+        End If
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0) : l.Start()
         Dim intPORT As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(strBIN, "UpdateServer.exe") & """ """ & Path.Combine(RunFolder, "updates") & """ http://127.0.0.1:" & intPORT & "/")
@@ -23,27 +33,24 @@ Public Class VersionUpTests
         Dim strPARA2 As String = M_SYSF_TB(286).PARA2, intKEIJO As Integer = SYS_RSVR_KEIJO
         Try
             svr.StandardOutput.ReadLine()
-            ' What the version check leaves for frm06VERSIONUP: the server, the user's update group and the file.
+            ' An online server PC of update group 7: frm06 runs its version-up without a click.
             SYS_FTPSVR1 = "http://127.0.0.1:" & intPORT & "/"
-            M_ONPOSUSR.UPDKBN = "7" : SYS_VARUP_FILENAME = "IxneVik_v2.zip" : SYS_UPD_PATH = SYS_SYS_PATH & "\UPD"
-            Directory.CreateDirectory(SYS_UPD_PATH & "\Down")
-            File.WriteAllText(SYS_UPD_PATH & "\Down\version.txt", "2")
+            M_ONPOSUSR.UPDKBN = "7" : SYS_OFFLINE_MODE = False : SYS_SERVER_MODE = True : SYS_KAIHATSU_MODE = False
 
-            Using frm As New frm06VERSIONUP
-                GetType(frm06VERSIONUP).GetMethod("Timer1_Tick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {Nothing, EventArgs.Empty})
-                Assert.False(File.Exists(SYS_UPD_PATH & "\Down\IxneVik_v2.zip"))
-            End Using
+            GetType(frm00MAIN).GetMethod("VERSIONUP_CHECK", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Global.IxneVik.My.MyProject.Forms.frm00MAIN, Nothing)
+            Assert.Equal("IxneVik_v3.zip", SYS_VARUP_FILENAME)
+            Assert.True(SYS_VARSION_UP)
+            Assert.False(File.Exists(SYS_UPD_PATH & "\Down\IxneVik_v3.zip"))
 
-            Dim upd As New ProcessStartInfo("mono", """" & Path.Combine(strBIN, "ONRUPD.exe") & """ UPDATE")
-            upd.UseShellExecute = False : upd.WorkingDirectory = RunFolder
-            Using p As Process = Process.Start(upd)
-                Assert.True(p.WaitForExit(60000), "ONRUPD did not end")
-            End Using
-            Assert.Equal("version 2", File.ReadAllText("C:\IxneVik\Bin\IxneVik.exe"))
-            Assert.Equal("2", File.ReadAllText("C:\IxneVik\UPD\Down\version.old"))
-            Assert.False(Directory.Exists("C:\IxneVik\UPD\Down\IxneVik"))
+            Dim sw As Stopwatch = Stopwatch.StartNew()
+            Do While Directory.Exists(SYS_UPD_PATH & "\Down\IxneVik") And sw.Elapsed.TotalSeconds < 60
+                Threading.Thread.Sleep(500)
+            Loop
+            Assert.Equal("version 3", File.ReadAllText("C:\IxneVik\Bin\IxneVik.exe"))
+            Assert.Equal("IxneVik_v3.zip", File.ReadAllText(SYS_UPD_PATH & "\Down\version.old").Trim)
         Finally
             If Not svr.HasExited Then svr.Kill()
+            SYS_OFFLINE_MODE = True : SYS_SERVER_MODE = False
             M_SYSF_TB(286).PARA2 = strPARA2 : SYS_RSVR_KEIJO = intKEIJO
             File.Delete(SYS_BIN_PATH & "\" & SYS_SYS_NAME & "ns.end")
         End Try
