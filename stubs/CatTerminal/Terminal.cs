@@ -28,6 +28,14 @@ namespace CatTerminal
         /// <summary>Largest amount (amount + tax/others) the terminal accepts; more is refused with extended code 1050.</summary>
         public static decimal MaxAmount = 9999999m;
 
+        /// <summary>
+        /// Set by the caller to leave the next sale unfinished (処理未了: the card left the reader before
+        /// the terminal confirmed it), with this detail code (801-803). The terminal then records no
+        /// sale and answers with ErrorEvent 114, this code as extended code and Errorcodedetail
+        /// "TF" + transaction type + "-" + code. Cleared once used; 0 (the default) never does so.
+        /// </summary>
+        public static int Unfinished;
+
         class Entry { public int Slip; public decimal Amount; public bool Voided; }
         // The terminal's journal, shared by every wrapper of this process.
         static readonly List<Entry> journal = new List<Entry>();
@@ -91,6 +99,7 @@ namespace CatTerminal
         int Sale(int seq, decimal amount, int type) => Start(seq, amount, () =>
         {
             if (amount > MaxAmount) { Fail(1050); return; }
+            if (Unfinished != 0) { Fail(Unfinished, "TF" + type + "-" + Unfinished, "処理未了"); Unfinished = 0; return; }
             var e = new Entry { Slip = ++lastSlip, Amount = amount };
             journal.Add(e);
             Complete(e, amount, type);
@@ -139,6 +148,7 @@ namespace CatTerminal
             ProcessDate = DateTime.Now.ToString("yyyyMMdd");
             CurrentService = Param("ServiceName") ?? "";
             ResultCode = ResultCodeExtended = ErrorCode = ErrorCodeExtended = 0;
+            Errorcodedetail = Message = "";
             OutputID = ++lastOutputID;
             foreach (var s in sinks.Values.ToList())
             {
@@ -147,10 +157,12 @@ namespace CatTerminal
             }
         }
 
-        void Fail(int extended)
+        void Fail(int extended, string detail = "", string message = "")
         {
             ResultCode = ErrorCode = E_EXTENDED;
             ResultCodeExtended = ErrorCodeExtended = extended;
+            Errorcodedetail = detail;
+            Message = message;
             SettledAmount = 0;
             SlipNumber = TransactionNumber = ApprovalCode = "";
             foreach (var s in sinks.Values.ToList())

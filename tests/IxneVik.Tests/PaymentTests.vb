@@ -61,6 +61,7 @@ Public Class PaymentTests
         M_SYSF_TB(78) = m_Saved(2)
         SYS_POS_MODE = ""
         FENRADOR_CONECT_MODE = 0
+        CatTerminal.Terminal.Unfinished = 0
     End Sub
 
     ' The credit sale as frm10 starts it with slot 75 = "2" (Fenrador) or "3" (Stera).
@@ -166,6 +167,32 @@ Public Class PaymentTests
         Assert.Equal(2200, D_VCAT.D0090)
         StoreVcat(8102)
         Assert.Equal(2200, D_VCAT.D0090)
+    End Sub
+
+    <Fact>
+    Public Sub VescaSelf_UnfinishedPayment_AsksTheCashier()
+        Register()
+        M_SYSF_TB(75).PARA1 = "2"
+        SYS_POS_MODE = "S"
+        CreditSale(1300)
+        FENRADOR_KESSAI_MODE = "電子マネー"
+        ' The card leaves the reader before the terminal confirms; the cashier finds it paid (決済済み).
+        CatTerminal.Terminal.Unfinished = 801
+        Dim notice As frm37Vesca処理未了 = Nothing
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim w As frm37Vesca処理未了 = Application.OpenForms.OfType(Of frm37Vesca処理未了)().FirstOrDefault()
+                               If w IsNot Nothing Then notice = w : Raise(w, "btnKANRYO_Click")
+                           End Sub
+        t.Start()
+        Dim f As New frm37Vescaセルフ決済
+        f.Show()
+        Raise(f, "btnKOUTSU_Click")
+        Assert.True(Pump(Function() f.IsDisposed))
+        t.Stop()
+        Assert.NotNull(notice)
+        Assert.Equal("TF10-801", D_VCAT.ERRDE)
+        Assert.Equal("KANRYO", frm37Fenrador_RET)
     End Sub
 
     <Fact>
