@@ -26,16 +26,7 @@ Public Class frm54OTC入出庫
     End Sub
 
     Private Sub txtJANCD_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtJANCD.KeyPress
-        If e.KeyChar <> Chr(13) Then Exit Sub
-        e.Handled = True
-        lblERRMSG.Text = ""
-        If txtJANCD.Text.Length < 13 Then txtJANCD.Text = Strings.Right("0000000000000" & txtJANCD.Text, 13)
-        If M_ITEM_GET(txtJANCD.Text) = False Then
-            lblERRMSG.Text = "商品コードが商品マスタに登録されていません"
-            Exit Sub
-        End If
-        lblHINMEI.Text = M_ITEM.D0020
-        txtSURYO.Focus()
+        Call OTC_JANCD_ENTER(e, txtJANCD, lblHINMEI, txtSURYO, lblERRMSG)
     End Sub
 
     Private Sub txtSURYO_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSURYO.KeyPress

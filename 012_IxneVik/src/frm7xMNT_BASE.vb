@@ -1,8 +1,9 @@
 ' The part the master screens share (frm71MNT_担当, frm72MNT_部門/分類/部門集計区分, frm75MNT_理由 to
-' frm79MNT_仕入, frm89MNT_患者): list, show, add, change and delete, in the way of frm84MNT_店舗.
+' frm79MNT_仕入, frm80MNT_仕訳基本, frm89MNT_患者): list, show, add, change and delete, in the way of frm84MNT_店舗.
 ' Each screen names its texts in its designer and gives its table's routines below.
 Public MustInherit Class frm7xMNT_BASE
-    Private SELIDX As Integer
+    ' The listed row shown (the table's row I where the list is built from MST_ICHIRAN(I)).
+    Protected SELIDX As Integer
 #Region "表ごとの処理"
     Protected MustOverride Function MST_GETALL() As Boolean
     Protected MustOverride Function MST_CNT() As Integer
@@ -20,12 +21,47 @@ Public MustInherit Class frm7xMNT_BASE
     Protected Overridable Function KUBUN_CHECK() As Boolean
         Return True
     End Function
+    ' The key's boxes filled in; else the message shown, the box focused and False.
+    Protected Overridable Function KEY_CHECK() As Boolean
+        If Not KUBUN_CHECK() Then
+            Call SPKBEEP(4)
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "区分が未入力です。", True)
+            Me.txtSUB.Focus()
+            Return False
+        End If
+        If Me.txtCODE.Text = "" OrElse Not IsNumeric(Me.txtCODE.Text) Then
+            Call SPKBEEP(4)
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, Me.Label1.Text & "が未入力です。", True)
+            Me.txtCODE.Focus()
+            Return False
+        End If
+        If CLng(Me.txtCODE.Text) = 0 Then
+            Call SPKBEEP(4)
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, Me.Label1.Text & "が不正です。", True)
+            Me.txtCODE.Focus()
+            Return False
+        End If
+        Return True
+    End Function
+    ' A listed row's key as MST_HYOJI returns it.
+    Protected Overridable Function ICHIRAN_KEY(ByVal it As ListViewItem) As String
+        Return it.SubItems(1).Text
+    End Function
+    ' On opening, before the table is read, where the screen builds the table's rows itself.
+    Protected Overridable Sub MST_SAKUSEI()
+    End Sub
     ' At the end, after a change, the table to the server where the screen uploads it.
     Protected Overridable Sub MST_UPLORD()
     End Sub
     Protected Overridable ReadOnly Property SAKUJO_MEI As String
         Get
             Return Replace(Me.lblTITLE.Text, "マスタ", "")
+        End Get
+    End Property
+    ' The table's name in the messages of a failed add, change or delete.
+    Protected Overridable ReadOnly Property MST_MEI As String
+        Get
+            Return Me.lblTITLE.Text
         End Get
     End Property
 #End Region
@@ -42,6 +78,7 @@ Public MustInherit Class frm7xMNT_BASE
             SYS_MSTUPD_FLG = False
             SELIDX = -1
             Call GAMEN_CLEAR()
+            Call MST_SAKUSEI()
             If MST_GETALL() = True Then
                 Call ICHIRAN_HYOUJI()
             End If
@@ -77,7 +114,7 @@ Public MustInherit Class frm7xMNT_BASE
 #End Region
 
 #Region "画面関数"
-    Private Sub GAMEN_CLEAR()
+    Protected Overridable Sub GAMEN_CLEAR()
         If SELIDX > -1 AndAlso SELIDX < lvwICHIRAN.Items.Count Then lvwICHIRAN.Items(SELIDX).BackColor = Color.White
         Me.txtCODE.ReadOnly = False
         Me.txtSUB.ReadOnly = False
@@ -104,24 +141,7 @@ Public MustInherit Class frm7xMNT_BASE
     Protected Sub btnHYOJI_Click(sender As Object, e As EventArgs) Handles btnHYOJI.Click
         Try
             Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "", True)
-            If Not KUBUN_CHECK() Then
-                Call SPKBEEP(4)
-                Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "区分が未入力です。", True)
-                Me.txtSUB.Focus()
-                Exit Sub
-            End If
-            If Me.txtCODE.Text = "" OrElse Not IsNumeric(Me.txtCODE.Text) Then
-                Call SPKBEEP(4)
-                Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, Me.Label1.Text & "が未入力です。", True)
-                Me.txtCODE.Focus()
-                Exit Sub
-            End If
-            If CLng(Me.txtCODE.Text) = 0 Then
-                Call SPKBEEP(4)
-                Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, Me.Label1.Text & "が不正です。", True)
-                Me.txtCODE.Focus()
-                Exit Sub
-            End If
+            If Not KEY_CHECK() Then Exit Sub
             Me.txtCODE.ReadOnly = True
             Me.txtSUB.ReadOnly = True
             Me.btnHYOJI.Visible = False
@@ -136,7 +156,7 @@ Public MustInherit Class frm7xMNT_BASE
                 Dim W_CODE As String = MST_HYOJI()
                 SELIDX = -1
                 For I As Integer = 0 To lvwICHIRAN.Items.Count - 1
-                    If lvwICHIRAN.Items(I).SubItems(1).Text = W_CODE Then
+                    If ICHIRAN_KEY(lvwICHIRAN.Items(I)) = W_CODE Then
                         lvwICHIRAN.Items(I).BackColor = Color.LightPink
                         SELIDX = I
                     Else
@@ -165,7 +185,7 @@ Public MustInherit Class frm7xMNT_BASE
         End Try
     End Sub
 
-    Private Sub txtCODE_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCODE.KeyPress
+    Protected Sub txtCODE_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCODE.KeyPress
         If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             Call btnHYOJI_Click(sender, e)
@@ -197,7 +217,7 @@ Public MustInherit Class frm7xMNT_BASE
         End If
         If Not MST_KOUSIN(Me.lblUPDKBN.Text = "新規登録") Then
             Call SPKBEEP(4)
-            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, Me.lblTITLE.Text & If(Me.lblUPDKBN.Text = "新規登録", "の登録に失敗しました。", "の更新に失敗しました。"), True)
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, MST_MEI & If(Me.lblUPDKBN.Text = "新規登録", "の登録に失敗しました。", "の更新に失敗しました。"), True)
             Exit Sub
         End If
         SYS_MSTUPD_FLG = True
@@ -223,7 +243,7 @@ Public MustInherit Class frm7xMNT_BASE
                 End If
             Else
                 Call SPKBEEP(4)
-                Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, Me.lblTITLE.Text & "の削除に失敗しました。", True)
+                Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, MST_MEI & "の削除に失敗しました。", True)
             End If
         End If
     End Sub

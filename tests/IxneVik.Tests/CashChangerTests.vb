@@ -85,202 +85,161 @@ Public Class CashChangerTests
         Return p
     End Function
 
-    ''' <summary>Stops the helper through its end file, as 012's frm00MAIN.5.vb / mod05COMMON do.</summary>
-    Private Shared Sub StopHelper(ByVal p As Process)
-        File.WriteAllText(If(M_SYSF_TB(67).PARA2 = "1", "C:\Laurel\BIN\LAUREL.end", SYS_SYS_PATH & "\Bin\" & SYS_SYS_NAME & "cc.end"), "")
-        Assert.True(p.WaitForExit(20000))
-        p.Dispose()
+    ''' <summary>
+    ''' Runs body with the changer set up and its helper program running (Changer), then stops the helper
+    ''' through its end file, as 012's frm00MAIN.5.vb / mod05COMMON do. With answer, the program's
+    ''' message boxes are closed as they come.
+    ''' </summary>
+    Private Shared Sub WithChanger(ByVal strLAUREL As String, ByVal strCASH As String, ByVal body As Action, Optional ByVal answer As Boolean = False)
+        Dim p As Process = Changer(strLAUREL, strCASH)
+        Dim t As Timer = If(answer, AnswerMessages(), Nothing)
+        Try
+            body()
+        Finally
+            If t IsNot Nothing Then t.Dispose()
+            File.WriteAllText(If(strLAUREL = "1", "C:\Laurel\BIN\LAUREL.end", SYS_SYS_PATH & "\Bin\" & SYS_SYS_NAME & "cc.end"), "")
+            Assert.True(p.WaitForExit(20000))
+            p.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Shows a screen; Glory's open the changer in this process (008 opens LAUREL's itself).</summary>
+    Private Shared Sub Opened(ByVal f As Form)
+        f.Show()
+        If M_SYSF_TB(67).PARA2 <> "1" Then Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
+    End Sub
+
+    ''' <summary>The on-hand screen shows the changer's cash (LAUREL's once 008 has answered).</summary>
+    Private Shared Sub OnHand(ByVal screen As Func(Of Form))
+        SYS_NYUKIN_KBN = 2
+        SYS_CASH_ENPTY_CHECK = False
+        Using f As Form = screen()
+            f.Show()
+            Assert.True(Pump(Function() Ctl(Of Label)(f, "lblKINSYUKEI").Text = "333,320"))
+            Assert.Equal("20", Ctl(Of Label)(f, "lblCash3").Text)          ' 1000 notes
+            Raise(f, "btnOK_Click")
+        End Using
+    End Sub
+
+    ''' <summary>At a deposit screen: the cash put in the tray (taken once the deposit has begun), taken() awaited, 完了 pressed.</summary>
+    Private Shared Sub Deposit(ByVal f As Form, ByVal tray As String, ByVal taken As Func(Of Boolean))
+        Using f
+            Opened(f)
+            File.WriteAllText(TRAY_FILE, tray)
+            Assert.True(Pump(taken))
+            Raise(f, "btnKANRYO_Click")
+            Assert.True(Closed(f))
+        End Using
+    End Sub
+
+    ''' <summary>A sale of 1280 paid with 1500 at the changer's deposit screen: 1500 in, 220 out as 100, 100, 10, 10.</summary>
+    Private Shared Sub SalePaid(ByVal strLAUREL As String, ByVal screen As Func(Of Form))
+        WithChanger(strLAUREL, FULL_CASH, Sub()
+                                              CCHEN_MODE = "1"
+                                              SYS_CTLTRM_KIN = 1280
+                                              Deposit(screen(), "1000:1,500:1", Function() SCN_KINGAKU = 1500)
+                                          End Sub)
+        Assert.Equal("OK", SYS_CTLTRM_RET)
+        Assert.Equal(220L, CCHEN_OTSURI)
+        Assert.Equal({21, 21, 18, 18}, {Count(1000), Count(500), Count(100), Count(10)})
+    End Sub
+
+    ''' <summary>The payout (返金) of an amount at the changer's payout screen.</summary>
+    Private Shared Sub PayOut(ByVal intKIN As Integer, ByVal screen As Func(Of Form))
+        SYS_CTL_SYUKIN = "出金（返金）"
+        SYS_SYUKIN_KUBUN = 0
+        SYS_SYUKIN_HENKIN = intKIN
+        Using f As Form = screen()
+            Opened(f)
+            Raise(f, "btnHENKIN_Click")
+            Assert.True(Closed(f))
+        End Using
     End Sub
 
     ' ---- Glory ----
 
     <Fact>
     Public Sub Glory_OnHand_ShowsTheChangersCash()
-        Dim helper As Process = Changer("0", FULL_CASH)
-        Try
-            SYS_NYUKIN_KBN = 2
-            SYS_CASH_ENPTY_CHECK = False
-            Using f As New frmC1CTL在高照会
-                f.Show()
-                Assert.Equal("333,320", Ctl(Of Label)(f, "lblKINSYUKEI").Text)
-                Assert.Equal("20", Ctl(Of Label)(f, "lblCash3").Text)          ' 1000 notes
-                Raise(f, "btnOK_Click")
-            End Using
-        Finally
-            StopHelper(helper)
-        End Try
+        WithChanger("0", FULL_CASH, Sub() OnHand(Function() New frmC1CTL在高照会))
     End Sub
 
     <Fact>
     Public Sub Glory_SalePaidThroughTheChanger_PaysTheChange()
-        Dim helper As Process = Changer("0", FULL_CASH)
-        Try
-            CCHEN_MODE = "1"
-            SYS_CTLTRM_KIN = 1280
-            Using f As New frmC4CTL入金セルフ
-                f.Show()
-                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-                File.WriteAllText(TRAY_FILE, "1000:1,500:1")
-                Assert.True(Pump(Function() SCN_KINGAKU = 1500))
-                Raise(f, "btnKANRYO_Click")
-                Assert.True(Closed(f))
-            End Using
-        Finally
-            StopHelper(helper)
-        End Try
-        Assert.Equal("OK", SYS_CTLTRM_RET)
-        Assert.Equal(220L, CCHEN_OTSURI)
-        ' 1500 in, 220 out as 100, 100, 10, 10.
-        Assert.Equal({21, 21, 18, 18}, {Count(1000), Count(500), Count(100), Count(10)})
+        SalePaid("0", Function() New frmC4CTL入金セルフ)
     End Sub
 
     <Fact>
     Public Sub Glory_Refill_AddsTheDepositToTheChanger()
-        Dim helper As Process = Changer("0", FULL_CASH)
-        Try
-            CCHEN_MODE = "2"
-            SYS_CTLTRM_KIN = 0
-            Using f As New frmC2CTL入金
-                f.Show()
-                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-                File.WriteAllText(TRAY_FILE, "10000:2,100:5")
-                Assert.True(Pump(Function() Ctl(Of Label)(f, "lblNYUKIN").Text = "20,500"))
-                Raise(f, "btnKANRYO_Click")
-                Assert.True(Closed(f))
-            End Using
-        Finally
-            StopHelper(helper)
-        End Try
+        WithChanger("0", FULL_CASH, Sub()
+                                        CCHEN_MODE = "2"
+                                        SYS_CTLTRM_KIN = 0
+                                        Dim f As New frmC2CTL入金
+                                        Deposit(f, "10000:2,100:5", Function() Ctl(Of Label)(f, "lblNYUKIN").Text = "20,500")
+                                    End Sub)
         Assert.Equal("OK", SYS_CTLTRM_RET)
         Assert.Equal({22, 25}, {Count(10000), Count(100)})
     End Sub
 
     <Fact>
     Public Sub Glory_Payout_PaysTheAmount_AndAShortChangerTakesTheErrorPath_And011ReportsIt()
-        Dim helper As Process = Changer("0", "1:0,5:0,10:0,50:0,100:0,500:1;1000:1,2000:0,5000:0,10000:0")
-        Dim answer As Timer = AnswerMessages()
-        Try
-            File.Delete(SYS_CASHCAENGER_SNDFILE)        ' 011's answer to its own check at its start
-            SYS_CTL_SYUKIN = "出金（返金）"
-            SYS_SYUKIN_KUBUN = 0
-            SYS_SYUKIN_HENKIN = 1500
-            Using f As New frmC3CTL出金
-                f.Show()
-                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-                Raise(f, "btnHENKIN_Click")
-                Assert.True(Closed(f))
-            End Using
-            Assert.Equal("OK", SYS_CTLTRM_RET)
-            Assert.Equal({0, 0}, {Count(1000), Count(500)})
+        WithChanger("0", "1:0,5:0,10:0,50:0,100:0,500:1;1000:1,2000:0,5000:0,10000:0",
+            Sub()
+                File.Delete(SYS_CASHCAENGER_SNDFILE)        ' 011's answer to its own check at its start
+                PayOut(1500, Function() New frmC3CTL出金)
+                Assert.Equal("OK", SYS_CTLTRM_RET)
+                Assert.Equal({0, 0}, {Count(1000), Count(500)})
 
-            ' The screen's close asks 011 for the changer's state: now empty, so it answers with GRYZAI.
-            Assert.True(Pump(Function() CashChanger_SNDFILE_CHECK()))
-            Assert.Equal("0050000000-0", File.ReadAllText(SYS_CASHCAENGER_SNDFILE).Trim())
+                ' The screen's close asks 011 for the changer's state: now empty, so it answers with GRYZAI.
+                Assert.True(Pump(Function() CashChanger_SNDFILE_CHECK()))
+                Assert.Equal("0050000000-0", File.ReadAllText(SYS_CASHCAENGER_SNDFILE).Trim())
 
-            SYS_SYUKIN_HENKIN = 500
-            SYS_CASHCAENGER_OPEN = False
-            Using f As New frmC3CTL出金
-                f.Show()
-                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-                Raise(f, "btnHENKIN_Click")
-                Assert.True(Closed(f))
-            End Using
-            Assert.Equal("ERROR", SYS_CTLTRM_RET)
-            Assert.Equal("釣銭が不足しているため出金できません", GRY_EMSG)
-        Finally
-            answer.Dispose()
-            StopHelper(helper)
-        End Try
+                SYS_CASHCAENGER_OPEN = False
+                PayOut(500, Function() New frmC3CTL出金)
+                Assert.Equal("ERROR", SYS_CTLTRM_RET)
+                Assert.Equal("釣銭が不足しているため出金できません", GRY_EMSG)
+            End Sub, answer:=True)
     End Sub
 
     <Fact>
     Public Sub Glory_DepositWhileAnotherIsOpen_IsRefusedAsBusy()
-        Dim helper As Process = Changer("0", FULL_CASH)
-        Dim answer As Timer = AnswerMessages()
-        Try
-            CCHEN_MODE = "2"
-            SYS_CTLTRM_KIN = 0
-            Using first As New frmC2CTL入金, second As New frmC2CTL入金
-                first.Show()
-                Assert.True(Pump(Function() SYS_CASHCAENGER_OPEN))
-                second.Show()
-                Assert.True(Pump(Function() GRY_EMS2 <> ""))
-                Assert.StartsWith("前の操作で現金投入中です", GRY_EMSG)
-                Raise(first, "btnCANCEL_Click")           ' the open deposit is repaid and ended
-                Assert.True(Closed(first))
-            End Using
-        Finally
-            answer.Dispose()
-            StopHelper(helper)
-        End Try
+        WithChanger("0", FULL_CASH,
+            Sub()
+                CCHEN_MODE = "2"
+                SYS_CTLTRM_KIN = 0
+                Using first As New frmC2CTL入金, second As New frmC2CTL入金
+                    Opened(first)
+                    second.Show()
+                    Assert.True(Pump(Function() GRY_EMS2 <> ""))
+                    Assert.StartsWith("前の操作で現金投入中です", GRY_EMSG)
+                    Raise(first, "btnCANCEL_Click")           ' the open deposit is repaid and ended
+                    Assert.True(Closed(first))
+                End Using
+            End Sub, answer:=True)
     End Sub
 
     ' ---- LAUREL ----
 
     <Fact>
     Public Sub Laurel_OnHand_AnsweredBy008()
-        Dim helper As Process = Changer("1", FULL_CASH)
-        Try
-            SYS_NYUKIN_KBN = 2
-            SYS_CASH_ENPTY_CHECK = False
-            Using f As New frmD1LBM在高照会
-                f.Show()
-                Assert.True(Pump(Function() Ctl(Of Label)(f, "lblKINSYUKEI").Text = "333,320"))
-                Raise(f, "btnOK_Click")
-            End Using
-        Finally
-            StopHelper(helper)
-        End Try
+        WithChanger("1", FULL_CASH, Sub() OnHand(Function() New frmD1LBM在高照会))
     End Sub
 
     <Fact>
     Public Sub Laurel_SaleDeposit_PaysTheChangeThrough008()
-        Dim helper As Process = Changer("1", FULL_CASH)
-        Try
-            CCHEN_MODE = "1"
-            SYS_CTLTRM_KIN = 1280
-            Using f As New frmD2LBM入金
-                f.Show()
-                File.WriteAllText(TRAY_FILE, "1000:1,500:1")        ' taken once 008 has begun the deposit
-                Assert.True(Pump(Function() SCN_KINGAKU = 1500))
-                Raise(f, "btnKANRYO_Click")
-                Assert.True(Closed(f))
-            End Using
-        Finally
-            StopHelper(helper)
-        End Try
-        Assert.Equal("OK", SYS_CTLTRM_RET)
-        Assert.Equal(220L, CCHEN_OTSURI)
-        Assert.Equal({21, 21, 18, 18}, {Count(1000), Count(500), Count(100), Count(10)})
+        SalePaid("1", Function() New frmD2LBM入金)
     End Sub
 
     <Fact>
     Public Sub Laurel_Payout_PaysTheAmount_AndAShortChangerTakesTheErrorPath()
-        Dim helper As Process = Changer("1", "1:0,5:0,10:0,50:0,100:0,500:0;1000:2,2000:0,5000:0,10000:0")
-        Dim answer As Timer = AnswerMessages()
-        Try
-            SYS_CTL_SYUKIN = "出金（返金）"
-            SYS_SYUKIN_KUBUN = 0
-            SYS_SYUKIN_HENKIN = 2000
-            Using f As New frmD3LBM出金
-                f.Show()
-                Raise(f, "btnHENKIN_Click")
-                Assert.True(Closed(f))
-            End Using
-            Assert.Equal("OK", SYS_CTLTRM_RET)
-            Assert.True(Pump(Function() Count(1000) = 0))
+        WithChanger("1", "1:0,5:0,10:0,50:0,100:0,500:0;1000:2,2000:0,5000:0,10000:0",
+            Sub()
+                PayOut(2000, Function() New frmD3LBM出金)
+                Assert.Equal("OK", SYS_CTLTRM_RET)
+                Assert.True(Pump(Function() Count(1000) = 0))
 
-            SYS_SYUKIN_HENKIN = 500
-            Using f As New frmD3LBM出金
-                f.Show()
-                Raise(f, "btnHENKIN_Click")
-                Assert.True(Closed(f))
-            End Using
-            Assert.Equal("ERROR", SYS_CTLTRM_RET)
-            Assert.Equal("114 釣銭が不足しています", frm91KAKUNIN_MSG1)
-        Finally
-            answer.Dispose()
-            StopHelper(helper)
-        End Try
+                PayOut(500, Function() New frmD3LBM出金)
+                Assert.Equal("ERROR", SYS_CTLTRM_RET)
+                Assert.Equal("114 釣銭が不足しています", frm91KAKUNIN_MSG1)
+            End Sub, answer:=True)
     End Sub
 End Class

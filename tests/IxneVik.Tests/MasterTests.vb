@@ -17,8 +17,8 @@ Public Class MasterTests
         Return Nothing
     End Function
 
-    ' Answers YES at the confirmation prompt (frm92選択) the delete buttons open.
-    Private Shared Function ConfirmYes() As Timer
+    ' The delete button, YES answered at the confirmation prompt (frm92選択) it opens.
+    Private Shared Sub DeleteYes(ByVal f As Form)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -26,13 +26,24 @@ Public Class MasterTests
                                Next
                            End Sub
         t.Start()
-        Return t
-    End Function
+        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
+        t.Stop()
+    End Sub
+
+    ' The listed row that row() picks clicked.
+    Private Shared Sub Pick(ByVal f As Form, ByVal row As Func(Of ListViewItem, Boolean))
+        For Each it As ListViewItem In Ctl(Of ListView)(f, "lvwICHIRAN").Items
+            it.Selected = row(it)
+        Next
+        Run(f, "lvwICHIRAN_Click", f, EventArgs.Empty)
+    End Sub
 
     ' The operator at one master screen: code (and its 区分) shown, name and extra field entered and
     ' stored (new), the listed row clicked, the name changed and stored, then the row deleted with
     ' the YES of the confirmation prompt. Between the steps, check() sees the stored master.
-    Private Shared Sub Maintain(ByVal f As Form, ByVal kubun As String, ByVal code As String, ByVal extra As String, Optional ByVal check As Action = Nothing)
+    Private Shared Sub Maintain(Of T As {Form, New})(ByVal kubun As String, ByVal code As String, ByVal extra As String, Optional ByVal check As Action = Nothing)
+        IxneVikFixture.Init()
+        Dim f As New T
         f.Show()
         Ctl(Of TextBox)(f, "txtSUB").Text = kubun
         Ctl(Of TextBox)(f, "txtCODE").Text = code
@@ -47,11 +58,7 @@ Public Class MasterTests
         Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
         Assert.Equal("試験" & code, Listed(f, code))
         If check IsNot Nothing Then check()
-        Dim lvw As ListView = Ctl(Of ListView)(f, "lvwICHIRAN")
-        For Each it As ListViewItem In lvw.Items
-            it.Selected = (it.SubItems(1).Text = code)
-        Next
-        Run(f, "lvwICHIRAN_Click", f, EventArgs.Empty)
+        Pick(f, Function(it) it.SubItems(1).Text = code)
         Assert.Equal("変更", Ctl(Of Label)(f, "lblUPDKBN").Text)
         Assert.Equal(extra.Split("|"c)(0), Ctl(Of TextBox)(f, "txtSUB2").Text)
         Ctl(Of TextBox)(f, "txtNAME").Text = "変更" & code
@@ -60,76 +67,64 @@ Public Class MasterTests
         Ctl(Of TextBox)(f, "txtSUB").Text = kubun
         Ctl(Of TextBox)(f, "txtCODE").Text = code
         Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
-        Dim t As Timer = ConfirmYes()
-        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
-        t.Stop()
+        DeleteYes(f)
         Assert.Null(Listed(f, code))
         f.Close()
     End Sub
 
     <Fact> Public Sub Staff()
-        IxneVikFixture.Init()
-        Maintain(New frm71MNT_担当, "", "9711", "1234", Sub()
-                                                           Assert.True(M_TANT_GET("9711"))
-                                                           Assert.Equal("1234", M_TANT.D0070)
-                                                       End Sub)
+        Maintain(Of frm71MNT_担当)("", "9711", "1234", Sub()
+                                                          Assert.True(M_TANT_GET("9711"))
+                                                          Assert.Equal("1234", M_TANT.D0070)
+                                                      End Sub)
     End Sub
 
     ' A new department sells: BUMON_CHECK puts it on the slip, KINGAKU_KEISAN adds its 10% tax
     ' (tax class 0 = added on top).
     <Fact> Public Sub Department()
-        IxneVikFixture.Init()
-        Maintain(New frm72MNT_部門, "", "9712", "0|10", Sub()
-                                                           URIAGE_MEISAI_CNT = 0
-                                                           SNEBKEY_CNT = 0
-                                                           M_MIX1_CNT = 0
-                                                           RECEIPT_BUFF_CLEAR()
-                                                           Dim s As New frm10売上登録
-                                                           Assert.True(BUMON_CHECK(9712))
-                                                           URIAGE_MEISAI(0).D0090 = 1000
-                                                           Run(s, "KINGAKU_KEISAN")
-                                                           Assert.Equal(1100, URIAGE_MEISAI(0).D0270)
-                                                       End Sub)
+        Maintain(Of frm72MNT_部門)("", "9712", "0|10", Sub()
+                                                          URIAGE_MEISAI_CNT = 0
+                                                          SNEBKEY_CNT = 0
+                                                          M_MIX1_CNT = 0
+                                                          RECEIPT_BUFF_CLEAR()
+                                                          Dim s As New frm10売上登録
+                                                          Assert.True(BUMON_CHECK(9712))
+                                                          URIAGE_MEISAI(0).D0090 = 1000
+                                                          Run(s, "KINGAKU_KEISAN")
+                                                          Assert.Equal(1100, URIAGE_MEISAI(0).D0270)
+                                                      End Sub)
     End Sub
 
     <Fact> Public Sub Category()
-        IxneVikFixture.Init()
-        Maintain(New frm72MNT_分類, "", "9713", "")
+        Maintain(Of frm72MNT_分類)("", "9713", "")
     End Sub
 
     <Fact> Public Sub DepartmentGroup()
-        IxneVikFixture.Init()
-        Maintain(New frm72MNT_部門集計区分, "", "9714", "")
+        Maintain(Of frm72MNT_部門集計区分)("", "9714", "")
     End Sub
 
     <Fact> Public Sub Reason()
-        IxneVikFixture.Init()
-        Maintain(New frm75MNT_理由, "7", "9715", "")
+        Maintain(Of frm75MNT_理由)("7", "9715", "")
     End Sub
 
     <Fact> Public Sub Facility()
-        IxneVikFixture.Init()
-        Maintain(New frm76MNT_施設, "", "971", "")
+        Maintain(Of frm76MNT_施設)("", "971", "")
     End Sub
 
     <Fact> Public Sub Discount()
-        IxneVikFixture.Init()
-        Maintain(New frm77MNT_値引, "1", "9717", "50")
+        Maintain(Of frm77MNT_値引)("1", "9717", "50")
     End Sub
 
     <Fact> Public Sub Partner()
-        IxneVikFixture.Init()
-        Maintain(New frm78MNT_取引, "", "9718", "ｼｹﾝ")
+        Maintain(Of frm78MNT_取引)("", "9718", "ｼｹﾝ")
     End Sub
 
     <Fact> Public Sub Supplier()
-        IxneVikFixture.Init()
-        Maintain(New frm79MNT_仕入, "", "9719", "")
+        Maintain(Of frm79MNT_仕入)("", "9719", "")
     End Sub
 
     <Fact> Public Sub Patient()
-        IxneVikFixture.Init()
-        Maintain(New frm89MNT_患者, "", "97110", "ｼｹﾝ")
+        Maintain(Of frm89MNT_患者)("", "97110", "ｼｹﾝ")
     End Sub
 
     ' frmA1 → frmA2: slot 15 PARA1 changed to "1" is stored, and a screen opened afterwards
@@ -180,9 +175,7 @@ Public Class MasterTests
         GET_SUBDISP_GAZOU()
         Assert.Contains(Path.Combine(SYS_IMG_PATH, "m11.png"), IMGFILE_NAME)
         f.lstGAZOU.SelectedItem = "m11.png"
-        Dim t As Timer = ConfirmYes()
-        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
-        t.Stop()
+        DeleteYes(f)
         Assert.DoesNotContain("m11.png", f.lstGAZOU.Items.Cast(Of String)())
         f.Close()
     End Sub
@@ -233,7 +226,8 @@ Public Class MasterTests
         IxneVikFixture.Init()
         Dim f As New frm80MNT_仕訳基本
         f.Show()
-        Dim listed As Func(Of Boolean) = Function() f.lvwICHIRAN.Items.Cast(Of ListViewItem)().Any(Function(x) x.SubItems(2).Text = "97" AndAlso x.SubItems(3).Text = "9722")
+        Dim row As Func(Of ListViewItem, Boolean) = Function(x) x.SubItems(2).Text = "97" AndAlso x.SubItems(3).Text = "9722"
+        Dim listed As Func(Of Boolean) = Function() f.lvwICHIRAN.Items.Cast(Of ListViewItem)().Any(row)
         Dim journal As Func(Of String) = Function()
                                              D_NIPO.D0015 = 1 : D_NIPO.D0020 = 97 : D_NIPO.D0025 = 0 : D_NIPO.D0030 = 9722
                                              D_NIPO_SIWAKE_EDIT(1)
@@ -249,19 +243,14 @@ Public Class MasterTests
         Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
         Assert.True(listed())
         Assert.Equal("試験売上|現金|売上高", journal())
-        For Each it As ListViewItem In f.lvwICHIRAN.Items
-            it.Selected = (it.SubItems(2).Text = "97" AndAlso it.SubItems(3).Text = "9722")
-        Next
-        Run(f, "lvwICHIRAN_Click", f, EventArgs.Empty)
+        Pick(f, row)
         Assert.Equal("変更", f.lblUPDKBN.Text)
         f.txtNAME.Text = "変更売上"
         Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
         Assert.Equal("変更売上|現金|売上高", journal())
         f.txtSUB.Text = "1" : f.txtCODE.Text = "97" : f.txtBUMON.Text = "9722"
         Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
-        Dim t As Timer = ConfirmYes()
-        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
-        t.Stop()
+        DeleteYes(f)
         Assert.False(listed())
         Assert.NotEqual("変更売上|現金|売上高", journal())
         f.Close()
