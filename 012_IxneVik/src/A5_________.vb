@@ -579,7 +579,7 @@ SVR_SYAIN_UPLORD_END:
                         MySQL_SQL = MySQL_SQL & ", " & M_BUMN_TB(iCnt2).D0020
                         MySQL_SQL = MySQL_SQL & ",'" & M_BUMN_TB(iCnt2).D0030 & "'"
                         MySQL_SQL = MySQL_SQL & ",'" & M_BUMN_TB(iCnt2).D0035 & "'"
-                        MySQL_SQL = MySQL_SQL & ",'" & M_BUMN_TB(iCnt2).D0050 & "'"
+                        MySQL_SQL = MySQL_SQL & ",'" & M_BUMN_TB(iCnt2).D0040 & "'"
                         MySQL_SQL = MySQL_SQL & ",'" & M_BUMN_TB(iCnt2).D0050 & "'"
                         MySQL_SQL = MySQL_SQL & ",'" & M_BUMN_TB(iCnt2).D0060 & "'"
                         MySQL_SQL = MySQL_SQL & ", " & M_BUMN_TB(iCnt2).D0070

@@ -13,9 +13,15 @@ Public Class frm08MySQLServer
         End If
         WebURL = Replace(WebURL, "server.example", If(Environment.GetEnvironmentVariable("IXNEVIK_SERVER"), "server.example"))
 
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            m_PAGE = MYSQL_PAGE_GET(WebURL, Sub() WebBrowser1_DocumentCompleted(Nothing, Nothing))
+            Exit Sub
+        End If
         WebBrowser1.Url = New Uri(WebURL)
 
     End Sub
+
+    Private m_PAGE As String
 
     Private Sub WebBrowser1_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
 
@@ -26,7 +32,7 @@ Public Class frm08MySQLServer
 
         MySQL_RET = False  ' モードのデフォルトはFALSE
 
-        res = WebBrowser1.DocumentText
+        res = If(m_PAGE, WebBrowser1.DocumentText)
 
         If MySQL_MODE = "CHECK" Then
             ' 成功したら インターネット利用可 サーバーとネットワークの状態

@@ -25,9 +25,15 @@ Public Class frm09IxneVikDB
             WebURL = WebURL & "&sql=" & MySQL_SQL
         End If
 
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            m_PAGE = MYSQL_PAGE_GET(WebURL, Sub() WebBrowser1_DocumentCompleted(Nothing, Nothing))
+            Exit Sub
+        End If
         WebBrowser1.Url = New Uri(WebURL)
 
     End Sub
+
+    Private m_PAGE As String
 
     Private Sub WebBrowser1_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
 
@@ -36,7 +42,7 @@ Public Class frm09IxneVikDB
         Dim lineCount = 0
         Dim reccount As Integer = 0
 
-        res = WebBrowser1.DocumentText
+        res = If(m_PAGE, WebBrowser1.DocumentText)
 
         ' ブラウザに表示された文字列から SQLの処理結果を読む
         lines = res.Split(vbLf)
