@@ -7,6 +7,7 @@ INSERT INTO M_SYSF (D0010, D0020, D0030, D0040, D0050, D0060, D0070)
 UPDATE M_SYSF SET D0040 = '00001', D0050 = '1' WHERE D0010 = 1;
 UPDATE M_SYSF SET D0060 = '80' WHERE D0010 = 70;
 UPDATE M_SYSF SET D0040 = '0' WHERE D0010 IN (34, 35, 36, 98, 132, 133, 242, 292);
+UPDATE M_SYSF SET D0040 = '2400' WHERE D0010 = 35;  -- 営業終了時間 hhmm (開始 0): the time band report spans the whole day
 UPDATE M_SYSF SET D0050 = '0' WHERE D0010 IN (221, 242, 284, 285);
 UPDATE M_SYSF SET D0060 = '0' WHERE D0010 IN (80, 231);
 UPDATE M_SYSF SET D0070 = '0' WHERE D0010 IN (4, 80, 231);
@@ -34,3 +35,20 @@ INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入�
 -- Slot 70/71 PARA1: the receipt and report printers, here the CUPS queues of stubs/cups-pdf/setup.sh.
 UPDATE M_SYSF SET D0040 = 'RECEIPT' WHERE D0010 = 70;
 UPDATE M_SYSF SET D0040 = 'REPORT' WHERE D0010 = 71;
+
+-- M_TORI: the payment methods the sales and receivables screens post to D_UTRI.D0040, named as the
+-- code names them (mod72MPOSDAT D_URIF_GETALL, frm68); 99 is frm27's write-off of a co-payment.
+-- 20 口座引落 and 50 ｵﾝﾗｲﾝ決済 are added by DATABASE_UPDATE. D0030 short name (MidB 6 of D0020, as
+-- DATABASE_UPDATE fills it); D0040 "0" amount entry; D0050 "1" no more than the balance (cash gives
+-- change); D0060 "1" cash into the drawer; D0080 "1" 売掛管理連動, "2" cashless (as DATABASE_UPDATE sets).
+INSERT INTO M_TORI (D0010, D0020, D0030, D0035, D0040, D0050, D0060, D0070, D0080, D0090, D0100)
+  VALUES (1, '現金', '現金', 0, '0', '0', '1', '0', '0', 0, '000'),
+         (2, 'クレジット', 'クレジ', 0, '0', '1', '0', '1', '2', 0, '000'),
+         (3, '売掛', '売掛', 0, '0', '1', '0', '1', '1', 0, '000'),
+         (4, '銀行振込', '銀行振', 0, '0', '1', '0', '1', '0', 0, '000'),
+         (5, '商品券', '商品券', 0, '0', '1', '0', '1', '0', 0, '000'),
+         (6, '電子マネー', '電子マ', 0, '0', '1', '0', '1', '2', 0, '000'),
+         (7, 'ＱＲコード', 'ＱＲコ', 0, '0', '1', '0', '1', '2', 0, '000'),
+         (8, 'ポイント', 'ポイン', 0, '0', '1', '0', '1', '0', 0, '000'),
+         (9, '未収金', '未収金', 0, '0', '1', '0', '1', '0', 0, '000'),
+         (99, '負担金取消', '負担金', 0, '0', '1', '0', '1', '0', 0, '000');

@@ -321,10 +321,10 @@ Partial Public Class frm58月間実績帳票
                 End If
             Else
                 If strSELYM1 = strSELYM2 Then
-                    strSQL = strSQL & " WHERE Mid([DM_RZPT.D0070], 1, 6) =  '" & Replace(Mid(strSELYM1, 1, 4) & Mid(strSELYM1, 6, 2), "'", "''") & "'"
+                    strSQL = strSQL & " WHERE Mid([DM_RZPT].[D0070], 1, 6) =  '" & Replace(Mid(strSELYM1, 1, 4) & Mid(strSELYM1, 6, 2), "'", "''") & "'"
                 Else
-                    strSQL = strSQL & " WHERE Mid([DM_RZPT.D0070], 1, 6) >= '" & Replace(Mid(strSELYM1, 1, 4) & Mid(strSELYM1, 6, 2), "'", "''") & "'"
-                    strSQL = strSQL & "   AND Mid([DM_RZPT.D0070], 1, 6) <= '" & Replace(Mid(strSELYM2, 1, 4) & Mid(strSELYM2, 6, 2), "'", "''") & "'"
+                    strSQL = strSQL & " WHERE Mid([DM_RZPT].[D0070], 1, 6) >= '" & Replace(Mid(strSELYM1, 1, 4) & Mid(strSELYM1, 6, 2), "'", "''") & "'"
+                    strSQL = strSQL & "   AND Mid([DM_RZPT].[D0070], 1, 6) <= '" & Replace(Mid(strSELYM2, 1, 4) & Mid(strSELYM2, 6, 2), "'", "''") & "'"
                 End If
             End If
             strSQL = strSQL & " GROUP By DM_RZPT.D0070, DM_RZPT.D1030, DM_KNJA.D0040"

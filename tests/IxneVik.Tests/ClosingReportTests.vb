@@ -1,5 +1,5 @@
 ' Issue 8: register check, closing, the レジ集計表 / monthly reports, the journal-entry export and the
-' online payment list, on sales rows inserted for business days of 2031 (registers 81-89).
+' online payment list, on sales rows inserted for business days of 2031 (registers 75-89).
 Imports System.Reflection
 
 Public Class ClosingReportTests
@@ -199,14 +199,13 @@ Public Class ClosingReportTests
         f.Close()
     End Sub
 
-    ' The operator at the closing's dialogs: YES at the confirmation (frm92選択), OK at the message (frm91確認);
-    ' closes the auto-printed report (frm58), which under Mono stays up after its Close within Load.
+    ' The operator at the closing's dialogs: YES at the confirmation (frm92選択), OK at the message (frm91確認).
     Private Shared Function Cashier() As Timer
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
-                                   If (TypeOf w Is frm91確認 OrElse TypeOf w Is frm58月間実績帳票) AndAlso w.Visible Then w.Close()
+                                   If TypeOf w Is frm91確認 AndAlso w.Visible Then w.Close()
                                Next
                            End Sub
         t.Start()
@@ -225,6 +224,7 @@ Public Class ClosingReportTests
         M_SYSF_TB(149).PARA1 = "1"          '店舗会計明細を印刷
         M_SYSF_TB(200).PARA1 = ""           '古い実績は消さない（他のテストのデータ）
         Dim t As Timer = Cashier()
+        Dim w As Stopwatch = Stopwatch.StartNew()
         Try
             Dim f As New frm43点検精算_精算
             f.Show()
@@ -233,6 +233,7 @@ Public Class ClosingReportTests
             t.Dispose()
             M_SYSF_TB(71) = kept(0) : M_SYSF_TB(149) = kept(1) : M_SYSF_TB(200) = kept(2)
         End Try
+        Assert.True(w.Elapsed.TotalSeconds < 60, "the closing waited on a window (the watchdog closes it after 90 s)")
         Assert.Equal("KANRYO", SYS_SEISAN_KEKKA)
         Assert.True(D_UREG_GET("20310520", 78, "1"))
         Assert.Equal(Now.ToString("yyyyMMdd"), D_UREG.D0070)
@@ -245,8 +246,6 @@ Public Class ClosingReportTests
         SYS_EDATE = "20310421" : SYS_EDATE2 = "2031/04/21" : SYS_KAISETSU = 1
         Open("20310421", 89)
         SalesTests.Dept(79, "日報部門")
-        Exec("DELETE FROM M_TORI WHERE D0010 = 1")
-        Exec("INSERT INTO M_TORI (D0010, D0020) VALUES (1, '現金')")
         SalesTests.CashSale(s, 79, 800, 1000)
         Dim f As New frm45日報
         f.Show()
@@ -257,5 +256,137 @@ Public Class ClosingReportTests
         Assert.Contains(";現金在高;つり銭準備金;10,000;", rows)
         Assert.Contains("880", rows)
         f.Close()
+    End Sub
+
+    ' A cash sale through the sales screen of item 4900000<code>01 (1,000 yen, 10 % added tax, category
+    ' <code>/1, supplier <code>) of department <code> less a line discount of 200 (M_NEBI 1/<code>): 880.
+    Private Shared Function ItemSale(ByVal pos As Short, ByVal d As String, ByVal code As Integer, ByVal dept As String) As String
+        Dim s As frm10売上登録 = SalesTests.NewSale(pos)
+        SYS_EDATE = d : SYS_EDATE2 = d.Insert(6, "/").Insert(4, "/") : SYS_KAISETSU = 1 : SYS_TANTOU.D0010 = 1
+        Dim jan As String = "4900000" & code.ToString("0000") & "01"
+        Exec("INSERT INTO M_BUMN (D0010, D0020, D0030, D0050, D0060, D0070) VALUES (" & code & ", 1, '" & dept & "', '0', '0', 10)")
+        Exec("INSERT INTO M_NEBI (D0010, D0020, D0030) VALUES (1, '" & code & "', '値引" & code & "')")
+        Exec("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0075, D0076, D0090, D0100, D0110, D0150) VALUES ('" & jan & "', '品" & code & "', 1000, 500, " & code & ", " & code & ", 1, '000', '20000101', '29991231', '" & code & "')")
+        M_BUMN_GETALL("")
+        Assert.True(s.PLU_CHECK(jan))
+        Assert.True(CBool(Invoke(s, "MEISAI_NEBIKI_KEISAN", 0, CShort(code), 200)))
+        Assert.True(CBool(Invoke(s, "SiharaiSyori", 0, 1S, 1000, 1000)))
+        Invoke(s, "KINGAKU_KEISAN")
+        Assert.True(CBool(Invoke(s, "KESSAI_KANRYOU_SYORI")))
+        s.timMODORU.Enabled = False
+        Return jan
+    End Function
+
+    ' The レジ集計表 menu: each report of frm40 as its timer builds it on screen (SYS_TENKEN_REPORT_NO),
+    ' and the A4 レジ日計表 of frm58, on an item sale and the points it gave.
+    <Fact>
+    Public Sub RegisterReports_ShowTheFiguresOfTheDaysSale()
+        ItemSale(76, "20310605", 76, "集計部門")
+        SYS_TENPOCODE = M_SYSF_TB(1).PARA1 : SYS_TENPONAME = M_SYSF_TB(2).PARA1     'frm00MAIN timSTART
+        Exec("INSERT INTO M_BRUI (D0010, D0020) VALUES (76, '分類７６')")
+        Exec("INSERT INTO M_BRU2 (D0010, D0020, D0030) VALUES (76, 1, '中分類７６')")
+        Exec("INSERT INTO D_UPNT (D0010, D0020, D0030, D0040, D0050, D0060, D0070) VALUES ('20310605', 76, " & RYOSYU_RESNO & ", '2', '', 8, '7600001')")
+        Dim expect As New Dictionary(Of Integer, String) From {
+            {10, "税込み売上 +880\|.*＋現金売上 +880\|.*単品値引 +200\|"}, {21, "076 集計部門\| +1 +800 100.0%"},
+            {22, "4900000007601 +1 +800"}, {23, "時 +\d+ +1 +880\|"}, {24, "単品 76 値引76 *\| +1 +200"},
+            {25, "付与ポイント　　 +1 +8\|"}, {30, "1 担当１\| +880 100.0%"}, {31, "0076 分類７６\| +1 +800"}, {32, "1 中分類７６ +1 +800"}}
+        For Each r As KeyValuePair(Of Integer, String) In expect
+            SYS_TENKEN_REPORT_NO = r.Key
+            Dim f As New frm40点検精算_レジ集計表
+            f.Show()
+            f.timSTART.Enabled = False
+            Invoke(f, "timSTART_Tick", f, EventArgs.Empty)
+            Assert.Matches(r.Value, String.Join("|", f.lstPRTDSP.Items.Cast(Of String)()))
+            f.Close()
+        Next
+        SYS_PRINT_MODE = "レジ日計表（A4版）" : SYS_PRINT_SDATE = "20310605" : SYS_PRINT_EDATE = "20310605"
+        Using m As New MemoryStream, w As New StreamWriter(m)
+            Dim a4 As New frm58月間実績帳票
+            a4.レジ日計表_データ作成(w)
+            w.Flush()
+            Assert.Matches("税込み売上 +880", System.Text.Encoding.UTF8.GetString(m.ToArray()))
+        End Using
+    End Sub
+
+    ' frm58 as the menu opens it for a report (Load lays out its choices), then the report's 集計.
+    Private Shared Function Report(ByVal mode As String) As frm58月間実績帳票
+        SYS_PRINT_MODE = mode
+        Dim r As New frm58月間実績帳票
+        r.Show()
+        Return r
+    End Function
+
+    ' The row of PRT_PRTDATA whose column c holds v.
+    Private Shared Function Row(ByVal c As Integer, ByVal v As String) As Integer
+        Return Enumerable.Range(0, PRT_PRTDATA_CNT).First(Function(x) PRT_PRTDATA(x, c) = v)
+    End Function
+
+    ' The 月間実績管理 menu's sales and OTC reports on an item sale of August, its purchase and points.
+    <Fact>
+    Public Sub MonthlyReports_TotalTheMonthsItemSale()
+        Dim jan As String = ItemSale(75, "20310805", 75, "月報部門")
+        Exec("INSERT INTO M_SIRE (D0010, D0020) VALUES (75, '仕入先７５')")
+        Exec("INSERT INTO D_SIRE (D0010, D0020, D0030, D0040, D0060, D0070, D0130) VALUES (875, '2031/08/03', 10, 75, 75, 3000, '20310803')")
+        Exec("INSERT INTO D_SMEI (D0010, D0020, D0030, D0050, D0060) VALUES (875, 1, '" & jan & "', 6, 500)")
+        Exec("INSERT INTO M_PMST (D0010, D0020, D0120) VALUES ('7500001', '会員　七五', 100)")
+        Exec("INSERT INTO D_UPNT (D0010, D0020, D0030, D0040, D0050, D0060, D0070) VALUES ('20310805', 75, 1, '2', '', 8, '7500001'), ('20310806', 75, 2, '2', '', 5, '7500001')")
+        Dim r As frm58月間実績帳票 = Report("売上仕入月報")
+        SYS_PRINT_SDATE = "20310801" : SYS_PRINT_EDATE = "20310831"
+        Assert.Equal(0, r.売上仕入月報_集計("20310801", "20310831"))
+        Dim u As PRT_URISHI_REC = PRT_URISHI.First(Function(x) x.BUMN = 75)
+        Assert.Equal({800, 3000}, {u.URI1, u.SHI1})
+        r.Close()
+        r = Report("売上入金管理表")
+        Assert.Equal(0, r.売上入金管理表_集計("20310801", "20310831"))
+        For Each c As String In {"月報部門", "【入金】現金"}
+            Assert.Equal("880", PRT_PRTDATA(4, Array.FindIndex(PRT_RETSU, Function(x) x.RNAME = c)))
+        Next
+        r.Close()
+        r = Report("ポイント実績表")
+        r.txtDATE1.Value = #2031/08/05# : r.txtDATE2.Value = #2031/08/06#
+        Assert.Equal(0, r.ポイント実績表_集計("20310805", "20310806", False))
+        Assert.Equal("13", PRT_PRTDATA(Row(0, "7500001"), 6))
+        r.Close()
+        r = Report("ＯＴＣ月別売上")
+        r.radALL.Checked = True
+        Assert.Equal(0, r.ＯＴＣ月別売上_集計("20310801", "20310831"))
+        Assert.Equal("800", PRT_PRTDATA(Row(0, jan), 3))
+        r.Close()
+        r = Report("ＯＴＣ仕入先別集計表")
+        Assert.Equal(0, r.ＯＴＣ仕入先別集計表_集計("20310801", "20310831"))
+        Dim i As Integer = Row(1, jan)
+        Assert.Equal({"1", "6", "3,000"}, {PRT_PRTDATA(i, 3), PRT_PRTDATA(i, 5), PRT_PRTDATA(i, 6)})
+        r.Close()
+        r = Report("ＯＴＣ値引管理表")
+        Assert.Equal(0, r.ＯＴＣ値引管理表_集計("20310801", "20310831", 0))
+        i = Row(0, jan)
+        Assert.Equal({"800", "200"}, {PRT_PRTDATA(i, 5), PRT_PRTDATA(i, 12)})
+        r.Close()
+    End Sub
+
+    ' The 月間実績管理 menu's dispensing reports on two prescriptions of July 2031 (DM_RZPT).
+    <Fact>
+    Public Sub DispensingReports_CountTheMonthsPrescriptions()
+        IxneVikFixture.Init()
+        Exec("INSERT INTO DM_KNJA (D0010, D0030, D0040) VALUES (9701, '患者　七', '1'), (9702, '患者　八', '2')")
+        Exec("INSERT INTO M_YAKU (D0010, D0020) VALUES ('97', '薬剤師　九')")
+        Exec("INSERT INTO M_IKKN (D0010, D0020) VALUES ('9701', '医院　七')")
+        Exec("INSERT INTO DM_RZPT (D0010, D0020, D0030, D0040, D0060, D0070, D0080, D0090, D0100, D0110, D0120, D0121, D0122, D0130, D0140, D1010, D1030, D1050, D1070) VALUES " &
+             "(9701, '970001', '1', '1', '20310702', '20310702', 0, 0, 300, 700, 0, 0, 0, 0, 0, 10, 45, '9701', '97'), " &
+             "(9702, '970002', '2', '2', '20310702', '20310702', 0, 0, 500, 1500, 0, 0, 0, 0, 0, 15, 70, '9701', '97')")
+        Dim r As New frm58月間実績帳票
+        Dim line As Func(Of Integer, String) = Function(i) HOUSYU_SYUKEI(i).M0030 & " " & HOUSYU_SYUKEI(i).M0050 & " " & HOUSYU_SYUKEI(i).M0110
+        Assert.Equal(0, r.日別調剤報酬実績_集計("2031年07月"))
+        Assert.Equal("    2031/07/02(水) 2 3000", line(0))
+        Assert.Equal(0, r.保険種別別実績_集計("2031年07月", "2031年07月"))
+        Assert.Equal({"1: 医保or公費 1 1000", "2: 国保 1 2000"}, {line(0), line(1)})
+        Assert.Equal(0, r.薬剤師別実績_集計("2031年07月", "2031年07月"))
+        Assert.Equal("薬剤師　九 2 3000", line(0))
+        Assert.Equal(0, r.医療機関別実績_集計("2031年07月", "2031年07月"))
+        Assert.Equal("医院　七 2 3000", line(0))
+        Assert.Equal(0, r.時間帯別実績_集計("2031年07月", "2031年07月"))
+        Assert.Equal({1, 1, 2}, {JIKANTAI_SYUKEI(1, 2), JIKANTAI_SYUKEI(1, 7), JIKANTAI_SYUKEI(1, 13)})
+        Assert.Equal(0, r.年齢別性別受付状況_集計("2031年07月", "2031年07月"))
+        Assert.Equal({1, 1, 2}, {SEI_NENREI_SYUKEI(0, 4), SEI_NENREI_SYUKEI(1, 6), SEI_NENREI_SYUKEI(2, 8)})
     End Sub
 End Class
