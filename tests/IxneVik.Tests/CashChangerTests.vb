@@ -2,8 +2,9 @@
 ' frmC1-C4 drive the changer through mod57CashCommon and AxOposCashChanger_CCO in this process, and 011
 ' (IxneVikcc.exe) answers their GRYCHK.txt. LAUREL (slot 67 PARA2 "1"): frmD1-D5 talk over UDP to 008
 ' (LAUREL.exe). Each test starts the helper program of its setting in the run folder as 012's frm00MAIN
-' starts it and stops it through its end file. The changer stand-in (stubs/CashChanger) keeps its cash
-' in C:\OPOS\CashChanger.txt of the run folder; cash is put in by writing C:\OPOS\CashChanger.in. The
+' starts it (one lets 012's own LAUREL_EXE_START_CHECK start 008) and stops it through its end file. The
+' changer stand-in (stubs/CashChanger) keeps its cash in C:\OPOS\CashChanger.txt of the run folder; cash
+' is put in by writing C:\OPOS\CashChanger.in. The
 ' screens are constructed as frm01BACKFORM does, their timers and the changer's events run in the
 ' message loop, their buttons are pressed through their own handlers, and the program's message boxes
 ' (frm91確認) are answered as they come.
@@ -60,7 +61,7 @@ Public Class CashChangerTests
     ''' The changer setting (strLAUREL = slot 67 PARA2), the cash in the changer, and the helper program
     ''' 012's frm00MAIN starts for that setting, with the settings file it writes: 008 for LAUREL, 011 else.
     ''' </summary>
-    Private Shared Function Changer(ByVal strLAUREL As String, ByVal strCASH As String) As Process
+    Private Shared Function Changer(ByVal strLAUREL As String, ByVal strCASH As String, Optional ByVal start As Boolean = True) As Process
         IxneVikFixture.Init()
         SYS_KAIHATSU_MODE = False
         SYS_SELF_MODE = False
@@ -78,6 +79,7 @@ Public Class CashChangerTests
         Else
             File.WriteAllText(SYS_SYS_PATH & "\Bin\" & SYS_SYS_NAME & "cc.txt", SYS_LOG_PATH & ",")
         End If
+        If Not start Then Return Nothing
         Dim strLOG As String = SYS_LOG_PATH & "\LOG" & Now.ToString("dd") & ".txt"
         Dim intLINES As Integer = If(File.Exists(strLOG), File.ReadAllLines(strLOG).Length, 0)
         Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe) & """") With {.UseShellExecute = False})
@@ -122,25 +124,27 @@ Public Class CashChangerTests
     End Sub
 
     ''' <summary>At a deposit screen: the cash put in the tray (taken once the deposit has begun), taken() awaited, 完了 pressed.</summary>
-    Private Shared Sub Deposit(ByVal f As Form, ByVal tray As String, ByVal taken As Func(Of Boolean))
+    Private Shared Sub Deposit(ByVal f As Form, ByVal tray As String, ByVal taken As Func(Of Boolean), Optional ByVal kanryo As String = "btnKANRYO_Click")
         Using f
             Opened(f)
             File.WriteAllText(TRAY_FILE, tray)
             Assert.True(Pump(taken))
-            Raise(f, "btnKANRYO_Click")
+            Raise(f, kanryo)
             Assert.True(Closed(f))
         End Using
     End Sub
 
-    ''' <summary>A sale of 1280 paid with 1500 at the changer's deposit screen: 1500 in, 220 out as 100, 100, 10, 10.</summary>
-    Private Shared Sub SalePaid(ByVal strLAUREL As String, ByVal screen As Func(Of Form))
+    ''' <summary>A sale of 1280 paid with 1500 at the changer's deposit screen: 1500 in (the amount the sale records), 220 out as 100, 100, 10, 10.</summary>
+    Private Shared Sub SalePaid(ByVal strLAUREL As String, ByVal screen As Func(Of Form), Optional ByVal kanryo As String = "btnKANRYO_Click")
         WithChanger(strLAUREL, FULL_CASH, Sub()
                                               CCHEN_MODE = "1"
                                               SYS_CTLTRM_KIN = 1280
-                                              Deposit(screen(), "1000:1,500:1", Function() SCN_KINGAKU = 1500)
+                                              SYS_SUBDSP_AZUKN = 0
+                                              Deposit(screen(), "1000:1,500:1", Function() SCN_KINGAKU = 1500, kanryo)
                                           End Sub)
         Assert.Equal("OK", SYS_CTLTRM_RET)
         Assert.Equal(220L, CCHEN_OTSURI)
+        Assert.Equal(1500, SYS_SUBDSP_AZUKN)
         Assert.Equal({21, 21, 18, 18}, {Count(1000), Count(500), Count(100), Count(10)})
     End Sub
 
@@ -219,14 +223,39 @@ Public Class CashChangerTests
 
     ' ---- LAUREL ----
 
+    ''' <summary>
+    ''' With no 008 running, the on-hand screen starts it (LAUREL_EXE_START_CHECK, as frmD1-D5 do) as
+    ''' C:\Laurel\BIN\LAUREL.exe: under Mono the file of that name in the working folder, once
+    ''' /Laurel/BIN/LAUREL.exe exists (start.sh links it there); MONO_PATH finds 012's dlls.
+    ''' </summary>
     <Fact>
-    Public Sub Laurel_OnHand_AnsweredBy008()
-        WithChanger("1", FULL_CASH, Sub() OnHand(Function() New frmD1LBM在高照会))
+    Public Sub Laurel_OnHand_012Starts008_WhichAnswers()
+        Changer("1", FULL_CASH, start:=False)
+        Dim strEXE As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LAUREL.exe")
+        File.Copy(strEXE, "C:\Laurel\BIN\LAUREL.exe", True)
+        If Not File.Exists("/Laurel/BIN/LAUREL.exe") Then
+            Directory.CreateDirectory("/Laurel/BIN")
+            File.Copy(strEXE, "/Laurel/BIN/LAUREL.exe")
+        End If
+        Environment.SetEnvironmentVariable("MONO_PATH", AppDomain.CurrentDomain.BaseDirectory)
+        Try
+            OnHand(Function() New frmD1LBM在高照会)
+        Finally
+            File.WriteAllText("C:\Laurel\BIN\LAUREL.end", "")
+            Assert.True(Pump(Function() Process.GetProcesses().All(Function(p) Not File.Exists("/proc/" & p.Id & "/cmdline") OrElse Not File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("LAUREL.exe"))))
+        End Try
     End Sub
 
     <Fact>
     Public Sub Laurel_SaleDeposit_PaysTheChangeThrough008()
         SalePaid("1", Function() New frmD2LBM入金)
+    End Sub
+
+    ''' <summary>The self-checkout deposits: frmD4 (opened by the sale screens with slot 68 PARA2 "1") and frmD5 (by frm10 in self mode, through frm01BACKFORM).</summary>
+    <Fact>
+    Public Sub Laurel_SelfDeposits_PayTheChangeThrough008()
+        SalePaid("1", Function() New frmD4LBM入金セルフ)
+        SalePaid("1", Function() New frmD5LBMセルフ精算入金, "picKANRYO_Click")
     End Sub
 
     <Fact>
