@@ -1,7 +1,8 @@
-' Issue 6: the totals of the sales slip (KINGAKU_KEISAN), a cash sale stored and voided, the
-' receipt of payment, the journal search, reprint, returns (in-screen and whole receipt), cash in,
-' the provisional payment and the unpaid prescriptions' reason and facility, through frm10売上登録's
-' own routines and the screens it opens.
+' Issue 6: the totals of the sales slip (KINGAKU_KEISAN), a sale keyed in (code, department, search)
+' stored and voided by its function key, the 未収計上 void, the receipt of payment, the journal
+' search, reprint, returns (in-screen and whole receipt), cash in, the provisional payment and the
+' unpaid prescriptions' reason and facility, through frm10売上登録's own routines and the screens
+' it opens.
 Imports System.Reflection
 
 Public Class SalesTests
@@ -10,6 +11,19 @@ Public Class SalesTests
     Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
         Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
     End Function
+
+    ' The cashier at the screen: text typed into a box and a key pressed on it, a function key
+    ' pressed; raised on the control itself, so only handlers the form has joined hear them.
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
+    End Sub
+    Private Shared Sub Key(ByVal box As Control, ByVal text As String, Optional ByVal k As Char = ChrW(13))
+        box.Text = text
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(k))
+    End Sub
+    Private Shared Sub Click(ByVal key As Control)
+        Raise(key, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
 
     ' The operator at the screens the program opens modally: each step waits until a screen of its
     ' type is up (ShowDialog runs its own message loop, where its timer ticks) and acts on it once.
@@ -179,46 +193,89 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub CashSale_IsStored_ThenVoided()
+    Public Sub KeyedSale_IsStored_ThenVoidedByItsKey()
         Dim f As frm10売上登録 = NewSale(65)
-        MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 = 65")
-        MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (65, '雑貨', '0', '0', 10)")
+        Dept(65, "雑貨")
         MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000006501'")
         MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000006501', '石けん', 300, 100, 65, '000', '20000101', '29991231')")
-        M_BUMN_GETALL("")
         SYS_TANTOU.D0010 = 1
-        Assert.True(f.PLU_CHECK("4900000006501"))
-        Assert.True(f.PLU_CHECK("4900000006501"))      '同じ商品は数量２
-        Assert.True(BUMON_CHECK(65))                    '部門売り
-        URIAGE_MEISAI(1).D0090 = 480
-        Run(f, "KINGAKU_KEISAN")
+        f.Show()
+        Key(f.txtINDATA, "4900000006501")
+        Key(f.txtINDATA, "4900000006501")               '同じ商品は数量２
+        Key(f.txtINDATA, "65")                          '部門キー、続けて金額
+        Key(f.txtINDATA, "480")
+        Assert.Equal(2, URIAGE_MEISAI_CNT)
+        Assert.Equal(2, URIAGE_MEISAI(0).D0080)
         Assert.Equal(1188, URIAGE_MAIN.URIA3)
         Assert.True(CBool(Run(f, "SiharaiSyori", 0, 1S, 2000, 2000)))
         Run(f, "KINGAKU_KEISAN")
-        Assert.Equal(2000L, URIAGE_MAIN.AZUKN)
         Assert.Equal(812L, URIAGE_MAIN.TSURI)
-        URIAGE_MAIN.RESNO = GET_RECEIPT_NO(1, False)
-        Dim resno As Integer = URIAGE_MAIN.RESNO
-        Assert.True(URIAGE_DATA_TOUROKU())
+        Assert.True(CBool(Run(f, "KESSAI_KANRYOU_SYORI")))
+        f.timMODORU.Enabled = False
+        Dim resno As Integer = RYOSYU_RESNO
         Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
-        Assert.Equal(1188, D_URIF.D0420)
         Assert.Equal(1188, D_URIF.D0440)
+        Key(f.txtINDATA, "")                            '完了画面から次の売上へ
 
-        '取消：frm14 で当日のレシートを選び、売上画面が読み直して取消伝票を計上する
-        Dim t As New frm14レシート取消
-        t.Show()
-        t.txtRESNO.Text = CStr(resno)
-        t.txtKINGAKU.Text = "1188"
-        Run(t, "btnOK_Click", t, EventArgs.Empty)
-        Assert.True(frm14TORIKESHI_RET = "OK", t.lblERRMSG.Text)
-        RECEIPT_BUFF_CLEAR()
-        Assert.True(CBool(Run(f, "TORIKESHI_DATA_LOAD")))
-        Run(f, "KINGAKU_KEISAN")
-        Assert.Equal(1188, URIAGE_MAIN.URIA3)
-        URIAGE_MAIN.RESNO = GET_RECEIPT_NO(1, False)
-        Assert.True(URIAGE_DATA_TOUROKU())
+        '取消キー：frm14 で当日のレシートを選び、確認して取消伝票を計上する
+        Answer(Of frm14レシート取消)(Sub(w)
+                                          w.txtRESNO.Text = CStr(resno) : w.txtKINGAKU.Text = "1188"
+                                          w.btnOK.PerformClick()
+                                      End Sub)
+        Answer(Of frm92選択)(Sub(w) w.btnYES.PerformClick())
+        Click(f.btnKINOU13)
         Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
         Assert.Equal("1", D_URIF.D0080)
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0440 FROM D_URIF WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = 65 AND D0090 = " & resno)
+        Assert.False(rs.EOF)
+        Assert.Equal(-1188, CInt(rs.Fields("D0440").Value))
+        rs.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Item_FoundBySearch_LandsOnTheSlip()
+        Dim f As frm10売上登録 = NewSale(70)
+        Dept(70, "検索部門")
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000007001'")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0040, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000007001', 'ケンサク目薬', 'ｹﾝｻｸﾒｸﾞｽﾘ', 700, 300, 70, '000', '20000101', '29991231')")
+        f.Show()
+        Answer(Of frm13商品検索)(Sub(w)
+                                      Key(w.txtKAKANAME, "ｹﾝｻｸ")
+                                      w.lvwMasterList.Items(0).Selected = True
+                                      Raise(w.lvwMasterList, "OnClick", EventArgs.Empty)
+                                      w.btnSENTAKU.PerformClick()
+                                  End Sub)
+        Click(f.btnKINOU04)                             '商品検索キー
+        Assert.Equal(1, URIAGE_MEISAI_CNT)
+        Assert.Equal("4900000007001", URIAGE_MEISAI(0).D0060)
+        Assert.Equal(770, URIAGE_MAIN.URIA3)
+        f.Dispose()                                     '売上中は閉じない
+    End Sub
+
+    <Fact>
+    Public Sub UnpaidKey_VoidsTheReceiptAndKeepsItForPayment()
+        Dim f As frm10売上登録 = NewSale(73)
+        Dept(73, "未収部門")
+        f.Show()
+        Dim resno As Integer = CashSale(f, 73, 900, 990)
+        Key(f.txtINDATA, "")
+        Dim title As String = ""
+        Answer(Of frm14レシート取消)(Sub(w)
+                                          title = w.lblTITLE.Text
+                                          w.txtRESNO.Text = CStr(resno) : w.txtKINGAKU.Text = "990"
+                                          w.btnOK.PerformClick()
+                                      End Sub)
+        Answer(Of frm92選択)(Sub(w) w.btnYES.PerformClick())
+        Answer(Of frm91確認)(Sub(w) w.btnYES.PerformClick())
+        Click(f.btnKINOU33)                             '【未収計上】入金
+        Assert.Equal("【未収計上】入金処理", title)
+        Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
+        Assert.Equal("1", D_URIF.D0080)
+        Assert.Equal(1, URIAGE_MEISAI_CNT)              '明細は支払を待つ
+        Assert.Equal(990, URIAGE_MAIN.URIA3)
+        Assert.Equal(0, URIAGE_MAIN.DELNO)
+        f.Dispose()
     End Sub
 
     <Fact>
