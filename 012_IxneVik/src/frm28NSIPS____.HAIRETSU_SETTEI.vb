@@ -10,6 +10,13 @@ Partial Public Class frm28NSIPS受信履歴
         lblHOKEN = {lblHOKEN01, lblHOKEN02, lblHOKEN03, lblHOKEN04, lblHOKEN05, lblHOKEN06, lblHOKEN07, lblHOKEN08, lblHOKEN09, lblHOKEN10, lblHOKEN11, lblHOKEN12, lblHOKEN13, lblHOKEN14, lblHOKEN15, lblHOKEN16, lblHOKEN17, lblHOKEN18, lblHOKEN19, lblHOKEN20}
         lblFUTAN = {lblFUTAN01, lblFUTAN02, lblFUTAN03, lblFUTAN04, lblFUTAN05, lblFUTAN06, lblFUTAN07, lblFUTAN08, lblFUTAN09, lblFUTAN10, lblFUTAN11, lblFUTAN12, lblFUTAN13, lblFUTAN14, lblFUTAN15, lblFUTAN16, lblFUTAN17, lblFUTAN18, lblFUTAN19, lblFUTAN20}
         lblYOUKI = {lblYOUKI01, lblYOUKI02, lblYOUKI03, lblYOUKI04, lblYOUKI05, lblYOUKI06, lblYOUKI07, lblYOUKI08, lblYOUKI09, lblYOUKI10, lblYOUKI11, lblYOUKI12, lblYOUKI13, lblYOUKI14, lblYOUKI15, lblYOUKI16, lblYOUKI17, lblYOUKI18, lblYOUKI19, lblYOUKI20}
+        '行のどのラベルをクリックしても、その行を選ぶ（Tag＝行の添字）
+        For i As Integer = 0 To 19
+            For Each L As Label In {lblCYODT(i), lblUKENO(i), lblKANID(i), lblKANNA(i), lblRSPNO(i), lblUPKBN(i), lblHOKEN(i), lblFUTAN(i), lblYOUKI(i)}
+                L.Tag = i
+                AddHandler L.Click, AddressOf ROW_Click
+            Next
+        Next
     End Sub
 
     Private Sub btnUP_Click(sender As Object, e As EventArgs) Handles btnUP.Click

@@ -20,6 +20,21 @@ Partial Public Class frm28NSIPS受信履歴
         Call NSIPS_DATA_HYOUJI()
     End Sub
 
+    '一覧の行を選ぶ：その受信を絞込み（pnlSELECT）の対象にし、詳細（pnlSYOSAI、項目名のラベル）を表示する
+    Private Sub ROW_Click(sender As Object, e As EventArgs)
+        Dim idx As Integer = (intPAGE - 1) * 20 + CInt(CType(sender, Label).Tag)
+        If idx >= D_SIPS_CNT Then Exit Sub
+        SEL_KANJYA = D_SIPS_TB(idx).D1020
+        SEL_CHOZAI = D_SIPS_TB(idx).D2080
+        SEL_UKEBAN = D_SIPS_TB(idx).D2030
+        For Each C As Control In pnlSYOSAI.Controls
+            Dim F As Reflection.FieldInfo = GetType(D_SIPS_REC).GetField(C.Name)
+            If TypeOf C Is Label AndAlso F IsNot Nothing Then C.Text = CStr(F.GetValue(D_SIPS_TB(idx)))
+        Next
+        pnlSELECT.Visible = True
+        pnlSYOSAI.Visible = True
+    End Sub
+
     Private Sub btnSELECT1_Click(sender As Object, e As EventArgs) Handles btnSELECT1.Click
         Call SIPS_SHIBORIKOMI(False)
     End Sub

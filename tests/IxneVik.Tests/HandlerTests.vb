@@ -8,6 +8,23 @@ Public Class HandlerTests
         f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {If(sender, f), EventArgs.Empty})
     End Sub
 
+    ' Raises a control's Click as a click on it does (PictureBox, Label and CheckBox have no PerformClick).
+    Private Shared Sub Fire(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' The operator at a modal screen: acts once on the first visible form that pick accepts.
+    Private Shared Sub Answer(ByVal pick As Func(Of Form, Boolean), ByVal act As Action(Of Form))
+        Dim clock As New Timer With {.Interval = 100}
+        AddHandler clock.Tick, Sub()
+                                   Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso pick(x))
+                                   If w Is Nothing Then Return
+                                   clock.Dispose()
+                                   w.BeginInvoke(Sub() act(w))
+                               End Sub
+        clock.Start()
+    End Sub
+
     Private Shared Sub Register(ByVal pos As Short)
         IxneVikFixture.Init()
         SYS_EDATE = "20300105"
@@ -180,5 +197,111 @@ Public Class HandlerTests
         Finally
             M_SYSF_TB(83).PARA1 = kisyu
         End Try
+    End Sub
+    <Fact>
+    Public Sub NsipsHistory_PagesFiltersAndResets()
+        IxneVikFixture.Init()
+        Dim day As Date = Now.Date.AddDays(-3)
+        Dim d As String = day.ToString("yyyyMMdd")
+        ' 22 receipts of the day: patient 2801 three times (prescription 1 twice, 2 once), then 2804-2822.
+        Dim rows As New List(Of String)
+        For i As Integer = 1 To 22
+            rows.Add(String.Format("('{0}09{1:00}00', '{1}', 'A', 1, {2}, 'ｶﾝｼﾞｬ', '{0}', {3}, 1, 1000)", d, i, If(i <= 3, 2801, 2800 + i), If(i = 3, 2, 1)))
+        Next
+        MSTDB.Execute("INSERT INTO D_SIPS (D0010, D0020, D0030, D0040, D1020, D1030, D2080, D2030, D1130, D5140) VALUES " & String.Join(", ", rows))
+        Dim mode As String = M_SYSF_TB(9).PARA1
+        M_SYSF_TB(9).PARA1 = "TEST"
+        Try
+            Dim f As New frm28NSIPS受信履歴
+            f.Show()
+            f.txtDATE.Value = day
+            Assert.Equal("22 件", f.lblKENSU.Text)
+            f.btnDOWN.PerformClick()
+            Assert.Equal({"2/2", "2822"}, {f.lblPAGE.Text, f.lblKANID2.Text})
+            f.btnUP.PerformClick()
+            Assert.Equal({"1/2", "2801"}, {f.lblPAGE.Text, f.lblKANID1.Text})
+            Fire(f.lblKANID1)
+            f.btnSELECT1.PerformClick()
+            Assert.Equal("3 件", f.lblKENSU.Text)
+            Fire(f.lblKANID1)
+            f.btnSELECT2.PerformClick()
+            Assert.Equal("2 件", f.lblKENSU.Text)
+            Fire(f.lblKANID1)
+            f.btnSEL_RESET.PerformClick()
+            Assert.Equal("22 件", f.lblKENSU.Text)
+            ' Test mode: the kinds exclude each other; データ作成 turns the prescription's receipts into changes.
+            Fire(f.lblKANID1)
+            Fire(f.chkADDNEW)
+            Fire(f.chkDELETE)
+            Assert.Equal({False, True}, {f.chkADDNEW.Checked, f.chkDELETE.Checked})
+            Fire(f.chkUPDATE)
+            Assert.Equal({False, True}, {f.chkDELETE.Checked, f.chkUPDATE.Checked})
+            f.btnSAKUSEI.PerformClick()
+            Assert.Equal({"変更", "変更", "新規"}, {f.lblUPKBN01.Text, f.lblUPKBN02.Text, f.lblUPKBN03.Text})
+            f.btnRESET.PerformClick()
+            Assert.Equal("更新をリセットしました。", f.lblERRMSG.Text)
+            Assert.Equal(0, CInt(MSTDB.Execute("SELECT COUNT(*) FROM D_SIPS WHERE D0040 <> 0 AND D0010 LIKE '" & d & "%'").Fields(0).Value))
+            f.btnUPLOAD.PerformClick()                      'offline: nothing is uploaded
+            Assert.Equal("", f.lblERRMSG.Text)
+            f.btnCLOSE.PerformClick()
+            Assert.True(f.IsDisposed)
+        Finally
+            M_SYSF_TB(9).PARA1 = mode
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Invoice_OptionsHelpAndChecklistCsv()
+        IxneVikFixture.Init()
+        KAKE_SSET = New M_SSET_REC
+        KAKE_SSET.D0010 = 966 : KAKE_SSET.D0020 = "請求テスト"
+        KAKE_KNJA = New KANJA_TBL_REC
+        SYS_KAKE_SIME_SELECT = "2030/01/31"
+        SYS_SEIKYU_KBN = ""
+        ReDim SEIKYU_KNJA_TB(0)
+        SEIKYU_KNJA_TB(0).D0010 = 96601 : SEIKYU_KNJA_TB(0).D0030 = "請求　一郎"
+        SEIKYU_KNJA_TB(0).売掛金額 = 5000 : SEIKYU_KNJA_TB(0).入金金額 = 2000 : SEIKYU_KNJA_TB(0).売掛残高 = 3000
+        SEIKYU_KNJA_CNT = 1
+        Dim f As New frm66売掛_請求書
+        f.Show()
+        Fire(f.picJYOKEN2_OFF)
+        Assert.Equal("する", f.lblJYOKEN2.Text)
+        Fire(f.picJYOKEN2_ON)
+        Assert.Equal("しない", f.lblJYOKEN2.Text)
+        f.btnSETTEI.PerformClick()
+        Assert.True(f.Panel4.Visible)
+        Dim shown = Function() {f.picJYOKEN11_ON.Visible, f.picJYOKEN12_ON.Visible, f.picJYOKEN13_ON.Visible, f.picJYOKEN14_ON.Visible}
+        Fire(f.picJYOKEN12_OFF) : Fire(f.picJYOKEN13_OFF) : Fire(f.picJYOKEN14_OFF)
+        Assert.Equal({False, True, True, True}, shown())
+        Fire(f.picJYOKEN12_ON) : Fire(f.picJYOKEN13_ON)
+        Assert.Equal({False, False, False, True}, shown())
+        Fire(f.picJYOKEN14_ON)
+        Assert.Equal({True, False, False, False}, shown())
+        Fire(f.picJYOKEN12_OFF) : Fire(f.picJYOKEN11_OFF)
+        Assert.Equal({True, False, False, False}, shown())
+        Dim page As String = Nothing
+        Answer(Function(x) TypeOf x Is frm07OperationManual, Sub(x)
+                                                                  page = SYS_HELP_HTML
+                                                                  x.Close()
+                                                              End Sub)
+        Fire(f.picHELP)
+        Assert.Equal("H05_01_02", page)
+        f.Close()
+        ' The balance checklist saves its patients as CSV where the save dialog is pointed.
+        SYS_SEIKYU_KBN = "売掛残高チェック"
+        Dim csv As String = Path.Combine(IxneVikFixture.RunFolder, "kakezan966.csv")
+        Dim g As New frm66売掛_請求書
+        g.Show()
+        Answer(Function(x) x.AcceptButton IsNot Nothing AndAlso x.GetType().Name = "DialogForm",
+               Sub(x)
+                   Dim all As Func(Of Control, IEnumerable(Of Control)) = Nothing
+                   all = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
+                   all(x).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = csv
+                   CType(x.AcceptButton, Button).PerformClick()
+               End Sub)
+        g.btnCSVFILE.PerformClick()
+        Assert.Equal("ＣＳＶファイルを作成しました。", g.lblERRMSG.Text)
+        Assert.Contains("966,請求テスト,96601,請求　一郎,5000,2000,3000", File.ReadAllText(csv, Text.Encoding.GetEncoding("shift_jis")))
+        g.Close()
     End Sub
 End Class

@@ -71,7 +71,7 @@ Public Class ReceivablesTests
         SYS_KAKE_MODE = ""
         SYS_SEIKYU_KBN = ""
         If m_Booked Then Return
-        For Each f As String() In {New String() {"901", "南ケアホーム"}, New String() {"902", "北ケアホーム"}, New String() {"903", "東ケアホーム"}}
+        For Each f As String() In {New String() {"901", "南ケアホーム"}, New String() {"902", "北ケアホーム"}, New String() {"903", "東ケアホーム"}, New String() {"904", "西ケアホーム"}}
             MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
                           " VALUES (" & f(0) & ", '" & f(1) & "', '" & f(1) & "', '', '', '', '25日', '0', '0', '1', '0', '0')")
         Next
@@ -141,6 +141,33 @@ Public Class ReceivablesTests
         row = f.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(1).Text = "902")
         Assert.Equal("9,000", row.SubItems(5).Text)
         f.Dispose()
+    End Sub
+
+    ' A sale on account at the register: 売掛 (機能キー19) picks the facility in frm11, the slip is
+    ' paid by payment code 3 (売掛) and posted; 売掛管理 lists it under the facility's closing day.
+    <Fact>
+    Public Sub SaleOnAccount_PostedAtTheRegister_IsListedForItsFacility()
+        Book()
+        Dim f As frm10売上登録 = SalesTests.NewSale(87)
+        SYS_EDATE = "20310510"
+        SalesTests.Dept(87, "売掛部門")
+        TORIKEY(0).CODE = 3 : TORIKEY(0).NAME = "売掛"
+        Answer(Of frm11売掛_施設)(Sub(x)
+                                  x.txtKENSAKU.Text = "西ケアホーム"
+                                  x.btnKENSAKU.PerformClick()
+                                  Run(x, "lblCODE_Click", x.lblCODE1, EventArgs.Empty)
+                                  x.btnSISETSU.PerformClick()
+                              End Sub)
+        Run(f, "URIKAKE_URIAGE")
+        Assert.Equal(904, URIAGE_MAIN.SSETU)
+        SalesTests.CashSale(f, 87, 700, 770)
+        Dim g As New frm60売掛_施設
+        g.Show()
+        g.cmbSIMEBI.SelectedItem = "25日"
+        DirectCast(g.GetType().GetField("_cmbSIMEYM", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(g), ComboBox).SelectedItem = "2031/05/25"
+        Dim row As ListViewItem = g.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(1).Text = "904")
+        Assert.Equal("770", row.SubItems(5).Text)            '売掛金額
+        g.Dispose()
     End Sub
 
     <Fact>
