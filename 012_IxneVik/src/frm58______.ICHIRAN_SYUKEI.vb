@@ -90,15 +90,18 @@ Partial Public Class frm58月間実績帳票
         Return ICHIRAN_SYUKEI(SQL_CASHLESS, {"#", "D0160", "D0030", "D0040", "D0050", "D0090", "D0100"}, 5, "合計", iSDay, iEDay)
     End Function
 
-    ' 掛売上（D_UMEI の売上番号 88888）：患者ごと（列 3,4 が患者、売掛金一覧表_印刷で続きは空白）
+    ' 掛売上（M_SSET_GETALL_URIKAKE と同じく施設 D1010 の売上明細。入金 999・削除 "9"・取消は除く）：cmbSHISETSU の施設（全て）・患者ごと。
+    ' 列 0 は施設コード（印刷しない。EXPORT が施設名を引く）、列 3,4 が患者（売掛金一覧表_印刷で続きは空白）
     Public Function 売掛金一覧表_集計(ByRef iSDay As String, ByRef iEDay As String, ByVal iKUBUN As Integer) As Integer
         Dim n As Integer = 0
         RETSU_ADD(n, "", 0, "L") : RETSU_ADD(n, "日付", 70, "L") : RETSU_ADD(n, "受付番号", 70, "L")
         RETSU_ADD(n, "患者ID", 70, "L") : RETSU_ADD(n, "患者名", 130, "L") : RETSU_ADD(n, "売掛内容", 150, "L")
         RETSU_ADD(n, "売掛金額", 70, "R")
-        Return ICHIRAN_SYUKEI("SELECT M.*, K.D0030 AS KNAME FROM D_UMEI M LEFT JOIN DM_KNJA K ON M.D1020 = K.D0010" &
-                              " WHERE M.D0010 >= ? AND M.D0010 <= ? AND M.D0030 = 88888 ORDER BY M.D1020, M.D0010, M.D1000",
-                              {"", "D0010", "D1000", "D1020", "KNAME", "D0070", "D0240"}, 6, "売掛金合計", iSDay, iEDay)
+        Dim S As Integer = If(cmbSHISETSU.SelectedIndex > 0, M_SSET_TB(cmbSHISETSU.SelectedIndex - 1).D0010, 0)
+        Return ICHIRAN_SYUKEI("SELECT M.*, K.D0030 AS KNAME FROM (D_UMEI M INNER JOIN D_URIF U ON M.D0010 = U.D0010 AND M.D0020 = U.D0020 AND M.D0030 = U.D0030)" &
+                              " LEFT JOIN DM_KNJA K ON M.D1020 = K.D0010 WHERE M.D0010 >= ? AND M.D0010 <= ? AND M.D1010 <> 0 AND (? = 0 OR M.D1010 = ?)" &
+                              " AND M.D0050 <> 999 AND M.D1050 <> '9' AND U.D0080 = '0' AND U.D0090 = 0 ORDER BY M.D1010, M.D1020, M.D0010, M.D1000",
+                              {"D1010", "D0010", "D1000", "D1020", "KNAME", "D0070", "D0270"}, 6, "売掛金合計", iSDay, iEDay, S, S)
     End Function
 
     Public Function 患者売上一覧表_集計(ByRef iSDay As String, ByRef iEDay As String, ByVal iKUBUN As Integer) As Integer

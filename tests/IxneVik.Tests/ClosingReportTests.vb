@@ -389,4 +389,64 @@ Public Class ClosingReportTests
         Assert.Equal(0, r.年齢別性別受付状況_集計("2031年07月", "2031年07月"))
         Assert.Equal({1, 1, 2}, {SEI_NENREI_SYUKEI(0, 4), SEI_NENREI_SYUKEI(1, 6), SEI_NENREI_SYUKEI(2, 8)})
     End Sub
+
+    ' The レジ点検・精算 menu's lists as its keys open them (frm00MAIN F10, F9, F15) and PrintDataSyukei
+    ' totals them for the day: the cashless list (slot 75 "": 集計２), the sales on account of the chosen
+    ' facility and the patients' sales in reception order (time before register).
+    <Fact>
+    Public Sub RegisterMenuLists_TotalTheDaysCashlessOnAccountAndPatientSales()
+        Register("20310905", 80)
+        SYS_PRINT_AUTO = False
+        Sale("20310905", 80, 1, 1500, 9301)
+        Sale("20310905", 77, 2, 700, 9302)
+        Exec("INSERT INTO D_VCAT (D0010, D0020, D0030, D0040, D0050, D0055, D0090, D0100) VALUES ('20310905', 80, 1, 'クレジット', 'VISA', '売上', 1500, '654321')")
+        Exec("INSERT INTO M_SSET (D0010, D0020, D0090) VALUES (905, '施設９０５', '月末'), (906, '施設９０６', '月末')")
+        Exec("INSERT INTO D_URIF (D0010, D0020, D0030, D0040, D0050, D0080, D0090, D0440, D1010, D1020) VALUES ('20310905', 77, 3, '20310905', '103', '0', 0, 2200, 905, 9302), ('20310905', 77, 4, '20310905', '104', '0', 0, 300, 906, 9303)")
+        Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0070, D0080, D0270, D1000, D1010, D1020, D1050) VALUES ('20310905', 77, 3, 1, 61, '調剤一部負担金', 1, 2200, '', 905, 9302, ''), ('20310905', 77, 4, 1, 61, '調剤一部負担金', 1, 300, '', 906, 9303, '')")
+        Dim r As frm58月間実績帳票 = Report("キャッシュレス一覧")
+        Assert.True(CBool(Invoke(r, "PrintDataSyukei")))
+        Assert.Equal({"1,500", "1,500"}, {PRT_PRTDATA(0, 5), PRT_PRTDATA(1, 5)})
+        r.Close()
+        r = Report("売掛金一覧")
+        r.cmbSHISETSU.SelectedItem = "905 施設９０５"
+        Assert.True(CBool(Invoke(r, "PrintDataSyukei")))
+        Assert.Equal(2, PRT_PRTDATA_CNT)
+        Assert.Equal({"905", "9302", "2,200", "2,200"}, {PRT_PRTDATA(0, 0), PRT_PRTDATA(0, 3), PRT_PRTDATA(0, 6), PRT_PRTDATA(1, 6)})
+        r.Close()
+        r = Report("受付順患者一覧")
+        Assert.True(CBool(Invoke(r, "PrintDataSyukei")))
+        Assert.Equal({"80", "77", "4,700"}, {PRT_PRTDATA(0, 3), PRT_PRTDATA(1, 3), PRT_PRTDATA(4, 7)})
+        r.Close()
+    End Sub
+
+    ' The 月間実績管理 menu's ＯＴＣ管理表 printed to the REPORT queue: the 36 items bought in September
+    ' are 36 lines, 35 to a landscape A4 page.
+    <Fact>
+    Public Sub OtcManagement_PrintsItsLinesOnLandscapePages()
+        IxneVikFixture.Init()
+        Dim jan As Func(Of Integer, String) = Function(i) "49000009" & i.ToString("00000")
+        Exec("INSERT INTO M_ITEM (D0010, D0020, D0050, D0090, D0150) VALUES " & String.Join(", ", Enumerable.Range(1, 36).Select(Function(i) "('" & jan(i) & "', '品', 100, '0000', '909')")))
+        Exec("INSERT INTO D_SIRE (D0010, D0020, D0030, D0040) VALUES (909, '2031/09/10', 10, 909)")
+        Exec("INSERT INTO D_SMEI (D0010, D0020, D0030, D0050, D0060) VALUES " & String.Join(", ", Enumerable.Range(1, 36).Select(Function(i) "(909, " & i & ", '" & jan(i) & "', 1, 60)")))
+        Sale("20310910", 79, 1, 100, 0, jan(1))
+        Dim kept As M_SYSF_REC() = {M_SYSF_TB(71), M_SYSF_TB(82)}
+        M_SYSF_TB(71).PARA1 = "REPORT" : M_SYSF_TB(82).PARA1 = "2031/09/01"     '帳票プリンタ、ＯＴＣ在庫開始日
+        Dim ps As String = Path.Combine(IxneVikFixture.RunFolder, "otc909.ps")
+        File.Delete(ps)
+        Try
+            Dim r As frm58月間実績帳票 = Report("ＯＴＣ管理表")
+            r.cmbYYMM1.SelectedItem = "2031年09月"
+            r.PrintDocument1.PrinterSettings.PrintToFile = True
+            r.PrintDocument1.PrinterSettings.PrintFileName = ps
+            Invoke(r, "btnPRINT_Click", r, EventArgs.Empty)
+            r.Close()
+        Finally
+            M_SYSF_TB(71) = kept(0) : M_SYSF_TB(82) = kept(1)
+        End Try
+        Assert.Equal(36, PRT_PRTDATA_CNT)
+        Dim text As String = File.ReadAllText(ps)
+        Assert.Contains("%%Pages: 2", text)
+        ' Page 2 (line 36) in the routine's landscape frame: rules from x 50 to 1120, the bottom one at 755 (1/100 in).
+        Assert.Matches("%%Page: 2 2\s+%%BeginPageSetup\s+%%PageMedia: 297x210mm\s+%%PageBoundingBox: 36 49 808 ", text)
+    End Sub
 End Class
