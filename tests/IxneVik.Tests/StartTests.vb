@@ -62,4 +62,28 @@ Public Class StartTests
             f.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Start_ShowsThePointRateOfABonusSaleDay()
+        ' Point service on, base rate 2 %; 倍セール: days ending in the business day's last digit earn 3 times.
+        IxneVikFixture.Init()
+        Call EIGYOU_DATE_SYUTOKU()
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '1', D0050 = '2' WHERE D0010 = 221")
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '3', D0070 = '" & Right(SYS_EDATE, 1) & "' WHERE D0010 = 222")
+        Dim f As frm00MAIN = START()
+        Try
+            Dim t As Date = Now.AddSeconds(10)
+            Do Until f.lblPRITSU.Visible OrElse Now > t
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop
+            Assert.Equal("Point : 6", f.lblPRITSU.Text)
+            Assert.Equal(6, SYS_POINT_RITSU)
+        Finally
+            MSTDB.Execute("UPDATE M_SYSF SET D0040 = '', D0050 = '0' WHERE D0010 = 221")
+            MSTDB.Execute("UPDATE M_SYSF SET D0040 = '', D0070 = '' WHERE D0010 = 222")
+            Call M_SYSF_GETALL()
+            f.Dispose()
+        End Try
+    End Sub
 End Class
