@@ -106,6 +106,7 @@ Public Class SalesTests
         SYS_USERID = 10000 + M_SYSF_TB(1).PARA2    'frm00MAIN_Load：ユーザーID、電子ジャーナルの暗号キー、レシート幅
         GenerateKeyFromPassword()
         MAKE_RECEIPT_KIRIKAE()
+        SYS_TENPOCODE = M_SYSF_TB(1).PARA1 : SYS_TENPONAME = M_SYSF_TB(2).PARA1     'frm00MAIN timSTART：店名（伝票の店名行）
         M_SYSF_TB(22).PARA1 = ""
         RECEIPT_BUFF_CLEAR()
         URIAGE_MEISAI_CNT = 0
@@ -378,10 +379,11 @@ Public Class SalesTests
                                          Run(w, "btnOK_Click", w, EventArgs.Empty)
                                      End Sub)
         Run(f, "KINOU_NYUKIN")                          '機能キー10（営業日は EIGYOU_DATE_SYUTOKU が決める）
-        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0440, D0120 FROM D_URIF WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = 74 AND D0060 = '3'")
+        Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0440, D0120, D0030 FROM D_URIF WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = 74 AND D0060 = '3'")
         Assert.False(rs.EOF)
         Assert.Equal(5000, CInt(rs.Fields("D0440").Value))
         Assert.Equal(30, CInt(rs.Fields("D0120").Value))
+        Assert.Equal(CInt(PRT_DATA_COUNT), CInt(MSTDB.Execute("SELECT MAX(D0050) FROM D_REPR WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = 74 AND D0040 = " & CInt(rs.Fields("D0030").Value)).Fields(0).Value))   '伝票の全行が再印刷用に保存
         rs.Close()
     End Sub
 
