@@ -776,8 +776,8 @@ Partial Public Class frm00MAIN
                 M_SYSF_TB(282).PARA1 = "C:\NSIPS\SIPS1"
             End If
             NSIPS_PATH = M_SYSF_TB(282).PARA1
-            NSIPS_INDEX_PATH = NSIPS_PATH & IO.Path.DirectorySeparatorChar & "INDEX"
-            NSIPS_DATA_PATH = NSIPS_PATH & IO.Path.DirectorySeparatorChar & "DATA"
+            NSIPS_INDEX_PATH = NSIPS_PATH & "\INDEX"
+            NSIPS_DATA_PATH = NSIPS_PATH & "\DATA"
 
             SYS_GYOTAI = M_SYSF_TB(6).PARA1
             Select Case SYS_GYOTAI

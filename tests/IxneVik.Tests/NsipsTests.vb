@@ -5,18 +5,30 @@ Public Class NsipsTests
 
     Private Shared ReadOnly SJIS As Text.Encoding = Text.Encoding.GetEncoding("shift_jis")
 
-    ''' <summary>Points the NSIPS folder at a Linux folder as frm00MAIN_Load does from slot 282.</summary>
-    Private Shared Function NsipsFolder() As String
-        Dim root As String = Path.Combine(IxneVikFixture.RunFolder, "nsips", "SIPS1")
-        M_SYSF_TB(282).PARA1 = root
-        SVR_POS_KBN1 = 1    ' the receipt-computer link, as a stand-alone start sets it (another test's start may have reset it)
-        M_SYSF_TB(282).PARA3 = "20000101"
-        NSIPS_INDEX_PATH = Path.Combine(root, "INDEX")
-        NSIPS_DATA_PATH = Path.Combine(root, "DATA")
-        Directory.CreateDirectory(NSIPS_INDEX_PATH)
-        Directory.CreateDirectory(NSIPS_DATA_PATH)
-        Return root
+    ''' <summary>The receipt computer's folders INDEX and DATA in the NSIPS folder C:\NSIPS\SIPS1, named as 013 names them.</summary>
+    Private Const INDEX As String = "C:\NSIPS\SIPS1\INDEX", DATA As String = "C:\NSIPS\SIPS1\DATA"
+
+    ''' <summary>The program's own offline start (as StartTests), with the NSIPS folder saved in slot 282 as the maintenance
+    ''' screen saves it (PARA1 the folder, PARA3 the first day of use): Load points NSIPS_INDEX_PATH/NSIPS_DATA_PATH at it.</summary>
+    Private Shared Function START() As frm00MAIN
+        IxneVikFixture.Init()
+        M_SYSF_TB(282).PARA1 = "C:\NSIPS\SIPS1" : M_SYSF_TB(282).PARA3 = "20000101"
+        W_SYSF_TB(0) = M_SYSF_TB(282) : W_SYSF_CNT = 1
+        Assert.True(M_SYSF_UPD())
+        CLOSE_MSTDB()
+        File.WriteAllText("C:\IxneVik\DBM\offline.txt", "")
+        Dim f As frm00MAIN = Global.IxneVik.My.MyProject.Forms.frm00MAIN
+        f.Show()
+        Application.DoEvents()
+        Directory.CreateDirectory(INDEX)
+        Directory.CreateDirectory(DATA)
+        Return f
     End Function
+
+    Private Shared Sub NsipsFolder()
+        If NSIPS_INDEX_PATH = "" Then START().Dispose()
+        SVR_POS_KBN1 = 1    ' the receipt-computer link, as a stand-alone start sets it (another test's start may have reset it)
+    End Sub
 
     ''' <summary>The receipt computer writes one prescription: header, patient (1), prescription (2), amounts (5).</summary>
     Private Shared Function WriteNsips(kanja As Integer, no As Integer, name As String, futan As Integer, youki As Integer) As String
@@ -29,8 +41,8 @@ Public Class NsipsTests
         For i As Integer = 1 To 15 : rec5(i) = "0" : Next
         rec5(0) = "5" : rec5(13) = futan.ToString() : rec5(14) = youki.ToString()
         Dim text As String = String.Join(",", New String(11) {}) & vbCrLf & String.Join(",", rec1) & vbCrLf & String.Join(",", rec2) & vbCrLf & String.Join(",", rec5) & vbCrLf
-        IO.File.WriteAllText(Path.Combine(NSIPS_DATA_PATH, file), text, SJIS)
-        IO.File.WriteAllText(Path.Combine(NSIPS_INDEX_PATH, file), text, SJIS)
+        IO.File.WriteAllText(Path.Combine(DATA, file), text, SJIS)
+        IO.File.WriteAllText(Path.Combine(INDEX, file), text, SJIS)
         Return file
     End Function
 
@@ -61,8 +73,8 @@ Public Class NsipsTests
         Assert.Equal("ヤマダ", CStr(Scalar("SELECT D0020 FROM DM_KNJA WHERE D0010 = 7001")))
         Assert.Equal(1230, CInt(Scalar("SELECT D0180 FROM DM_RZPT WHERE D0010 = 7001")))
         Assert.Equal(600, CInt(Scalar("SELECT D0180 FROM DM_RZPT WHERE D0010 = 7002")))
-        Assert.False(File.Exists(Path.Combine(NSIPS_INDEX_PATH, f1)))
-        Assert.False(File.Exists(Path.Combine(NSIPS_DATA_PATH, f2)))
+        Assert.False(File.Exists(Path.Combine(INDEX, f1)))
+        Assert.False(File.Exists(Path.Combine(DATA, f2)))
     End Sub
 
     <Fact>
@@ -71,14 +83,14 @@ Public Class NsipsTests
         NsipsFolder()
         Dim bad As String = "A00" & Now.ToString("yyyyMMdd") & "79999" & "00000.txt"
         Dim text As String = ",,,,,,,,,,," & vbCrLf & "1,7999,ワルイ" & vbCrLf
-        IO.File.WriteAllText(Path.Combine(NSIPS_DATA_PATH, bad), text, SJIS)
-        IO.File.WriteAllText(Path.Combine(NSIPS_INDEX_PATH, bad), text, SJIS)
+        IO.File.WriteAllText(Path.Combine(DATA, bad), text, SJIS)
+        IO.File.WriteAllText(Path.Combine(INDEX, bad), text, SJIS)
 
         Receive()
 
         Assert.Null(Scalar("SELECT D0020 FROM D_SIPS WHERE D0020 = '" & bad & "'"))
         Assert.Null(Scalar("SELECT D0010 FROM DM_KNJA WHERE D0010 = 7999"))
-        Assert.False(File.Exists(Path.Combine(NSIPS_DATA_PATH, bad)))
+        Assert.False(File.Exists(Path.Combine(DATA, bad)))
         Dim kept As String = SYS_NER_PATH & "\" & Now.ToString("yyyyMMdd") & "\" & bad
         Assert.True(File.Exists(kept))
         Assert.DoesNotContain("7999", IO.File.ReadAllText(kept))
@@ -312,6 +324,57 @@ Public Class NsipsTests
         look.Close()
         Assert.Equal(0, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 7071")))
         Assert.Equal(900, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7071")))
+    End Sub
+
+    ' The link program's processes (mono runs it, so its name stands in the command line).
+    Private Shared Function LinkProcesses() As Process()
+        Return Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("IxneVikns.exe")).ToArray()
+    End Function
+
+    ' 012's NSIPS timer writes the link line and starts C:\IxneVik\Bin\IxneVikns.exe (013_ONRegins), which reads the
+    ' receipt computer's files into D_SIPS; a later tick finds it running; the end file 012 writes stops it. Under
+    ' Mono Process.Start needs /IxneVik/Bin/IxneVikns.exe and runs mono on the file of that name in the working
+    ' folder, which finds 012's dlls through MONO_PATH (as start.sh prepares them).
+    <Fact>
+    Public Sub Nsips_Timer_StartsTheLinkProgram_WhichReceives_AndEndsOnTheEndFile()
+        Dim main As frm00MAIN = START()
+        SYS_EDATE_JYOTAI = "910"            ' the register is open (the business day's state, EIGYOU_DATE_SYUTOKU)
+        BACKGROUND_WAIT = False             ' no sale in progress (a sales screen of another test may have stopped it)
+        Dim strBIN As String = Path.GetDirectoryName(New Uri(GetType(NsipsTests).Assembly.CodeBase).LocalPath)
+        Directory.CreateDirectory("/IxneVik/Bin")
+        If Not File.Exists("/IxneVik/Bin/IxneVikns.exe") Then File.Copy(Path.Combine(strBIN, "IxneVikns.exe"), "/IxneVik/Bin/IxneVikns.exe")
+        File.Copy(Path.Combine(strBIN, "IxneVikns.exe"), "C:\IxneVik\Bin\IxneVikns.exe", True)
+        Environment.SetEnvironmentVariable("MONO_PATH", strBIN)
+        M_SYSF_TB(283).PARA1 = "1000"      ' 013's poll interval in ms (slot 283)
+        W_SYSF_TB(0) = M_SYSF_TB(283) : W_SYSF_CNT = 1
+        Assert.True(M_SYSF_UPD())
+        Dim before As Integer() = LinkProcesses().Select(Function(p) p.Id).ToArray()
+        Dim f1 As String = WriteNsips(7081, 81, "キムラ クロウ", 1100, 0)
+        Dim started As Process() = {}, ended As Boolean
+        Try
+            Run(main, "timNSIPS_Tick", main, EventArgs.Empty)
+            started = LinkProcesses().Where(Function(p) Not before.Contains(p.Id)).ToArray()
+            Assert.Equal("1", SYS_RSVR_KIDOU)
+            Dim limit As Date = Now.AddSeconds(30)
+            Do Until CInt(If(Scalar("SELECT D0040 FROM D_SIPS WHERE D0020 = '" & f1 & "'"), 0)) = 1 OrElse Now > limit
+                Threading.Thread.Sleep(500)
+            Loop
+            Assert.Equal(1100, CInt(Scalar("SELECT D0180 FROM DM_RZPT WHERE D0010 = 7081")))
+            Assert.False(File.Exists(Path.Combine(INDEX, f1)))
+            SYS_RSVR_KIDOU_COUNT = 10           ' the tick that looks for the running link program
+            Run(main, "timNSIPS_Tick", main, EventArgs.Empty)
+            Assert.Equal("1", SYS_RSVR_KIDOU)
+        Finally
+            main.Dispose()
+            SYS_RSVR_KEIJO = 9                  ' the end request, as the night work writes it
+            RENKEI_FILE_WRITE()
+            ' The next test run deletes this working folder: nothing started here may outlive the test.
+            ended = started.All(Function(p) p.WaitForExit(20000))
+            For Each p As Process In started.Where(Function(x) Not x.HasExited) : p.Kill() : Next
+        End Try
+        Assert.Single(started)
+        Assert.True(ended)
+        Assert.False(File.Exists("C:\IxneVik\BIN\IxneVikns.end"))
     End Sub
 
 End Class
