@@ -45,6 +45,9 @@ for f in 012_IxneVik/src/bin/Debug/IxneVik.exe 007_ONRUPD/src/bin/Debug/ONRUPD.e
   cp -f "$f" "run/$d\\${f##*/}"; cp -f "$f.config" "run/$d\\${f##*/}.config"
 done
 export MONO_PATH=$ROOT/012_IxneVik/src/bin/Debug
+# The programs are Japanese: the ja_JP.UTF-8 locale (made here where it is missing) gives them yen and Japanese dates.
+locale -a 2>/dev/null | grep -qix 'ja_JP.utf-\?8' || localedef -i ja_JP -c -f UTF-8 ja_JP.UTF-8
+export LC_ALL=ja_JP.UTF-8
 
 # The helpers' own settings, as 012 writes them when it starts them (only when missing): LAUREL's
 # "<development 0/1>,<log folder>,<collection mode>", IxneVikcc's "<log folder>,", and the link file of
@@ -63,7 +66,7 @@ export IXNEVIK_SERVER=localhost:8089
 mono "$UPL" run/uploads http://127.0.0.1:18080/ 2121 > run/UploadServer.log 2>&1 & PIDS+=($!)
 export PRILELIN_HTTP=http://127.0.0.1:18080/ PRILELIN_FTP=127.0.0.1:2121
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :77 -screen 0 1600x900x24 > run/Xvfb.log 2>&1 & PIDS+=($!)
+  Xvfb :77 -noreset -screen 0 1600x900x24 > run/Xvfb.log 2>&1 & PIDS+=($!)
   export DISPLAY=:77
   sleep 1
 fi

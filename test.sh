@@ -7,6 +7,8 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 2>/dev/n
 passed=0; failed=0
 # Mono's SerialPort sets modem lines that a pseudo-terminal refuses: the card-reader stand-in's shim answers them.
 shim=$PWD/stubs/EmvReader/bin/Debug/libptymodem.so
+# The programs are Japanese: they run in the ja_JP.UTF-8 locale (.ci/run makes it where it is missing).
+export LC_ALL=ja_JP.UTF-8
 # The 012 tests share the program's globals and forms: each of their classes runs in a process of its own.
 runs=()
 for dll in tests/*/bin/Debug/*.Tests.dll; do
