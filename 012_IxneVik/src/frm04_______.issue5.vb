@@ -81,26 +81,7 @@ Partial Public Class frm04釣銭準備金登録
 
     Private Sub txtMAISU_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
         DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "", True)
-        Dim iNo As Integer = Array.IndexOf(txtMAISU2, sender)
-        Select Case e.KeyChar
-            Case ChrW(Keys.D0) To ChrW(Keys.D9), Chr(8)
-            Case Chr(Keys.Enter)
-                e.Handled = True
-                If iNo < 9 Then
-                    txtMAISU2(iNo + 1).Focus()
-                    txtMAISU2(iNo + 1).SelectAll()
-                Else
-                    Me.btnKAKUTEI.Focus()
-                End If
-            Case "/"c
-                e.Handled = True
-                If iNo > 0 Then
-                    txtMAISU2(iNo - 1).Focus()
-                    txtMAISU2(iNo - 1).SelectAll()
-                End If
-            Case Else
-                e.Handled = True
-        End Select
+        MAISU_KEYPRESS(txtMAISU2, sender, e, Me.btnKAKUTEI)
     End Sub
 
     Private Sub txtMAISU_TextChanged(ByVal sender As Object, ByVal e As EventArgs)

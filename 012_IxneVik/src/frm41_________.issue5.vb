@@ -117,27 +117,7 @@ Partial Public Class Frm41点検精算_現金在高
 
     Private Sub txtMAI_KeyPress(sender As Object, e As KeyPressEventArgs)
         DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "", True)
-        Dim txtMAI() As TextBox = IIf(Array.IndexOf(txtMAI2, sender) >= 0, txtMAI2, txtMAI3)
-        Dim iNo As Integer = Array.IndexOf(txtMAI, sender)
-        Select Case e.KeyChar
-            Case ChrW(Keys.D0) To ChrW(Keys.D9), Chr(8)
-            Case Chr(Keys.Enter)
-                e.Handled = True
-                If iNo < 9 Then
-                    txtMAI(iNo + 1).Focus()
-                    txtMAI(iNo + 1).SelectAll()
-                Else
-                    Me.btnKAKUTEI.Focus()
-                End If
-            Case "/"c
-                e.Handled = True
-                If iNo > 0 Then
-                    txtMAI(iNo - 1).Focus()
-                    txtMAI(iNo - 1).SelectAll()
-                End If
-            Case Else
-                e.Handled = True
-        End Select
+        MAISU_KEYPRESS(IIf(Array.IndexOf(txtMAI2, sender) >= 0, txtMAI2, txtMAI3), sender, e, Me.btnKAKUTEI)
     End Sub
 
     '金額入力（数字のみ、Enter で次へ）
