@@ -221,6 +221,50 @@ Public Class CashChangerTests
             End Sub, answer:=True)
     End Sub
 
+    ''' <summary>The ids of the running 011 processes.</summary>
+    Private Shared Function Running011() As Integer()
+        Return Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("IxneVikcc.exe")).Select(Function(p) p.Id).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' With the Glory setting in M_SYSF, the program's offline start (frm00MAIN_Load) starts 011 as
+    ''' C:\IxneVik\Bin\IxneVikcc.exe (under Mono the file of that name in the working folder, once
+    ''' /IxneVik/Bin/IxneVikcc.exe exists; MONO_PATH finds 012's dlls). 011 answers the GRYCHK.txt the
+    ''' screens write with GRYZAI.txt for an empty changer, and ends on the end file RENKEI_FILE_WRITE
+    ''' writes when the program ends (SYS_RSVR_KEIJO 9).
+    ''' </summary>
+    <Fact>
+    Public Sub Glory_012StartsAndEnds011_WhichAnswersGRYCHK()
+        Changer("0", "1:0,5:0,10:0,50:0,100:0,500:0;1000:0,2000:0,5000:0,10000:0", start:=False)
+        Dim strEXE As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IxneVikcc.exe")
+        File.Copy(strEXE, "C:\IxneVik\Bin\IxneVikcc.exe", True)
+        If Not File.Exists("/IxneVik/Bin/IxneVikcc.exe") Then
+            Directory.CreateDirectory("/IxneVik/Bin")
+            File.Copy(strEXE, "/IxneVik/Bin/IxneVikcc.exe")
+        End If
+        Environment.SetEnvironmentVariable("MONO_PATH", AppDomain.CurrentDomain.BaseDirectory)
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '1' WHERE D0010 = 68")
+        Dim before As Integer() = Running011()
+        Dim f As frm00MAIN = StartTests.START()
+        Dim intKEIJO As Integer = SYS_RSVR_KEIJO
+        Try
+            Assert.True(Pump(Function() Running011().Except(before).Any()))
+            Assert.True(Pump(Function() CashChanger_SNDFILE_CHECK()))        ' 011's check at its start
+            File.Delete(SYS_CASHCAENGER_SNDFILE)
+            CashChanger_RSVFILE_WRITE()
+            Assert.True(Pump(Function() CashChanger_SNDFILE_CHECK()))
+            Assert.Equal("0050000000-0", File.ReadAllText(SYS_CASHCAENGER_SNDFILE).Trim())
+        Finally
+            SYS_RSVR_KEIJO = 9                  ' the program's end
+            Call RENKEI_FILE_WRITE()
+            SYS_RSVR_KEIJO = intKEIJO
+            f.Dispose()
+            MSTDB.Execute("UPDATE M_SYSF SET D0040 = '' WHERE D0010 = 68")
+            Call M_SYSF_GETALL()
+        End Try
+        Assert.True(Pump(Function() Not Running011().Except(before).Any()))
+    End Sub
+
     ' ---- LAUREL ----
 
     ''' <summary>

@@ -1,7 +1,7 @@
 Public Class StartTests
 
     ''' <summary>The program's own one-launch offline start: the marker, then frm00MAIN as main form.</summary>
-    Private Function START() As frm00MAIN
+    Friend Shared Function START() As frm00MAIN
         IxneVikFixture.Init()
         Call CLOSE_MSTDB()
         File.WriteAllText("C:\IxneVik\DBM\offline.txt", "")
