@@ -73,7 +73,7 @@ Partial Public Class frm58月間実績帳票
                 If Mid(RS.Fields("M0100").Value & "", 4, 1) <> "1" Then
                     Dim strCD As String = RS.Fields("M0040").Value & ""
                     PRT_PRTLINE(i) = ""
-                    If strCD <> strSIRE Then
+                    If i = 0 OrElse strCD <> strSIRE Then
                         PRT_PRTLINE(i) = "U"
                         If strCD = "" OrElse Not IsNumeric(strCD) OrElse Not M_SIRE_GET(CInt(strCD)) Then
                             PRT_PRTDATA(i, 0) = "※仕入先設定無し"

@@ -160,6 +160,9 @@ Public Class ClosingReportTests
         Exec("INSERT INTO M_ITEM (D0010, D0020, D0040, D0050, D0090, D0150) VALUES ('4900000000817', 'ＯＴＣ薬', 'ｵﾃｨｰｼｰ', 980, '0000', '803')")
         Sale("20310417", 89, 1, 980, 0, "4900000000817")
         Sale("20310417", 89, 2, 980, 0, "4900000000817")
+        ' An item with no supplier sorts first and opens the report under its own heading.
+        Exec("INSERT INTO M_ITEM (D0010, D0020, D0040, D0050, D0090, D0150) VALUES ('4900000000818', 'ＯＴＣ無', 'ｵﾃｨｰｼｰﾑ', 500, '0000', '')")
+        Sale("20310417", 89, 3, 500, 0, "4900000000818")
         Exec("INSERT INTO D_SIRE (D0010, D0020, D0030, D0040) VALUES (817, '2031/04/10', 10, 803)")
         Exec("INSERT INTO D_SMEI (D0010, D0020, D0030, D0050, D0060) VALUES (817, 1, '4900000000817', 5, 600)")
         Dim r As New frm58月間実績帳票
@@ -167,6 +170,7 @@ Public Class ClosingReportTests
         Dim i As Integer = Enumerable.Range(0, PRT_PRTDATA_CNT).First(Function(x) PRT_PRTDATA(x, 1) = "4900000000817")
         Assert.Equal("803 仕入先丙", PRT_PRTDATA(i, 0))
         Assert.Equal({"2", "1,960", "5", "3,000"}, {PRT_PRTDATA(i, 4), PRT_PRTDATA(i, 5), PRT_PRTDATA(i, 6), PRT_PRTDATA(i, 7)})
+        Assert.Equal({"U", "※仕入先設定無し"}, {PRT_PRTLINE(0), PRT_PRTDATA(0, 0)})
     End Sub
 
     <Fact>
