@@ -21,7 +21,7 @@ Partial Public Class frm44点検精算_未収理由
                 AddHandler L.Click, AddressOf GYO_Click
             Next
         Next
-        lblEIGYOU.Text = Mid(SYS_EDATE, 1, 4) & "/" & Mid(SYS_EDATE, 5, 2) & "/" & Mid(SYS_EDATE, 7, 2)
+        lblEIGYOU.Text = HIDUKE_HENSYU(SYS_EDATE)
         'これまでに使った理由を選択肢にする（frm35未収理由と同じ）
         cmbUPD_MIRIYU.Items.Clear()
         Try
@@ -100,7 +100,7 @@ Partial Public Class frm44点検精算_未収理由
             Dim idx As Integer = intSTART + i
             If idx < D_MISYU_CNT Then
                 With D_MISYU_TB(idx)
-                    lblCHOZAI(i).Text = If(.MDATE.Length = 8, Mid(.MDATE, 1, 4) & "/" & Mid(.MDATE, 5, 2) & "/" & Mid(.MDATE, 7, 2), .MDATE)
+                    lblCHOZAI(i).Text = If(.MDATE.Length = 8, HIDUKE_HENSYU(.MDATE), .MDATE)
                     lblUKEBAN(i).Text = .UKBAN.ToString
                     lblKANBAN(i).Text = .KANJA
                     lblKANJYA(i).Text = .KANNA
@@ -147,7 +147,7 @@ Partial Public Class frm44点検精算_未収理由
         Try
             Dim strYOTEI As String = txtUPD_YOTEBI.Text.Trim
             If strYOTEI <> "" Then
-                If strYOTEI.Length = 8 And IsNumeric(strYOTEI) Then strYOTEI = Mid(strYOTEI, 1, 4) & "/" & Mid(strYOTEI, 5, 2) & "/" & Mid(strYOTEI, 7, 2)
+                If strYOTEI.Length = 8 And IsNumeric(strYOTEI) Then strYOTEI = HIDUKE_HENSYU(strYOTEI)
                 If Not IsDate(strYOTEI) Then
                     SPKBEEP(4)
                     DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "入金予定日が正しくありません。", True)
@@ -168,6 +168,21 @@ Partial Public Class frm44点検精算_未収理由
 
     Private Sub btnCANCEL_Click(sender As Object, e As EventArgs) Handles btnCANCEL.Click
         Me.Close()
+    End Sub
+
+    ''' <summary>次頁 / 前頁: ten rows a page; the first row of the page shown is selected.</summary>
+    Private Sub btnDOWN_Click(sender As Object, e As EventArgs) Handles btnDOWN.Click
+        If intSTART + 10 < D_MISYU_CNT Then
+            intSTART += 10 : intSELIDX = intSTART
+            Call MISYU_HYOUJI()
+        End If
+    End Sub
+
+    Private Sub btnUP_Click(sender As Object, e As EventArgs) Handles btnUP.Click
+        If intSTART > 0 Then
+            intSTART -= 10 : intSELIDX = intSTART
+            Call MISYU_HYOUJI()
+        End If
     End Sub
 
 End Class

@@ -116,6 +116,28 @@ Public Class HandlerTests
     End Sub
 
     <Fact>
+    Public Sub UnpaidReasons_PageByTen()
+        IxneVikFixture.Init()
+        SYS_EDATE = "20300612"
+        For n As Integer = 9101 To 9111
+            MSTDB.Execute("INSERT INTO DM_KNJA (D0010, D0030) VALUES (" & n & ", '未収　" & n & "')")
+            MSTDB.Execute("INSERT INTO DM_RZPT (D0010, D0020, D0060, D0065, D1120) VALUES (" & n & ", 'SY" & n & "', '20300612', 7, '')")
+            MSTDB.Execute("INSERT INTO D_KAIM (D0010, D0030, D0050, D0070, D0110) VALUES ('20300612', " & n & ", 'SY" & n & "', 3000, 100)")
+        Next
+        Dim f As New frm44点検精算_未収理由
+        f.Show()
+        Assert.Equal("1/2", f.lblPAGE.Text)
+        f.btnDOWN.PerformClick()
+        Assert.Equal("2/2", f.lblPAGE.Text)
+        Assert.NotEqual("", f.lblKANBAN01.Text)
+        Assert.Equal("", f.lblKANBAN02.Text)
+        f.btnUP.PerformClick()
+        Assert.Equal("1/2", f.lblPAGE.Text)
+        Assert.NotEqual("", f.lblKANBAN10.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Receivables_FacilityBalanceIsRecomputed()
         IxneVikFixture.Init()
         MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0090, D0120) VALUES (960, '施設テスト', '月末', '0')")
