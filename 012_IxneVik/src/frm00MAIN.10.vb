@@ -216,8 +216,7 @@ Partial Public Class frm00MAIN
                                 Try
                                     ' ProcessName has no ".exe" extension. Reading it can throw
                                     ' for a process that has just exited, hence the inner Try.
-                                    ' Under Mono the link program runs as mono, with its file name in the command line.
-                                    If p.ProcessName = strNSP OrElse (p.ProcessName.StartsWith("mono") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(strNSP & ".exe")) Then
+                                    If PROCESS_IS(p, strNSP) Then
                                         strPROC = "1"
                                         Exit For
                                     End If

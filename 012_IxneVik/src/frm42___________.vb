@@ -91,7 +91,7 @@ Public Class frm42点検精算_レジチェック
                 D_REZEPT_INS(SYS_EDATE)
                 If M_SYSF_TB(113).PARA4 = "1" Then
                     If NIPPOU_DATA_SAKUSEI(SYS_EDATE, SYS_EDATE) Then
-                        D_NIPO_INSALL(Mid(SYS_EDATE, 1, 4) & "/" & Mid(SYS_EDATE, 5, 2) & "/" & Mid(SYS_EDATE, 7, 2))
+                        D_NIPO_INSALL(HIDUKE_HENSYU(SYS_EDATE))
                     End If
                 End If
             End If

@@ -21,7 +21,7 @@ Partial Public Class frm47日報_仕訳
                 End Select
                 For I As Integer = 0 To D_NIPO_COUNT - 1
                     With D_NIPO_TB(I)
-                        Dim strDATE As String = Mid(.D0010, 1, 4) & "/" & Mid(.D0010, 5, 2) & "/" & Mid(.D0010, 7, 2)
+                        Dim strDATE As String = HIDUKE_HENSYU(.D0010)
                         Dim strNO As String = CStr(I + 1)
                         Dim strKARI_ZEI As String = SHIWAKE_ZEI(.D0180, .D0185, "課税仕入")
                         Dim strKASI_ZEI As String = SHIWAKE_ZEI(.D0190, .D0195, "課税売上")

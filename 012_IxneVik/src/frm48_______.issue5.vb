@@ -37,11 +37,11 @@ Partial Public Class frm48日報_カレンダ
         End Try
     End Sub
 
-    '営業日か（営業カレンダー M_CLEN、無ければ M_SYSF(5).PARA3 の曜日別営業）
+    '営業日か（CALENDAR_HYOUJI が読んだ表示月の営業カレンダー M_CLEN_TB、無ければ M_SYSF(5).PARA3 の曜日別営業）
     Private Function EIGYOUBI(ByVal datDAY As Date) As Boolean
-        If M_CLEN_GET(datDAY.ToString("yyyy/MM/dd")) Then
-            Return M_CLEN.D0020 = "1"
-        End If
+        For I As Integer = 0 To M_CLEN_CNT - 1
+            If M_CLEN_TB(I).D0010 = datDAY.ToString("yyyy/MM/dd") Then Return M_CLEN_TB(I).D0020 = "1"
+        Next
         Return Mid(M_SYSF_TB(5).PARA3, Weekday(datDAY, FirstDayOfWeek.Sunday), 1) = "1"
     End Function
 
@@ -50,6 +50,7 @@ Partial Public Class frm48日報_カレンダ
     '==========================================================================================
     Private Sub CALENDAR_HYOUJI()
         lblNENGETSU.Text = datDATE.ToString("yyyy") & "年" & datDATE.ToString("MM") & "月"
+        Call M_CLEN_GETALL(datDATE.ToString("yyyy/MM"))
         Dim datTOP As Date = datDATE.AddDays(-(Weekday(datDATE, FirstDayOfWeek.Sunday) - 1))
         For I As Integer = 0 To 41
             Dim datDAY As Date = datTOP.AddDays(I)

@@ -25,12 +25,7 @@ Public Class frm52買掛支払
             lblERRMSG.Text = "支払金額を入力してください"
             Exit Sub
         End If
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = MSTDB
-        cmd.CommandText = "SELECT D0030 FROM D_KKKE WHERE D0010 = ? AND D0020 = ?"
-        cmd.Parameters.Append(cmd.CreateParameter("D0010", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, D_SIIRESAKI.年月))
-        cmd.Parameters.Append(cmd.CreateParameter("D0020", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, D_SIIRESAKI.仕入先コード))
-        Dim RS As ADODB.Recordset = cmd.Execute()
+        Dim RS As ADODB.Recordset = PARAM_EXECUTE("SELECT D0030 FROM D_KKKE WHERE D0010 = ? AND D0020 = ?", D_SIIRESAKI.年月, D_SIIRESAKI.仕入先コード)
         Dim W_ARI As Boolean = Not RS.EOF
         RS.Close()
         D_KKKE.D0010 = D_SIIRESAKI.年月

@@ -60,7 +60,7 @@ Partial Public Class frm55在庫履歴
 
     Private Sub btnHENKO_KISYU_ADD_Click(sender As Object, e As EventArgs) Handles btnHENKO_KISYU_ADD.Click
         Dim strDATE As String = txtDATA1.Text.Trim
-        If strDATE.Length = 8 And IsNumeric(strDATE) Then strDATE = Mid(strDATE, 1, 4) & "/" & Mid(strDATE, 5, 2) & "/" & Mid(strDATE, 7, 2)
+        If strDATE.Length = 8 And IsNumeric(strDATE) Then strDATE = HIDUKE_HENSYU(strDATE)
         If Not IsDate(strDATE) Then
             SPKBEEP(4)
             DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "期首日付が正しくありません。", True)

@@ -64,8 +64,8 @@ Partial Public Class frm58月間実績帳票
         Try
             ReDim PRT_PRTDATA(8000, 50)
             ReDim PRT_PRTLINE(8000)
-            Dim strSDATE As String = Mid(iSDay, 1, 4) & "/" & Mid(iSDay, 5, 2) & "/" & Mid(iSDay, 7, 2)
-            Dim strEDATE As String = Mid(iEDay, 1, 4) & "/" & Mid(iEDay, 5, 2) & "/" & Mid(iEDay, 7, 2)
+            Dim strSDATE As String = HIDUKE_HENSYU(iSDay)
+            Dim strEDATE As String = HIDUKE_HENSYU(iEDay)
             Dim RS As ADODB.Recordset = PARAM_EXECUTE(ＯＴＣ管理表_集計_SQL(iSDay, iEDay, iKUBUN), iSDay, iEDay, strSDATE, strEDATE)
             Dim i As Integer = 0
             Dim strSIRE As String = Nothing

@@ -9,17 +9,14 @@ Partial Public Class frm60売掛_施設
             If D_KAKE_DELALL(strSIMEBI, intSISETSU) = False Then Exit Sub
             '// 施設の締日一覧
             If M_SSET_GETALL_SHIMEBI(intSISETSU) = False Then Exit Sub
-            Dim SIME() As String = New String(Math.Max(M_SSET_CNT2, 1) - 1) {}
             For I As Integer = 0 To M_SSET_CNT2 - 1
-                SIME(I) = CStr(M_SSET_TB2(I).S1000)
-            Next I
-            For I As Integer = 0 To M_SSET_CNT2 - 1
-                If SIME(I) > strSIMEBI Then Continue For
+                Dim SIME As String = M_SSET_TB2(I).S1000
+                If SIME > strSIMEBI Then Continue For
                 '// 患者一覧取得 （売掛金額を取得）
-                If DM_KNJA_GETALL_URIKAKE(SIME(I), intSISETSU, False, "", "") = False Then Continue For
+                If DM_KNJA_GETALL_URIKAKE(SIME, intSISETSU, False, "", "") = False Then Continue For
                 For J As Integer = 0 To DM_KNJA_CNT - 1
                     If DM_KNJA_TB(J).売掛残高 <> 0 Then
-                        D_KAKE.D0010 = SIME(I)                              '// 締日
+                        D_KAKE.D0010 = SIME                                 '// 締日
                         D_KAKE.D0020 = "2"                                  '// 2:繰越
                         D_KAKE.D0030 = intSISETSU                           '// 施設ID
                         D_KAKE.D0040 = DM_KNJA_TB(J).D0010                  '// 患者ID

@@ -37,14 +37,8 @@ Public Class frm69自賠責管理
         Try
             Me.lvwICHIRAN.Items.Clear()
             D_JBAI_CNT = 0
-            Dim cmd As New ADODB.Command
-            cmd.ActiveConnection = MSTDB
-            cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-            cmd.CommandText = "SELECT D0010, D1290, COUNT(*) AS KENSU, SUM(D0130) AS TENSU FROM DM_RZPT" &
-                              " WHERE D0030 = '4' AND MID(D0060,1,6) = ? GROUP BY D0010, D1290 ORDER BY D0010, D1290"
-            Dim YM As String = Replace(SYS_JBAI_SIMEBI, "/", "")
-            cmd.Parameters.Append(cmd.CreateParameter("YM", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Len(YM), YM))
-            Dim RS As ADODB.Recordset = cmd.Execute()
+            Dim RS As ADODB.Recordset = PARAM_EXECUTE("SELECT D0010, D1290, COUNT(*) AS KENSU, SUM(D0130) AS TENSU FROM DM_RZPT" &
+                " WHERE D0030 = '4' AND MID(D0060,1,6) = ? GROUP BY D0010, D1290 ORDER BY D0010, D1290", Replace(SYS_JBAI_SIMEBI, "/", ""))
             Do Until RS.EOF
                 ReDim Preserve D_JBAI_TB(D_JBAI_CNT)
                 Dim W As New D_JBAI_REC

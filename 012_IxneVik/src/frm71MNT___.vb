@@ -29,7 +29,6 @@ Public Class frm71MNT_担当
         Return If(SHINKI, M_TANT_INS(), M_TANT_UPD())
     End Function
     Protected Overrides Function MST_DEL() As Boolean
-        M_TANT.D0010 = CInt(Me.txtCODE.Text)
         Return M_TANT_DEL(Me.txtCODE.Text)
     End Function
 End Class

@@ -16,7 +16,6 @@ Public Class frm78MNT_取引
         M_TORI.D0010 = CInt(Me.txtCODE.Text)
         If M_TORI_GET() Then Return True
         M_TORI = New M_TORI_REC
-        M_TORI.D0010 = CInt(Me.txtCODE.Text)
         Return False
     End Function
     Protected Overrides Function MST_HYOJI() As String

@@ -35,7 +35,6 @@ Partial Module mod30OTCレシート印刷
                             REPORT_WRITE(RECEIPT_GYO(strWORK, .KINGK), 1, "", 0)
                             If .NEBKN <> 0 Then REPORT_WRITE(RECEIPT_GYO(Space(4) & "値引", -.NEBKN * .D0080), 1, "", 0)
                             If .MIXNE <> 0 Then REPORT_WRITE(RECEIPT_GYO(Space(4) & "MIX値引 " & .MIXKT, -.MIXNE), 1, "", 0)
-                            intSYOKEI += .KINGK - .NEBKN * .D0080 - .MIXNE
                         End If
                     End If
                 End With
@@ -43,8 +42,6 @@ Partial Module mod30OTCレシート印刷
             If strKUBUN <> "0" Then Exit Sub
 
             'ＯＴＣの合計（全区分）
-            intSYOKEI = 0
-            Dim intTAI(3) As Integer
             For i As Integer = 0 To URIAGE_MEISAI_CNT - 1
                 With URIAGE_MEISAI(i)
                     If .DELFG = "0" And .D0050 <> 1 And .D0050 <> 999 Then

@@ -731,7 +731,7 @@ Module mod57CashCommon
             For Each p As Process In processes
                 ' ProcessName has no ".exe" extension, and this comparison is exact and
                 ' case-sensitive.
-                If p.ProcessName = "LAUREL" OrElse (IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("LAUREL.exe")) Then
+                If PROCESS_IS(p, "LAUREL") Then
                     LaurelCheck = p.ProcessName
                     Exit For
                 End If

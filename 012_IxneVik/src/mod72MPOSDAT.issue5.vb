@@ -26,12 +26,7 @@ Partial Module mod72MPOSDAT
     Function D_UREG_KINSYU_UPD(ByVal strKINGAKU As String, ByVal intKINGAKU As Integer, ByVal strMAISU As String, ByVal strLIST As String) As Boolean
         D_UREG_KINSYU_UPD = False
         Try
-            Dim RS As ADODB.Recordset = PARAM_EXECUTE("SELECT COUNT(*) AS CNT FROM D_UREG WHERE D0010 = ? AND D0020 = ? AND D0025 = ?", SYS_EDATE, CInt(SYS_POS_NO), SYS_KAISETSU)
-            Dim intCNT As Integer = RS.Fields("CNT").Value
-            RS.Close()
-            If intCNT = 0 Then
-                PARAM_EXECUTE("INSERT INTO D_UREG (D0010, D0020, D0025) VALUES (?, ?, ?)", SYS_EDATE, CInt(SYS_POS_NO), SYS_KAISETSU)
-            End If
+            D_UREG_ROW_ADD(SYS_EDATE, SYS_POS_NO, SYS_KAISETSU)
             PARAM_EXECUTE("UPDATE D_UREG SET " & strKINGAKU & " = ?, " & strMAISU & " = ? WHERE D0010 = ? AND D0020 = ? AND D0025 = ?", intKINGAKU, strLIST, SYS_EDATE, CInt(SYS_POS_NO), SYS_KAISETSU)
             D_UREG_KINSYU_UPD = True
         Catch ex As Exception

@@ -48,9 +48,8 @@ namespace CashChanger
 
         public Changer()
         {
-            // Created with the form, on its thread: the inserted cash is taken in that thread's message loop.
+            // Started by Open, on the form's thread: the inserted cash is taken in that thread's message loop.
             tray.Tick += (s, e) => TakeInsertedCash();
-            tray.Start();
         }
 
         static SortedDictionary<int, int> Empty() => new SortedDictionary<int, int>(Coins.Concat(Bills).ToDictionary(d => d, d => 0));
@@ -129,6 +128,7 @@ namespace CashChanger
         {
             if (opened) return R(E_ILLEGAL);
             opened = true;
+            tray.Start();
             Load();
             return R(SUCCESS);
         }
@@ -136,6 +136,7 @@ namespace CashChanger
         {
             if (!opened) return R(E_CLOSED);
             opened = Claimed = enabled = false;
+            tray.Stop();
             return R(SUCCESS);
         }
         public int ClaimDevice(int Timeout)

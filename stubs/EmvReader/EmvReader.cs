@@ -364,7 +364,7 @@ namespace EmvReader
 
         static string Track2() { return pan + "=" + expiry + ServiceCode() + "0000000000"; }
 
-        static string MaskedPan() { return pan.Substring(0, 6) + new string('*', pan.Length - 10) + pan.Substring(pan.Length - 4); }
+        static string MaskedPan(char fill = '*') { return pan.Substring(0, 6) + new string(fill, pan.Length - 10) + pan.Substring(pan.Length - 4); }
 
         static byte[] CardEvent()
         {
@@ -380,10 +380,9 @@ namespace EmvReader
 
         static byte[] CardData()
         {
-            string masked = pan.Substring(0, 6) + new string('F', pan.Length - 10) + pan.Substring(pan.Length - 4);
             return Concat(Tlv(0x4F, Aid), Tlv(0x50, Ascii("TEST CREDIT")), Tlv(0x5F20, Ascii(holder)),
                 Tlv(0x5F24, Hex(expiry + "31")), Tlv(0x5F34, new byte[] { 0x01 }), Tlv(0xDFAE5A, Ascii(MaskedPan())),
-                Tlv(0xDFAE57, Hex(masked + "D" + expiry + ServiceCode() + "0000000000F")), Sred(Hex(PadF(pan + "D" + expiry + ServiceCode() + "0000000000"))));
+                Tlv(0xDFAE57, Hex(MaskedPan('F') + "D" + expiry + ServiceCode() + "0000000000F")), Sred(Hex(PadF(pan + "D" + expiry + ServiceCode() + "0000000000"))));
         }
 
         static byte[] TransactionData(byte cid)
@@ -406,14 +405,12 @@ namespace EmvReader
             byte[] pinField = Hex(("0" + pin.Length.ToString("X") + pin).PadRight(16, 'F'));
             byte[] panField = Hex("0000" + pan.Substring(pan.Length - 13, 12));
             byte[] block = pinField.Select((b, i) => (byte)(b ^ panField[i])).ToArray();
-            return Concat(Tlv(0xDFAE04, Encrypt(block)), Tlv(0xDFAE05, NextKsn()));
+            return Concat(Tlv(0xDFAE04, Encrypt(block, sredKey)), Tlv(0xDFAE05, NextKsn()));
         }
 
         static byte[] Sred(byte[] clear)
         {
-            byte[] padded = new byte[(clear.Length + 7) / 8 * 8];
-            clear.CopyTo(padded, 0);
-            return Concat(Tlv(0xDFAE02, Encrypt(padded)), Tlv(0xDFAE03, NextKsn()));
+            return Concat(Tlv(0xDFAE02, Encrypt(clear, sredKey)), Tlv(0xDFAE03, NextKsn()));
         }
 
         static byte[] NextKsn()
@@ -555,31 +552,26 @@ namespace EmvReader
             return null;
         }
 
-        static byte[] Encrypt(byte[] data)
+        /// <summary>3DES CBC under the key, the data padded with zeros to whole blocks.</summary>
+        static byte[] Encrypt(byte[] data, byte[] key)
         {
+            byte[] padded = new byte[(data.Length + 7) / 8 * 8];
+            data.CopyTo(padded, 0);
             using (TripleDES des = TripleDES.Create())
             {
-                des.Key = sredKey;
+                des.Key = key;
                 des.IV = new byte[8];
                 des.Mode = CipherMode.CBC;
                 des.Padding = PaddingMode.None;
-                return des.CreateEncryptor().TransformFinalBlock(data, 0, data.Length);
+                return des.CreateEncryptor().TransformFinalBlock(padded, 0, padded.Length);
             }
         }
 
         /// <summary>3DES CBC MAC with the card's test key: the last cipher block.</summary>
         static byte[] Mac(byte[] data)
         {
-            byte[] padded = new byte[(data.Length + 7) / 8 * 8];
-            data.CopyTo(padded, 0);
-            using (TripleDES des = TripleDES.Create())
-            {
-                des.Key = TestKey;
-                des.IV = new byte[8];
-                des.Mode = CipherMode.CBC;
-                des.Padding = PaddingMode.None;
-                return des.CreateEncryptor().TransformFinalBlock(padded, 0, padded.Length).Skip(padded.Length - 8).ToArray();
-            }
+            byte[] cipher = Encrypt(data, TestKey);
+            return cipher.Skip(cipher.Length - 8).ToArray();
         }
 
         static byte[] Concat(params byte[][] parts) { return parts.SelectMany(p => p).ToArray(); }

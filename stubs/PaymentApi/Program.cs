@@ -138,7 +138,7 @@ namespace PaymentApi
                 case "web_api_emv/authTerminal":
                 case "web_api_cpt/authTerminal": return AuthTerminal();
                 case "web_api_emv/authUser": return Form.ContainsKey("NEW_PASSWORD") ? ChangePassword() : AuthUser();
-                case "web_api_emv/authSession": return Sess() == null ? new Reply("102", "session is not valid") : new Reply("100").Add("session", Sess().Id);
+                case "web_api_emv/authSession": return Sess() == null ? SessionNg() : new Reply("100").Add("session", Sess().Id);
                 case "web_api_emv/forwardRequestEMV": return Forward();
                 case "web_api_emv/payCard": return Form.ContainsKey("RECEIPT_NO") ? Void() : PayCard();
                 case "web_api_emv/setTransactionState": return TransactionState();
@@ -151,7 +151,7 @@ namespace PaymentApi
                 case "web_api_cpt/outputReceipt": return OutputReceipt();
                 case "web_api_cpt/getCardSaleData": return DailySales("C", "501");
                 case "web_api_cpt/getDigitalMoneySaleData": return DailySales("D", "470");
-                case "web_api_cpt/getTransactionInfo": return Sess() == null ? new Reply("102", "session is not valid") : Rows("130", Find(F("TRAN_CLASS")));
+                case "web_api_cpt/getTransactionInfo": return Sess() == null ? SessionNg() : Rows("130", Find(F("TRAN_CLASS")));
                 case "web_api_cpt/getBrandReceiptMessage": return BrandReceiptMessage();
                 case "web_api_cpt/getShopSettings": return ShopSettings();
                 case "web_api_dmpt/payDigitalMoney": return PayDigitalMoney();
@@ -383,13 +383,13 @@ namespace PaymentApi
 
         static Reply PaymentData(string tranClass)
         {
-            return Sess() == null ? new Reply("102", "session is not valid") : Rows("120", Find(tranClass));
+            return Sess() == null ? SessionNg() : Rows("120", Find(tranClass));
         }
 
         // Receipt output of one payment: counts the receipts given and returns the payment's data.
         static Reply OutputReceipt()
         {
-            if (Sess() == null) return new Reply("102", "session is not valid");
+            if (Sess() == null) return SessionNg();
             Payment p = ByReceipt(F("RECEIPT_NUM"));
             if (p == null) return Refuse("471", "00004", "unknown receipt number");
             int count;
@@ -400,7 +400,7 @@ namespace PaymentApi
 
         static Reply DailySales(string tranClass, string code)
         {
-            if (Sess() == null) return new Reply("102", "session is not valid");
+            if (Sess() == null) return SessionNg();
             Reply r = new Reply(code);
             foreach (IGrouping<DateTime, Payment> day in Find(tranClass).GroupBy(p => p.Date.Date).OrderBy(g => g.Key))
                 r.Data.Add(new XElement("LIST_DATA", new XElement("sales_date", day.Key.ToString("yyyy/MM/dd")),
@@ -413,7 +413,7 @@ namespace PaymentApi
         // "BrandMessage0" / "BrandMessage1" of the state file; none are there at the start.
         static Reply BrandReceiptMessage()
         {
-            if (Sess() == null) return new Reply("102", "session is not valid");
+            if (Sess() == null) return SessionNg();
             Reply r = new Reply("000");
             foreach (string type in new[] { "0", "1" })
                 if (Set("BrandMessage" + type) != "")
@@ -423,7 +423,7 @@ namespace PaymentApi
 
         static Reply ShopSettings()
         {
-            if (Sess() == null) return new Reply("102", "session is not valid");
+            if (Sess() == null) return SessionNg();
             Reply r = new Reply("000");
             foreach (string key in F("SETTING_KEYS").Split(',').Where(k => k != ""))
                 r.Add(XmlConvert.EncodeLocalName(key), Set(key));
@@ -508,6 +508,8 @@ namespace PaymentApi
         static Reply Ok(string api) { return new Reply(api + "-10:00-00000"); }
         static Reply Refuse(string api, string detail, string message) { return new Reply(api + "-10:02-" + detail, message); }
         static Reply NoSession(string api) { return new Reply(api + "-10:99-00002", "session is not valid; log in again"); }
+        // The data queries' whole code for a session that is not valid (API_AUTH_SESSION_NG).
+        static Reply SessionNg() { return new Reply("102", "session is not valid"); }
         static string Ymd(DateTime date) { return date.ToString("yyyyMMdd"); }
 
         static bool IsBase64(string text)

@@ -27,7 +27,7 @@ namespace BelmeTia.Receipt
             {
                 foreach (string name in ColumnNames)
                 {
-                    Columns.Add(name, name == "image" ? typeof(byte[]) : typeof(string));
+                    Columns.Add(name);
                 }
             }
 

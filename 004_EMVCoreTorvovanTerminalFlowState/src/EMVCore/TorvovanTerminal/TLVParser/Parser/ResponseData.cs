@@ -36,8 +36,6 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
 
         public byte[] Nad { get { return nad; } }
 
-        public byte Pcb { get { return pcb; } }
-
         public byte[] Body { get { return body; } }
 
         public byte[] Sw1 { get { return sw1; } }
