@@ -8,45 +8,14 @@
 ' screens are constructed as frm01BACKFORM does, their timers and the changer's events run in the
 ' message loop, their buttons are pressed through their own handlers, and the program's message boxes
 ' (frm91確認) are answered as they come.
-Imports System.Reflection
 
 Public Class CashChangerTests
     Const CASH_FILE As String = "C:\OPOS\CashChanger.txt"
     Const TRAY_FILE As String = "C:\OPOS\CashChanger.in"
     Const FULL_CASH As String = "1:20,5:20,10:20,50:20,100:20,500:20;1000:20,2000:0,5000:20,10000:20"
 
-    Private Shared Sub Raise(ByVal f As Object, ByVal name As String)
-        f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {f, EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
-    ''' <summary>Runs the message loop until done() holds or 20 seconds pass.</summary>
-    Private Shared Function Pump(ByVal done As Func(Of Boolean)) As Boolean
-        Dim limit As Date = Now.AddSeconds(20)
-        Do Until done() OrElse Now > limit
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return done()
-    End Function
-
     Private Shared Function Closed(ByVal f As Form) As Boolean
         Return Pump(Function() f.IsDisposed OrElse Not f.Visible)
-    End Function
-
-    ''' <summary>Closes the program's message boxes as they open (they run modal inside the screens' handlers).</summary>
-    Private Shared Function AnswerMessages() As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If TypeOf f Is frm91確認 Then f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Return t
     End Function
 
     ''' <summary>The count of one denomination in the changer.</summary>
@@ -90,15 +59,13 @@ Public Class CashChangerTests
     ''' <summary>
     ''' Runs body with the changer set up and its helper program running (Changer), then stops the helper
     ''' through its end file, as 012's frm00MAIN.5.vb / mod05COMMON do. With answer, the program's
-    ''' message boxes are closed as they come.
+    ''' message boxes (frm91確認, which run modal inside the screens' handlers) are closed as they come.
     ''' </summary>
     Private Shared Sub WithChanger(ByVal strLAUREL As String, ByVal strCASH As String, ByVal body As Action, Optional ByVal answer As Boolean = False)
         Dim p As Process = Changer(strLAUREL, strCASH)
-        Dim t As Timer = If(answer, AnswerMessages(), Nothing)
         Try
-            body()
+            If answer Then Answering(body, Sub(w) If TypeOf w Is frm91確認 Then w.Close()) Else body()
         Finally
-            If t IsNot Nothing Then t.Dispose()
             File.WriteAllText(If(strLAUREL = "1", "C:\Laurel\BIN\LAUREL.end", SYS_SYS_PATH & "\Bin\" & SYS_SYS_NAME & "cc.end"), "")
             Assert.True(p.WaitForExit(20000))
             p.Dispose()
@@ -223,7 +190,7 @@ Public Class CashChangerTests
 
     ''' <summary>The ids of the running 011 processes.</summary>
     Private Shared Function Running011() As Integer()
-        Return Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("IxneVikcc.exe")).Select(Function(p) p.Id).ToArray()
+        Return Running("IxneVikcc.exe").Select(Function(p) p.Id).ToArray()
     End Function
 
     ''' <summary>
@@ -236,16 +203,10 @@ Public Class CashChangerTests
     <Fact>
     Public Sub Glory_012StartsAndEnds011_WhichAnswersGRYCHK()
         Changer("0", "1:0,5:0,10:0,50:0,100:0,500:0;1000:0,2000:0,5000:0,10000:0", start:=False)
-        Dim strEXE As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IxneVikcc.exe")
-        File.Copy(strEXE, "C:\IxneVik\Bin\IxneVikcc.exe", True)
-        If Not File.Exists("/IxneVik/Bin/IxneVikcc.exe") Then
-            Directory.CreateDirectory("/IxneVik/Bin")
-            File.Copy(strEXE, "/IxneVik/Bin/IxneVikcc.exe")
-        End If
-        Environment.SetEnvironmentVariable("MONO_PATH", AppDomain.CurrentDomain.BaseDirectory)
+        PlaceExe("C:\IxneVik\Bin", "IxneVikcc.exe")
         MSTDB.Execute("UPDATE M_SYSF SET D0040 = '1' WHERE D0010 = 68")
         Dim before As Integer() = Running011()
-        Dim f As frm00MAIN = StartTests.START()
+        Dim f As frm00MAIN = START()
         Dim intKEIJO As Integer = SYS_RSVR_KEIJO
         Try
             Assert.True(Pump(Function() Running011().Except(before).Any()))
@@ -275,18 +236,12 @@ Public Class CashChangerTests
     <Fact>
     Public Sub Laurel_OnHand_012Starts008_WhichAnswers()
         Changer("1", FULL_CASH, start:=False)
-        Dim strEXE As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LAUREL.exe")
-        File.Copy(strEXE, "C:\Laurel\BIN\LAUREL.exe", True)
-        If Not File.Exists("/Laurel/BIN/LAUREL.exe") Then
-            Directory.CreateDirectory("/Laurel/BIN")
-            File.Copy(strEXE, "/Laurel/BIN/LAUREL.exe")
-        End If
-        Environment.SetEnvironmentVariable("MONO_PATH", AppDomain.CurrentDomain.BaseDirectory)
+        PlaceExe("C:\Laurel\BIN", "LAUREL.exe")
         Try
             OnHand(Function() New frmD1LBM在高照会)
         Finally
             File.WriteAllText("C:\Laurel\BIN\LAUREL.end", "")
-            Assert.True(Pump(Function() Process.GetProcesses().All(Function(p) Not File.Exists("/proc/" & p.Id & "/cmdline") OrElse Not File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("LAUREL.exe"))))
+            Assert.True(Pump(Function() Not Running("LAUREL.exe").Any()))
         End Try
     End Sub
 

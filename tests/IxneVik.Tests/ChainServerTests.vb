@@ -2,27 +2,12 @@
 ' chain server at M_CHAIN.CHASVER (here the stand-in stubs/ChainServer on this machine), and frm90DB切替
 ' when the central server refuses. The chain's globals are set as the online start sets them from the
 ' central server (M_CHAIN_GET, M_ONPOSUSR_GET) for a parent register of a chain that shares its masters.
-Imports System.Reflection
-
 Public Class ChainServerTests
-
-    Private Shared Sub Run(ByVal f As Object, ByVal name As String)
-        f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {f, EventArgs.Empty})
-    End Sub
-
-    Private Shared Function FreePort() As Integer
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0) : l.Start()
-        FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
-    End Function
 
     ' Starts the chain-server stand-in for chain 901 and points the chain's globals at it.
     Private Shared Function ChainServer() As Process
         Dim intPORT As Integer = FreePort()
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(RepoRoot, "stubs", "ChainServer", "bin", "Debug", "ChainServer.exe") & """ http://127.0.0.1:" & intPORT & "/ ixnevik_chain ixnevik 901")
-        psi.UseShellExecute = False : psi.RedirectStandardOutput = True
-        Dim svr As Process = Process.Start(psi)
-        svr.StandardOutput.ReadLine()
-        Threading.Tasks.Task.Run(Sub() svr.StandardOutput.ReadToEnd())
+        Dim svr As Process = StartServer(Path.Combine(RepoRoot, "stubs", "ChainServer", "bin", "Debug", "ChainServer.exe"), "http://127.0.0.1:" & intPORT & "/ ixnevik_chain ixnevik 901")
         M_ONPOSUSR.CHAIN = "901"
         M_CHAIN.CHACODE = 901 : M_CHAIN.CHADTEN = "1" : M_CHAIN.CHAMUPD = "111111111111"
         M_CHAIN.CHASVER = "http://127.0.0.1:" & intPORT & "/"
@@ -36,7 +21,7 @@ Public Class ChainServerTests
             For i As Integer = 0 To 11
                 DirectCast(f.Controls.Find("chkUPLD" & i, True)(0), CheckBox).Checked = (i = n)
             Next
-            Run(f, "btnUPLORD_Click")
+            Raise(f, "btnUPLORD_Click")
             Return f.Controls.Find("chkUPLD" & n, True)(0).Text
         End Using
     End Function
@@ -84,7 +69,7 @@ Public Class ChainServerTests
                 f.Show()
                 Assert.Equal(Now.ToString("yyyyMMdd"), f.txtEDATE.Text)      ' Load ran to its end
                 Assert.Equal(New Object() {"99999 インストーラー用"}, f.cmbDBPATH.Items.Cast(Of Object)().ToArray())
-                Run(f, "btnCANCEL_Click")
+                Raise(f, "btnCANCEL_Click")
                 Assert.Equal("", SYS_DBM_PATH)
             End Using
         Finally

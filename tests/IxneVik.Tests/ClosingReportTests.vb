@@ -1,12 +1,7 @@
 ' Issue 8: register check, closing, the レジ集計表 / monthly reports, the journal-entry export and the
 ' online payment list, on sales rows inserted for business days of 2031 (registers 75-89).
-Imports System.Reflection
 
 Public Class ClosingReportTests
-
-    Private Shared Function Invoke(ByVal o As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(o, args)
-    End Function
 
     Private Shared Sub Exec(ByVal sql As String)
         MSTDB.Execute(sql)
@@ -38,28 +33,10 @@ Public Class ClosingReportTests
         REGI_CHECK_KUBUN = "チェック"
         Dim f As New frm42点検精算_レジチェック
         f.Show()
-        Invoke(f, "btnKAKUTEI_Click", f, EventArgs.Empty)
+        Run(f, "btnKAKUTEI_Click", f, EventArgs.Empty)
         Assert.Equal("KANRYO", SYS_SEISAN_KEKKA)
         Assert.True(D_UREG_GET("20310310", 81, "1"))
         Assert.Equal(Now.ToString("yyyyMMdd"), D_UREG.D0070)
-    End Sub
-
-    <Fact>
-    Public Sub Closing_StampsTheRegisterAndItsReportTotalsTheSales()
-        Register("20310311", 82)
-        Open("20310311", 82)
-        Sale("20310311", 82, 1, 1000, 0)
-        Sale("20310311", 82, 2, 2500, 0)
-        Dim f As New frm43点検精算_精算
-        Assert.True(D_UREG_GET(SYS_EDATE, SYS_POS_NO, SYS_KAISETSU))
-        Assert.True(f.SEISAN_DATE_UPDATE(1))
-        Assert.True(OPEN_REGI_GET("20310311"))
-        Assert.NotEqual("", OPEN_REGI_TB(0).D0070)
-        ' The closing's 店舗会計明細 report (M_SYSF 149).
-        Dim r As New frm58月間実績帳票
-        Assert.Equal(0, r.店舗会計明細表_集計("20310311"))
-        Assert.Equal(3, PRT_PRTDATA_CNT)
-        Assert.Equal("3,500", PRT_PRTDATA(2, 8))
     End Sub
 
     <Fact>
@@ -182,7 +159,7 @@ Public Class ClosingReportTests
         Dim f As New frm47日報_仕訳
         For Each k As String In {KAIKEI_YAYOI, KAIKEI_MF, KAIKEI_JDL, KAIKEI_TKC, KAIKEI_FREE}
             Dim p As String = Path.Combine(IxneVikFixture.RunFolder, "shiwake.csv")
-            Assert.True(CBool(Invoke(f, "SHIWAKE_DATA_SAKUSEI", k, p)), k)
+            Assert.True(CBool(Run(f, "SHIWAKE_DATA_SAKUSEI", k, p)), k)
             Dim csv As String = File.ReadAllText(p, System.Text.Encoding.GetEncoding("shift_jis"))
             Assert.Contains("""11000""", csv)
             Assert.Contains(If(k = KAIKEI_TKC, """12345""", """現金"""), csv)
@@ -203,19 +180,6 @@ Public Class ClosingReportTests
         f.Close()
     End Sub
 
-    ' The operator at the closing's dialogs: YES at the confirmation (frm92選択), OK at the message (frm91確認).
-    Private Shared Function Cashier() As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
-                                   If TypeOf w Is frm91確認 AndAlso w.Visible Then w.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
     <Fact>
     Public Sub ClosingButton_ClosesTheDayOfThePostedSales()
         Dim s As frm10売上登録 = SalesTests.NewSale(78)
@@ -227,20 +191,23 @@ Public Class ClosingReportTests
         M_SYSF_TB(71).PARA1 = "REPORT"      'A4 帳票プリンタ（cups-pdf）
         M_SYSF_TB(149).PARA1 = "1"          '店舗会計明細を印刷
         M_SYSF_TB(200).PARA1 = ""           '古い実績は消さない（他のテストのデータ）
-        Dim t As Timer = Cashier()
         Dim w As Stopwatch = Stopwatch.StartNew()
         Try
             Dim f As New frm43点検精算_精算
             f.Show()
-            f.btnSEISAN.PerformClick()
+            ' The operator at the closing's dialogs: YES at the confirmation (frm92選択), OK at the message (frm91確認).
+            Answering(Sub() f.btnSEISAN.PerformClick(), Sub(x) If TypeOf x Is frm91確認 Then x.Close())
         Finally
-            t.Dispose()
             M_SYSF_TB(71) = kept(0) : M_SYSF_TB(149) = kept(1) : M_SYSF_TB(200) = kept(2)
         End Try
         Assert.True(w.Elapsed.TotalSeconds < 60, "the closing waited on a window (the watchdog closes it after 90 s)")
         Assert.Equal("KANRYO", SYS_SEISAN_KEKKA)
         Assert.True(D_UREG_GET("20310520", 78, "1"))
         Assert.Equal(Now.ToString("yyyyMMdd"), D_UREG.D0070)
+        Assert.True(OPEN_REGI_GET("20310520"))
+        Assert.NotEqual("", OPEN_REGI_TB(0).D0070)
+        ' The closing's 店舗会計明細 report (M_SYSF 149): the sale, then the total.
+        Assert.Equal(2, PRT_PRTDATA_CNT)
         Assert.Equal("1,100", PRT_PRTDATA(PRT_PRTDATA_CNT - 1, 8))
     End Sub
 
@@ -254,7 +221,7 @@ Public Class ClosingReportTests
         Dim f As New frm45日報
         f.Show()
         f.timSTART.Enabled = False
-        Invoke(f, "timSTART_Tick", f, EventArgs.Empty)
+        Run(f, "timSTART_Tick", f, EventArgs.Empty)
         Dim lv As ListView = f.lvwNIPOU
         Dim rows As String = String.Join("|", lv.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(";", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))))
         Assert.Contains(";現金在高;つり銭準備金;10,000;", rows)
@@ -273,11 +240,8 @@ Public Class ClosingReportTests
         Exec("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0075, D0076, D0090, D0100, D0110, D0150) VALUES ('" & jan & "', '品" & code & "', 1000, 500, " & code & ", " & code & ", 1, '000', '20000101', '29991231', '" & code & "')")
         M_BUMN_GETALL("")
         Assert.True(s.PLU_CHECK(jan))
-        Assert.True(CBool(Invoke(s, "MEISAI_NEBIKI_KEISAN", 0, CShort(code), 200)))
-        Assert.True(CBool(Invoke(s, "SiharaiSyori", 0, 1S, 1000, 1000)))
-        Invoke(s, "KINGAKU_KEISAN")
-        Assert.True(CBool(Invoke(s, "KESSAI_KANRYOU_SYORI")))
-        s.timMODORU.Enabled = False
+        Assert.True(CBool(Run(s, "MEISAI_NEBIKI_KEISAN", 0, CShort(code), 200)))
+        SalesTests.Pay(s, 1000)
         Return jan
     End Function
 
@@ -286,7 +250,6 @@ Public Class ClosingReportTests
     <Fact>
     Public Sub RegisterReports_ShowTheFiguresOfTheDaysSale()
         ItemSale(76, "20310605", 76, "集計部門")
-        SYS_TENPOCODE = M_SYSF_TB(1).PARA1 : SYS_TENPONAME = M_SYSF_TB(2).PARA1     'frm00MAIN timSTART
         Exec("INSERT INTO M_BRUI (D0010, D0020) VALUES (76, '分類７６')")
         Exec("INSERT INTO M_BRU2 (D0010, D0020, D0030) VALUES (76, 1, '中分類７６')")
         Exec("INSERT INTO D_UPNT (D0010, D0020, D0030, D0040, D0050, D0060, D0070) VALUES ('20310605', 76, " & RYOSYU_RESNO & ", '2', '', 8, '7600001')")
@@ -299,7 +262,7 @@ Public Class ClosingReportTests
             Dim f As New frm40点検精算_レジ集計表
             f.Show()
             f.timSTART.Enabled = False
-            Invoke(f, "timSTART_Tick", f, EventArgs.Empty)
+            Run(f, "timSTART_Tick", f, EventArgs.Empty)
             Assert.Matches(r.Value, String.Join("|", f.lstPRTDSP.Items.Cast(Of String)()))
             f.Close()
         Next
@@ -408,17 +371,17 @@ Public Class ClosingReportTests
         Exec("INSERT INTO D_URIF (D0010, D0020, D0030, D0040, D0050, D0080, D0090, D0440, D1010, D1020) VALUES ('20310905', 77, 3, '20310905', '103', '0', 0, 2200, 905, 9302), ('20310905', 77, 4, '20310905', '104', '0', 0, 300, 906, 9303)")
         Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0070, D0080, D0270, D1000, D1010, D1020, D1050) VALUES ('20310905', 77, 3, 1, 61, '調剤一部負担金', 1, 2200, '', 905, 9302, ''), ('20310905', 77, 4, 1, 61, '調剤一部負担金', 1, 300, '', 906, 9303, '')")
         Dim r As frm58月間実績帳票 = Report("キャッシュレス一覧")
-        Assert.True(CBool(Invoke(r, "PrintDataSyukei")))
+        Assert.True(CBool(Run(r, "PrintDataSyukei")))
         Assert.Equal({"1,500", "1,500"}, {PRT_PRTDATA(0, 5), PRT_PRTDATA(1, 5)})
         r.Close()
         r = Report("売掛金一覧")
         r.cmbSHISETSU.SelectedItem = "905 施設９０５"
-        Assert.True(CBool(Invoke(r, "PrintDataSyukei")))
+        Assert.True(CBool(Run(r, "PrintDataSyukei")))
         Assert.Equal(2, PRT_PRTDATA_CNT)
         Assert.Equal({"905", "9302", "2,200", "2,200"}, {PRT_PRTDATA(0, 0), PRT_PRTDATA(0, 3), PRT_PRTDATA(0, 6), PRT_PRTDATA(1, 6)})
         r.Close()
         r = Report("受付順患者一覧")
-        Assert.True(CBool(Invoke(r, "PrintDataSyukei")))
+        Assert.True(CBool(Run(r, "PrintDataSyukei")))
         Assert.Equal({"80", "77", "4,700"}, {PRT_PRTDATA(0, 3), PRT_PRTDATA(1, 3), PRT_PRTDATA(4, 7)})
         r.Close()
     End Sub
@@ -442,7 +405,7 @@ Public Class ClosingReportTests
             r.cmbYYMM1.SelectedItem = "2031年09月"
             r.PrintDocument1.PrinterSettings.PrintToFile = True
             r.PrintDocument1.PrinterSettings.PrintFileName = ps
-            Invoke(r, "btnPRINT_Click", r, EventArgs.Empty)
+            Run(r, "btnPRINT_Click", r, EventArgs.Empty)
             r.Close()
         Finally
             M_SYSF_TB(71) = kept(0) : M_SYSF_TB(82) = kept(1)

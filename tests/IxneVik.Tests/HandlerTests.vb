@@ -3,28 +3,6 @@ Imports System.Reflection
 
 Public Class HandlerTests
 
-    ' Calls a handler (Private in the form) as its event would.
-    Private Shared Sub Raise(ByVal f As Object, ByVal name As String, Optional ByVal sender As Object = Nothing)
-        f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {If(sender, f), EventArgs.Empty})
-    End Sub
-
-    ' Raises a control's Click as a click on it does (PictureBox, Label and CheckBox have no PerformClick).
-    Private Shared Sub Fire(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ' The operator at a modal screen: acts once on the first visible form that pick accepts.
-    Private Shared Sub Answer(ByVal pick As Func(Of Form, Boolean), ByVal act As Action(Of Form))
-        Dim clock As New Timer With {.Interval = 100}
-        AddHandler clock.Tick, Sub()
-                                   Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso pick(x))
-                                   If w Is Nothing Then Return
-                                   clock.Dispose()
-                                   w.BeginInvoke(Sub() act(w))
-                               End Sub
-        clock.Start()
-    End Sub
-
     Private Shared Sub Register(ByVal pos As Short)
         IxneVikFixture.Init()
         SYS_EDATE = "20300105"
@@ -88,7 +66,7 @@ Public Class HandlerTests
         Assert.Equal("2030年01月", f.lblNENGETSU.Text)
         ' 2030-01-01 is a Tuesday: the cell of the first Tuesday holds day 1; picking it closes.
         Assert.Equal("1", f.lblDATE02.Text)
-        Raise(f, "DATE_Click", f.lblDATE02)
+        Run(f, "DATE_Click", f.lblDATE02, EventArgs.Empty)
         Assert.Equal("20300101", SYS_CALEN_DATE)
     End Sub
 
@@ -302,10 +280,10 @@ Public Class HandlerTests
         Fire(f.picJYOKEN12_OFF) : Fire(f.picJYOKEN11_OFF)
         Assert.Equal({True, False, False, False}, shown())
         Dim page As String = Nothing
-        Answer(Function(x) TypeOf x Is frm07OperationManual, Sub(x)
-                                                                  page = SYS_HELP_HTML
-                                                                  x.Close()
-                                                              End Sub)
+        Answer(Of frm07OperationManual)(Sub(x)
+                                            page = SYS_HELP_HTML
+                                            x.Close()
+                                        End Sub)
         Fire(f.picHELP)
         Assert.Equal("H05_01_02", page)
         f.Close()
@@ -314,13 +292,12 @@ Public Class HandlerTests
         Dim csv As String = Path.Combine(IxneVikFixture.RunFolder, "kakezan966.csv")
         Dim g As New frm66売掛_請求書
         g.Show()
-        Answer(Function(x) x.AcceptButton IsNot Nothing AndAlso x.GetType().Name = "DialogForm",
-               Sub(x)
-                   Dim all As Func(Of Control, IEnumerable(Of Control)) = Nothing
-                   all = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
-                   all(x).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = csv
-                   CType(x.AcceptButton, Button).PerformClick()
-               End Sub)
+        Answer(Of Form)(Sub(x)
+                            Dim all As Func(Of Control, IEnumerable(Of Control)) = Nothing
+                            all = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(all(k)))
+                            all(x).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = csv
+                            CType(x.AcceptButton, Button).PerformClick()
+                        End Sub, Function(x) x.AcceptButton IsNot Nothing AndAlso x.GetType().Name = "DialogForm")
         g.btnCSVFILE.PerformClick()
         Assert.Equal("ＣＳＶファイルを作成しました。", g.lblERRMSG.Text)
         Assert.Contains("966,請求テスト,96601,請求　一郎,5000,2000,3000", File.ReadAllText(csv, Text.Encoding.GetEncoding("shift_jis")))

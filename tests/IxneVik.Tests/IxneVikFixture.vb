@@ -4,6 +4,7 @@
 ' the MariaDB database ixnevik through 012_IxneVik/db/create.sh, places the stand-alone DB marker,
 ' sets the globals as frm00MAIN_Load sets them for a stand-alone offline start and opens the
 ' database through the program's own OPEN_MSTDB, SET_システム設定 and M_SYSF_GETALL.
+' Below Init: the offline start (START) and the helpers the test classes share.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Module IxneVikFixture
@@ -138,5 +139,129 @@ Public Module IxneVikFixture
             End Try
         Next
         If m_WatchdogTicks > 3 Then Environment.Exit(3)
+    End Sub
+
+    ''' <summary>The program's own one-launch offline start: the marker, then frm00MAIN as main form.</summary>
+    Public Function START() As frm00MAIN
+        Init()
+        Call CLOSE_MSTDB()
+        File.WriteAllText("C:\IxneVik\DBM\offline.txt", "")
+        SYS_TANTOU = New M_TANT_REC
+        Dim f As frm00MAIN = Global.IxneVik.My.MyProject.Forms.frm00MAIN
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Calls a routine or handler of a form (Private or Public) by name, as the form itself does.</summary>
+    Public Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, args)
+    End Function
+
+    ''' <summary>Calls a handler of a form as its event would, the form as sender.</summary>
+    Public Sub Raise(ByVal f As Object, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        Run(f, name, f, If(e, EventArgs.Empty))
+    End Sub
+
+    ''' <summary>Raises an event (OnClick unless named) on the control itself, as a click or key on it does, so only handlers
+    ''' the form has joined hear it (PictureBox, Label and CheckBox have no PerformClick).</summary>
+    Public Sub Fire(ByVal c As Control, Optional ByVal name As String = "OnClick", Optional ByVal e As EventArgs = Nothing)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>The control of a form by its name.</summary>
+    Public Function Ctl(Of T As Control)(ByVal f As Form, ByVal name As String) As T
+        Return DirectCast(f.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Runs the message loop until done() holds or the seconds pass.</summary>
+    Public Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
+        Dim limit As Date = Now.AddSeconds(seconds)
+        Do Until done() OrElse Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return done()
+    End Function
+
+    ''' <summary>Runs act while a timer answers the program's windows as the operator would: YES at the
+    ''' confirmation prompt (frm92選択), other(w) at each other visible window.</summary>
+    Public Sub Answering(ByVal act As Action, Optional ByVal other As Action(Of Form) = Nothing)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If Not w.Visible Then Continue For
+                                   If TypeOf w Is frm92選択 Then DirectCast(w, frm92選択).btnYES.PerformClick() Else If other IsNot Nothing Then other(w)
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    ' The operator at a screen that the program opens modally: waits until a screen of that type (that pick
+    ' accepts) is up (ShowDialog runs its own message loop, where this timer ticks) and acts on it once. Each step
+    ' has its own timer, since a timer does not tick again while its handler opens the next screen.
+    ' A step that fails closes its screen (so that ShowDialog returns) and leaves its fault in Fault.
+    Public Fault As Exception
+
+    Public Sub Answer(Of T As Form)(ByVal act As Action(Of T), Optional ByVal pick As Func(Of T, Boolean) = Nothing)
+        Fault = Nothing
+        Dim clock As New Timer With {.Interval = 100}
+        AddHandler clock.Tick, Sub()
+                                   Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (pick Is Nothing OrElse pick(x)))
+                                   If f Is Nothing Then Return
+                                   clock.Dispose()
+                                   Try
+                                       act(f)
+                                   Catch ex As Exception
+                                       Fault = ex
+                                       f.Close()
+                                   End Try
+                               End Sub
+        clock.Start()
+    End Sub
+
+    ''' <summary>The first value of a query (Nothing when it finds no row).</summary>
+    Public Function Scalar(ByVal sql As String) As Object
+        Dim rs As ADODB.Recordset = MSTDB.Execute(sql)
+        Dim v As Object = If(rs.EOF, Nothing, rs.Fields(0).Value)
+        rs.Close()
+        Return v
+    End Function
+
+    ''' <summary>The running processes whose command line names exe (mono runs the programs, so their names stand there).</summary>
+    Public Function Running(ByVal exe As String) As Process()
+        Return Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(exe)).ToArray()
+    End Function
+
+    ''' <summary>A TCP port of this machine where nothing listens.</summary>
+    Public Function FreePort() As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0) : l.Start()
+        FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+    End Function
+
+    ''' <summary>A stand-in server program (beside the tests unless a full path is given) started with mono, once its
+    ''' first line says it listens; the rest of its output is read away.</summary>
+    Public Function StartServer(ByVal exe As String, ByVal args As String) As Process
+        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe) & """ " & args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        p.StandardOutput.ReadLine()
+        Threading.Tasks.Task.Run(Sub() p.StandardOutput.ReadToEnd())
+        Return p
+    End Function
+
+    ''' <summary>Places a helper program of the tests' folder where 012 starts it as folder\exe (C:\IxneVik\Bin, C:\Laurel\BIN):
+    ''' under Mono Process.Start needs /IxneVik/Bin/exe and runs mono on the file of that Windows name in the working
+    ''' folder, which finds 012's dlls through MONO_PATH (as start.sh prepares them).</summary>
+    Public Sub PlaceExe(ByVal folder As String, ByVal exe As String)
+        Dim src As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe)
+        File.Copy(src, folder & "\" & exe, True)
+        Dim unix As String = folder.Substring(2).Replace("\", "/")
+        Directory.CreateDirectory(unix)
+        If Not File.Exists(unix & "/" & exe) Then File.Copy(src, unix & "/" & exe)
+        Environment.SetEnvironmentVariable("MONO_PATH", AppDomain.CurrentDomain.BaseDirectory)
     End Sub
 End Module

@@ -4,12 +4,6 @@ Imports System.Reflection
 
 Public Class MasterTests
 
-    Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, args)
-    End Function
-    Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal name As String) As T
-        Return DirectCast(f.Controls.Find(name, True)(0), T)
-    End Function
     Private Shared Function Listed(ByVal f As Form, ByVal code As String) As String
         For Each it As ListViewItem In Ctl(Of ListView)(f, "lvwICHIRAN").Items
             If it.SubItems(1).Text = code Then Return it.SubItems(2).Text
@@ -19,15 +13,7 @@ Public Class MasterTests
 
     ' The delete button, YES answered at the confirmation prompt (frm92選択) it opens.
     Private Shared Sub DeleteYes(ByVal f As Form)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If TypeOf w Is frm92選択 AndAlso w.Visible Then DirectCast(w, frm92選択).btnYES.PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        Run(f, "btnDELETE_Click", f, EventArgs.Empty)
-        t.Stop()
+        Answering(Sub() Raise(f, "btnDELETE_Click"))
     End Sub
 
     ' The listed row that row() picks clicked.
@@ -35,7 +21,7 @@ Public Class MasterTests
         For Each it As ListViewItem In Ctl(Of ListView)(f, "lvwICHIRAN").Items
             it.Selected = row(it)
         Next
-        Run(f, "lvwICHIRAN_Click", f, EventArgs.Empty)
+        Raise(f, "lvwICHIRAN_Click")
     End Sub
 
     ' The operator at one master screen: code (and its 区分) shown, name and extra field entered and
@@ -47,26 +33,26 @@ Public Class MasterTests
         f.Show()
         Ctl(Of TextBox)(f, "txtSUB").Text = kubun
         Ctl(Of TextBox)(f, "txtCODE").Text = code
-        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Raise(f, "btnHYOJI_Click")
         Assert.Equal("新規登録", Ctl(Of Label)(f, "lblUPDKBN").Text)
-        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)                ' the name is required
+        Raise(f, "btnUPDATE_Click")                ' the name is required
         Assert.Contains("未入力", Ctl(Of StatusStrip)(f, "StatusStrip1").Items(0).Text)
         Assert.Null(Listed(f, code))
         Ctl(Of TextBox)(f, "txtNAME").Text = "試験" & code
         Ctl(Of TextBox)(f, "txtSUB2").Text = extra.Split("|"c)(0)
         Ctl(Of TextBox)(f, "txtSUB3").Text = If(extra.Contains("|"), extra.Split("|"c)(1), "")
-        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Raise(f, "btnUPDATE_Click")
         Assert.Equal("試験" & code, Listed(f, code))
         If check IsNot Nothing Then check()
         Pick(f, Function(it) it.SubItems(1).Text = code)
         Assert.Equal("変更", Ctl(Of Label)(f, "lblUPDKBN").Text)
         Assert.Equal(extra.Split("|"c)(0), Ctl(Of TextBox)(f, "txtSUB2").Text)
         Ctl(Of TextBox)(f, "txtNAME").Text = "変更" & code
-        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Raise(f, "btnUPDATE_Click")
         Assert.Equal("変更" & code, Listed(f, code))
         Ctl(Of TextBox)(f, "txtSUB").Text = kubun
         Ctl(Of TextBox)(f, "txtCODE").Text = code
-        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Raise(f, "btnHYOJI_Click")
         DeleteYes(f)
         Assert.Null(Listed(f, code))
         f.Close()
@@ -134,19 +120,14 @@ Public Class MasterTests
         Dim old As M_SYSF_REC = M_SYSF_TB(15)
         Dim a As New frmA1システム設定
         a.Show()
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If TypeOf w Is frmA2システム設定変更 AndAlso w.Visible Then
-                                       DirectCast(w, frmA2システム設定変更).txtPARA1.Text = "1"
-                                       DirectCast(w, frmA2システム設定変更).btnUPDATE.PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
         Dim rows() As Label = DirectCast(GetType(frmA1システム設定).GetField("lblNAIYO", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(a), Label())
-        Run(a, "lblNAIYO_Click", rows(14), EventArgs.Empty)
-        t.Stop()
+        Answering(Sub() Run(a, "lblNAIYO_Click", rows(14), EventArgs.Empty),
+                  Sub(w)
+                      If TypeOf w Is frmA2システム設定変更 Then
+                          DirectCast(w, frmA2システム設定変更).txtPARA1.Text = "1"
+                          DirectCast(w, frmA2システム設定変更).btnUPDATE.PerformClick()
+                      End If
+                  End Sub)
         a.Close()
         Assert.True(M_SYSF_GETALL())
         Assert.Equal("1", M_SYSF_TB(15).PARA1)
@@ -195,17 +176,17 @@ Public Class MasterTests
         Dim b As New frm73MNT_バンドル
         b.Show()
         b.txtBDL_CODE.Text = "9720"
-        Run(b, "btnHYOJI_Click", b, EventArgs.Empty)
+        Raise(b, "btnHYOJI_Click")
         b.txtBDL_NAME.Text = "試験バンドル" : b.txtBDL_KUBUN.Text = "1" : b.txtBDL_SUR.Text = "2" : b.txtBDL_KIN.Text = "500"
-        Run(b, "btnKIKAKU_UPDATE_Click", b, EventArgs.Empty)
+        Raise(b, "btnKIKAKU_UPDATE_Click")
         b.Close()
         Dim m As New frm73MNT_バンドル商品
         m.Show()
         m.cmbBDL_CODE.SelectedIndex = m.cmbBDL_CODE.Items.Cast(Of String)().ToList().FindIndex(Function(x) x.Contains("【 9720 "))
         For Each jan As String In {"4900000097201", "4900000097202"}
             m.txtCODE.Text = jan
-            Run(m, "btnHYOJI_Click", m, EventArgs.Empty)
-            Run(m, "btnUPDATE_Click", m, EventArgs.Empty)
+            Raise(m, "btnHYOJI_Click")
+            Raise(m, "btnUPDATE_Click")
         Next
         m.Close()
         M_MIX1_CNT = 0
@@ -234,22 +215,22 @@ Public Class MasterTests
                                              Return D_NIPO.D0070 & "|" & D_NIPO.D0105 & "|" & D_NIPO.D0125
                                          End Function
         f.txtSUB.Text = "1" : f.txtCODE.Text = "97" : f.txtBUMON.Text = "9722"
-        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Raise(f, "btnHYOJI_Click")
         Assert.Equal("新規登録", f.lblUPDKBN.Text)
-        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)                ' 摘要 is required
+        Raise(f, "btnUPDATE_Click")                ' 摘要 is required
         Assert.Contains("未入力", f.lblERRMSG.Text)
         Assert.False(listed())
         f.txtNAME.Text = "試験売上" : f.txtKARI.Text = "現金" : f.txtKASHI.Text = "売上高"
-        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Raise(f, "btnUPDATE_Click")
         Assert.True(listed())
         Assert.Equal("試験売上|現金|売上高", journal())
         Pick(f, row)
         Assert.Equal("変更", f.lblUPDKBN.Text)
         f.txtNAME.Text = "変更売上"
-        Run(f, "btnUPDATE_Click", f, EventArgs.Empty)
+        Raise(f, "btnUPDATE_Click")
         Assert.Equal("変更売上|現金|売上高", journal())
         f.txtSUB.Text = "1" : f.txtCODE.Text = "97" : f.txtBUMON.Text = "9722"
-        Run(f, "btnHYOJI_Click", f, EventArgs.Empty)
+        Raise(f, "btnHYOJI_Click")
         DeleteYes(f)
         Assert.False(listed())
         Assert.NotEqual("変更売上|現金|売上高", journal())

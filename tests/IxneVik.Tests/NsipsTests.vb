@@ -15,11 +15,7 @@ Public Class NsipsTests
         M_SYSF_TB(282).PARA1 = "C:\NSIPS\SIPS1" : M_SYSF_TB(282).PARA3 = "20000101"
         W_SYSF_TB(0) = M_SYSF_TB(282) : W_SYSF_CNT = 1
         Assert.True(M_SYSF_UPD())
-        CLOSE_MSTDB()
-        File.WriteAllText("C:\IxneVik\DBM\offline.txt", "")
-        Dim f As frm00MAIN = Global.IxneVik.My.MyProject.Forms.frm00MAIN
-        f.Show()
-        Application.DoEvents()
+        Dim f As frm00MAIN = IxneVikFixture.START()
         Directory.CreateDirectory(INDEX)
         Directory.CreateDirectory(DATA)
         Return f
@@ -30,8 +26,9 @@ Public Class NsipsTests
         SVR_POS_KBN1 = 1    ' the receipt-computer link, as a stand-alone start sets it (another test's start may have reset it)
     End Sub
 
-    ''' <summary>The receipt computer writes one prescription: header, patient (1), prescription (2), amounts (5).</summary>
-    Private Shared Function WriteNsips(kanja As Integer, no As Integer, name As String, futan As Integer, youki As Integer) As String
+    ''' <summary>The receipt computer writes one prescription into the NSIPS folder the program reads: header, patient (1),
+    ''' prescription (2), amounts (5).</summary>
+    Friend Shared Function WriteNsips(kanja As Integer, no As Integer, name As String, futan As Integer, youki As Integer) As String
         Dim today As String = Now.ToString("yyyyMMdd")
         Dim file As String = "A00" & today & no.ToString("00000") & "00000.txt"
         Dim rec1(48) As String, rec2(26) As String, rec5(15) As String
@@ -41,23 +38,16 @@ Public Class NsipsTests
         For i As Integer = 1 To 15 : rec5(i) = "0" : Next
         rec5(0) = "5" : rec5(13) = futan.ToString() : rec5(14) = youki.ToString()
         Dim text As String = String.Join(",", New String(11) {}) & vbCrLf & String.Join(",", rec1) & vbCrLf & String.Join(",", rec2) & vbCrLf & String.Join(",", rec5) & vbCrLf
-        IO.File.WriteAllText(Path.Combine(DATA, file), text, SJIS)
-        IO.File.WriteAllText(Path.Combine(INDEX, file), text, SJIS)
+        IO.File.WriteAllText(Path.Combine(NSIPS_DATA_PATH, file), text, SJIS)
+        IO.File.WriteAllText(Path.Combine(NSIPS_INDEX_PATH, file), text, SJIS)
         Return file
     End Function
 
     ''' <summary>The NSIPS link program's receive: its start makes the era table (MAKE_WAREKI), its timer calls NSIPS_WATCH_MAIN.</summary>
-    Private Shared Sub Receive()
+    Friend Shared Sub Receive()
         MAKE_WAREKI()
         NSIPS_WATCH_MAIN()
     End Sub
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim rs As ADODB.Recordset = MSTDB.Execute(sql)
-        Dim v As Object = If(rs.EOF, Nothing, rs.Fields(0).Value)
-        rs.Close()
-        Return v
-    End Function
 
     <Fact>
     Public Sub Nsips_FilesOfTwoPatients_AreReceivedAndStored()
@@ -129,36 +119,8 @@ Public Class NsipsTests
     End Sub
 
     ' 処方せん照会 and the sales screen (frm10売上登録 KINOU 1 → KINOU_CHOZAI_FUTANKIN).
-    ' The operator at a screen that the program opens modally: waits until a screen of that type is
-    ' up (ShowDialog runs its own message loop, where this timer ticks) and acts on it once. Each step
-    ' has its own timer, since a timer does not tick again while its handler opens the next screen.
-    ' A step that fails closes its screen (so that ShowDialog returns) and leaves its fault in Fault.
-    Private Shared Fault As Exception
-
-    Private Shared Sub Answer(Of T As Form)(act As Action(Of T))
-        Fault = Nothing
-        Dim clock As New Timer With {.Interval = 100}
-        AddHandler clock.Tick, Sub()
-                                   Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Return
-                                   clock.Dispose()
-                                   Try
-                                       act(f)
-                                   Catch ex As Exception
-                                       Fault = ex
-                                       f.Close()
-                                   End Try
-                               End Sub
-        clock.Start()
-    End Sub
-
-    ' Calls a Private routine or handler of a screen as the screen itself does.
-    Private Shared Function Run(f As Object, name As String, ParamArray args() As Object) As Object
-        Return f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, args)
-    End Function
-
     ' 処方せん照会: clicks the row of a patient, as the operator touches it.
-    Private Shared Sub ClickPatient(f As frm23処方せん照会, kanja As Integer)
+    Friend Shared Sub ClickPatient(f As frm23処方せん照会, kanja As Integer)
         For i As Integer = 1 To 10
             Dim l As Label = DirectCast(f.Controls.Find("lblKANID" & i, True)(0), Label)
             If l.Text = kanja.ToString() Then Run(f, "lblKANID_Click", l, EventArgs.Empty) : Return
@@ -166,19 +128,15 @@ Public Class NsipsTests
         Throw New Xunit.Sdk.XunitException("patient " & kanja & " is not listed")
     End Sub
 
-    ' The register as frm00MAIN leaves it for the sales screen: today's business date, one operator.
+    ' The register as frm00MAIN leaves it for the sales screen (SalesTests.NewSale): today's business date, one operator.
     Private Shared Function SalesScreen(pos As Short) As frm10売上登録
         IxneVikFixture.Init()
         NsipsFolder()
+        SalesScreen = SalesTests.NewSale(pos)
         SYS_EDATE = Now.ToString("yyyyMMdd")
         SYS_EDATE2 = Now.ToString("yyyy/MM/dd")
-        SYS_POS_NO = pos
-        SVR_OYAKO_MODE = False
         SYS_TANTOU.D0010 = 1
         M_BUMN_GETALL("")
-        RECEIPT_BUFF_CLEAR()
-        URIAGE_MEISAI_CNT = 0
-        Return New frm10売上登録
     End Function
 
     <Fact>
@@ -195,10 +153,7 @@ Public Class NsipsTests
                                      End Sub)
         Dim listed As String = ""
         Answer(Of frm23処方せん選択)(Sub(f)
-                                         Dim limit As Date = Now.AddSeconds(10)
-                                         Do Until f.lblPAGE.Text = "1 / 1" OrElse Now > limit       ' its start timer lists them
-                                             Application.DoEvents()
-                                         Loop
+                                         Pump(Function() f.lblPAGE.Text = "1 / 1", 10)         ' its start timer lists them
                                          listed = f.lblKANID1.Text & "," & f.lblKANID2.Text
                                          Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
                                      End Sub)
@@ -215,16 +170,6 @@ Public Class NsipsTests
         Assert.Equal("1", CStr(Scalar("SELECT D0200 FROM DM_RZPT WHERE D0010 = 7032")))
     End Sub
 
-    ' The cash tender of the sales screen (TORIKEY as frm10 loads it from the payment-key master).
-    Private Shared Sub PayCash(sale As frm10売上登録, amount As Integer)
-        TORIKEY_CNT = 1
-        ReDim TORIKEY(0)
-        TORIKEY(0).CODE = 1 : TORIKEY(0).NAME = "現金" : TORIKEY(0).FLG2 = "0" : TORIKEY(0).FLG3 = "1" : TORIKEY(0).FLG4 = "0" : TORIKEY(0).FLG5 = "0"
-        Assert.True(CBool(Run(sale, "SiharaiSyori", 0, 1S, amount, amount)))
-        Run(sale, "KINGAKU_KEISAN")
-        Assert.True(CBool(Run(sale, "KESSAI_KANRYOU_SYORI")))
-    End Sub
-
     <Fact>
     Public Sub Nsips_CoPayment_PaidInFull_LeavesNothingOwed()
         Dim sale As frm10売上登録 = SalesScreen(72)
@@ -238,7 +183,7 @@ Public Class NsipsTests
         Assert.Null(Fault)
         Assert.Equal(1200, URIAGE_MAIN.URIA3)
 
-        PayCash(sale, 1200)
+        SalesTests.Pay(sale, 1200)
 
         Assert.Equal(0, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 7041")))
         Assert.Equal(1200, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7041")))
@@ -262,7 +207,7 @@ Public Class NsipsTests
         Assert.Null(Fault)
         Assert.Equal(1000, URIAGE_MAIN.URIA3)
 
-        PayCash(sale, 1000)
+        SalesTests.Pay(sale, 1000)
 
         Assert.Equal(2000, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 7051")))
         Assert.Equal(1000, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7051")))
@@ -326,34 +271,23 @@ Public Class NsipsTests
         Assert.Equal(900, CInt(Scalar("SELECT D1090 FROM DM_RZPT WHERE D0010 = 7071")))
     End Sub
 
-    ' The link program's processes (mono runs it, so its name stands in the command line).
-    Private Shared Function LinkProcesses() As Process()
-        Return Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("IxneVikns.exe")).ToArray()
-    End Function
-
     ' 012's NSIPS timer writes the link line and starts C:\IxneVik\Bin\IxneVikns.exe (013_ONRegins), which reads the
-    ' receipt computer's files into D_SIPS; a later tick finds it running; the end file 012 writes stops it. Under
-    ' Mono Process.Start needs /IxneVik/Bin/IxneVikns.exe and runs mono on the file of that name in the working
-    ' folder, which finds 012's dlls through MONO_PATH (as start.sh prepares them).
+    ' receipt computer's files into D_SIPS; a later tick finds it running; the end file 012 writes stops it.
     <Fact>
     Public Sub Nsips_Timer_StartsTheLinkProgram_WhichReceives_AndEndsOnTheEndFile()
         Dim main As frm00MAIN = START()
         SYS_EDATE_JYOTAI = "910"            ' the register is open (the business day's state, EIGYOU_DATE_SYUTOKU)
         BACKGROUND_WAIT = False             ' no sale in progress (a sales screen of another test may have stopped it)
-        Dim strBIN As String = Path.GetDirectoryName(New Uri(GetType(NsipsTests).Assembly.CodeBase).LocalPath)
-        Directory.CreateDirectory("/IxneVik/Bin")
-        If Not File.Exists("/IxneVik/Bin/IxneVikns.exe") Then File.Copy(Path.Combine(strBIN, "IxneVikns.exe"), "/IxneVik/Bin/IxneVikns.exe")
-        File.Copy(Path.Combine(strBIN, "IxneVikns.exe"), "C:\IxneVik\Bin\IxneVikns.exe", True)
-        Environment.SetEnvironmentVariable("MONO_PATH", strBIN)
+        PlaceExe("C:\IxneVik\Bin", "IxneVikns.exe")
         M_SYSF_TB(283).PARA1 = "1000"      ' 013's poll interval in ms (slot 283)
         W_SYSF_TB(0) = M_SYSF_TB(283) : W_SYSF_CNT = 1
         Assert.True(M_SYSF_UPD())
-        Dim before As Integer() = LinkProcesses().Select(Function(p) p.Id).ToArray()
+        Dim before As Integer() = Running("IxneVikns.exe").Select(Function(p) p.Id).ToArray()
         Dim f1 As String = WriteNsips(7081, 81, "キムラ クロウ", 1100, 0)
         Dim started As Process() = {}, ended As Boolean
         Try
             Run(main, "timNSIPS_Tick", main, EventArgs.Empty)
-            started = LinkProcesses().Where(Function(p) Not before.Contains(p.Id)).ToArray()
+            started = Running("IxneVikns.exe").Where(Function(p) Not before.Contains(p.Id)).ToArray()
             Assert.Equal("1", SYS_RSVR_KIDOU)
             Dim limit As Date = Now.AddSeconds(30)
             Do Until CInt(If(Scalar("SELECT D0040 FROM D_SIPS WHERE D0020 = '" & f1 & "'"), 0)) = 1 OrElse Now > limit

@@ -3,17 +3,12 @@
 ' does, presses its buttons through its own handlers and lets its timers and the terminal's events
 ' run in the message loop. The terminal (stubs/CatTerminal) lives in this process; the pCAT
 ' connector and the StarPay API run as their stand-in programs, started and stopped by the test.
-Imports System.Reflection
 
 Public Class PaymentTests
     Implements IDisposable
 
     ' The settings these tests change, put back after each test.
     Private m_Saved As M_SYSF_REC()
-
-    Private Shared Sub Raise(ByVal f As Object, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
-        f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {f, If(e, EventArgs.Empty)})
-    End Sub
 
     ''' <summary>Closes the message boxes and dialogs a screen opens over itself, as the cashier would.</summary>
     Private Shared Function Dismiss() As Timer
@@ -24,23 +19,6 @@ Public Class PaymentTests
                            End Sub
         t.Start()
         Return t
-    End Function
-
-    ''' <summary>Runs the message loop until done() holds or 20 seconds pass.</summary>
-    Private Shared Function Pump(ByVal done As Func(Of Boolean)) As Boolean
-        Dim limit As Date = Now.AddSeconds(20)
-        Do Until done() OrElse Now > limit
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return done()
-    End Function
-
-    ''' <summary>A stand-in program beside the test assembly, started with mono.</summary>
-    Private Shared Function StartServer(ByVal exe As String, ByVal prefix As String) As Process
-        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe) & """ " & prefix) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        p.StandardOutput.ReadLine()          ' the server's first line: it listens
-        Return p
     End Function
 
     Private Sub Register()
@@ -179,17 +157,14 @@ Public Class PaymentTests
         ' The card leaves the reader before the terminal confirms; the cashier finds it paid (決済済み).
         CatTerminal.Terminal.Unfinished = 801
         Dim notice As frm37Vesca処理未了 = Nothing
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               Dim w As frm37Vesca処理未了 = Application.OpenForms.OfType(Of frm37Vesca処理未了)().FirstOrDefault()
-                               If w IsNot Nothing Then notice = w : Raise(w, "btnKANRYO_Click")
-                           End Sub
-        t.Start()
+        Answer(Of frm37Vesca処理未了)(Sub(w)
+                                         notice = w
+                                         Raise(w, "btnKANRYO_Click")
+                                     End Sub)
         Dim f As New frm37Vescaセルフ決済
         f.Show()
         Raise(f, "btnKOUTSU_Click")
         Assert.True(Pump(Function() f.IsDisposed))
-        t.Stop()
         Assert.NotNull(notice)
         Assert.Equal("TF10-801", D_VCAT.ERRDE)
         Assert.Equal("KANRYO", frm37Fenrador_RET)

@@ -6,42 +6,6 @@ Imports System.Reflection
 
 Public Class ReceivablesTests
 
-    Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
-    End Function
-
-    Private Shared Function Click(ByVal f As Object, ByVal name As String) As Object
-        Return Run(f, name, f, EventArgs.Empty)
-    End Function
-
-    ' The operator at the screens the program opens modally: each step waits until a screen of its
-    ' type is up (ShowDialog runs its own message loop, where this timer ticks) and acts on it.
-    Private Shared ReadOnly Steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
-    Private Shared Clock As Timer
-
-    Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
-        Steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(x) act(DirectCast(x, T))))
-        If Clock IsNot Nothing Then Return
-        Clock = New Timer With {.Interval = 100}
-        AddHandler Clock.Tick, Sub()
-                                   If Steps.Count = 0 Then Return
-                                   Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType() Is Steps.Peek().Key AndAlso x.Visible)
-                                   ' Acted on after the tick: a dialog the action opens must not run inside it.
-                                   If w IsNot Nothing Then
-                                       Dim todo As Action(Of Form) = Steps.Dequeue().Value
-                                       w.BeginInvoke(Sub() todo(w))
-                                   End If
-                               End Sub
-        Clock.Start()
-    End Sub
-
-    Private Shared Function Scalar(ByVal sql As String) As Object
-        Dim rs As ADODB.Recordset = MSTDB.Execute(sql)
-        Dim v As Object = If(rs.EOF, Nothing, rs.Fields(0).Value)
-        rs.Close()
-        Return v
-    End Function
-
     ' A sale on account of one line, as the posting stores it.
     Private Shared Sub Sale(ByVal day As String, ByVal res As Integer, ByVal fac As Integer, ByVal patient As Integer, ByVal kin As Integer)
         Assert.True(M_SSET_GET(fac))
@@ -252,7 +216,7 @@ Public Class ReceivablesTests
         Answer(Of frm66売掛_請求書)(Sub(x)
                                    opened = True
                                    ToFile(x.PrintDocument1, ps)
-                                   Click(x, "btnPRINT_Click")
+                                   Raise(x, "btnPRINT_Click")
                                    ' The same pages in preview: the first patient's statement lines.
                                    x.PrintDocument1.PrintController = New Drawing.Printing.PreviewPrintController
                                    x.PrintDocument1.Print()
@@ -261,7 +225,7 @@ Public Class ReceivablesTests
                                    x.Close()
                                End Sub)
         Try
-            Click(New frm60売掛_施設, "btnSEIKYU_Click")       '→ frm03BACKFRM2 "frm66KAK_SEIKYU"
+            Raise(New frm60売掛_施設, "btnSEIKYU_Click")       '→ frm03BACKFRM2 "frm66KAK_SEIKYU"
         Finally
             M_SYSF_TB(71) = saved(0) : M_SYSF_TB(293) = saved(1)
         End Try
@@ -308,7 +272,7 @@ Public Class ReceivablesTests
         Try
             f.Show()
             ToFile(f.PrintDocument1, ps)
-            Click(f, "btnPRINT_Click")
+            Raise(f, "btnPRINT_Click")
         Finally
             M_SYSF_TB(71) = saved
         End Try
@@ -324,7 +288,7 @@ Public Class ReceivablesTests
         KAKE_KNJA = DM_KNJA_TB.First(Function(x) x.D0010 = 93031)
         Answer(Of frm68売掛_入金)(Sub(x)
                                   x.txtNYUKIN.Text = "2500"
-                                  Click(x, "btnUPDATE_Click")
+                                  Raise(x, "btnUPDATE_Click")
                               End Sub)
         Answer(Of frm91確認)(Sub(x) x.Close())
         SYS_NYUKIN_RET = ""
@@ -349,9 +313,9 @@ Public Class ReceivablesTests
         Dim f As New frm68売掛_口座振替入金
         f.Show()
         f.txtFILE.Text = fname
-        Click(f, "btnYOMIKOMI_Click")
+        Raise(f, "btnYOMIKOMI_Click")
         Assert.Equal(2, f.lvwICHIRAN.Items.Count)
-        Click(f, "btnNYUKIN_Click")
+        Raise(f, "btnNYUKIN_Click")
         Assert.Equal("済", f.lvwICHIRAN.Items(0).SubItems(5).Text)
         Assert.Equal("", f.lvwICHIRAN.Items(1).SubItems(5).Text)
         f.Dispose()
@@ -376,7 +340,7 @@ Public Class ReceivablesTests
         Dim ps As String = PrintFile("jibai94041.ps")
         Answer(Of frm69自賠責請求書印刷)(Sub(x)
                                        ToFile(x.PrintDocument1, ps)
-                                       Click(x, "btnPRINT_Click")
+                                       Raise(x, "btnPRINT_Click")
                                    End Sub)
         Dim f As New frm69自賠責管理
         Try
@@ -386,7 +350,7 @@ Public Class ReceivablesTests
             Assert.Equal("2", row.SubItems(4).Text)
             Assert.Equal("西日本損保", row.SubItems(7).Text)
             row.Checked = True
-            Click(f, "btnPRINT_Click")
+            Raise(f, "btnPRINT_Click")
         Finally
             M_SYSF_TB(71) = saved
             f.Dispose()
@@ -418,7 +382,7 @@ Public Class ReceivablesTests
                                   End Sub)
         Dim f As New frm94IMPORT
         f.Show()
-        Click(f, "btnHOZON_Click")
+        Raise(f, "btnHOZON_Click")
         f.Dispose()
         Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
     End Sub

@@ -3,39 +3,17 @@
 ' search, reprint, returns (in-screen and whole receipt), cash in, the provisional payment and the
 ' unpaid prescriptions' reason and facility, through frm10売上登録's own routines and the screens
 ' it opens.
-Imports System.Reflection
 
 Public Class SalesTests
 
-    ' Calls a Private routine of a form as the form itself does.
-    Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
-    End Function
-
     ' The cashier at the screen: text typed into a box and a key pressed on it, a function key
     ' pressed; raised on the control itself, so only handlers the form has joined hear them.
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
-    End Sub
     Private Shared Sub Key(ByVal box As Control, ByVal text As String, Optional ByVal k As Char = ChrW(13))
         box.Text = text
-        Raise(box, "OnKeyPress", New KeyPressEventArgs(k))
+        Fire(box, "OnKeyPress", New KeyPressEventArgs(k))
     End Sub
     Private Shared Sub Click(ByVal key As Control)
-        Raise(key, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-    End Sub
-
-    ' The operator at the screens the program opens modally: each step waits until a screen of its
-    ' type is up (ShowDialog runs its own message loop, where its timer ticks) and acts on it once.
-    Private Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
-        Dim clock As New Timer With {.Interval = 100}
-        AddHandler clock.Tick, Sub()
-                                   Dim w As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                   If w Is Nothing Then Return
-                                   clock.Dispose()
-                                   act(w)
-                               End Sub
-        clock.Start()
+        Fire(key, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
     ' A department of the master (M_BUMN), read back as the sales screen reads it.
@@ -51,44 +29,29 @@ Public Class SalesTests
         MSTDB.Execute("INSERT INTO M_RIYU (D0010, D0020, D0030, D0040, D0110, D0120, D0130) VALUES ('" & kind & "', " & code & ", '" & name & "', '0', '2', 0, '0')")
     End Sub
 
-    ' An unpaid prescription the receipt computer hands over (NSIPS INDEX/DATA files, as NsipsTests
-    ' writes them), received by the link's NSIPS_WATCH_MAIN; the sales screen is then on today.
+    ' An unpaid prescription the receipt computer hands over (NSIPS INDEX/DATA files), received by the
+    ' link's NSIPS_WATCH_MAIN; the sales screen is then on today.
     Private Shared Sub UnpaidPrescription(ByVal kanja As Integer, ByVal no As Integer, ByVal futan As Integer)
         Dim root As String = Path.Combine(IxneVikFixture.RunFolder, "nsips", "SIPS1")
         M_SYSF_TB(282).PARA1 = root : M_SYSF_TB(282).PARA3 = "20000101"
         NSIPS_INDEX_PATH = Path.Combine(root, "INDEX") : NSIPS_DATA_PATH = Path.Combine(root, "DATA")
         Directory.CreateDirectory(NSIPS_INDEX_PATH) : Directory.CreateDirectory(NSIPS_DATA_PATH)
         SYS_EDATE = Now.ToString("yyyyMMdd") : SYS_EDATE2 = Now.ToString("yyyy/MM/dd")
-        Dim file As String = "A00" & SYS_EDATE & no.ToString("00000") & "00000.txt"
-        Dim rec1(48) As String, rec2(26) As String, rec5(15) As String
-        rec1(0) = "1" : rec1(1) = kanja.ToString() : rec1(2) = "ミシュウ" : rec1(3) = "ミシュウ" : rec1(4) = "1" : rec1(5) = "19700101"
-        rec1(12) = "1" : rec1(13) = "3" : rec1(48) = "A"
-        rec2(0) = "2" : rec2(2) = no.ToString() : rec2(6) = SYS_EDATE : rec2(7) = SYS_EDATE
-        For i As Integer = 1 To 15 : rec5(i) = "0" : Next
-        rec5(0) = "5" : rec5(13) = futan.ToString()
-        Dim text As String = String.Join(",", New String(11) {}) & vbCrLf & String.Join(",", rec1) & vbCrLf & String.Join(",", rec2) & vbCrLf & String.Join(",", rec5) & vbCrLf
-        For Each d As String In {NSIPS_DATA_PATH, NSIPS_INDEX_PATH}
-            IO.File.WriteAllText(Path.Combine(d, file), text, System.Text.Encoding.GetEncoding("shift_jis"))
-        Next
-        MAKE_WAREKI()
-        NSIPS_WATCH_MAIN()
+        NsipsTests.WriteNsips(kanja, no, "ミシュウ", futan, 0)
+        NsipsTests.Receive()
     End Sub
 
-    ' 処方せん照会: touches the row of a patient.
-    Private Shared Sub ClickPatient(ByVal w As frm23処方せん照会, ByVal kanja As Integer)
-        For i As Integer = 1 To 10
-            Dim l As Label = DirectCast(w.Controls.Find("lblKANID" & i, True)(0), Label)
-            If l.Text = kanja.ToString() Then Run(w, "lblKANID_Click", l, EventArgs.Empty) : Return
-        Next
-        Throw New Xunit.Sdk.XunitException("patient " & kanja & " is not listed")
-    End Sub
-
-    ' A cash sale of one department line, completed as the payment screen completes it
-    ' (receipt printed, journal written, D_URIF stored); returns its receipt number.
+    ' A cash sale of one department line (Pay).
     Friend Shared Function CashSale(ByVal f As frm10売上登録, ByVal dept As Integer, ByVal price As Integer, ByVal paid As Integer) As Integer
         Assert.True(BUMON_CHECK(dept))
         URIAGE_MEISAI(URIAGE_MEISAI_CNT - 1).D0090 = price
         Run(f, "KINGAKU_KEISAN")
+        Return Pay(f, paid)
+    End Function
+
+    ' The slip paid in cash (the tender NewSale sets) and completed as the payment screen completes it
+    ' (receipt printed, journal written, D_URIF stored); returns its receipt number.
+    Friend Shared Function Pay(ByVal f As frm10売上登録, ByVal paid As Integer) As Integer
         Assert.True(CBool(Run(f, "SiharaiSyori", 0, 1S, paid, paid)))
         Run(f, "KINGAKU_KEISAN")
         Assert.True(CBool(Run(f, "KESSAI_KANRYOU_SYORI")))
@@ -244,7 +207,7 @@ Public Class SalesTests
         Answer(Of frm13商品検索)(Sub(w)
                                       Key(w.txtKAKANAME, "ｹﾝｻｸ")
                                       w.lvwMasterList.Items(0).Selected = True
-                                      Raise(w.lvwMasterList, "OnClick", EventArgs.Empty)
+                                      Fire(w.lvwMasterList)
                                       w.btnSENTAKU.PerformClick()
                                   End Sub)
         Click(f.btnKINOU04)                             '商品検索キー
@@ -425,7 +388,7 @@ Public Class SalesTests
         Dim f As frm10売上登録 = NewSale(76)
         UnpaidPrescription(7601, 76, 1200)
         Answer(Of frm23処方せん照会)(Sub(w)
-                                         ClickPatient(w, 7601)
+                                         NsipsTests.ClickPatient(w, 7601)
                                          Run(w, "btnMEMO_Click", w, EventArgs.Empty)
                                          Run(w, "btnCLOSE_Click", w, EventArgs.Empty)
                                      End Sub)
@@ -448,7 +411,7 @@ Public Class SalesTests
         MSTDB.Execute("DELETE FROM M_SSET WHERE D0010 = 77")
         MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0070, D0090, D0120) VALUES (77, '施設７７', '0', '31', '0')")
         Answer(Of frm23処方せん照会)(Sub(w)
-                                         ClickPatient(w, 7701)
+                                         NsipsTests.ClickPatient(w, 7701)
                                          Run(w, "btnKAKESET_Click", w, EventArgs.Empty)
                                          Run(w, "btnCLOSE_Click", w, EventArgs.Empty)
                                      End Sub)

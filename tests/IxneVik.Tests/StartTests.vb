@@ -1,17 +1,5 @@
 Public Class StartTests
 
-    ''' <summary>The program's own one-launch offline start: the marker, then frm00MAIN as main form.</summary>
-    Friend Shared Function START() As frm00MAIN
-        IxneVikFixture.Init()
-        Call CLOSE_MSTDB()
-        File.WriteAllText("C:\IxneVik\DBM\offline.txt", "")
-        SYS_TANTOU = New M_TANT_REC
-        Dim f As frm00MAIN = Global.IxneVik.My.MyProject.Forms.frm00MAIN
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
     <Fact>
     Public Sub OfflineStart_ShowsTheTopMenuBehindTheChecks()
         Dim f As frm00MAIN = START()
@@ -34,19 +22,14 @@ Public Class StartTests
         Dim f As frm00MAIN = START()
         Dim strMSG As String = ""
         ' Answers the login screen once it is up: an unknown code first, then operator 1 of the seed.
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim frm05 As frm05REGIOPEN = Application.OpenForms.OfType(Of frm05REGIOPEN)().FirstOrDefault()
-                               If frm05 Is Nothing Then Exit Sub
-                               t.Stop()
-                               frm05.txtTANTOU.Text = "999"
-                               frm05.btnKAKUTEI.PerformClick()
-                               strMSG = frm05.lblERRMSG.Text
-                               frm05.txtTANTOU.Text = "1"
-                               frm05.btnKAKUTEI.PerformClick()
-                           End Sub
+        Answer(Of frm05REGIOPEN)(Sub(frm05)
+                                     frm05.txtTANTOU.Text = "999"
+                                     frm05.btnKAKUTEI.PerformClick()
+                                     strMSG = frm05.lblERRMSG.Text
+                                     frm05.txtTANTOU.Text = "1"
+                                     frm05.btnKAKUTEI.PerformClick()
+                                 End Sub)
         Try
-            t.Start()
             f.btnFKEY02.PerformClick()
             Assert.Equal("業務選択", f.lblMENU_TITLE.Text)
             f.btnFKEY09.PerformClick()
@@ -58,7 +41,6 @@ Public Class StartTests
             Assert.Equal("レジ点検・精算", f.lblMENU_TITLE.Text)
             Assert.Equal("レジ集計表", f.btnFKEY01.Text)
         Finally
-            t.Dispose()
             f.Dispose()
         End Try
     End Sub
@@ -72,11 +54,7 @@ Public Class StartTests
         MSTDB.Execute("UPDATE M_SYSF SET D0040 = '3', D0070 = '" & Right(SYS_EDATE, 1) & "' WHERE D0010 = 222")
         Dim f As frm00MAIN = START()
         Try
-            Dim t As Date = Now.AddSeconds(10)
-            Do Until f.lblPRITSU.Visible OrElse Now > t
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            Loop
+            Pump(Function() f.lblPRITSU.Visible, 10)
             Assert.Equal("Point : 6", f.lblPRITSU.Text)
             Assert.Equal(6, SYS_POINT_RITSU)
         Finally

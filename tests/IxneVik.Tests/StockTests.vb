@@ -3,30 +3,11 @@ Imports System.Reflection
 
 Public Class StockTests
 
-    Private Shared Function Run(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
-    End Function
     Private Shared Function Field(Of T)(ByVal f As Object, ByVal name As String) As T
         Return DirectCast(f.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), T)
     End Function
     Private Shared Sub Key(ByVal f As Object, ByVal handler As String, ByVal box As Control, Optional ByVal c As Char = ChrW(13))
         Run(f, handler, box, New KeyPressEventArgs(c))
-    End Sub
-    ' Clicks YES on the confirmation prompt (frm92選択) while act runs.
-    Private Shared Sub Answer(ByVal act As Action, Optional ByVal other As Action(Of Form) = Nothing)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If Not w.Visible Then Continue For
-                                   If TypeOf w Is frm92選択 Then DirectCast(w, frm92選択).btnYES.PerformClick() Else If other IsNot Nothing Then other(w)
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Stop()
-        End Try
     End Sub
     Private Shared Function Stock(ByVal jan As String) As Integer
         Return If(GENZAI_ZAIKO_GET(Replace(M_SYSF_TB(83).PARA1, "/", ""), Now.ToString("yyyyMMdd"), 0, jan), D_TZAI_TB(0).ZAIKO, 0)
@@ -57,7 +38,7 @@ Public Class StockTests
         f.txtDENDT.Text = Now.ToString("yyyy/MM/dd")
         f.txtDENNO.Text = "9011"
         Key(f, "txtDENNO_KeyPress", f.txtDENNO)
-        Run(f, "picMEISAI_OFF_Click", f, EventArgs.Empty)
+        Raise(f, "picMEISAI_OFF_Click")
         Dim jan As TextBox = Field(Of TextBox())(f, "txtJANCD")(0)
         jan.Text = "4900000009011"
         Key(f, "txtJANCD_KeyPress", jan)
@@ -68,7 +49,7 @@ Public Class StockTests
         Assert.Equal("600", f.txtGENKAKEI.Text)
         f.txtTAXKEI.Text = "0"
         Key(f, "txtTAX_KeyPress", f.txtTAXKEI)
-        Answer(Sub() Run(f, "btnUPDATE_Click", f, EventArgs.Empty))
+        Answering(Sub() Raise(f, "btnUPDATE_Click"))
         f.Close()
         Assert.Equal(5, Stock("4900000009011"))
 
@@ -79,8 +60,8 @@ Public Class StockTests
         Dim row As ListViewItem = k.lvwSIIRESAKI.Items.Cast(Of ListViewItem).First(Function(r) r.SubItems(1).Text = "901")
         Assert.Equal("600", row.SubItems(3).Text)
         row.Selected = True
-        Run(k, "lvwSIIRESAKI_Click", k, EventArgs.Empty)
-        Answer(Sub() Run(k, "btnSIHARAI_Click", k, EventArgs.Empty),
+        Raise(k, "lvwSIIRESAKI_Click")
+        Answering(Sub() Raise(k, "btnSIHARAI_Click"),
                Sub(w)
                    If TypeOf w Is frm52買掛支払 Then
                        DirectCast(w, frm52買掛支払).txtSIHARAI.Text = "200"
@@ -197,7 +178,7 @@ Public Class StockTests
             Key(f, "txtJANCD_KeyPress", f.txtJANCD)
             f.txtSURYO.Text = "4"
             Key(f, "txtSURYO_KeyPress", f.txtSURYO)
-            Answer(Sub() Run(f, "btnTOUROKU_Click", f, EventArgs.Empty),
+            Answering(Sub() Raise(f, "btnTOUROKU_Click"),
                    Sub(w)
                        If TypeOf w Is frm64売掛_納品書 Then DirectCast(w, frm64売掛_納品書).btnPRINT.PerformClick()
                        If TypeOf w Is frm91確認 Then w.Close()

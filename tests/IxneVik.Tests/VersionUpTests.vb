@@ -1,5 +1,4 @@
 Imports System.IO.Compression
-Imports System.Reflection
 
 ' Issue 15: a version-up. The version check at the end of the start (frm00MAIN.VERSIONUP_CHECK) finds a new
 ' update file named in version.txt of the update server (here the stand-in stubs/UpdateServer on this machine),
@@ -10,7 +9,6 @@ Public Class VersionUpTests
     <Fact>
     Public Sub VersionCheck_OpensFrm06_WhichDownloads_AndONRUPDInstalls()
         IxneVikFixture.Init()
-        Dim strBIN As String = Path.GetDirectoryName(New Uri(GetType(VersionUpTests).Assembly.CodeBase).LocalPath)
         Dim strSVR As String = Path.Combine(RunFolder, "updates", "update", "IxneVik7")
         Directory.CreateDirectory(strSVR)
         Directory.CreateDirectory(Path.Combine(RunFolder, "v3", "Bin"))
@@ -18,26 +16,16 @@ Public Class VersionUpTests
         ZipFile.CreateFromDirectory(Path.Combine(RunFolder, "v3"), Path.Combine(strSVR, "IxneVik_v3.zip"))
         File.WriteAllText(Path.Combine(strSVR, "version.txt"), "IxneVik_v3.zip" & vbCrLf)
         File.WriteAllText(SYS_UPD_PATH & "\Down\version.old", "IxneVik_v2.zip")
-        ' The program starts C:\IxneVik\Bin\ONRUPD.exe: under Mono the file of that name in the working folder,
-        ' once /IxneVik/Bin/ONRUPD.exe exists (start.sh links it there).
-        File.Copy(Path.Combine(strBIN, "ONRUPD.exe"), "C:\IxneVik\Bin\ONRUPD.exe", True)
-        If Not File.Exists("/IxneVik/Bin/ONRUPD.exe") Then
-            Directory.CreateDirectory("/IxneVik/Bin")
-            File.Copy(Path.Combine(strBIN, "ONRUPD.exe"), "/IxneVik/Bin/ONRUPD.exe")
-        End If
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0) : l.Start()
-        Dim intPORT As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(strBIN, "UpdateServer.exe") & """ """ & Path.Combine(RunFolder, "updates") & """ http://127.0.0.1:" & intPORT & "/")
-        psi.UseShellExecute = False : psi.RedirectStandardOutput = True
-        Dim svr As Process = Process.Start(psi)
+        PlaceExe("C:\IxneVik\Bin", "ONRUPD.exe")           ' the program starts C:\IxneVik\Bin\ONRUPD.exe
+        Dim intPORT As Integer = FreePort()
+        Dim svr As Process = StartServer("UpdateServer.exe", """" & Path.Combine(RunFolder, "updates") & """ http://127.0.0.1:" & intPORT & "/")
         Dim strPARA2 As String = M_SYSF_TB(286).PARA2, intKEIJO As Integer = SYS_RSVR_KEIJO
         Try
-            svr.StandardOutput.ReadLine()
             ' An online server PC of update group 7: frm06 runs its version-up without a click.
             SYS_FTPSVR1 = "http://127.0.0.1:" & intPORT & "/"
             M_ONPOSUSR.UPDKBN = "7" : SYS_OFFLINE_MODE = False : SYS_SERVER_MODE = True : SYS_KAIHATSU_MODE = False
 
-            GetType(frm00MAIN).GetMethod("VERSIONUP_CHECK", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Global.IxneVik.My.MyProject.Forms.frm00MAIN, Nothing)
+            Run(Global.IxneVik.My.MyProject.Forms.frm00MAIN, "VERSIONUP_CHECK")
             Assert.Equal("IxneVik_v3.zip", SYS_VARUP_FILENAME)
             Assert.True(SYS_VARSION_UP)
             Assert.False(File.Exists(SYS_UPD_PATH & "\Down\IxneVik_v3.zip"))
