@@ -22,18 +22,8 @@ Partial Public Class frm44点検精算_未収理由
             Next
         Next
         lblEIGYOU.Text = HIDUKE_HENSYU(SYS_EDATE)
-        'これまでに使った理由を選択肢にする（frm35未収理由と同じ）
-        cmbUPD_MIRIYU.Items.Clear()
-        Try
-            Dim RS As ADODB.Recordset = MSTDB.Execute("SELECT DISTINCT D1120 FROM DM_RZPT WHERE D1120 <> '' ORDER BY D1120")
-            Do While RS.EOF = False
-                cmbUPD_MIRIYU.Items.Add(CStr(RS.Fields("D1120").Value))
-                RS.MoveNext()
-            Loop
-            RS.Close()
-        Catch ex As Exception
-            ERROR_MESSAGE(Me.Name, "frm44_Load", ex.Message)
-        End Try
+        'これまでに使った理由を選択肢にする
+        MISYU_RIYU_LIST(cmbUPD_MIRIYU)
         intSTART = -1
         cmbTODAY.Items.Clear()
         cmbTODAY.Items.AddRange({"当日", "全日"})
@@ -145,16 +135,12 @@ Partial Public Class frm44点検精算_未収理由
         btnFOCUS.Focus()
         If D_MISYU_CNT = 0 Then Exit Sub
         Try
-            Dim strYOTEI As String = txtUPD_YOTEBI.Text.Trim
-            If strYOTEI <> "" Then
-                If strYOTEI.Length = 8 And IsNumeric(strYOTEI) Then strYOTEI = HIDUKE_HENSYU(strYOTEI)
-                If Not IsDate(strYOTEI) Then
-                    SPKBEEP(4)
-                    DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "入金予定日が正しくありません。", True)
-                    txtUPD_YOTEBI.Focus()
-                    Exit Sub
-                End If
-                strYOTEI = CDate(strYOTEI).ToString("yyyy/MM/dd")
+            Dim strYOTEI As String = MISYU_YOTEI_HENSYU(txtUPD_YOTEBI.Text)
+            If strYOTEI Is Nothing Then
+                SPKBEEP(4)
+                DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "入金予定日が正しくありません。", True)
+                txtUPD_YOTEBI.Focus()
+                Exit Sub
             End If
             With D_MISYU_TB(intSELIDX)
                 PARAM_EXECUTE("UPDATE DM_RZPT SET D1120 = ?, D1130 = ? WHERE D0010 = ? AND D0020 = ?", cmbUPD_MIRIYU.Text, strYOTEI, CInt(Val(.KANJA)), .SYNUM)

@@ -12,17 +12,7 @@ Public Class frm35未収理由
         lblKANJYA.Text = "患者：" & D_MISYU.KANJA & "　" & D_MISYU.KANNA
         lblSYOHOU.Text = "処方せん：" & D_MISYU.SYNUM & "　未収金：" & D_MISYU.MISYU.ToString("#,0")
         'これまでに使った理由を選択肢にする
-        cmbRIYU.Items.Clear()
-        Try
-            Dim RS As ADODB.Recordset = MSTDB.Execute("SELECT DISTINCT D1120 FROM DM_RZPT WHERE D1120 <> '' ORDER BY D1120")
-            Do While RS.EOF = False
-                cmbRIYU.Items.Add(CStr(RS.Fields("D1120").Value))
-                RS.MoveNext()
-            Loop
-            RS.Close()
-        Catch ex As Exception
-            ERROR_MESSAGE(Me.Name, "frm35_Load", ex.Message)
-        End Try
+        MISYU_RIYU_LIST(cmbRIYU)
         cmbRIYU.Text = D_MISYU.RIYU
         txtYOTEI.Text = D_MISYU.YOTEI
         DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "", True)
@@ -44,16 +34,12 @@ Public Class frm35未収理由
 
     Private Sub btnOK_Click(sender As Object, e As System.EventArgs) Handles btnOK.Click
         Try
-            Dim strYOTEI As String = txtYOTEI.Text.Trim
-            If strYOTEI <> "" Then
-                If strYOTEI.Length = 8 And IsNumeric(strYOTEI) Then strYOTEI = Mid(strYOTEI, 1, 4) & "/" & Mid(strYOTEI, 5, 2) & "/" & Mid(strYOTEI, 7, 2)
-                If Not IsDate(strYOTEI) Then
-                    SPKBEEP(4)
-                    DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "入金予定日が正しくありません。", True)
-                    txtYOTEI.Focus()
-                    Exit Sub
-                End If
-                strYOTEI = CDate(strYOTEI).ToString("yyyy/MM/dd")
+            Dim strYOTEI As String = MISYU_YOTEI_HENSYU(txtYOTEI.Text)
+            If strYOTEI Is Nothing Then
+                SPKBEEP(4)
+                DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "入金予定日が正しくありません。", True)
+                txtYOTEI.Focus()
+                Exit Sub
             End If
             PARAM_EXECUTE("UPDATE DM_RZPT SET D1120 = ?, D1130 = ? WHERE D0010 = ? AND D0020 = ?", cmbRIYU.Text, strYOTEI, CInt(Val(D_MISYU.KANJA)), D_MISYU.SYNUM)
             D_MISYU.RIYU = cmbRIYU.Text
