@@ -1,4 +1,4 @@
-' Issue 14: the automatic cash changers. Glory (slot 68 PARA1 "1", slot 67 PARA2 not "1"): the screens
+' The automatic cash changers. Glory (slot 68 PARA1 "1", slot 67 PARA2 not "1"): the screens
 ' frmC1-C4 drive the changer through mod57CashCommon and AxOposCashChanger_CCO in this process, and 011
 ' (IxneVikcc.exe) answers their GRYCHK.txt. LAUREL (slot 67 PARA2 "1"): frmD1-D5 talk over UDP to 008
 ' (LAUREL.exe). Each test starts the helper program of its setting in the run folder as 012's frm00MAIN

@@ -1,4 +1,4 @@
-' Issue 11: the master upload and download of frmA5マスタアップロード, which frm09IxneVikDB carries to the
+' The master upload and download of frmA5マスタアップロード, which frm09IxneVikDB carries to the
 ' chain server at M_CHAIN.CHASVER (here the stand-in stubs/ChainServer on this machine), and frm90DB切替
 ' when the central server refuses. The chain's globals are set as the online start sets them from the
 ' central server (M_CHAIN_GET, M_ONPOSUSR_GET) for a parent register of a chain that shares its masters.

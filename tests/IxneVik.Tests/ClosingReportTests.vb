@@ -1,4 +1,4 @@
-' Issue 8: register check, closing, the レジ集計表 / monthly reports, the journal-entry export and the
+' Register check, closing, the レジ集計表 / monthly reports, the journal-entry export and the
 ' online payment list, on sales rows inserted for business days of 2031 (registers 75-89).
 
 Public Class ClosingReportTests

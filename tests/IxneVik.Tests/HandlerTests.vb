@@ -1,4 +1,4 @@
-' Issue 5: the handlers of the nine screens, each job through the form's own handlers.
+' The handlers of the nine screens, each job through the form's own handlers.
 Imports System.Reflection
 
 Public Class HandlerTests

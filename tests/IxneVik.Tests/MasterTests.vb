@@ -1,4 +1,4 @@
-' Issue 11: the master screens of 基礎情報設定 (list, add, change, delete through each screen's own
+' The master screens of 基礎情報設定 (list, add, change, delete through each screen's own
 ' buttons) and the system setting edit of frmA1/frmA2, with the sales routines reading what they store.
 Imports System.Reflection
 

@@ -1,4 +1,4 @@
-﻿' Issue 7: dispensing co-payments from the receipt computer through the NSIPS file exchange.
+﻿' Dispensing co-payments from the receipt computer through the NSIPS file exchange.
 ' The receipt computer's side is the INDEX/DATA file pair it writes into the NSIPS folder (M_SYSF slot 282
 ' PARA1), in the format mod78NSIPS.READ_NSIPS_FILE reads (Shift-JIS, comma separated).
 Public Class NsipsTests

@@ -1,4 +1,4 @@
-' Issues 12 and 13: card, e-money and QR payments through the program's terminal screens. Each test
+' Card, e-money and QR payments through the program's terminal screens. Each test
 ' sets the globals as frm10売上登録 / frm30 / frm70 set them, constructs the screen as frm01BACKFORM
 ' does, presses its buttons through its own handlers and lets its timers and the terminal's events
 ' run in the message loop. The terminal (stubs/CatTerminal) lives in this process; the pCAT

@@ -1,4 +1,4 @@
-' Issue 10: accounts receivable for facilities and patients. Sales on account are stored as the
+' Accounts receivable for facilities and patients. Sales on account are stored as the
 ' sales posting writes them (D_URIF + D_UMEI, closing day by SHIMEBI_SANTEI from the facility's
 ' setting); the screens of the receivables chain are then driven through their own handlers.
 ' Facilities 901 (two patients), 902 (bank transfer) and 903 (payment) are this file's own.

@@ -1,4 +1,4 @@
-' Issue 6: the totals of the sales slip (KINGAKU_KEISAN), a sale keyed in (code, department, search)
+' The totals of the sales slip (KINGAKU_KEISAN), a sale keyed in (code, department, search)
 ' stored and voided by its function key, the 未収計上 void, the receipt of payment, the journal
 ' search, reprint, returns (in-screen and whole receipt), cash in, the provisional payment and the
 ' unpaid prescriptions' reason and facility, through frm10売上登録's own routines and the screens

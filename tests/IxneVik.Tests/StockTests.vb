@@ -1,4 +1,4 @@
-' Issue 9: purchases, payables, stock and stocktaking, each job through its screen's own handlers.
+' Purchases, payables, stock and stocktaking, each job through its screen's own handlers.
 Imports System.Reflection
 
 Public Class StockTests

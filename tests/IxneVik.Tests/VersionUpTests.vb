@@ -1,6 +1,6 @@
 Imports System.IO.Compression
 
-' Issue 15: a version-up. The version check at the end of the start (frm00MAIN.VERSIONUP_CHECK) finds a new
+' A version-up. The version check at the end of the start (frm00MAIN.VERSIONUP_CHECK) finds a new
 ' update file named in version.txt of the update server (here the stand-in stubs/UpdateServer on this machine),
 ' opens frm06VERSIONUP, which downloads and unpacks it into UPD\Down\IxneVik, and hands over to 007_ONRUPD
 ' started with UPDATE, which installs it into Bin.
