@@ -45,6 +45,8 @@ for f in 012_IxneVik/src/bin/Debug/IxneVik.exe 007_ONRUPD/src/bin/Debug/ONRUPD.e
   cp -f "$f" "run/$d\\${f##*/}"; cp -f "$f.config" "run/$d\\${f##*/}.config"
 done
 export MONO_PATH=$ROOT/012_IxneVik/src/bin/Debug
+# The copies in run/ find 012's stand-in for wininet.dll and winspool.drv (libwinapi.so, stubs/WinApi) beside the build.
+export LD_LIBRARY_PATH=$ROOT/012_IxneVik/src/bin/Debug${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}
 # The programs are Japanese: the ja_JP.UTF-8 locale (made here where it is missing) gives them yen and Japanese dates.
 locale -a 2>/dev/null | grep -qix 'ja_JP.utf-\?8' || localedef -i ja_JP -c -f UTF-8 ja_JP.UTF-8
 export LC_ALL=ja_JP.UTF-8

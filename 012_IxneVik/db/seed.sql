@@ -35,6 +35,9 @@ INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入�
 -- Slot 70/71 PARA1: the receipt and report printers, here the CUPS queues of stubs/cups-pdf/setup.sh.
 UPDATE M_SYSF SET D0040 = 'RECEIPT' WHERE D0010 = 70;
 UPDATE M_SYSF SET D0040 = 'REPORT' WHERE D0010 = 71;
+-- Slot 74 PARA1: the receipt printer's type, thermal (0) as the basic settings store it for its 80 mm paper; its drawer
+-- kick (mod30 CASH_DRAWER_OPEN) goes to the printer of slot 70.
+UPDATE M_SYSF SET D0040 = '0' WHERE D0010 = 74;
 
 -- M_TORI: the payment methods the sales and receivables screens post to D_UTRI.D0040, named as the
 -- code names them (mod72MPOSDAT D_URIF_GETALL, frm68); 99 is frm27's write-off of a co-payment.

@@ -146,6 +146,12 @@ Partial Public Class frm04釣銭準備金登録
         Me.Close()
     End Sub
 
+    'ドロアを開く
+    Private Sub btnDRAWER_Click(sender As Object, e As EventArgs) Handles btnDRAWER.Click
+        Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "", True)
+        Call CASH_DRAWER_OPEN()
+    End Sub
+
     Private Sub btnCANCEL_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCANCEL.Click
         Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "", True)
         SYS_BLACKBACK_RET = "CANCEL"

@@ -28,6 +28,16 @@ Public Class HandlerTests
     End Sub
 
     <Fact>
+    Public Sub ChangeFund_DrawerButtonKicksTheDrawerOfTheReceiptPrinter()
+        Register(71)
+        Dim f As New frm04釣銭準備金登録
+        f.Show()
+        f.btnDRAWER.PerformClick()
+        Assert.EndsWith(" 07", File.ReadAllLines("CashDrawer_" & M_SYSF_TB(70).PARA1 & ".txt").Last())   ' the thermal printer's drawer code
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CashCount_TotalsAndIsSaved()
         Register(72)
         Dim f As New Frm41点検精算_現金在高

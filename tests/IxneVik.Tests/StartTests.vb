@@ -64,4 +64,25 @@ Public Class StartTests
             f.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub OnlineStart_LicenceServerRefuses_AsksForTheUserID()
+        ' The program itself without the offline marker (its refusals end it with End), against the licence stand-in.
+        IxneVikFixture.Init()
+        Dim port As Integer = FreePort()
+        Dim svr As Process = StartServer("LicenceServer.exe", CStr(port))
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IxneVik.exe") & """") With {.UseShellExecute = False}
+        psi.EnvironmentVariables("IXNEVIK_SERVER") = "localhost:" & port
+        Dim pos As Process = Process.Start(psi)
+        Try
+            Dim strLOG As String = SYS_LOG_PATH & "\LOG" & Now.ToString("dd") & ".txt"
+            ' The network answers (wininet's stand-in), the server knows no MAC address of this PC: the registration screen waits.
+            Assert.True(Pump(Function() File.Exists(strLOG) AndAlso File.ReadAllText(strLOG).Contains("MACアドレス未登録のため登録画面を表示"), 60))
+            Assert.DoesNotContain("frm00MAIN_Load ERROR", File.ReadAllText(strLOG))
+            Assert.False(pos.HasExited)
+        Finally
+            pos.Kill()
+            svr.Kill()
+        End Try
+    End Sub
 End Class
