@@ -21,6 +21,8 @@ Partial Public Class frm10売上登録
             End If
 
             '■セルフモード処理-------------------------------------------------------------------------------------
+            ' セルフ運用 (slot 68 PARA2) 2 full-self opens the sales screen in self mode.
+            SYS_POS_MODE = If(M_SYSF_TB(68).PARA2 = "2", "S", "")
             Dim KAIZOUDO As String '解像度
             If SYS_POS_MODE = "S" Then
                 Me.pnlSELF_MODE.Top = 0
@@ -163,6 +165,8 @@ Partial Public Class frm10売上登録
             M_PTAB_SEL = 1     '**
             Call PRETAB_KEY_SET()
             M_NEBI_GETALL(0)
+            ' The preset keys (product, discount and payment keys) of preset 1.
+            Call M_PSET_GETALL(1)
             Call M_MIX1_GETALL()
             Call TANPIN_NEBIKI_KEY_SET()
             Call SYOKEI_NEBIKI_KEY_SET()

@@ -127,6 +127,8 @@ Partial Public Class frm10売上登録
                     URIAGE_MAIN.HARAI += TORIKEY(i).SKIN
                 End If
             Next
+            ' The sale is complete once the payments in use cover the total.
+            TORIHIKI_END = If(URIAGE_MAIN_TRI_CNT > 0 And URIAGE_MAIN.HARAI >= URIAGE_MAIN.URIA3, 1, 0)
 
             KINGAKU_KEISAN = True
         Catch ex As Exception

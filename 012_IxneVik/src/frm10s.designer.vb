@@ -809,7 +809,7 @@ Partial Public Class frm10売上登録
         Me.lblZNGAKU.Location = New System.Drawing.Point(2, 8)
         Me.lblZNGAKU.Name = "lblZNGAKU"
         Me.lblZNGAKU.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblZNGAKU.Size = New System.Drawing.Size(235, 37)
+        Me.lblZNGAKU.Size = New System.Drawing.Size(235, 42)
         Me.lblZNGAKU.TabIndex = 3842
         Me.lblZNGAKU.Text = "0"
         Me.lblZNGAKU.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -848,7 +848,7 @@ Partial Public Class frm10売上登録
         Me.lblHAGAKU.Location = New System.Drawing.Point(2, 8)
         Me.lblHAGAKU.Name = "lblHAGAKU"
         Me.lblHAGAKU.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblHAGAKU.Size = New System.Drawing.Size(235, 37)
+        Me.lblHAGAKU.Size = New System.Drawing.Size(235, 42)
         Me.lblHAGAKU.TabIndex = 3839
         Me.lblHAGAKU.Text = "0"
         Me.lblHAGAKU.TextAlign = System.Drawing.ContentAlignment.MiddleRight
