@@ -23,7 +23,7 @@ Public Class PaymentTests
 
     Private Sub Register()
         IxneVikFixture.Init()
-        m_Saved = {M_SYSF_TB(75), M_SYSF_TB(77), M_SYSF_TB(78)}
+        m_Saved = {M_SYSF_TB(75), M_SYSF_TB(77), M_SYSF_TB(78), M_SYSF_TB(68)}
         SYS_EDATE = "20300412"
         SYS_POS_NO = 81
         SYS_CASHLESS_OFFLINE = ""
@@ -37,6 +37,7 @@ Public Class PaymentTests
         M_SYSF_TB(75) = m_Saved(0)
         M_SYSF_TB(77) = m_Saved(1)
         M_SYSF_TB(78) = m_Saved(2)
+        M_SYSF_TB(68) = m_Saved(3)
         SYS_POS_MODE = ""
         FENRADOR_CONECT_MODE = 0
         CatTerminal.Terminal.Unfinished = 0
@@ -132,19 +133,31 @@ Public Class PaymentTests
         Assert.Equal("マルチ決済端末日計処理", D_VCAT.D0040)
     End Sub
 
+    ' セルフ運用 full-self (slot 68 PARA2 "2"): the sales screen opens in self mode; the patient's
+    ' reception slip (barcode 77 + date + number) brings the co-payment, the payment key comes from
+    ' the stored preset (M_PSET 1/92/18, code 2 credit) and the Vesca self payment completes the sale.
     <Fact>
-    Public Sub VescaSelf_CreditSale_StartsByItself()
+    Public Sub VescaSelf_CreditSale_RunsFromTheSalesScreen()
         Register()
         M_SYSF_TB(75).PARA1 = "2"
-        SYS_POS_MODE = "S"
-        CreditSale(2200)
-        Dim f As New frm37Vescaセルフ決済
+        M_SYSF_TB(68).PARA2 = "2"
+        MSTDB.Execute("DELETE FROM M_PSET WHERE D0010 = 1 AND D0020 = 92 AND D0030 = 18")
+        MSTDB.Execute("INSERT INTO M_PSET (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080) VALUES (1, 92, 18, '', '2', 'クレジット', '', '')")
+        Dim f As frm10売上登録 = SalesTests.NewSale(82)
+        SalesTests.UnpaidPrescription(8201, 82, 2200)
         f.Show()
-        Assert.True(Pump(Function() f.IsDisposed))
+        Assert.Equal("S", SYS_POS_MODE)
+        Assert.True(f.pnlSELF_MODE.Visible)
+        Assert.Equal("クレジット", f.btnTRIKEY18.Text)
+        f.txtINDATA.Text = "77" & Mid(CStr(Scalar("SELECT D0060 FROM DM_RZPT WHERE D0010 = 8201")), 3, 6) & CInt(Scalar("SELECT D0065 FROM DM_RZPT WHERE D0010 = 8201")).ToString("0000") & "0"
+        Fire(f.txtINDATA, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Assert.True(f.pnlTRIBASE.Visible)
+        Fire(f.btnTRIKEY18, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        f.timMODORU.Enabled = False
         Assert.Equal("KANRYO", frm37Fenrador_RET)
         Assert.Equal(2200, D_VCAT.D0090)
-        StoreVcat(8102)
-        Assert.Equal(2200, D_VCAT.D0090)
+        Assert.Equal(2200, CInt(Scalar("SELECT D0440 FROM D_URIF WHERE D0020 = 82 AND D1020 = 8201")))
+        f.Dispose()
     End Sub
 
     <Fact>

@@ -1,5 +1,5 @@
-' The totals of the sales slip (KINGAKU_KEISAN), a sale keyed in (code, department, search)
-' stored and voided by its function key, the 未収計上 void, the receipt of payment, the journal
+' The totals of the sales slip (KINGAKU_KEISAN), a sale keyed in (code, department, search),
+' paid by typing cash, stored and voided by its function key, the 未収計上 void, the receipt of payment, the journal
 ' search, reprint, returns (in-screen and whole receipt), cash in, the provisional payment and the
 ' unpaid prescriptions' reason and facility, through frm10売上登録's own routines and the screens
 ' it opens.
@@ -31,7 +31,7 @@ Public Class SalesTests
 
     ' An unpaid prescription the receipt computer hands over (NSIPS INDEX/DATA files), received by the
     ' link's NSIPS_WATCH_MAIN; the sales screen is then on today.
-    Private Shared Sub UnpaidPrescription(ByVal kanja As Integer, ByVal no As Integer, ByVal futan As Integer)
+    Friend Shared Sub UnpaidPrescription(ByVal kanja As Integer, ByVal no As Integer, ByVal futan As Integer)
         Dim root As String = Path.Combine(IxneVikFixture.RunFolder, "nsips", "SIPS1")
         M_SYSF_TB(282).PARA1 = root : M_SYSF_TB(282).PARA3 = "20000101"
         NSIPS_INDEX_PATH = Path.Combine(root, "INDEX") : NSIPS_DATA_PATH = Path.Combine(root, "DATA")
@@ -171,11 +171,15 @@ Public Class SalesTests
         Assert.Equal(2, URIAGE_MEISAI_CNT)
         Assert.Equal(2, URIAGE_MEISAI(0).D0080)
         Assert.Equal(1188, URIAGE_MAIN.URIA3)
-        Assert.True(CBool(Run(f, "SiharaiSyori", 0, 1S, 2000, 2000)))
-        Run(f, "KINGAKU_KEISAN")
-        Assert.Equal(812L, URIAGE_MAIN.TSURI)
-        Assert.True(CBool(Run(f, "KESSAI_KANRYOU_SYORI")))
+        Click(f.btnKINOU09)                             'お支払へ、現金（1）、金額
+        Key(f.txtINDATA, "1")
+        Key(f.txtINDATA, "1000")                        '残額があれば支払を続ける
+        Assert.Null(Scalar("SELECT D0090 FROM D_URIF WHERE D0020 = 65"))
+        Key(f.txtINDATA, "1")
+        Key(f.txtINDATA, "2000")
         f.timMODORU.Enabled = False
+        Assert.Equal("お　釣　り", f.lblZNGAKU_H.Text)
+        Assert.EndsWith("812", f.lblZNGAKU.Text)
         Dim resno As Integer = RYOSYU_RESNO
         Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
         Assert.Equal(1188, D_URIF.D0440)
@@ -194,6 +198,14 @@ Public Class SalesTests
         Assert.False(rs.EOF)
         Assert.Equal(-1188, CInt(rs.Fields("D0440").Value))
         rs.Close()
+
+        Key(f.txtINDATA, "4900000006501")               '次の売上も現金で完了する
+        Click(f.btnKINOU09)
+        Key(f.txtINDATA, "1")
+        Key(f.txtINDATA, "500")
+        f.timMODORU.Enabled = False
+        Assert.EndsWith("170", f.lblZNGAKU.Text)
+        Assert.NotNull(Scalar("SELECT D0090 FROM D_URIF WHERE D0020 = 65 AND D0440 = 330"))
         f.Close()
     End Sub
 
