@@ -32,9 +32,9 @@ UPDATE M_SYSF SET D0060 = '1366', D0070 = '768' WHERE D0010 = 7;
 -- FUTANKIN_URIKAKE_KEIJYO, BUMON_CHECK(999)); not taxed.
 INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入金', '2', '0000000000000000', 0);
 
--- Slot 70/71 PARA1: the receipt and report printers, here the CUPS queues of stubs/cups-pdf/setup.sh.
+-- Slot 70/71 PARA1 (71 PARA3 the slip printer): the receipt and report printers, here the CUPS queues of stubs/cups-pdf/setup.sh.
 UPDATE M_SYSF SET D0040 = 'RECEIPT' WHERE D0010 = 70;
-UPDATE M_SYSF SET D0040 = 'REPORT' WHERE D0010 = 71;
+UPDATE M_SYSF SET D0040 = 'REPORT', D0060 = 'REPORT' WHERE D0010 = 71;
 
 -- M_TORI: the payment methods the sales and receivables screens post to D_UTRI.D0040, named as the
 -- code names them (mod72MPOSDAT D_URIF_GETALL, frm68); 99 is frm27's write-off of a co-payment.

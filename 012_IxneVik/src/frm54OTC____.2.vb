@@ -134,6 +134,8 @@ SETFCS:
                     pnlSYOHIN.Visible = True
 
                     TANABAN_TOUROKU()
+                    ' Read again, so the new row shows the item's theoretical stock (added, it holds 0)
+                    If D_TBAN_GETALL(txtTANABAN.Text, txtTANADAN.Text, 0) Then lvwTanaDataList_HYOUJI()
 
                     txtJANCD.Text = ""
 

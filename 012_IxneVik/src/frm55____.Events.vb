@@ -89,9 +89,9 @@ Partial Public Class frm55在庫履歴
         '区分ごとの数量（期首／仕入／返品／廃棄／移動入／移動出／入庫／出庫／売上／棚卸）
         Dim SURYO As New Dictionary(Of String, Double)
         Try
-            Dim RS As ADODB.Recordset = PARAM_EXECUTE("SELECT D0020, D0040, D0050, SUM(D0060) AS SURYO FROM D_ZMEI WHERE D0010 = ? AND D0030 <= ? GROUP BY D0020, D0040, D0050", strKISYU, strSYURYO)
+            Dim RS As ADODB.Recordset = PARAM_EXECUTE("SELECT D0020, D0040, D0050, D0060 AS SURYO FROM D_ZMEI WHERE D0010 = ? AND D0030 <= ?", strKISYU, strSYURYO)
             Do Until RS.EOF
-                Dim KEY As String = RS.Fields("D0020").Value & "|" & KUBUN_RETSU(Val(RS.Fields("D0040").Value & ""), Val(RS.Fields("D0050").Value & ""))
+                Dim KEY As String = RS.Fields("D0020").Value & "|" & KUBUN_RETSU(Val(RS.Fields("D0040").Value & ""), Val(RS.Fields("D0050").Value & ""), Val(RS.Fields("SURYO").Value & ""))
                 SURYO(KEY) = If(SURYO.ContainsKey(KEY), SURYO(KEY), 0) + Val(RS.Fields("SURYO").Value & "")
                 RS.MoveNext()
             Loop
@@ -115,20 +115,20 @@ Partial Public Class frm55在庫履歴
         lblKENSU.Text = D_TZAI_CNT & " 件"
     End Sub
 
-    '在庫区分（D0040）と伝区（D0050）から在庫一覧の列番号（2～11）を決める
-    Private Function KUBUN_RETSU(ByVal intKUBUN As Integer, ByVal intDENKU As Integer) As Integer
+    '在庫区分（D0040）と伝区（D0050）から在庫一覧の列番号（2～11）を決める（店間移動は数量の符号：出庫は負）
+    Private Function KUBUN_RETSU(ByVal intKUBUN As Integer, ByVal intDENKU As Integer, ByVal dblSURYO As Double) As Integer
         Select Case intKUBUN
             Case 0 : Return 2
             Case 1 : Return If(intDENKU = 2, 4, If(intDENKU = 4, 5, 3))
-            Case 2 : Return If(intDENKU = 2, 7, 6)
+            Case 2 : Return If(dblSURYO < 0, 7, 6)
             Case 3 : Return If(intDENKU = 2, 9, 8)
             Case 4 : Return 10
             Case Else : Return 11
         End Select
     End Function
 
-    Private Function KUBUN_MEI(ByVal intKUBUN As Integer, ByVal intDENKU As Integer) As String
-        Return New String() {"期首", "仕入", "返品", "廃棄", "移動入", "移動出", "入庫", "出庫", "売上", "棚卸"}(KUBUN_RETSU(intKUBUN, intDENKU) - 2)
+    Private Function KUBUN_MEI(ByVal intKUBUN As Integer, ByVal intDENKU As Integer, ByVal dblSURYO As Double) As String
+        Return New String() {"期首", "仕入", "返品", "廃棄", "移動入", "移動出", "入庫", "出庫", "売上", "棚卸"}(KUBUN_RETSU(intKUBUN, intDENKU, dblSURYO) - 2)
     End Function
 
     Private Sub lvwZaikoList_Click(sender As Object, e As EventArgs) Handles lvwZaikoList.Click
@@ -153,7 +153,7 @@ Partial Public Class frm55在庫履歴
                 dblZAN += dblSURYO
                 lvwNYUSYUKKO.Items.Add(New ListViewItem(New String() {
                     RS.Fields("D0030").Value & "",
-                    KUBUN_MEI(Val(RS.Fields("D0040").Value & ""), Val(RS.Fields("D0050").Value & "")),
+                    KUBUN_MEI(Val(RS.Fields("D0040").Value & ""), Val(RS.Fields("D0050").Value & ""), dblSURYO),
                     If(dblSURYO > 0, dblSURYO.ToString("#,0"), ""),
                     If(dblSURYO < 0, (-dblSURYO).ToString("#,0"), ""),
                     dblZAN.ToString("#,0"),

@@ -109,7 +109,7 @@ Partial Public Class frm58月間実績帳票
         RETSU_ADD(n, "", 0, "L") : RETSU_ADD(n, "日付", 70, "L") : RETSU_ADD(n, "ﾚｼｰﾄ", 40, "R")
         RETSU_ADD(n, "患者ID", 70, "L") : RETSU_ADD(n, "患者名", 130, "L") : RETSU_ADD(n, "売上金額", 70, "R")
         Return ICHIRAN_SYUKEI(SQL_KANJYA_URIAGE & " ORDER BY U.D1020, U.D0010, U.D0030",
-                              {"", "D0010", "D0030", "D1020", "KNAME", "D0440"}, 5, "売上合計", iSDay, iEDay)
+                              {"D1020", "D0010", "D0030", "D1020", "KNAME", "D0440"}, 5, "売上合計", iSDay, iEDay)
     End Function
 
     Public Function 受付順患者一覧_集計(ByRef iSDay As String, ByRef iEDay As String) As Integer

@@ -18,7 +18,7 @@ Partial Public Class frm60売掛_施設
             RadioButton2.Checked = True
         Else
             RadioButton1.Checked = True
-            SYS_KAKE_DISP = "売上計上日"
+            RadioButton1_CheckedChanged(RadioButton1, EventArgs.Empty)     'already checked: no event, the buttons as the handler sets them
         End If
         cmbSIMEBI.Items.Clear()
         Try
@@ -122,6 +122,15 @@ Partial Public Class frm60売掛_施設
             Dim intCNT As Integer = DM_KNJA_CNT
             SYS_PRINT_TITLE = "口座振替データ作成"
             SYS_PRINT_KOUSU = 10
+            ' Heading and columns of this list (not those of the list printed before)
+            SYS_PRINT_HEADER = 1 : SYS_PRINT_GYOHABA = 5 : SYS_PRINT_GYOMAX = 40 : SYS_PRINT_TITLE_ICHI = 0
+            SYS_PRINT_JOKEN = Space(5) & "締日区分：" & cmbSIMEBI.Text & Space(5) & "請求日：" & Mid(SYS_KAKE_SIMEBI, 1, 4) & "年" & Mid(SYS_KAKE_SIMEBI, 5, 2) & "月" & Mid(SYS_KAKE_SIMEBI, 7, 2) & "日"
+            ReDim SYS_PRINT_KOUTB(SYS_PRINT_KOUSU)
+            Dim KOUMOKU() As String = {"ｺｰﾄﾞ", "患者名", "振替金額", "銀行", "銀行名", "支店", "支店名", "預金種目", "口座番号", "口座名義"}
+            Dim HABA() As Integer = {40, 90, 55, 25, 70, 25, 70, 45, 45, 90}
+            For K As Integer = 0 To SYS_PRINT_KOUSU - 1
+                SYS_PRINT_KOUTB(K).KNAME = KOUMOKU(K) : SYS_PRINT_KOUTB(K).KSIZE = HABA(K) : SYS_PRINT_KOUTB(K).KTYPE = If(K = 0 Or K = 2, 1, 0)
+            Next
             ReDim SYS_PRINT_SEIGYO(1000)
             ReDim SYS_PRINT_GYOTB(1000, SYS_PRINT_KOUSU)
             Dim WIDX As Integer = 0

@@ -15,6 +15,7 @@ Public Class frm72MNT_部門
     Protected Overrides Function MST_GET() As Boolean
         If M_BUMN_GET(CInt(Me.txtCODE.Text)) Then Return True
         M_BUMN = New M_BUMN_REC
+        M_BUMN.D0020 = 2    ' a new department joins the OTC group (the OTC lists take D0020 = 2)
         Return False
     End Function
     Protected Overrides Function MST_HYOJI() As String

@@ -7,7 +7,7 @@ Public Class frm76MNT_施設
         Return M_SSET_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_SSET_TB(I).D0010), CStr(M_SSET_TB(I).D0030)}
+        Return New String() {"", CStr(M_SSET_TB(I).D0010), CStr(M_SSET_TB(I).D0020)}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtCODE.Text = CStr(M_SSET_TB(I).D0010)
@@ -18,12 +18,12 @@ Public Class frm76MNT_施設
         Return False
     End Function
     Protected Overrides Function MST_HYOJI() As String
-        Me.txtNAME.Text = M_SSET.D0030
+        Me.txtNAME.Text = M_SSET.D0020
         Return CStr(M_SSET.D0010)
     End Function
     Protected Overrides Function MST_KOUSIN(ByVal SHINKI As Boolean) As Boolean
         M_SSET.D0010 = CInt(Me.txtCODE.Text)
-        M_SSET.D0030 = Me.txtNAME.Text
+        M_SSET.D0020 = Me.txtNAME.Text
         Return If(SHINKI, M_SSET_INS(), M_SSET_UPD())
     End Function
     Protected Overrides Function MST_DEL() As Boolean

@@ -109,7 +109,7 @@ Public Class ClosingReportTests
         Dim r As New frm58月間実績帳票
         Assert.Equal(0, r.患者売上一覧表_集計("20310316", "20310316", 0))
         Assert.Equal(3, PRT_PRTDATA_CNT)
-        Assert.Equal("9101", PRT_PRTDATA(0, 3))
+        Assert.Equal({"9101", "9101"}, {PRT_PRTDATA(0, 0), PRT_PRTDATA(0, 3)})     'column 0: the print routine's Integer key
         Assert.Equal("1,200", PRT_PRTDATA(2, 5))
     End Sub
 

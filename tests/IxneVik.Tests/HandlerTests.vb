@@ -177,19 +177,21 @@ Public Class HandlerTests
         MSTDB.Execute("INSERT INTO D_ZMEI (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0100) VALUES " &
                       "('2021/04/01', '4900000005501', '2021/04/01', 0, 0, 10, 100, ''), " &
                       "('2021/04/01', '4900000005501', '2021/04/05', 1, 1, 5, 100, 'SIRE-55'), " &
-                      "('2021/04/01', '4900000005501', '2021/04/06', 4, 0, -3, 100, '')")
+                      "('2021/04/01', '4900000005501', '2021/04/06', 4, 0, -3, 100, ''), " &
+                      "('2021/04/01', '4900000005501', '2021/04/07', 2, 1, -2, 100, 'IDO-55')")
         Try
             Dim f As New frm55在庫履歴
             f.Show()
             f.timSTART.Enabled = False
             Raise(f, "timSTART_Tick")
             Dim row As ListViewItem = f.lvwZaikoList.Items.Cast(Of ListViewItem).First(Function(r) r.Text = "4900000005501")
-            Assert.Equal({"10", "5", "3", "12"}, {row.SubItems(2).Text, row.SubItems(3).Text, row.SubItems(10).Text, row.SubItems(12).Text})
+            ' The transfer to another store (kind 2 / 1, quantity -2, as frm54OTC店間移動 books it) is 移動出.
+            Assert.Equal({"10", "5", "", "2", "3", "10"}, {row.SubItems(2).Text, row.SubItems(3).Text, row.SubItems(6).Text, row.SubItems(7).Text, row.SubItems(10).Text, row.SubItems(12).Text})
             row.Selected = True
             Raise(f, "lvwZaikoList_Click")
             Raise(f, "timZAIKO_Tick")
-            Assert.Equal(3, f.lvwNYUSYUKKO.Items.Count)
-            Assert.Equal("12", f.lvwNYUSYUKKO.Items(2).SubItems(4).Text)
+            Assert.Equal(4, f.lvwNYUSYUKKO.Items.Count)
+            Assert.Equal({"12", "移動出"}, {f.lvwNYUSYUKKO.Items(2).SubItems(4).Text, f.lvwNYUSYUKKO.Items(3).SubItems(1).Text})
             f.lvwNYUSYUKKO.Items(1).Selected = True
             Raise(f, "lvwNYUSYUKKO_Click")
             Assert.Equal("SIRE-55", f.lblBIKO.Text)

@@ -74,6 +74,7 @@ Public Class MasterTests
                                                           M_MIX1_CNT = 0
                                                           RECEIPT_BUFF_CLEAR()
                                                           Dim s As New frm10売上登録
+                                                          Assert.True(M_BUMN_GETALL("OTC") AndAlso M_BUMN_TB.Take(M_BUMN_CNT).Any(Function(b) b.D0010 = 9712))
                                                           Assert.True(BUMON_CHECK(9712))
                                                           URIAGE_MEISAI(0).D0090 = 1000
                                                           Run(s, "KINGAKU_KEISAN")
@@ -94,7 +95,10 @@ Public Class MasterTests
     End Sub
 
     <Fact> Public Sub Facility()
-        Maintain(Of frm76MNT_施設)("", "971", "")
+        Maintain(Of frm76MNT_施設)("", "971", "", Sub()
+                                                   Assert.True(M_SSET_GET(971))
+                                                   Assert.Equal("試験971", M_SSET.D0020)     'the name every list reads
+                                               End Sub)
     End Sub
 
     <Fact> Public Sub Discount()

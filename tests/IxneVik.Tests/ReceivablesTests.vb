@@ -301,6 +301,24 @@ Public Class ReceivablesTests
         Assert.Equal(2500, Facility(903).S1020)               '入金金額
     End Sub
 
+    ' 口座振替 of frm60 as it opens (売上計上日): the facility's debited patients go to frm59 under
+    ' this list's own heading and columns, not those of the list printed before.
+    <Fact>
+    Public Sub BankTransferData_ListsTheDebitedPatientsUnderItsOwnHeading()
+        Book()
+        Dim f As New frm60売掛_施設
+        f.Show()
+        Assert.True(f.btnKOUFURI.Enabled AndAlso f.btnKOUFURI_NYUKIN.Enabled)
+        f.cmbSIMEBI.SelectedItem = "25日"
+        SelectFacility(902, "20310325")
+        SYS_PRINT_JOKEN = "請求先：[ 902 ] 北ケアホーム　[ 92021 ] 北　三郎"     'a patient's statement printed before
+        Answer(Of frm59帳票印刷)(Sub(x) x.Close())
+        Raise(f, "btnKOUFURI_Click")
+        f.Dispose()
+        Assert.Equal({"92021", "92022"}, {SYS_PRINT_GYOTB(0, 0), SYS_PRINT_GYOTB(1, 0)})
+        Assert.Equal({"締日区分：25日", "患者名"}, {SYS_PRINT_JOKEN.Trim().Split(" "c)(0), SYS_PRINT_KOUTB(1).KNAME})
+    End Sub
+
     <Fact>
     Public Sub BankTransfer_PaysTheDebitedPatientsOnly()
         Book()

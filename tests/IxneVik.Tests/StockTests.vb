@@ -191,6 +191,29 @@ Public Class StockTests
         End Try
     End Sub
 
+    ' ＯＴＣ棚番登録 (SYS_TANA_TITLE "OTC棚番登録"): an item put on shelf 95, level 1 is listed with its
+    ' theoretical stock of the period (期首 to 棚卸日).
+    <Fact> Public Sub ShelfRegistration_ListsTheItemWithItsStock()
+        Dim kisyu As M_SYSF_REC = Item("4900000009051")
+        M_SYSF_TB(83).PARA3 = "2099/12/31"
+        MSTDB.Execute("INSERT INTO D_ZMEI (D0010, D0020, D0030, D0040, D0050, D0060) VALUES ('2021/04/01', '4900000009051', '2021/04/01', 0, 0, 4)")
+        Try
+            SYS_TANA_TITLE = "OTC棚番登録"
+            Dim f As New frm54OTC棚番登録
+            f.Show()
+            f.txtTANABAN.Text = "95"
+            Key(f, "txtTANABAN_KeyPress", f.txtTANABAN)
+            f.txtTANADAN.Text = "1"
+            Key(f, "txtTANADAN_KeyPress", f.txtTANADAN)
+            f.txtJANCD.Text = "4900000009051"
+            Key(f, "txtJANCD_KeyPress", f.txtJANCD)
+            Assert.Equal({"4900000009051", "4"}, {f.lvwTanaDataList.Items(0).SubItems(4).Text, f.lvwTanaDataList.Items(0).SubItems(6).Text})
+            f.Close()
+        Finally
+            M_SYSF_TB(83) = kisyu
+        End Try
+    End Sub
+
     ' Budget: the twelve months of a year are registered (M_YSAN_INS), then changed (M_YSAN_UPD);
     ' the monthly report reads them by month.
     <Fact> Public Sub Budget_IsRegisteredAndChanged()
