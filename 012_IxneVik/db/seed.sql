@@ -28,6 +28,9 @@ UPDATE M_SYSF SET D0070 = 'http://127.0.0.1:15392/' WHERE D0010 = 77;
 -- Slot 7 PARA3/PARA4: the screen width and height the main menu is laid out for (Load reads PARA3 as a number).
 UPDATE M_SYSF SET D0060 = '1366', D0070 = '768' WHERE D0010 = 7;
 
+-- Slot 6 PARA1: the business type (業態), 薬局 here; the register menu's lists (調剤売上一覧, 受付順患者一覧) take their report by it.
+UPDATE M_SYSF SET D0040 = '薬局' WHERE D0010 = 6;
+
 -- M_BUMN 999: the department the sales screen books a prescription's co-payment to (frm10
 -- FUTANKIN_URIKAKE_KEIJYO, BUMON_CHECK(999)); not taxed.
 INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入金', '2', '0000000000000000', 0);

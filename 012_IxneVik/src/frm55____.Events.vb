@@ -115,7 +115,8 @@ Partial Public Class frm55在庫履歴
         lblKENSU.Text = D_TZAI_CNT & " 件"
     End Sub
 
-    '在庫区分（D0040）と伝区（D0050）から在庫一覧の列番号（2～11）を決める（店間移動は数量の符号：出庫は負）
+    '在庫区分（D0040）と伝区（D0050）から在庫一覧の列番号（2～11）を決める
+    ' A store transfer (kind 2) goes by the sign of its quantity: out is negative, whatever its D0050
     Private Function KUBUN_RETSU(ByVal intKUBUN As Integer, ByVal intDENKU As Integer, ByVal dblSURYO As Double) As Integer
         Select Case intKUBUN
             Case 0 : Return 2

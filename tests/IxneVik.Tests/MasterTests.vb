@@ -74,7 +74,8 @@ Public Class MasterTests
                                                           M_MIX1_CNT = 0
                                                           RECEIPT_BUFF_CLEAR()
                                                           Dim s As New frm10売上登録
-                                                          Assert.True(M_BUMN_GETALL("OTC") AndAlso M_BUMN_TB.Take(M_BUMN_CNT).Any(Function(b) b.D0010 = 9712))
+                                                          Assert.True(M_BUMN_GET(9712))
+                                                          Assert.Equal(2, M_BUMN.D0020)      'the OTC group the OTC lists take
                                                           Assert.True(BUMON_CHECK(9712))
                                                           URIAGE_MEISAI(0).D0090 = 1000
                                                           Run(s, "KINGAKU_KEISAN")

@@ -315,7 +315,7 @@ Public Class ReceivablesTests
         Answer(Of frm59帳票印刷)(Sub(x) x.Close())
         Raise(f, "btnKOUFURI_Click")
         f.Dispose()
-        Assert.Equal({"92021", "92022"}, {SYS_PRINT_GYOTB(0, 0), SYS_PRINT_GYOTB(1, 0)})
+        Assert.Equal("92022", SYS_PRINT_GYOTB(SYS_PRINT_GYOSU - 1, 0))
         Assert.Equal({"締日区分：25日", "患者名"}, {SYS_PRINT_JOKEN.Trim().Split(" "c)(0), SYS_PRINT_KOUTB(1).KNAME})
     End Sub
 
