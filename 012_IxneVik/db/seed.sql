@@ -28,13 +28,16 @@ UPDATE M_SYSF SET D0070 = 'http://127.0.0.1:15392/' WHERE D0010 = 77;
 -- Slot 7 PARA3/PARA4: the screen width and height the main menu is laid out for (Load reads PARA3 as a number).
 UPDATE M_SYSF SET D0060 = '1366', D0070 = '768' WHERE D0010 = 7;
 
+-- Slot 6 PARA1: the business type (業態), 薬局 here; the register menu's lists (調剤売上一覧, 受付順患者一覧) take their report by it.
+UPDATE M_SYSF SET D0040 = '薬局' WHERE D0010 = 6;
+
 -- M_BUMN 999: the department the sales screen books a prescription's co-payment to (frm10
 -- FUTANKIN_URIKAKE_KEIJYO, BUMON_CHECK(999)); not taxed.
 INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入金', '2', '0000000000000000', 0);
 
--- Slot 70/71 PARA1: the receipt and report printers, here the CUPS queues of stubs/cups-pdf/setup.sh.
+-- Slot 70/71 PARA1 (71 PARA3 the slip printer): the receipt and report printers, here the CUPS queues of stubs/cups-pdf/setup.sh.
 UPDATE M_SYSF SET D0040 = 'RECEIPT' WHERE D0010 = 70;
-UPDATE M_SYSF SET D0040 = 'REPORT' WHERE D0010 = 71;
+UPDATE M_SYSF SET D0040 = 'REPORT', D0060 = 'REPORT' WHERE D0010 = 71;
 -- Slot 74 PARA1: the receipt printer's type, thermal (0) as the basic settings store it for its 80 mm paper; its drawer
 -- kick (mod30 CASH_DRAWER_OPEN) goes to the printer of slot 70.
 UPDATE M_SYSF SET D0040 = '0' WHERE D0010 = 74;
