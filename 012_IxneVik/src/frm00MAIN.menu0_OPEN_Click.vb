@@ -12,6 +12,8 @@ Partial Public Class frm00MAIN
         Dim frmBACK As New frm01BACKFORM
         frmBACK.ShowDialog()
         SYS_FORM_NAME = Me.Name
+        ' The keys go to the 業務No box again once the operator entry has closed.
+        txtGYOMU.Focus()
         If SYS_TANTOU_KEKKA <> "OK" Then Exit Sub
 
         SYS_TANTOU = SYS_TANTOU_NEW
