@@ -37,6 +37,8 @@ Public Class StartTests
             Assert.Equal(1, SYS_TANTOU.D0010)
             Assert.Equal("担当１", f.lblHEAD_OPENAME.Text)
             Assert.Equal("操作停止", f.btnFKEY09.Text)
+            ' The keys reach the menu again once the login screen has closed.
+            Assert.True(f.txtGYOMU.Focused)
             f.btnFKEY02.PerformClick()
             Assert.Equal("レジ点検・精算", f.lblMENU_TITLE.Text)
             Assert.Equal("レジ集計表", f.btnFKEY01.Text)

@@ -38,7 +38,8 @@ Public Class StockTests
         f.txtDENDT.Text = Now.ToString("yyyy/MM/dd")
         f.txtDENNO.Text = "9011"
         Key(f, "txtDENNO_KeyPress", f.txtDENNO)
-        Raise(f, "picMEISAI_OFF_Click")
+        ' The 明細入力 switch is clicked where its designer places it (its blank picture keeps that size).
+        Fire(f.pnlHEADER.GetChildAtPoint(New Drawing.Point(534 + 15, 62 + 15), GetChildAtPointSkip.Invisible))
         Dim jan As TextBox = Field(Of TextBox())(f, "txtJANCD")(0)
         jan.Text = "4900000009011"
         Key(f, "txtJANCD_KeyPress", jan)
