@@ -66,4 +66,23 @@ Public Class StartTests
             f.Dispose()
         End Try
     End Sub
+
+    ' Every screen's AutoSize pictures keep a size that can be clicked: their blank images have the designer's sizes.
+    <Fact>
+    Public Sub Screens_AutoSizePicturesKeepTheirSize()
+        IxneVikFixture.Init()
+        For Each t As Type In GetType(frm00MAIN).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso x.GetConstructor(Type.EmptyTypes) IsNot Nothing)
+            Using f As Form = DirectCast(Activator.CreateInstance(t), Form)
+                Dim all As New List(Of Control) From {f}
+                Dim i As Integer = 0
+                Do While i < all.Count
+                    all.AddRange(all(i).Controls.Cast(Of Control)())
+                    i += 1
+                Loop
+                For Each p As PictureBox In all.OfType(Of PictureBox)().Where(Function(x) x.SizeMode = PictureBoxSizeMode.AutoSize AndAlso x.Image IsNot Nothing)
+                    Assert.True(p.Width > 1 AndAlso p.Height > 1, t.Name & "." & p.Name)
+                Next
+            End Using
+        Next
+    End Sub
 End Class
