@@ -37,6 +37,8 @@ Public Class StartTests
             Assert.Equal(1, SYS_TANTOU.D0010)
             Assert.Equal("担当１", f.lblHEAD_OPENAME.Text)
             Assert.Equal("操作停止", f.btnFKEY09.Text)
+            ' The keys reach the menu again once the login screen has closed.
+            Assert.True(f.txtGYOMU.Focused)
             f.btnFKEY02.PerformClick()
             Assert.Equal("レジ点検・精算", f.lblMENU_TITLE.Text)
             Assert.Equal("レジ集計表", f.btnFKEY01.Text)
@@ -84,5 +86,24 @@ Public Class StartTests
             pos.Kill()
             svr.Kill()
         End Try
+    End Sub
+
+    ' Every screen's AutoSize pictures keep a size that can be clicked: their blank images have the designer's sizes.
+    <Fact>
+    Public Sub Screens_AutoSizePicturesKeepTheirSize()
+        IxneVikFixture.Init()
+        For Each t As Type In GetType(frm00MAIN).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso x.GetConstructor(Type.EmptyTypes) IsNot Nothing)
+            Using f As Form = DirectCast(Activator.CreateInstance(t), Form)
+                Dim all As New List(Of Control) From {f}
+                Dim i As Integer = 0
+                Do While i < all.Count
+                    all.AddRange(all(i).Controls.Cast(Of Control)())
+                    i += 1
+                Loop
+                For Each p As PictureBox In all.OfType(Of PictureBox)().Where(Function(x) x.SizeMode = PictureBoxSizeMode.AutoSize AndAlso x.Image IsNot Nothing)
+                    Assert.True(p.Width > 1 AndAlso p.Height > 1, t.Name & "." & p.Name)
+                Next
+            End Using
+        Next
     End Sub
 End Class
