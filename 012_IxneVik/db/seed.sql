@@ -22,6 +22,12 @@ INSERT INTO D_TURI (D0010, D0020, D0030, D0040, D0050)
   VALUES (10000, 0, 0, 0, 0), (5000, 0, 0, 0, 0), (2000, 0, 0, 0, 0), (1000, 0, 0, 0, 0), (500, 0, 0, 0, 0),
          (100, 0, 0, 0, 0), (50, 0, 0, 0, 0), (10, 0, 0, 0, 0), (5, 0, 0, 0, 0), (1, 0, 0, 0, 0);
 
+-- D_CTRL: the number counters GET_RECEIPT_NO reads and only UPDATEs (D0020 key, D0040 the last number
+-- given): receipts of registers 1 and 2-5 (keys 1, 3-6), 領収書 2, 見積書 10, 移動伝票 30, card terminals 40.
+INSERT INTO D_CTRL (D0020, D0030, D0040, D0050)
+  VALUES (1, '', 0, ''), (2, '', 0, ''), (3, '', 0, ''), (4, '', 0, ''), (5, '', 0, ''), (6, '', 0, ''),
+         (10, '', 0, ''), (30, '', 0, ''), (40, '', 0, '');
+
 -- Slot 77 PARA4: base URL of the StarPay QR payment API (here its stand-in, stubs/StarPayApi).
 UPDATE M_SYSF SET D0070 = 'http://127.0.0.1:15392/' WHERE D0010 = 77;
 
@@ -52,3 +58,23 @@ INSERT INTO M_TORI (D0010, D0020, D0030, D0035, D0040, D0050, D0060, D0070, D008
          (8, 'ポイント', 'ポイン', 0, '0', '1', '0', '1', '0', 0, '000'),
          (9, '未収金', '未収金', 0, '0', '1', '0', '1', '0', 0, '000'),
          (99, '負担金取消', '負担金', 0, '0', '1', '0', '1', '0', 0, '000');
+
+-- Settings read at start, by the sales screen, the closing and 基本設定 (frm70MNT_KIHON), with the
+-- values of a new shop: slot 6 PARA1 業態 薬局 (report names, 基本設定's receipt-computer list), slot 33
+-- PARA1 売上日付変更時刻 0000 (hhmm), slot 286 PARA1 receipt computer 接続しない, slot 223 PARA2/3 the
+-- dates of the second bonus-point period (no multiplier), slot 1 PARA3 the day of registration, slot 22
+-- PARA1 消費税端数 0 (truncate), slot 282 PARA3 運用開始日 (yyyyMMdd), slot 73 PARA1 調剤入金伝票 0, slot 2
+-- PARA2 住所１ (the journal reader masks the lines that begin with it, so it cannot be empty).
+UPDATE M_SYSF SET D0040 = '薬局' WHERE D0010 = 6;
+UPDATE M_SYSF SET D0040 = '0000' WHERE D0010 = 33;
+UPDATE M_SYSF SET D0040 = '接続しない' WHERE D0010 = 286;
+UPDATE M_SYSF SET D0050 = '2000/01/01', D0060 = '2000/01/01' WHERE D0010 = 223;
+UPDATE M_SYSF SET D0060 = DATE_FORMAT(CURDATE(), '%Y/%m/%d') WHERE D0010 = 1;
+UPDATE M_SYSF SET D0040 = '0' WHERE D0010 = 22;
+UPDATE M_SYSF SET D0060 = DATE_FORMAT(CURDATE(), '%Y%m%d') WHERE D0010 = 282;
+UPDATE M_SYSF SET D0040 = '0' WHERE D0010 = 73;
+UPDATE M_SYSF SET D0050 = '住所未設定' WHERE D0010 = 2;
+-- The closing's report flags (PARA1 "1" prints): 140 店舗 and 142 部門 on the receipt printer; 143 単品,
+-- 144 時間帯, 145 割引／値引, 146 ポイント, 147 ジャーナル, 148 A4 日計表 and 149 会計明細 off.
+UPDATE M_SYSF SET D0040 = '1' WHERE D0010 IN (140, 142);
+UPDATE M_SYSF SET D0040 = '0' WHERE D0010 IN (143, 144, 145, 146, 147, 148, 149);

@@ -135,11 +135,19 @@ Partial Public Class frm04釣銭準備金登録
             strLIST &= CInt(Val(txtMAISU2(INT_COUNTER).Text))
         Next INT_COUNTER
 
+        ' After the day's closing the register opens on the next business day (EIGYOU_DATE_SYUTOKU: 991).
+        If D_UREG_GET(SYS_EDATE, SYS_POS_NO, CStr(SYS_KAISETSU)) AndAlso D_UREG.D0070 <> "" Then
+            SYS_EDATE = SYS_TDATE
+            SYS_KAISETSU = 0
+        End If
+
         '釣銭準備金（金額と金種枚数）を売上レジへ登録
         If D_UREG_KINSYU_UPD("D0060", CInt(Val(Replace(txtKINSYUKEI.Text, ",", ""))), "D0065", strLIST) = False Then
             Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "釣銭準備金の登録に失敗しました", True)
             Exit Sub
         End If
+        ' The opening date, which the closing (frm43) reads as the register's opening.
+        PARAM_EXECUTE("UPDATE D_UREG SET D0030 = ? WHERE D0010 = ? AND D0020 = ? AND D0025 = ?", Format(Now, "yyyyMMdd"), SYS_EDATE, CInt(SYS_POS_NO), SYS_KAISETSU)
 
         SYS_TSURISEN = "1"
         SYS_BLACKBACK_RET = "OK"

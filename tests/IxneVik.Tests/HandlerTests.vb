@@ -28,6 +28,29 @@ Public Class HandlerTests
     End Sub
 
     <Fact>
+    Public Sub ChangeFund_OpensTheRegister_AfterTheClosingOnTheNextDay()
+        IxneVikFixture.Init()
+        SYS_POS_NO = 90
+        EIGYOU_DATE_SYUTOKU()
+        Dim f As New frm04釣銭準備金登録
+        f.Show()
+        Raise(f, "btnKAKUTEI_Click")
+        Dim g As New frm43点検精算_精算
+        g.Show()
+        Assert.Equal("未登録", g.lblARIDAKA.Text)          '開設あり、現金在高は未入力
+        g.Dispose()
+        MSTDB.Execute("UPDATE D_UREG SET D0070 = '" & Now.ToString("yyyyMMdd") & "' WHERE D0020 = 90")   '精算済
+        EIGYOU_DATE_SYUTOKU()
+        Assert.Equal("990", SYS_EDATE_JYOTAI)
+        f = New frm04釣銭準備金登録
+        f.Show()
+        Raise(f, "btnKAKUTEI_Click")
+        EIGYOU_DATE_SYUTOKU()
+        Assert.Equal("991", SYS_EDATE_JYOTAI)                '翌営業日で開設中
+        Assert.Equal(Now.ToString("yyyyMMdd"), D_UREG.D0030)
+    End Sub
+
+    <Fact>
     Public Sub CashCount_TotalsAndIsSaved()
         Register(72)
         Dim f As New Frm41点検精算_現金在高

@@ -218,6 +218,20 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Receipts_AreNumberedInTurn_OnTheRegistersCounter()
+        Dim f As frm10売上登録 = NewSale(2)                '２号機：D_CTRL のキー 3
+        Dept(92, "番号部門")
+        f.Show()
+        Dim first As Integer = CashSale(f, 92, 100, 110)
+        Key(f.txtINDATA, "")
+        Dim second As Integer = CashSale(f, 92, 200, 220)
+        Assert.Equal(first + 1, second)
+        Assert.Equal(second, CInt(Scalar("SELECT D0040 FROM D_CTRL WHERE D0020 = 3")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM D_URIF WHERE D0020 = 2 AND D0030 = " & second)))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub UnpaidKey_VoidsTheReceiptAndKeepsItForPayment()
         Dim f As frm10売上登録 = NewSale(73)
         Dept(73, "未収部門")

@@ -12,6 +12,8 @@ Public Class StartTests
             Assert.Equal("操作開始", f.btnFKEY09.Text)
             Assert.Equal("終　了", f.btnESC.Text)
             Assert.True(f.lblOFFLINE.Visible)
+            ' DATABASE_UPDATE adds 取引 50 and 20 at each start (Init's and this one) and M_TORI's key keeps one of each.
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM M_TORI WHERE D0010 = 50")))
         Finally
             f.Dispose()
         End Try
