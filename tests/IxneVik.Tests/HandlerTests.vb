@@ -31,6 +31,7 @@ Public Class HandlerTests
     Public Sub ChangeFund_OpensTheRegister_AfterTheClosingOnTheNextDay()
         IxneVikFixture.Init()
         SYS_POS_NO = 90
+        M_SYSF_TB(5).PARA3 = ""                             '営業カレンダーなし：翌営業日は翌日
         EIGYOU_DATE_SYUTOKU()
         Dim f As New frm04釣銭準備金登録
         f.Show()
@@ -166,17 +167,10 @@ Public Class HandlerTests
     <Fact>
     Public Sub BasicSettings_SaveAChangedOption()
         IxneVikFixture.Init()
-        ' What the save checks: store name, switch-over hour, tax rounding, deposit slip kind,
-        ' NSIPS start date and receipt-computer maker; what Load converts: demo start, point dates.
+        ' The seed's new shop as 基本設定 opens it (業態 as the start reads it), with the store name the save asks for.
         MSTDB.Execute("UPDATE M_SYSF SET D0040 = 'テスト薬局' WHERE D0010 = 2")
-        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '0500' WHERE D0010 = 33")
-        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '0' WHERE D0010 IN (22, 73)")
-        MSTDB.Execute("UPDATE M_SYSF SET D0060 = '20200101' WHERE D0010 = 282")
-        MSTDB.Execute("UPDATE M_SYSF SET D0040 = '接続しない' WHERE D0010 = 286")
-        MSTDB.Execute("UPDATE M_SYSF SET D0060 = '2020/01/01' WHERE D0010 = 1")
-        MSTDB.Execute("UPDATE M_SYSF SET D0050 = '2020/01/01' WHERE D0010 = 223")
         M_SYSF_GETALL()
-        SYS_GYOTAI = "薬局"
+        SYS_GYOTAI = M_SYSF_TB(6).PARA1
         Dim f As New frm70MNT_KIHON
         f.Show()
         f.TabControl1.SelectedTab = f.TabPage13

@@ -280,7 +280,8 @@ Public Class NsipsTests
         BACKGROUND_WAIT = False             ' no sale in progress (a sales screen of another test may have stopped it)
         PlaceExe("C:\IxneVik\Bin", "IxneVikns.exe")
         M_SYSF_TB(283).PARA1 = "1000"      ' 013's poll interval in ms (slot 283)
-        W_SYSF_TB(0) = M_SYSF_TB(283) : W_SYSF_CNT = 1
+        M_SYSF_TB(286).PARA1 = RESECON_NO  ' a receipt computer is linked (slot 286; the seed's new shop has none)
+        W_SYSF_TB(0) = M_SYSF_TB(283) : W_SYSF_TB(1) = M_SYSF_TB(286) : W_SYSF_CNT = 2
         Assert.True(M_SYSF_UPD())
         Dim before As Integer() = Running("IxneVikns.exe").Select(Function(p) p.Id).ToArray()
         Dim f1 As String = WriteNsips(7081, 81, "キムラ クロウ", 1100, 0)
