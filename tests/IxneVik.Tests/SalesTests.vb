@@ -289,7 +289,8 @@ Public Class SalesTests
         Run(j, "btnKENSAKU_Click", j, EventArgs.Empty)
         Dim text As String = String.Join(vbLf, j.lvwJNLDSP.Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(2).Text))
         j.Close()
-        Assert.Contains("\770", text)                   '合計（行頭10桁は見出しに置換される）
+        Assert.Contains("ジャーナル部門", text)           '品名（住所で始まる行だけが見出しに置換される）
+        Assert.Contains("\770", text)                   '合計
         Assert.Contains("ﾚｼｰﾄNo " & resno.ToString("0000"), text)
     End Sub
 
