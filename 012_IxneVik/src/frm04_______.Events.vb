@@ -135,10 +135,15 @@ Partial Public Class frm04釣銭準備金登録
             strLIST &= CInt(Val(txtMAISU2(INT_COUNTER).Text))
         Next INT_COUNTER
 
-        ' After the day's closing the register opens on the next business day (EIGYOU_DATE_SYUTOKU: 991).
+        ' After a closing the register opens on the next business day (EIGYOU_DATE_SYUTOKU: 991); with
+        ' several register checks a day (slot 3 PARA2 "1") after a check, the day's next opening.
         If D_UREG_GET(SYS_EDATE, SYS_POS_NO, CStr(SYS_KAISETSU)) AndAlso D_UREG.D0070 <> "" Then
-            SYS_EDATE = SYS_TDATE
-            SYS_KAISETSU = 0
+            If M_SYSF_TB(3).PARA2 = "1" Then
+                SYS_KAISETSU += 1
+            Else
+                SYS_EDATE = SYS_TDATE
+                SYS_KAISETSU = 0
+            End If
         End If
 
         '釣銭準備金（金額と金種枚数）を売上レジへ登録

@@ -49,6 +49,15 @@ Public Class HandlerTests
         EIGYOU_DATE_SYUTOKU()
         Assert.Equal("991", SYS_EDATE_JYOTAI)                '翌営業日で開設中
         Assert.Equal(Now.ToString("yyyyMMdd"), D_UREG.D0030)
+        ' １日複数回点検：レジチェック後の開設は当日の次の開設
+        M_SYSF_TB(3).PARA2 = "1"
+        MSTDB.Execute("UPDATE D_UREG SET D0070 = '" & Now.ToString("yyyyMMdd") & "' WHERE D0020 = 90")
+        f = New frm04釣銭準備金登録
+        f.Show()
+        Raise(f, "btnKAKUTEI_Click")
+        M_SYSF_TB(3).PARA2 = ""
+        Assert.True(D_UREG_GET(SYS_EDATE, 90, "1"))
+        Assert.Equal("", D_UREG.D0070)
     End Sub
 
     <Fact>
