@@ -230,6 +230,20 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Receipts_AreNumberedInTurn_OnTheRegistersCounter()
+        Dim f As frm10売上登録 = NewSale(2)                '２号機：D_CTRL のキー 3
+        Dept(92, "番号部門")
+        f.Show()
+        Dim first As Integer = CashSale(f, 92, 100, 110)
+        Key(f.txtINDATA, "")
+        Dim second As Integer = CashSale(f, 92, 200, 220)
+        Assert.Equal(first + 1, second)
+        Assert.Equal(second, CInt(Scalar("SELECT D0040 FROM D_CTRL WHERE D0020 = 3")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM D_URIF WHERE D0020 = 2 AND D0030 = " & second)))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub UnpaidKey_VoidsTheReceiptAndKeepsItForPayment()
         Dim f As frm10売上登録 = NewSale(73)
         Dept(73, "未収部門")
@@ -287,7 +301,8 @@ Public Class SalesTests
         Run(j, "btnKENSAKU_Click", j, EventArgs.Empty)
         Dim text As String = String.Join(vbLf, j.lvwJNLDSP.Items.Cast(Of ListViewItem).Select(Function(x) x.SubItems(2).Text))
         j.Close()
-        Assert.Contains("\770", text)                   '合計（行頭10桁は見出しに置換される）
+        Assert.Contains("ジャーナル部門", text)           '品名（住所で始まる行だけが見出しに置換される）
+        Assert.Contains("\770", text)                   '合計
         Assert.Contains("ﾚｼｰﾄNo " & resno.ToString("0000"), text)
     End Sub
 
