@@ -279,6 +279,7 @@ Partial Public Class frm58月間実績帳票
             strSQL = strSQL & ",Sum(D0130) As T0130"
             strSQL = strSQL & "  From M_YSAN"
             ' D0120 and D0130 come from the closing month only, not summed over the range.
+            strSQL = strSQL & " GROUP BY D0030"
             strSQL = strSQL & " HAVING(D0030 = '" & Replace(strEDate, "'", "''") & "')"
 
             RS_M_YSAN = MSTDB.Execute(strSQL)
@@ -308,6 +309,7 @@ Partial Public Class frm58月間実績帳票
             ' This is the month before the period starts, e.g. a start of "20240115" gives
             ' "2023/12". It fills the Z fields, not D0120 and D0130.
             strEDate = DateAdd("m", -1, CDate(Mid(SYS_PRINT_SDATE, 1, 4) & "/" & Mid(SYS_PRINT_SDATE, 5, 2) & "/" & Mid(SYS_PRINT_SDATE, 7, 2))).ToString("yyyy/MM")
+            strSQL = strSQL & " GROUP BY D0030"
             strSQL = strSQL & " HAVING(D0030 = '" & Replace(strEDate, "'", "''") & "')"
 
             RS_M_YSAN = MSTDB.Execute(strSQL)

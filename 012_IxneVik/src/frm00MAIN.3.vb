@@ -25,6 +25,9 @@ Partial Public Class frm00MAIN
             Dim SUBNO As String = "0"
             Dim str As String
 
+            ' The era table that dates shown in the Japanese era are read from.
+            MAKE_WAREKI()
+
             '製品ＣＯＭＰＡＮＹ名取得
             SYS_CompanyName = My.Application.Info.CompanyName
 

@@ -1,7 +1,7 @@
 Partial Class frm74MNT_商品
     Inherits System.Windows.Forms.Form
 
-    Private Sub frm74MNT_商品_Load(sender As Object, e As EventArgs)
+    Private Sub frm74MNT_商品_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             If SYS_BAI_RITSU <> 1 Then
@@ -151,7 +151,7 @@ Partial Class frm74MNT_商品
         End Try
 
     End Sub
-    Private Sub ME_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub ME_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         TraceOut("【" & Me.Name & "】終了", 0)
         SYS_FORM_NAME = SYS_FORM_NAME_SAV2
         ' Load filled the shared department table with the "OTC" argument. It is reloaded here
@@ -159,7 +159,7 @@ Partial Class frm74MNT_商品
         M_BUMN_GETALL("")
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
 
             Case Keys.Escape

@@ -192,6 +192,8 @@ Partial Public Class frm94IMPORT
                 Else
                     M_SYSF_TB(SYS_IMP_SYSFKEY).PARA1 = OpenFileDialog1.FileName + ",1"
                 End If
+                ' The chosen file is the one the save reads.
+                FILE_INFO(0) = OpenFileDialog1.FileName
 
                 '  Shift JISで読み込む
                 Dim sr As New StreamReader(OpenFileDialog1.FileName, System.Text.Encoding.Default)

@@ -381,6 +381,8 @@ Partial Public Class frm94IMPORT
                             Else
                                 DM_KNJA.D0170 = "1"     '都道府県コード
                             End If
+                            ' The open end date the update branch gives, which the patient lists filter on.
+                            DM_KNJA.D0270 = "2999/12/31"
                             '登録
                             If DM_KNJA_INS() = False Then
                                 Call SPKBEEP(4)
