@@ -32,6 +32,13 @@ UPDATE M_SYSF SET D0060 = '1366', D0070 = '768' WHERE D0010 = 7;
 -- FUTANKIN_URIKAKE_KEIJYO, BUMON_CHECK(999)); not taxed.
 INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入金', '2', '0000000000000000', 0);
 
+-- M_BUMN 5-8: the standard OTC departments of group (D0020) 2, the layout frm74 商品 recognises; the
+-- item screen and the OTC reports list only group 2, 売上仕入月報 only departments of a group.
+-- Tax added (D0050 '0') at 10%, food at the reduced 8%.
+INSERT INTO M_BUMN (D0010, D0020, D0030, D0050, D0060, D0070)
+  VALUES (5, 2, '医薬品', '0', '0000000000000000', 10), (6, 2, '医療機器', '0', '0000000000000000', 10),
+         (7, 2, '雑貨・化粧品', '0', '0000000000000000', 10), (8, 2, '菓子・食料品', '0', '0000000000000000', 8);
+
 -- Slot 70/71 PARA1: the receipt and report printers, here the CUPS queues of stubs/cups-pdf/setup.sh.
 UPDATE M_SYSF SET D0040 = 'RECEIPT' WHERE D0010 = 70;
 UPDATE M_SYSF SET D0040 = 'REPORT' WHERE D0010 = 71;

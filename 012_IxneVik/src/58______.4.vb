@@ -91,7 +91,8 @@ Partial Public Class frm58月間実績帳票
             ' At most PRT_PRTDATA_GYOSU detail rows are printed per page, plus the subtotal and
             ' total rows.
             For I As Integer = 0 To PRT_PRTDATA_GYOSU - 1
-                DataIdx = m_Page + I
+                ' m_Page counts pages from 1, so page 1 starts at row 0.
+                DataIdx = m_Page - 1 + I
 
                 ' When the data runs out, DataIdx is stepped back to the last valid index, so that
                 ' m_Page = DataIdx + 1 at the end equals PRT_PRTDATA_CNT.

@@ -416,4 +416,30 @@ Public Class ClosingReportTests
         ' Page 2 (line 36) in the routine's landscape frame: rules from x 50 to 1120, the bottom one at 755 (1/100 in).
         Assert.Matches("%%Page: 2 2\s+%%BeginPageSetup\s+%%PageMedia: 297x210mm\s+%%PageBoundingBox: 36 49 808 ", text)
     End Sub
+    ' 月間実績管理's 売上仕入月報 and ＯＴＣ月別売上 printed to the REPORT queue for November 2031: an item sale in
+    ' the last OTC department (8 菓子・食料品), its purchase and the month's stock of 管理予算 (M_YSAN).
+    <Fact>
+    Public Sub MonthlyReports_PrintTheMonthsSalesPurchasesAndStock()
+        IxneVikFixture.Init()
+        Dim jan As String = "4900000811001"
+        Exec("INSERT INTO M_ITEM (D0010, D0020, D0050, D0070, D0090, D0100, D0110) VALUES ('" & jan & "', '菓子', 500, 8, '0000', '20000101', '29991231')")
+        Exec("INSERT INTO D_URIF (D0010, D0020, D0025, D0030, D0040, D0050, D0060, D0080, D0090, D0100, D0440, D1020) VALUES ('20311120', 81, 0, 1, '20311120', '101', '0', '0', 0, '1', 540, 0)")
+        Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0100, D0240, D0270, D1000, D1020) VALUES ('20311120', 81, 1, 1, 8, '" & jan & "', '菓子', 1, 500, 500, 540, '', 0)")
+        Exec("INSERT INTO D_SIRE (D0010, D0020, D0030, D0040, D0060, D0070, D0130) VALUES (811, '2031/11/10', 10, 0, 8, 300, '20311110')")
+        Exec("INSERT INTO M_YSAN (D0010, D0020, D0030, D0130) VALUES (2031, 11, '2031/11', 7000)")
+        For Each mode As String In {"売上仕入月報", "ＯＴＣ月別売上"}
+            Dim ps As String = Path.Combine(IxneVikFixture.RunFolder, "monthly" & mode.Length & ".ps")
+            File.Delete(ps)
+            Dim r As frm58月間実績帳票 = Report(mode)
+            r.cmbYYMM1.SelectedItem = "2031年11月"
+            r.PrintDocument1.PrinterSettings.PrintToFile = True
+            r.PrintDocument1.PrinterSettings.PrintFileName = ps
+            Run(r, "btnPRINT_Click", r, EventArgs.Empty)
+            r.Close()
+            Assert.Contains("%%Pages: 1", File.ReadAllText(ps))
+        Next
+        Assert.Equal("500", PRT_PRTDATA(Row(0, jan), 3))
+        ' The 合計 row of 売上仕入月報 as its page drew it: sales, purchases, the month's stock.
+        Assert.Equal({500, 300, 7000}, {PRT_URISHI_ZEN.URI1, PRT_URISHI_ZEN.SHI1, PRT_URISHI_ZEN.ZAI1})
+    End Sub
 End Class

@@ -61,8 +61,9 @@ Public Module IxneVikFixture
             If p.ExitCode <> 0 Then Throw New InvalidOperationException("create.sh ixnevik: " & err)
         End Using
 
-        ' frm00MAIN_Load, stand-alone offline start: the product of the company name, its paths,
-        ' the offline marker already read, no role file, the stand-alone DB marker.
+        ' frm00MAIN_Load, stand-alone offline start: the era table, the product of the company name, its
+        ' paths, the offline marker already read, no role file, the stand-alone DB marker.
+        Call MAKE_WAREKI()
         SYS_CompanyName = SYS_CompanyName_RENNORIO
         SYS_ProductName = "ＯＮレジ"
         SYS_SYS_PATH = "C:\IxneVik"

@@ -236,4 +236,50 @@ Public Class MasterTests
         Assert.NotEqual("変更売上|現金|売上高", journal())
         f.Close()
     End Sub
+    ' 商品 (F5, frm74) as the operator works it, through the events the screen joins (its Load fills the
+    ' department choices): a code shown with Enter, stored with F12 in the first OTC department, found by
+    ' the search, picked and renamed, its price cards printed (frm83), deleted with F9 and the screen
+    ' closed with ESC.
+    <Fact> Public Sub Item()
+        IxneVikFixture.Init()
+        Dim f As New frm74MNT_商品
+        f.Show()
+        Dim key As Action(Of Keys) = Sub(k) Fire(f, "OnKeyDown", New KeyEventArgs(k))
+        Dim show As Action = Sub()
+                                 f.txtCODE.Text = "4901234567894"
+                                 Fire(f.txtCODE, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                             End Sub
+        show()
+        Assert.Equal("新規登録", f.lblUPDKBN.Text)
+        f.txtNAME.Text = "試験薬" : f.txtKANA.Text = "ｼｹﾝﾔｸ" : f.txtBAIKA.Text = "980"
+        Assert.Equal("5 医薬品", f.cmbBUMON.Items(0))
+        f.cmbBUMON.SelectedIndex = 0
+        key(Keys.F12)
+        Assert.True(M_ITEM_GET("4901234567894"))
+        Assert.Equal(5, M_ITEM.D0070)
+        f.txtKENSAKU.Text = "ｼｹﾝ"
+        Fire(f.btnKENSAKU)
+        Assert.Equal("試験薬", Listed(f, "4901234567894 "))
+        Pick(f, Function(it) it.SubItems(1).Text.StartsWith("4901234567894"))
+        Assert.Equal("変更", f.lblUPDKBN.Text)
+        f.txtNAME.Text = "試験薬二"
+        key(Keys.F12)
+        Assert.True(M_ITEM_GET("4901234567894"))
+        Assert.Equal("試験薬二", M_ITEM.D0020)
+        Dim ps As String = Path.Combine(RunFolder, "pricecard.ps")
+        File.Delete(ps)
+        Answer(Of frm83バーコードシール)(Sub(c)
+                                             c.PrintDocument1.PrinterSettings.PrintToFile = True
+                                             c.PrintDocument1.PrinterSettings.PrintFileName = ps
+                                             c.btnPRINT.PerformClick()
+                                             c.Close()
+                                         End Sub)
+        Fire(f.btnBCLIST)
+        Assert.Contains("%%Pages: 1", File.ReadAllText(ps))
+        show()
+        Answering(Sub() key(Keys.F9))
+        Assert.False(M_ITEM_GET("4901234567894"))
+        key(Keys.Escape)
+        Assert.False(f.Visible)
+    End Sub
 End Class

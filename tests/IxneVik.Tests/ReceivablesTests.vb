@@ -386,4 +386,38 @@ Public Class ReceivablesTests
         f.Dispose()
         Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
     End Sub
+
+    Private Shared Function Inner(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) Inner(x).Concat({x}))
+    End Function
+
+    ' 売掛患者 (frm85) → CSVインポート (frm94), first use (no saved file): the file picked in the file dialog,
+    ' two patients of facility 904 under a title row, is the one imported, and both are listed under 904.
+    <Fact>
+    Public Sub Import_TwoPatientsOfThePickedFile_AreListedUnderTheirFacility()
+        Book()
+        Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "kanja.csv")
+        File.WriteAllLines(fname, {"施設,患者ID,カナ,氏名", "904,94051,ﾆｼ ｲﾁ,西　一", "904,94052,ﾆｼ ﾆ,西　二"}, Text.Encoding.Default)
+        M_SYSF_TB(204).PARA1 = ""
+        Answer(Of frm94IMPORT)(Sub(x)
+                                   x.txtKOU01.Text = "1" : x.txtKOU02.Text = "2" : x.txtKOU03.Text = "3" : x.txtKOU04.Text = "4"
+                                   x.chkTITLE.Checked = True
+                                   x.btnIMPORT.PerformClick()
+                                   x.btnHOZON.PerformClick()
+                                   x.btnCLOSE.PerformClick()
+                               End Sub)
+        Answer(Of Form)(Sub(d)
+                            Dim name As ComboBox = Inner(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                            name.Text = fname
+                            d.AcceptButton.PerformClick()
+                        End Sub, Function(d) d.GetType().Name = "DialogForm")
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        Dim f As New frm85MNT_売掛患者
+        f.Show()
+        Fire(f.btnCSVIMP)
+        f.cmbSISETSU.SelectedIndex = f.cmbSISETSU.Items.Cast(Of Object)().ToList().FindIndex(Function(x) CStr(x).StartsWith("904"))
+        Dim ids As String() = f.lvwICHIRAN.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text.Trim()).ToArray()
+        f.Close()
+        Assert.Equal({"94051", "94052"}, ids.OrderBy(Function(x) x).ToArray())
+    End Sub
 End Class

@@ -2,6 +2,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub OfflineStart_ShowsTheTopMenuBehindTheChecks()
+        IxneVikFixture.Init()
+        WAREKI_LIST = Nothing : WAREKI_LIST_CNT = 0     ' the era table is the start's to build
         Dim f As frm00MAIN = START()
         Try
             Assert.Equal("OPEN SUCCESS", SYS_DBM_OPEN)
@@ -12,6 +14,7 @@ Public Class StartTests
             Assert.Equal("操作開始", f.btnFKEY09.Text)
             Assert.Equal("終　了", f.btnESC.Text)
             Assert.True(f.lblOFFLINE.Visible)
+            Assert.Equal("令和06年01月15日", EDIT_WAREKI("20240115", 0))
         Finally
             f.Dispose()
         End Try
