@@ -414,6 +414,7 @@ Public Class ReceivablesTests
         Answer(Of frm91確認)(Sub(x) x.Close())
         Dim f As New frm85MNT_売掛患者
         f.Show()
+        DM_KNJA = New KANJA_TBL_REC     ' no patient read since the start
         Fire(f.btnCSVIMP)
         f.cmbSISETSU.SelectedIndex = f.cmbSISETSU.Items.Cast(Of Object)().ToList().FindIndex(Function(x) CStr(x).StartsWith("904"))
         Dim ids As String() = f.lvwICHIRAN.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text.Trim()).ToArray()
