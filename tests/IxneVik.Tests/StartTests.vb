@@ -2,6 +2,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub OfflineStart_ShowsTheTopMenuBehindTheChecks()
+        IxneVikFixture.Init()
+        WAREKI_LIST = Nothing : WAREKI_LIST_CNT = 0     ' the era table is the start's to build
         Dim f As frm00MAIN = START()
         Try
             Assert.Equal("OPEN SUCCESS", SYS_DBM_OPEN)
@@ -14,6 +16,7 @@ Public Class StartTests
             Assert.True(f.lblOFFLINE.Visible)
             ' DATABASE_UPDATE adds 取引 50 and 20 at each start (Init's and this one) and M_TORI's key keeps one of each.
             Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM M_TORI WHERE D0010 = 50")))
+            Assert.Equal("令和06年01月15日", EDIT_WAREKI("20240115", 0))
         Finally
             f.Dispose()
         End Try
