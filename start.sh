@@ -44,6 +44,18 @@ for f in 012_IxneVik/src/bin/Debug/IxneVik.exe 007_ONRUPD/src/bin/Debug/ONRUPD.e
   mkdir -p "$u"; ln -sf "$ROOT/$f" "$u/${f##*/}"
   cp -f "$f" "run/$d\\${f##*/}"; cp -f "$f.config" "run/$d\\${f##*/}.config"
 done
+# ONRUPD's UPDATE installs LAUREL as C:\Laurel\Bin\LAUREL.exe, which 012 starts as C:\Laurel\BIN\LAUREL.exe: one file.
+for f in LAUREL.exe LAUREL.exe.config; do ln -sfn "C:\\Laurel\\BIN\\$f" "run/C:\\Laurel\\Bin\\$f"; done
+# The programs write their day logs as the names C:\IxneVik\LOG\LOGdd.txt, while 009 lists the folder C:\IxneVik\LOG
+# for the two newest: each name is a hard link to that file in the folder (a day not yet written is an empty file
+# dated 1970, which the programs overwrite as a log of an earlier day).
+mkdir -p 'run/C:\IxneVik\LOG'
+for d in $(seq -w 1 31); do
+  f="run/C:\\IxneVik\\LOG\\LOG$d.txt" l="run/C:\\IxneVik\\LOG/LOG$d.txt"
+  [ "$f" -ef "$l" ] && continue
+  if [ -e "$f" ]; then mv -f "$f" "$l"; else [ -e "$l" ] || touch -d @0 "$l"; fi
+  ln "$l" "$f"
+done
 export MONO_PATH=$ROOT/012_IxneVik/src/bin/Debug
 # The programs are Japanese: the ja_JP.UTF-8 locale (made here where it is missing) gives them yen and Japanese dates.
 locale -a 2>/dev/null | grep -qix 'ja_JP.utf-\?8' || localedef -i ja_JP -c -f UTF-8 ja_JP.UTF-8
