@@ -94,6 +94,9 @@ Partial Public Class frm00MAIN
                 SYS_FORM_NAME = Me.Name
                 If frm92KAKUNIN_STS = "YES" Then
                     Call TraceOut(SYS_ProductName & "終了", 0)
+                    ' The helper programs (IxneVikcc, IxneVikns) end on their end files, as on 再起動.
+                    SYS_RSVR_KEIJO = 9
+                    Call RENKEI_FILE_WRITE()
                     Close()
                 End If
         End Select

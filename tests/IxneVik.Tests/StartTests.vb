@@ -64,4 +64,42 @@ Public Class StartTests
             f.Dispose()
         End Try
     End Sub
+
+    ' 終　了 F1 (プログラム終了), answered YES: 012 closes and, as 再起動 does, writes the end files on which the
+    ' changer check (IxneVikcc, slot 68) and the NSIPS link (IxneVikns, slot 286 PARA2) end.
+    <Fact>
+    Public Sub ExitF1_EndsTheProgramAndItsHelpers()
+        Dim f As frm00MAIN = START()
+        M_SYSF_TB(68).PARA1 = "1" : M_SYSF_TB(286).PARA2 = "1"
+        Try
+            f.btnESC.PerformClick()
+            Answering(Sub() f.btnFKEY01.PerformClick())
+            Assert.True(f.IsDisposed)
+            Assert.Equal("END", File.ReadAllText("C:\IxneVik\Bin\IxneVikcc.end"))
+            Assert.Equal("END", File.ReadAllText("C:\IxneVik\BIN\IxneVikns.end"))
+        Finally
+            Call M_SYSF_GETALL()
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' 終　了 F9 (コントロールパネル) and F10 (デバイスとプリンター) start control.exe, found in the working folder
+    ' (its stand-in, as start.sh places it), and leave the program running.
+    <Fact>
+    Public Sub ExitF9F10_StartTheControlPanelAndKeepRunning()
+        Dim f As frm00MAIN = START()
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "control.exe"), "control.exe", True)
+        ' F10 wants an operator logged in (operator 1 of the seed).
+        SYS_TANTOU.D0010 = 1
+        Try
+            f.btnESC.PerformClick()
+            f.btnFKEY09.PerformClick()
+            f.btnFKEY10.PerformClick()
+            Assert.NotEmpty(Running("Microsoft.DevicesAndPrinters"))
+            Assert.False(f.IsDisposed)
+            Assert.Equal("終　了", f.lblMENU_TITLE.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
 End Class
