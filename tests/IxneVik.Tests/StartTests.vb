@@ -95,7 +95,7 @@ Public Class StartTests
             f.btnESC.PerformClick()
             f.btnFKEY09.PerformClick()
             f.btnFKEY10.PerformClick()
-            Assert.NotEmpty(Running("Microsoft.DevicesAndPrinters"))
+            Assert.True(Pump(Function() Running("Microsoft.DevicesAndPrinters").Any(), 10))
             Assert.False(f.IsDisposed)
             Assert.Equal("終　了", f.lblMENU_TITLE.Text)
         Finally
