@@ -66,7 +66,7 @@ locale -a 2>/dev/null | grep -qix 'ja_JP.utf-\?8' || localedef -i ja_JP -c -f UT
 export LC_ALL=ja_JP.UTF-8
 # In it fontconfig gives the forms' ＭＳ ゴシック / ＭＳ 明朝 the IPA fonts (installed here where missing); with no
 # Japanese font, a label whose text is taller than it (the sales screen's amounts) stays blank under Mono.
-dpkg -s fonts-ipafont-gothic fonts-ipafont-mincho >/dev/null 2>&1 || apt-get install -y -q fonts-ipafont-gothic fonts-ipafont-mincho
+dpkg -s fonts-ipafont-gothic fonts-ipafont-mincho >/dev/null 2>&1 || { apt-get update -q && apt-get install -y -q fonts-ipafont-gothic fonts-ipafont-mincho; }
 # From 27 pt up ＭＳ ゴシック is drawn at 97 % (stubs/fontconfig), so that its line fits the labels one line high.
 export FONTCONFIG_FILE=$ROOT/stubs/fontconfig/fonts.conf
 
