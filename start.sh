@@ -44,12 +44,33 @@ for f in 012_IxneVik/src/bin/Debug/IxneVik.exe 007_ONRUPD/src/bin/Debug/ONRUPD.e
   mkdir -p "$u"; ln -sf "$ROOT/$f" "$u/${f##*/}"
   cp -f "$f" "run/$d\\${f##*/}"; cp -f "$f.config" "run/$d\\${f##*/}.config"
 done
+# 終　了's F9/F10 start the Windows control panel as control.exe: Mono's Process.Start finds that bare name in the
+# working folder, where start.sh places its stand-in (stubs/ControlPanel).
+[ -f stubs/ControlPanel/bin/Debug/control.exe ] || dotnet build stubs/ControlPanel/ControlPanel.csproj -v q -clp:ErrorsOnly -nologo
+cp -f stubs/ControlPanel/bin/Debug/control.exe run/control.exe
+# ONRUPD's UPDATE installs LAUREL as C:\Laurel\Bin\LAUREL.exe, which 012 starts as C:\Laurel\BIN\LAUREL.exe: one file.
+for f in LAUREL.exe LAUREL.exe.config; do ln -sfn "C:\\Laurel\\BIN\\$f" "run/C:\\Laurel\\Bin\\$f"; done
+# The programs write their day logs as the names C:\IxneVik\LOG\LOGdd.txt, while 009 lists the folder C:\IxneVik\LOG
+# for the two newest: each name is a hard link to that file in the folder (a day not yet written is an empty file
+# dated 1970, which the programs overwrite as a log of an earlier day).
+mkdir -p 'run/C:\IxneVik\LOG'
+for d in $(seq -w 1 31); do
+  f="run/C:\\IxneVik\\LOG\\LOG$d.txt" l="run/C:\\IxneVik\\LOG/LOG$d.txt"
+  [ "$f" -ef "$l" ] && continue
+  if [ -e "$f" ]; then mv -f "$f" "$l"; else [ -e "$l" ] || touch -d @0 "$l"; fi
+  ln "$l" "$f"
+done
 export MONO_PATH=$ROOT/012_IxneVik/src/bin/Debug
 # The copies in run/ find 012's stand-in for wininet.dll and winspool.drv (libwinapi.so, stubs/WinApi) beside the build.
 export LD_LIBRARY_PATH=$ROOT/012_IxneVik/src/bin/Debug${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}
 # The programs are Japanese: the ja_JP.UTF-8 locale (made here where it is missing) gives them yen and Japanese dates.
 locale -a 2>/dev/null | grep -qix 'ja_JP.utf-\?8' || localedef -i ja_JP -c -f UTF-8 ja_JP.UTF-8
 export LC_ALL=ja_JP.UTF-8
+# In it fontconfig gives the forms' ＭＳ ゴシック / ＭＳ 明朝 the IPA fonts (installed here where missing); with no
+# Japanese font, a label whose text is taller than it (the sales screen's amounts) stays blank under Mono.
+dpkg -s fonts-ipafont-gothic fonts-ipafont-mincho >/dev/null 2>&1 || { apt-get update -q && apt-get install -y -q fonts-ipafont-gothic fonts-ipafont-mincho; }
+# From 27 pt up ＭＳ ゴシック is drawn at 97 % (stubs/fontconfig), so that its line fits the labels one line high.
+export FONTCONFIG_FILE=$ROOT/stubs/fontconfig/fonts.conf
 
 # The helpers' own settings, as 012 writes them when it starts them (only when missing): LAUREL's
 # "<development 0/1>,<log folder>,<collection mode>", IxneVikcc's "<log folder>,", and the link file of
