@@ -167,6 +167,8 @@ Partial Public Class frm10売上登録
             M_NEBI_GETALL(0)
             ' The preset keys (product, discount and payment keys) of preset 1.
             Call M_PSET_GETALL(1)
+            ' The departments that a department code keyed on the slip is looked up in (BUMON_CHECK).
+            Call M_BUMN_GETALL("")
             Call M_MIX1_GETALL()
             Call TANPIN_NEBIKI_KEY_SET()
             Call SYOKEI_NEBIKI_KEY_SET()

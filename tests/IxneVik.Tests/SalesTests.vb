@@ -160,6 +160,7 @@ Public Class SalesTests
     Public Sub KeyedSale_IsStored_ThenVoidedByItsKey()
         Dim f As frm10売上登録 = NewSale(65)
         Dept(65, "雑貨")
+        M_BUMN_CNT = 0                                  'the screen reads the departments as it opens
         MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000006501'")
         MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000006501', '石けん', 300, 100, 65, '000', '20000101', '29991231')")
         SYS_TANTOU.D0010 = 1
