@@ -44,10 +44,14 @@ for f in 012_IxneVik/src/bin/Debug/IxneVik.exe 007_ONRUPD/src/bin/Debug/ONRUPD.e
   mkdir -p "$u"; ln -sf "$ROOT/$f" "$u/${f##*/}"
   cp -f "$f" "run/$d\\${f##*/}"; cp -f "$f.config" "run/$d\\${f##*/}.config"
 done
-# 終　了's F9/F10 start the Windows control panel as control.exe: Mono's Process.Start finds that bare name in the
-# working folder, where start.sh places its stand-in (stubs/ControlPanel).
+# 終　了's F9/F10 start the Windows control panel as control.exe, its F4 the Windows shutdown as shutdown.exe: Mono's
+# Process.Start finds those bare names in the working folder, where start.sh places their stand-in (stubs/ControlPanel).
 [ -f stubs/ControlPanel/bin/Debug/control.exe ] || dotnet build stubs/ControlPanel/ControlPanel.csproj -v q -clp:ErrorsOnly -nologo
 cp -f stubs/ControlPanel/bin/Debug/control.exe run/control.exe
+cp -f stubs/ControlPanel/bin/Debug/control.exe run/shutdown.exe
+# The closing's journal backup runs xcopy through the Windows command processor named in ComSpec (stubs/CommandProcessor).
+[ -f stubs/CommandProcessor/bin/Debug/cmd.exe ] || dotnet build stubs/CommandProcessor/CommandProcessor.csproj -v q -clp:ErrorsOnly -nologo
+export ComSpec=$ROOT/stubs/CommandProcessor/bin/Debug/cmd.exe
 # ONRUPD's UPDATE installs LAUREL as C:\Laurel\Bin\LAUREL.exe, which 012 starts as C:\Laurel\BIN\LAUREL.exe: one file.
 for f in LAUREL.exe LAUREL.exe.config; do ln -sfn "C:\\Laurel\\BIN\\$f" "run/C:\\Laurel\\Bin\\$f"; done
 # The programs write their day logs as the names C:\IxneVik\LOG\LOGdd.txt, while 009 lists the folder C:\IxneVik\LOG

@@ -103,7 +103,7 @@ Module mod82DBBACKUP
                 .StartInfo.RedirectStandardOutput = True
                 .StartInfo.RedirectStandardInput = False
                 .StartInfo.CreateNoWindow = True
-                .StartInfo.Arguments = "xcopy """ & SYS_JNL_PATH & "\*.ejf"" """ & SYS_BACKUP_PATH & "\"" /s /h /r /d /y"
+                .StartInfo.Arguments = "xcopy """ & SYS_JNL_PATH & "\*.ejf"" """ & SYS_BACKUP_PATH & """ /s /h /r /d /y"
                 .Start()
             End With
 

@@ -191,6 +191,7 @@ Public Class ClosingReportTests
         M_SYSF_TB(71).PARA1 = "REPORT"      'A4 帳票プリンタ（cups-pdf）
         M_SYSF_TB(149).PARA1 = "1"          '店舗会計明細を印刷
         M_SYSF_TB(200).PARA1 = ""           '古い実績は消さない（他のテストのデータ）
+        Environment.SetEnvironmentVariable("ComSpec", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cmd.exe"))  'as start.sh sets it
         Dim w As Stopwatch = Stopwatch.StartNew()
         Try
             Dim f As New frm43点検精算_精算
@@ -209,6 +210,9 @@ Public Class ClosingReportTests
         ' The closing's 店舗会計明細 report (M_SYSF 149): the sale, then the total.
         Assert.Equal(2, PRT_PRTDATA_CNT)
         Assert.Equal("1,100", PRT_PRTDATA(PRT_PRTDATA_CNT - 1, 8))
+        ' The day's journal backed up by xcopy into the folder of slot 203, here its fallback \JNL, without an error.
+        Assert.True(File.Exists(Path.Combine("\JNL", "J" & SYS_USERID & "2031052078.ejf")))
+        Assert.DoesNotContain("DB_BACKUP", File.ReadAllText(SYS_LOG_PATH & "\LOG" & Now.ToString("dd") & ".txt"))
     End Sub
 
     <Fact>
