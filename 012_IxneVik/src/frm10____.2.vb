@@ -23,6 +23,7 @@ Partial Public Class frm10売上登録
             '■セルフモード処理-------------------------------------------------------------------------------------
             ' セルフ運用 (slot 68 PARA2) 2 full-self opens the sales screen in self mode.
             SYS_POS_MODE = If(M_SYSF_TB(68).PARA2 = "2", "S", "")
+            SYS_SELF_MODE = (SYS_POS_MODE = "S")
             Dim KAIZOUDO As String '解像度
             If SYS_POS_MODE = "S" Then
                 Me.pnlSELF_MODE.Top = 0

@@ -684,6 +684,7 @@ GAMEN_MODE_SHIHARAI_PROC:
                     Call KINGAKU_KEISAN()
 
                     Call GAMEN_HYOUJI(1)
+                    If SYS_POS_MODE = "S" Then Call BACK_STEP()
                     GAMEN_MODE_KANRYO = 1
 
             End Select

@@ -398,6 +398,8 @@ Partial Public Class frm10売上登録
             If SYS_POS_MODE <> "S" Then
                 TraceOut("レシート印字データ生成", 1)
                 URIAGE_RECEIPT_PRINT("")
+            ElseIf URIAGE_MAIN.RESNO = 0 Then
+                URIAGE_MAIN.RESNO = GET_RECEIPT_NO(1, False)
             End If
             SYS_NOUHINSYO_PRINT = ""
 
@@ -441,7 +443,10 @@ Partial Public Class frm10売上登録
                 SYS_SUBDSP_KUBUN = 4    '終了用のユーザー画面
             End If
             '次の処理開始のタイマーONの入力
-            If M_SYSF_TB(19).PARA1 = "" Then    '未設定
+            ' The self payment screens have shown the result, so self mode returns at once.
+            If SYS_POS_MODE = "S" Then
+                timMODORU.Interval = 500
+            ElseIf M_SYSF_TB(19).PARA1 = "" Then    '未設定
                 timMODORU.Interval = 20000
             ElseIf M_SYSF_TB(19).PARA1 = "0" Then   '表示しない
                 timMODORU.Interval = 500

@@ -38,7 +38,7 @@ Public Class PaymentTests
         M_SYSF_TB(77) = m_Saved(1)
         M_SYSF_TB(78) = m_Saved(2)
         M_SYSF_TB(68) = m_Saved(3)
-        SYS_POS_MODE = ""
+        SYS_POS_MODE = "" : SYS_SELF_MODE = False
         FENRADOR_CONECT_MODE = 0
         CatTerminal.Terminal.Unfinished = 0
     End Sub
@@ -133,30 +133,47 @@ Public Class PaymentTests
         Assert.Equal("マルチ決済端末日計処理", D_VCAT.D0040)
     End Sub
 
-    ' セルフ運用 full-self (slot 68 PARA2 "2"): the sales screen opens in self mode; the patient's
-    ' reception slip (barcode 77 + date + number) brings the co-payment, the payment key comes from
-    ' the stored preset (M_PSET 1/92/18, code 2 credit) and the Vesca self payment completes the sale.
+    ' セルフ運用 full-self (slot 68 PARA2 "2") with the Glory changer (slot 68 PARA1 "1"): the sales screen
+    ' opens in self mode; each patient's reception slip (barcode 77 + date + number) brings the
+    ' co-payment, the payment keys come from the stored preset (M_PSET 1/92/18 code 2 credit, 19 code 1
+    ' cash). The first pays by the Vesca self payment, the second puts 2000 into the changer and gets
+    ' 720 back; after each the screen asks for the next slip, and each sale has its own receipt number.
     <Fact>
-    Public Sub VescaSelf_CreditSale_RunsFromTheSalesScreen()
+    Public Sub SelfCheckout_CardThenCash_EachSaleItsOwnReceipt()
         Register()
         M_SYSF_TB(75).PARA1 = "2"
-        M_SYSF_TB(68).PARA2 = "2"
-        MSTDB.Execute("DELETE FROM M_PSET WHERE D0010 = 1 AND D0020 = 92 AND D0030 = 18")
-        MSTDB.Execute("INSERT INTO M_PSET (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080) VALUES (1, 92, 18, '', '2', 'クレジット', '', '')")
+        M_SYSF_TB(68).PARA1 = "1" : M_SYSF_TB(68).PARA2 = "2"
+        MSTDB.Execute("DELETE FROM M_PSET WHERE D0010 = 1 AND D0020 = 92 AND D0030 IN (18, 19)")
+        MSTDB.Execute("INSERT INTO M_PSET (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080) VALUES (1, 92, 18, '', '2', 'クレジット', '', ''), (1, 92, 19, '', '1', '現金', '', '')")
+        File.WriteAllText("C:\OPOS\CashChanger.txt", "1:20,5:20,10:20,50:20,100:20,500:20;1000:20,2000:0,5000:20,10000:20")
         Dim f As frm10売上登録 = SalesTests.NewSale(82)
         SalesTests.UnpaidPrescription(8201, 82, 2200)
+        SalesTests.UnpaidPrescription(8202, 83, 1280)
         f.Show()
-        Assert.Equal("S", SYS_POS_MODE)
         Assert.True(f.pnlSELF_MODE.Visible)
-        Assert.Equal("クレジット", f.btnTRIKEY18.Text)
-        f.txtINDATA.Text = "77" & Mid(CStr(Scalar("SELECT D0060 FROM DM_RZPT WHERE D0010 = 8201")), 3, 6) & CInt(Scalar("SELECT D0065 FROM DM_RZPT WHERE D0010 = 8201")).ToString("0000") & "0"
-        Fire(f.txtINDATA, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-        Assert.True(f.pnlTRIBASE.Visible)
-        Fire(f.btnTRIKEY18, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        f.timMODORU.Enabled = False
-        Assert.Equal("KANRYO", frm37Fenrador_RET)
+        Dim pay = Sub(kanja As Integer, key As Button)
+                      f.txtINDATA.Text = "77" & Mid(CStr(Scalar("SELECT D0060 FROM DM_RZPT WHERE D0010 = " & kanja)), 3, 6) & CInt(Scalar("SELECT D0065 FROM DM_RZPT WHERE D0010 = " & kanja)).ToString("0000") & "0"
+                      Fire(f.txtINDATA, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                      Assert.True(f.pnlTRIBASE.Visible)
+                      Fire(key, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                      Assert.True(Pump(Function() Not f.pnlTRIBASE.Visible))
+                      Assert.Equal("受付票のバーコードを読取装置にかざしてください", f.lblGUIDE.Text)
+                  End Sub
+        pay(8201, f.btnTRIKEY18)
         Assert.Equal(2200, D_VCAT.D0090)
-        Assert.Equal(2200, CInt(Scalar("SELECT D0440 FROM D_URIF WHERE D0020 = 82 AND D1020 = 8201")))
+        Answer(Of frmC2CTL入金)(Sub(c)
+                                   Pump(Function() SYS_CASHCAENGER_OPEN)
+                                   File.WriteAllText("C:\OPOS\CashChanger.in", "1000:2")
+                                   Pump(Function() SCN_KINGAKU = 2000)
+                                   Raise(c, "btnKANRYO_Click")
+                               End Sub)
+        pay(8202, f.btnTRIKEY19)
+        Assert.Null(Fault)
+        Assert.Equal(720L, CCHEN_OTSURI)
+        Assert.StartsWith("1:20,5:20,10:18,50:20,100:18,500:19;1000:22", File.ReadAllText("C:\OPOS\CashChanger.txt"))
+        Dim receipts = {8201, 8202}.Select(Function(k) CInt(Scalar("SELECT D0030 FROM D_URIF WHERE D0020 = 82 AND D1020 = " & k))).ToArray()
+        Assert.DoesNotContain(0, receipts)
+        Assert.NotEqual(receipts(0), receipts(1))
         f.Dispose()
     End Sub
 
