@@ -36,6 +36,15 @@ touch 'run/C:\IxneVik\DBM\IxneVik.mdb'
 # the file 'C:\IxneVik\Bin\<name>.exe' of the working folder: the first is a link to the build, the second a
 # copy (so ONRUPD's UPDATE installs over a copy), and MONO_PATH finds 012's dlls for both.
 mkdir -p 'run/C:\Laurel' 'run/C:\Laurel\BIN'
+# The cash changers' drivers are installed in the folders C:\OPOS\GLORY\RT300 (Glory) and C:\Laurel\LADY-f (Laurel),
+# which 基本設定 looks for before it turns the changer on; the changer stand-in (stubs/CashChanger) takes their place.
+mkdir -p 'run/C:\OPOS\GLORY\RT300' 'run/C:\Laurel\LADY-f'
+# The Stera terminal's OPOS control (stand-in: stubs/CatTerminal) is installed with its key
+# HKLM\SOFTWARE\WOW6432Node\OLEforRetail\ServiceOPOS\CAT\STERA_OCX, without which 012 turns Stera off as it starts;
+# Mono keeps HKLM under MONO_REGISTRY_PATH, a key as a folder (its name in lower case) with its values in values.xml.
+export MONO_REGISTRY_PATH=$ROOT/run/registry
+k=run/registry/LocalMachine/software/wow6432node/oleforretail/serviceopos/cat/stera_ocx
+mkdir -p $k && printf '<values>\n<value name="" type="string">OPOS.CAT.STERA_OCX.SO.1</value>\n<value name="Port" type="string">COM1</value>\n</values>' > $k/values.xml
 for f in 012_IxneVik/src/bin/Debug/IxneVik.exe 007_ONRUPD/src/bin/Debug/ONRUPD.exe 013_ONRegins/src/bin/Debug/IxneVikns.exe \
          009_PrileLin/src/bin/Debug/IxneVikup.exe 011_ONRegicc/src/bin/Debug/IxneVikcc.exe 008_LAUREL/src/bin/Debug/LAUREL.exe; do
   case "$f" in */LAUREL.exe) d='C:\Laurel\BIN' ;; *) d='C:\IxneVik\Bin' ;; esac
@@ -69,7 +78,8 @@ export LC_ALL=ja_JP.UTF-8
 # In it fontconfig gives the forms' ＭＳ ゴシック / ＭＳ 明朝 the IPA fonts (installed here where missing); with no
 # Japanese font, a label whose text is taller than it (the sales screen's amounts) stays blank under Mono.
 dpkg -s fonts-ipafont-gothic fonts-ipafont-mincho >/dev/null 2>&1 || { apt-get update -q && apt-get install -y -q fonts-ipafont-gothic fonts-ipafont-mincho; }
-# From 27 pt up ＭＳ ゴシック is drawn at 97 % (stubs/fontconfig), so that its line fits the labels one line high.
+# From 27 pt up ＭＳ ゴシック is drawn at 97 %, from 56.25 pt up at 87 % (stubs/fontconfig), so that its line fits the
+# labels one line high.
 export FONTCONFIG_FILE=$ROOT/stubs/fontconfig/fonts.conf
 
 # The helpers' own settings, as 012 writes them when it starts them (only when missing): LAUREL's
