@@ -35,8 +35,9 @@ UPDATE M_SYSF SET D0070 = 'http://127.0.0.1:15392/' WHERE D0010 = 77;
 UPDATE M_SYSF SET D0060 = '1366', D0070 = '768' WHERE D0010 = 7;
 
 -- M_BUMN 999: the department the sales screen books a prescription's co-payment to (frm10
--- FUTANKIN_URIKAKE_KEIJYO, BUMON_CHECK(999)); not taxed.
-INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入金', '2', '0000000000000000', 0);
+-- FUTANKIN_URIKAKE_KEIJYO, BUMON_CHECK(999)); 1: the dispensing sale a received prescription's co-payment
+-- is booked to (mod10 MISYU_URIAGE_KEIJYO, frm10 BUMON_CHECK(1)). Both not taxed.
+INSERT INTO M_BUMN (D0010, D0030, D0050, D0060, D0070) VALUES (999, '調剤入金', '2', '0000000000000000', 0), (1, '調剤負担金', '2', '0000000000000000', 0);
 
 -- M_BUMN 5-8: the standard OTC departments of group (D0020) 2, the layout frm74 商品 recognises; the
 -- item screen and the OTC reports list only group 2, 売上仕入月報 only departments of a group.

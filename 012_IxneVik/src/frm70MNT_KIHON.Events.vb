@@ -211,7 +211,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     '「コード,名称」のＣＳＶを読み、1行ずつ登録する
-    Private Sub MASTER_IMPORT(ByVal strNAME As String, ByVal TOUROKU As Action(Of Integer, String))
+    Private Sub MASTER_IMPORT(ByVal strNAME As String, ByVal TOUROKU As Func(Of Integer, String, Boolean))
         lblERRMSG.Text = ""
         Dim DIALOG_CSV = New OpenFileDialog()
         DIALOG_CSV.Filter = "ＣＳＶファイル(*.csv)|*.csv|テキストファイル(*.txt)|*.txt"
@@ -224,8 +224,7 @@ Partial Public Class frm70MNT_KIHON
             Do While sr.Peek() >= 0
                 csvSplit(sr.ReadLine())
                 If CSV_DATA.Length >= 2 AndAlso IsNumeric(CSV_DATA(0)) Then
-                    TOUROKU(CInt(CSV_DATA(0)), CSV_DATA(1))
-                    intCNT += 1
+                    If TOUROKU(CInt(CSV_DATA(0)), CSV_DATA(1)) Then intCNT += 1
                 End If
             Loop
             sr.Close()
@@ -236,7 +235,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     Private Sub btnIMP_BUMON_Click(sender As Object, e As EventArgs) Handles btnIMP_BUMON.Click
-        MASTER_IMPORT("部門マスタ", Sub(CD As Integer, NM As String)
+        MASTER_IMPORT("部門マスタ", Function(CD As Integer, NM As String)
                                    '部門１～４はシステム使用：＋10／＋100へ変換
                                    If CD >= 1 And CD <= 4 Then
                                        If chkIMP_BUMN_HEN1.Checked Then CD += 10
@@ -245,31 +244,32 @@ Partial Public Class frm70MNT_KIHON
                                    PARAM_EXECUTE("DELETE FROM M_BUMN WHERE D0010 = ?", CD)
                                    M_BUMN = New M_BUMN_REC
                                    M_BUMN.D0010 = CD
+                                   M_BUMN.D0020 = 2    ' the OTC group, as a department made in frm72
                                    M_BUMN.D0030 = NM
                                    M_BUMN.D0040 = NM
-                                   M_BUMN_INS()
-                               End Sub)
+                                   Return M_BUMN_INS()
+                               End Function)
     End Sub
 
     Private Sub btnIMP_BUNRUI1_Click(sender As Object, e As EventArgs) Handles btnIMP_BUNRUI1.Click
-        MASTER_IMPORT("商品大分類", Sub(CD As Integer, NM As String)
+        MASTER_IMPORT("商品大分類", Function(CD As Integer, NM As String)
                                   PARAM_EXECUTE("DELETE FROM M_BRUI WHERE D0010 = ?", CD)
                                   M_BRUI.D0010 = CD
                                   M_BRUI.D0020 = NM
-                                  M_BRUI_INS()
-                              End Sub)
+                                  Return M_BRUI_INS()
+                              End Function)
     End Sub
 
     Private Sub btnIMP_SHIIRE_Click(sender As Object, e As EventArgs) Handles btnIMP_SHIIRE.Click
-        MASTER_IMPORT("仕入先マスタ", Sub(CD As Integer, NM As String)
+        MASTER_IMPORT("仕入先マスタ", Function(CD As Integer, NM As String)
                                     '888（小分仕入）と 999（その他）はシステム使用
-                                    If CD = 888 Or CD = 999 Then Exit Sub
+                                    If CD = 888 Or CD = 999 Then Return False
                                     PARAM_EXECUTE("DELETE FROM M_SIRE WHERE D0010 = ?", CD)
                                     M_SIRE = New M_SIRE_REC
                                     M_SIRE.D0010 = CD
                                     M_SIRE.D0020 = NM
-                                    M_SIRE_INS()
-                                End Sub)
+                                    Return M_SIRE_INS()
+                                End Function)
     End Sub
 
     'NSIPS 更新リセット：選んだ更新日（DM_RZPT.D0230）の処方せんを更新前に戻す

@@ -115,10 +115,10 @@ Partial Public Class frm74MNT_商品
     Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
 
     ''' <summary>
-    ''' Class-level Dim makes this field Private to the form. It starts at 0, the same value as the
-    ''' first row's index, until code assigns it.
+    ''' Class-level Dim makes this field Private to the form. It starts at -1, no row selected, until
+    ''' code assigns it.
     ''' </summary>
-    Dim SELIDX As Integer                          'リスト選択インデックス
+    Dim SELIDX As Integer = -1                     'リスト選択インデックス
     Dim HOUJUN_BUMON As Integer                    '包順部門    '130229
 
 End Class

@@ -262,9 +262,14 @@ Public Class MasterTests
         key(Keys.F12)
         Assert.True(M_ITEM_GET("4901234567894"))
         Assert.Equal(5, M_ITEM.D0070)
+        show()                                     ' shown by its code (no listed row) and changed
+        f.txtNAME.Text = "試験薬一"
+        key(Keys.F12)
+        Assert.True(M_ITEM_GET("4901234567894"))
+        Assert.Equal("試験薬一", M_ITEM.D0020)
         f.txtKENSAKU.Text = "ｼｹﾝ"
         Fire(f.btnKENSAKU)
-        Assert.Equal("試験薬", Listed(f, "4901234567894 "))
+        Assert.Equal("試験薬一", Listed(f, "4901234567894 "))
         Pick(f, Function(it) it.SubItems(1).Text.StartsWith("4901234567894"))
         Assert.Equal("変更", f.lblUPDKBN.Text)
         f.txtNAME.Text = "試験薬二"

@@ -63,6 +63,8 @@ Public Class NsipsTests
         Assert.Equal("ヤマダ", CStr(Scalar("SELECT D0020 FROM DM_KNJA WHERE D0010 = 7001")))
         Assert.Equal(1230, CInt(Scalar("SELECT D0180 FROM DM_RZPT WHERE D0010 = 7001")))
         Assert.Equal(600, CInt(Scalar("SELECT D0180 FROM DM_RZPT WHERE D0010 = 7002")))
+        ' booked as a dispensing sale of department 1 (the lists of dispensing sales and unpaid prescriptions read it)
+        Assert.Equal(1230, CInt(Scalar("SELECT D0270 FROM D_UMEI WHERE D0050 = 1 AND D1020 = 7001")))
         Assert.False(File.Exists(Path.Combine(INDEX, f1)))
         Assert.False(File.Exists(Path.Combine(DATA, f2)))
     End Sub

@@ -134,6 +134,41 @@ Public Class ReceivablesTests
         g.Dispose()
     End Sub
 
+    ' A facility made in 施設 (frm76) with closing day 月末 takes a sale on account at the register (売掛, frm11),
+    ' which closes at the month's end: 売掛管理 lists the facility under 月末.
+    <Fact>
+    Public Sub FacilityOfTheFacilityScreen_SaleOnAccount_IsListedUnderItsClosingDay()
+        Book()
+        Dim m As New frm76MNT_施設
+        m.Show()
+        m.txtCODE.Text = "905"
+        Raise(m, "btnHYOJI_Click")
+        m.txtNAME.Text = "中ケアホーム"
+        m.cmbSIME.SelectedItem = "月末"
+        Raise(m, "btnUPDATE_Click")
+        m.Close()
+        Dim f As frm10売上登録 = SalesTests.NewSale(88)
+        SYS_EDATE = "20310510"
+        SalesTests.Dept(88, "売掛部門")
+        TORIKEY(0).CODE = 3 : TORIKEY(0).NAME = "売掛"
+        Answer(Of frm11売掛_施設)(Sub(x)
+                                  x.txtKENSAKU.Text = "中ケアホーム"
+                                  x.btnKENSAKU.PerformClick()
+                                  Run(x, "lblCODE_Click", x.lblCODE1, EventArgs.Empty)
+                                  x.btnSISETSU.PerformClick()
+                              End Sub)
+        Run(f, "URIKAKE_URIAGE")
+        Assert.Equal("施設：中ケアホーム", f.lblHEAD2.Text)
+        SalesTests.CashSale(f, 88, 700, 770)
+        Dim g As New frm60売掛_施設
+        g.Show()
+        g.cmbSIMEBI.SelectedItem = "月末"
+        DirectCast(g.GetType().GetField("_cmbSIMEYM", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(g), ComboBox).SelectedItem = "2031/05/31"
+        Dim row As ListViewItem = g.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(1).Text = "905")
+        Assert.Equal("770", row.SubItems(5).Text)            '売掛金額
+        g.Dispose()
+    End Sub
+
     <Fact>
     Public Sub StatementLines_AreThePatientsSalesOfTheClosingDay()
         Book()
