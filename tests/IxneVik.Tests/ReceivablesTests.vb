@@ -107,37 +107,11 @@ Public Class ReceivablesTests
         f.Dispose()
     End Sub
 
-    ' A sale on account at the register: 売掛 (機能キー19) picks the facility in frm11, the slip is
-    ' paid by payment code 3 (売掛) and posted; 売掛管理 lists it under the facility's closing day.
+    ' A sale on account at the register for a facility made in 施設 (frm76) with closing day 月末: 売掛
+    ' (機能キー19) picks the facility in frm11, the slip is paid by payment code 3 (売掛) and posted;
+    ' 売掛管理 lists it under the facility's closing day.
     <Fact>
     Public Sub SaleOnAccount_PostedAtTheRegister_IsListedForItsFacility()
-        Book()
-        Dim f As frm10売上登録 = SalesTests.NewSale(87)
-        SYS_EDATE = "20310510"
-        SalesTests.Dept(87, "売掛部門")
-        TORIKEY(0).CODE = 3 : TORIKEY(0).NAME = "売掛"
-        Answer(Of frm11売掛_施設)(Sub(x)
-                                  x.txtKENSAKU.Text = "西ケアホーム"
-                                  x.btnKENSAKU.PerformClick()
-                                  Run(x, "lblCODE_Click", x.lblCODE1, EventArgs.Empty)
-                                  x.btnSISETSU.PerformClick()
-                              End Sub)
-        Run(f, "URIKAKE_URIAGE")
-        Assert.Equal(904, URIAGE_MAIN.SSETU)
-        SalesTests.CashSale(f, 87, 700, 770)
-        Dim g As New frm60売掛_施設
-        g.Show()
-        g.cmbSIMEBI.SelectedItem = "25日"
-        DirectCast(g.GetType().GetField("_cmbSIMEYM", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(g), ComboBox).SelectedItem = "2031/05/25"
-        Dim row As ListViewItem = g.lvwICHIRAN.Items.Cast(Of ListViewItem).First(Function(x) x.SubItems(1).Text = "904")
-        Assert.Equal("770", row.SubItems(5).Text)            '売掛金額
-        g.Dispose()
-    End Sub
-
-    ' A facility made in 施設 (frm76) with closing day 月末 takes a sale on account at the register (売掛, frm11),
-    ' which closes at the month's end: 売掛管理 lists the facility under 月末.
-    <Fact>
-    Public Sub FacilityOfTheFacilityScreen_SaleOnAccount_IsListedUnderItsClosingDay()
         Book()
         Dim m As New frm76MNT_施設
         m.Show()
