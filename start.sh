@@ -82,7 +82,7 @@ export LC_ALL=ja_JP.UTF-8
 # In it fontconfig gives the forms' ＭＳ ゴシック / ＭＳ 明朝 the IPA fonts (installed here where missing); with no
 # Japanese font, a label whose text is taller than it (the sales screen's amounts) stays blank under Mono.
 dpkg -s fonts-ipafont-gothic fonts-ipafont-mincho >/dev/null 2>&1 || { apt-get update -q && apt-get install -y -q fonts-ipafont-gothic fonts-ipafont-mincho; }
-# From 27 pt up ＭＳ ゴシック is drawn at 97 %, from 56.25 pt up at 87 % (stubs/fontconfig), so that its line fits the
+# From 27 pt up ＭＳ ゴシック is drawn at 97 %, from 54 pt up at 87 % (stubs/fontconfig), so that its line fits the
 # labels one line high.
 export FONTCONFIG_FILE=$ROOT/stubs/fontconfig/fonts.conf
 
