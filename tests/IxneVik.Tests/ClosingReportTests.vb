@@ -253,6 +253,7 @@ Public Class ClosingReportTests
     ' and the A4 レジ日計表 of frm58, on an item sale and the points it gave.
     <Fact>
     Public Sub RegisterReports_ShowTheFiguresOfTheDaysSale()
+        M_SYSF_TB(33).PARA1 = "0100"        '日替わり 1:00: a sale before it counts as hour 24 (the time report leaves out hour 0)
         ItemSale(76, "20310605", 76, "集計部門")
         Exec("INSERT INTO M_BRUI (D0010, D0020) VALUES (76, '分類７６')")
         Exec("INSERT INTO M_BRU2 (D0010, D0020, D0030) VALUES (76, 1, '中分類７６')")
