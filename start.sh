@@ -5,7 +5,7 @@
 # stand-alone database marker C:\IxneVik\DBM\IxneVik.mdb, starts the licence-server stand-in
 # (stubs/LicenceServer, always refuses) on localhost:8089 and the upload-server stand-in (stubs/UploadServer,
 # HTTP 127.0.0.1:18080, FTP 2121, files under run/uploads), starts Xvfb when there is no DISPLAY.
-# It does not create the offline marker: touch 'run/C:\IxneVik\DBM\offline.txt' for an offline try.
+# It does not create the offline marker: mkdir -p run && touch 'run/C:\IxneVik\DBM\offline.txt' for an offline try.
 set -euo pipefail
 cd "$(dirname "$0")"
 ROOT=$PWD

@@ -562,7 +562,7 @@ Public Class frm38Stera
 
             TraceOut("D_VCAT.D0150 = " & AxOP.TransactionType)
 
-            D_VCAT.D0160 = Now.ToString("yyyy/MM/dd hh:mm:ss")
+            D_VCAT.D0160 = Now.ToString("yyyy/MM/dd HH:mm:ss")
 
             TraceOut("D_VCAT.D0160 = " & D_VCAT.D0160)
 

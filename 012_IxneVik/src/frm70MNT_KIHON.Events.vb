@@ -236,10 +236,11 @@ Partial Public Class frm70MNT_KIHON
 
     Private Sub btnIMP_BUMON_Click(sender As Object, e As EventArgs) Handles btnIMP_BUMON.Click
         MASTER_IMPORT("部門マスタ", Function(CD As Integer, NM As String)
-                                   '部門１～４はシステム使用：＋10／＋100へ変換
+                                   '部門１～４はシステム使用：＋10／＋100へ変換、変換なしは取り込まない
                                    If CD >= 1 And CD <= 4 Then
                                        If chkIMP_BUMN_HEN1.Checked Then CD += 10
                                        If chkIMP_BUMN_HEN2.Checked Then CD += 100
+                                       If CD <= 4 Then Return False
                                    End If
                                    PARAM_EXECUTE("DELETE FROM M_BUMN WHERE D0010 = ?", CD)
                                    M_BUMN = New M_BUMN_REC
@@ -247,6 +248,9 @@ Partial Public Class frm70MNT_KIHON
                                    M_BUMN.D0020 = 2    ' the OTC group, as a department made in frm72
                                    M_BUMN.D0030 = NM
                                    M_BUMN.D0040 = NM
+                                   M_BUMN.D0050 = "0"  ' tax added at 10 %, as the seed's OTC departments
+                                   M_BUMN.D0060 = "0000000000000000"
+                                   M_BUMN.D0070 = 10
                                    Return M_BUMN_INS()
                                End Function)
     End Sub

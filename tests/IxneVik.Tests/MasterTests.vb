@@ -83,6 +83,39 @@ Public Class MasterTests
                                                       End Sub)
     End Sub
 
+    ' 基本設定's department import, the CSV picked in the file dialog: an imported department sells with the tax
+    ' of the standard OTC departments; row 1, the system's, is left out (not counted) unless ＋10 is ticked.
+    <Fact> Public Sub DepartmentImport()
+        IxneVikFixture.Init()
+        Dim fname As String = IO.Path.Combine(IxneVikFixture.RunFolder, "bumon.csv")
+        IO.File.WriteAllLines(fname, {"1,Oops", "9721,DeptA"})
+        Dim f As New frm70MNT_KIHON
+        f.Show()
+        For Each plus10 As Boolean In {False, True}
+            f.chkIMP_BUMN_HEN1.Checked = plus10
+            Answer(Of Form)(Sub(d)
+                                ReceivablesTests.Inner(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fname
+                                d.AcceptButton.PerformClick()
+                            End Sub, Function(d) d.GetType().Name = "DialogForm")
+            Answering(Sub() Fire(f.btnIMP_BUMON))
+            Assert.Equal("部門マスタを " & If(plus10, 2, 1) & " 件インポートしました。", f.lblERRMSG.Text)
+        Next
+        f.Close()
+        Assert.Equal("調剤負担金", Scalar("SELECT D0030 FROM M_BUMN WHERE D0010 = 1"))
+        Assert.Equal("Oops", Scalar("SELECT D0030 FROM M_BUMN WHERE D0010 = 11"))
+        URIAGE_MEISAI_CNT = 0
+        SNEBKEY_CNT = 0
+        M_MIX1_CNT = 0
+        RECEIPT_BUFF_CLEAR()
+        Dim s As New frm10売上登録
+        M_BUMN_GETALL("")
+        Assert.True(BUMON_CHECK(9721))
+        URIAGE_MEISAI(0).D0090 = 1000
+        Run(s, "KINGAKU_KEISAN")
+        Assert.Equal({"0", "1100"}, {URIAGE_MEISAI(0).D0110, CStr(URIAGE_MEISAI(0).D0270)})
+        MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 IN (11, 9721)")
+    End Sub
+
     <Fact> Public Sub Category()
         Maintain(Of frm72MNT_分類)("", "9713", "")
     End Sub

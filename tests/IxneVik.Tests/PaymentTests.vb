@@ -209,6 +209,7 @@ Public Class PaymentTests
         Assert.Equal("KANRYO", frm37Fenrador_RET)
         Assert.Equal(5400, D_VCAT.D0090)
         Assert.Equal(10, D_VCAT.D0150)
+        Assert.InRange((Now - Date.ParseExact(D_VCAT.D0160, "yyyy/MM/dd HH:mm:ss", Nothing)).TotalMinutes, 0, 5)   'the time on the 24-hour clock
         StoreVcat(8103)
         Assert.Equal(5400, D_VCAT.D0090)
 

@@ -414,7 +414,7 @@ Public Class ReceivablesTests
         Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
     End Sub
 
-    Private Shared Function Inner(ByVal c As Control) As IEnumerable(Of Control)
+    Friend Shared Function Inner(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) Inner(x).Concat({x}))
     End Function
 
