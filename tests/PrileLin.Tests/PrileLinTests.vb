@@ -12,7 +12,7 @@ Public Class PrileLinTests
         Dim strROOT As String = Path.Combine(Path.GetTempPath(), "prilelin-start"), strRUN As String = Path.Combine(strROOT, "run")
         Directory.CreateDirectory(strROOT)
         For Each strPART As String In New String() {"007_ONRUPD", "008_LAUREL", "009_PrileLin", "011_ONRegicc", "012_IxneVik", "013_ONRegins", "stubs"}
-            If Not Directory.Exists(Path.Combine(strROOT, strPART)) Then Process.Start("ln", "-s """ & Path.Combine(strREPO, strPART) & """ """ & Path.Combine(strROOT, strPART) & """").WaitForExit()
+            If Not Directory.Exists(Path.Combine(strROOT, strPART)) Then Process.Start("ln", "-sfn """ & Path.Combine(strREPO, strPART) & """ """ & Path.Combine(strROOT, strPART) & """").WaitForExit()
         Next
         File.Copy(Path.Combine(strREPO, "start.sh"), Path.Combine(strROOT, "start.sh"), True)
         If Directory.Exists(strRUN) Then Directory.Delete(strRUN, True)
