@@ -65,21 +65,28 @@ Public Class MasterTests
                                                       End Sub)
     End Sub
 
+    ' A department put on a new slip by BUMON_CHECK (the master as the sales screen reads it) at 1,000 yen, the
+    ' slip totalled by KINGAKU_KEISAN: its line.
+    Private Shared Function SoldFor1000(ByVal code As Integer) As URIAGE_MEISAI_REC
+        URIAGE_MEISAI_CNT = 0
+        SNEBKEY_CNT = 0
+        M_MIX1_CNT = 0
+        RECEIPT_BUFF_CLEAR()
+        Dim s As New frm10売上登録
+        M_BUMN_GETALL("")
+        Assert.True(BUMON_CHECK(code))
+        URIAGE_MEISAI(0).D0090 = 1000
+        Run(s, "KINGAKU_KEISAN")
+        Return URIAGE_MEISAI(0)
+    End Function
+
     ' A new department sells: BUMON_CHECK puts it on the slip, KINGAKU_KEISAN adds its 10% tax
     ' (tax class 0 = added on top).
     <Fact> Public Sub Department()
         Maintain(Of frm72MNT_部門)("", "9712", "0|10", Sub()
-                                                          URIAGE_MEISAI_CNT = 0
-                                                          SNEBKEY_CNT = 0
-                                                          M_MIX1_CNT = 0
-                                                          RECEIPT_BUFF_CLEAR()
-                                                          Dim s As New frm10売上登録
                                                           Assert.True(M_BUMN_GET(9712))
                                                           Assert.Equal(2, M_BUMN.D0020)      'the OTC group the OTC lists take
-                                                          Assert.True(BUMON_CHECK(9712))
-                                                          URIAGE_MEISAI(0).D0090 = 1000
-                                                          Run(s, "KINGAKU_KEISAN")
-                                                          Assert.Equal(1100, URIAGE_MEISAI(0).D0270)
+                                                          Assert.Equal(1100, SoldFor1000(9712).D0270)
                                                       End Sub)
     End Sub
 
@@ -103,16 +110,8 @@ Public Class MasterTests
         f.Close()
         Assert.Equal("調剤負担金", Scalar("SELECT D0030 FROM M_BUMN WHERE D0010 = 1"))
         Assert.Equal("Oops", Scalar("SELECT D0030 FROM M_BUMN WHERE D0010 = 11"))
-        URIAGE_MEISAI_CNT = 0
-        SNEBKEY_CNT = 0
-        M_MIX1_CNT = 0
-        RECEIPT_BUFF_CLEAR()
-        Dim s As New frm10売上登録
-        M_BUMN_GETALL("")
-        Assert.True(BUMON_CHECK(9721))
-        URIAGE_MEISAI(0).D0090 = 1000
-        Run(s, "KINGAKU_KEISAN")
-        Assert.Equal({"0", "1100"}, {URIAGE_MEISAI(0).D0110, CStr(URIAGE_MEISAI(0).D0270)})
+        Dim line As URIAGE_MEISAI_REC = SoldFor1000(9721)
+        Assert.Equal({"0", "1100"}, {line.D0110, CStr(line.D0270)})
         MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 IN (11, 9721)")
     End Sub
 
