@@ -125,6 +125,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
         void IntervalTimerMethod(Object obj, System.Timers.ElapsedEventArgs e)
         {
             if (EAManager.WokerBluetooth.IsBusy) {
+                ((System.Timers.Timer)obj).Enabled = true;
                 return;
             }
             IntervalTimerDisable();
