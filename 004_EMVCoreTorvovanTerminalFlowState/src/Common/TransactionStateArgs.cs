@@ -517,7 +517,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common
         }
 
         /// <summary>
-        /// Read-only mirror of OnlineAbort. After a clear it returns true.
+        /// Read-only mirror of OnlineAbort. After a clear it returns false.
         /// </summary>
         public bool IsOnlineAbort
         {
@@ -844,8 +844,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common
             auth = null;
             onlineSuccess = false;
             onlineFailure = false;
-            // Set to true, not false, unlike the other online flags.
-            onlineAbort = true;
+            // Set to false, like the other online flags.
+            onlineAbort = false;
             firstACTag = 0;
             firstAC = null;
             ClearSecondGenerateAC();
