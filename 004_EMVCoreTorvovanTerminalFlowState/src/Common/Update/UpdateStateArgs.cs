@@ -751,6 +751,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 			}
 			TripleDes tripleDes = new TripleDes();
 			StringCollection stringCollection = new StringCollection();
+			bool found = false;
 			foreach (string encrypted in value)
 			{
 				string decrypted = tripleDes.Decryptor(Convert.FromBase64String(encrypted));
@@ -766,6 +767,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 					if (text.Equals(versionType))
 					{
 						text2 = confirmDate;
+						found = true;
 					}
 					stringCollection.Add(string.Concat(new string[]
 					{
@@ -781,9 +783,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 					stringCollection.Add(decrypted);
 				}
 			}
-			// An empty store gets a first entry; with a single entry of the other type, the
-			// missing type is added.
-			if (stringCollection.Count == 0)
+			// A serial and type with no stored entry yet gets a new entry.
+			if (!found)
 			{
 				stringCollection.Add(string.Concat(new string[]
 				{
