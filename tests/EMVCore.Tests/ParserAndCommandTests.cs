@@ -36,6 +36,9 @@ namespace EMVCore.Tests
             Assert.Equal(2, ((ArrayList)template.ConstructedTLVObject["000000EF"]).Count);
             Assert.Equal("b", MPIUtil.TlvObjectForDictionary(tlv, TLVTag.Identifier, 1).Data);
 
+            // A binary value with a printable byte among control bytes reads as hex.
+            Assert.Equal("014102", ((TLVObject)TLVParser.DecodeWithBytes(new byte[] { 0x9F, 0x26, 0x03, 0x01, 0x41, 0x02 })["00009F26"]).Data);
+
             // A length beyond the bytes given is refused rather than read past the end.
             Assert.Throws<ArgumentException>(() => TLVParser.DecodeWithBytes(new byte[] { 0x9F, 0x02, 0x06, 0x00, 0x01 }));
         }

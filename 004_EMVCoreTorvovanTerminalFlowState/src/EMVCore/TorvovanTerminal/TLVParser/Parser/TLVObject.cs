@@ -324,9 +324,9 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
             }
             else
             {
-                // The pattern looks for at least one character outside the control range
-                // 0x00-0x1F.
-                return BinaryUtil.MatchInString(str, "[^\x00-\x1F]");
+                // The pattern looks for any character in the control range 0x00-0x1F; the
+                // string is printable only when none is found.
+                return !BinaryUtil.MatchInString(str, "[\x00-\x1F]");
             }
         }
 
