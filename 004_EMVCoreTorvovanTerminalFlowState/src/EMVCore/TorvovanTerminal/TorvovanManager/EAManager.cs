@@ -127,9 +127,12 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
 
         /// <summary>
         /// Static, so all managers share one selection worker, and its handlers are bound to the
-        /// first instance that created it.
+        /// instance that last started it.
         /// </summary>
         private static BackgroundWorker backgroundWorker;
+
+        // 選択ワーカーのハンドラを持つインスタンス
+        private static EAManager workerOwner;
 
         public static BackgroundWorker WokerBluetooth
         {
@@ -161,6 +164,7 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             WokerBluetooth.WorkerReportsProgress = true;
             WokerBluetooth.ProgressChanged += new ProgressChangedEventHandler(AsyncSelectBluetoothDevice_ProgressChanged);
             WokerBluetooth.RunWorkerCompleted += AsyncSelectBluetoothDevice_RunWorkerCompleted;
+            workerOwner = this;
         }
 
         /// <summary>
@@ -738,6 +742,21 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             //デバイス選択リストを表示する場合、リストを表示して停止
             if (showSelectList && !EAManager.WokerBluetooth.IsBusy)
             {
+                if (workerOwner != this)
+                {
+                    if (workerOwner != null)
+                    {
+                        WokerBluetooth.DoWork -= workerOwner.AsyncSelectBluetoothDevice_DoWork;
+                        WokerBluetooth.ProgressChanged -= workerOwner.AsyncSelectBluetoothDevice_ProgressChanged;
+                        WokerBluetooth.RunWorkerCompleted -= workerOwner.AsyncSelectBluetoothDevice_RunWorkerCompleted;
+                    }
+
+                    WokerBluetooth.DoWork += this.AsyncSelectBluetoothDevice_DoWork;
+                    WokerBluetooth.ProgressChanged += this.AsyncSelectBluetoothDevice_ProgressChanged;
+                    WokerBluetooth.RunWorkerCompleted += this.AsyncSelectBluetoothDevice_RunWorkerCompleted;
+                    workerOwner = this;
+                }
+
                 //非同期でSession生成
                 WokerBluetooth.RunWorkerAsync();
             }
