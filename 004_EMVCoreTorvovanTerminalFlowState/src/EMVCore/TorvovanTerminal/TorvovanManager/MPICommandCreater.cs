@@ -333,12 +333,10 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
 
             // コマンド定義4桁目合わせをする
             UInt64 stringTypeCodeLength = (UInt64)stringTypeCode.Length;
-            // Left-pads the hex code using the format string's characters, keeping its last
-            // original length, e.g. "A1" becomes "%04dA1".Substring(2) = "04dA1"?
+            // Left-pads the hex code with zeros to the format width, e.g. "A1" becomes "00A1".
             if (stringTypeCodeLength < (ulong)MPIDeviceCmdfmt.Length)
             {
-                stringTypeCode = MPIDeviceCmdfmt + stringTypeCode;
-                stringTypeCode = stringTypeCode.Substring((int)stringTypeCodeLength);
+                stringTypeCode = stringTypeCode.PadLeft(MPIDeviceCmdfmt.Length, '0');
             }
 
             // コマンド生成
