@@ -41,7 +41,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Forward
 		{
 			// A cancel already reported the result, so closing the dialog must not report a second
 			// one.
-			if (State == FlowStateResult.RequestState.Cancel)
+			if (State != FlowStateResult.RequestState.Error)
 			{
 				return;
 			}
