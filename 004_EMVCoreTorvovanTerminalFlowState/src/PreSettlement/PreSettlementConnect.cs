@@ -57,7 +57,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
             // main thread that GUI is updated. When it is a long process, it may not 
             // finish normally. Processing separates it in time when it is a process of
             // long time.
-            if (EAManager.WokerBluetooth.IsBusy) { return; }
+            if (EAManager.WokerBluetooth.IsBusy) { _TimeoutTimer.Enabled = true; return; }
 
             this.CancelReconnect();
             if (this.State != FlowStateResult.RequestState.WaitResponse) { return; }
