@@ -191,6 +191,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
                 }
                 else
                 {
+                    originalVCDates[Args.TransactionState.TerminalSerial] = currentVersionDict;
                     foreach (string terminalID in originalVCDates.Keys)
                     {
                         versionDict = originalVCDates[terminalID];
