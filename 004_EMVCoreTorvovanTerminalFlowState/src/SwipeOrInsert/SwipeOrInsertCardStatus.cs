@@ -384,7 +384,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 
 
         /// <summary>
-        /// Returns false when the service code is missing or starts with ';'. Because the type is
+        /// Returns false when the service code is missing or starts with ';', '2' or '6'. Because the type is
         /// chosen from this result, the caller treats false as a chip card read on its stripe
         /// (IC_MS).
         /// </summary>
@@ -402,7 +402,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             int track_2_idx = _m_track2.IndexOf('=');
             // Stores the separator and everything after it, for example "=2512201..." from
             // "4111...=2512201...".
-            SetKSN(_m_track2.Substring(track_2_idx));
+            SetKSN(track_2_idx < 0 ? _m_track2 : _m_track2.Substring(track_2_idx));
             _m_track2 = _m_track2.Substring(track_2_idx + 1);
 
             if (_m_track2.StartsWith("="))
@@ -435,7 +435,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 
             _m_track2 = null;
 
-            if (srvCodeFirst.Equals("=") || srvCodeFirst.Equals(";"))
+            if (srvCodeFirst.Equals("=") || srvCodeFirst.Equals(";") || srvCodeFirst.Equals("2") || srvCodeFirst.Equals("6"))
             {
                 return false;
             }
