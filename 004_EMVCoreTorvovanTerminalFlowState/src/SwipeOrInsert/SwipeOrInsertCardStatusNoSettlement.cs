@@ -176,9 +176,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                 {
                     CallBack.CloseIndicator();
                     var cardStatus = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Card_Status);
-                    // cardStatus is not checked for null here, so a reply without the status tag
-                    // throws.
-                    var status = string.IsNullOrEmpty(cardStatus.Data) ? string.Empty : cardStatus.Data;
+                    // A reply without the status tag is treated as an empty status.
+                    var status = cardStatus == null || string.IsNullOrEmpty(cardStatus.Data) ? string.Empty : cardStatus.Data;
                     // Only a 4-character status moves on to the next flow; any other length ends
                     // the flow with an error.
                     if (status.Length == 4)
@@ -200,8 +199,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 
                 var responseObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Response_Data);
 
-                // responseObj is used without a null check, unlike the card status class.
-                TransactionStateArgs.CardTypes cardStatusType = ParserCardStatus(responseObj.ConstructedTLVObject);
+                // A reply without response data is treated as no card present.
+                TransactionStateArgs.CardTypes cardStatusType = responseObj == null ? TransactionStateArgs.CardTypes.None : ParserCardStatus(responseObj.ConstructedTLVObject);
 
                 // Drops the first card reply after the fallback alert unless no card is present.
                 if (GetIsReaded())
@@ -379,7 +378,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             // '=' is needed; without it the whole text becomes the KSN and the remainder starts at
             // index 0.
             int track_2_idx = _m_track2.IndexOf('=');
-            SetKSN(_m_track2.Substring(track_2_idx));
+            SetKSN(track_2_idx < 0 ? _m_track2 : _m_track2.Substring(track_2_idx));
             _m_track2 = _m_track2.Substring(track_2_idx + 1);
 
             if (_m_track2.StartsWith("="))
@@ -408,8 +407,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 
             _m_track2 = null;
 
-            // A missing or ';' service code gives false, which the caller treats as IC_MS.
-            if (srvCodeFirst.Equals("=") || srvCodeFirst.Equals(";"))
+            // A missing or ';' service code, or one of a chip card ('2' or '6'), gives false,
+            // which the caller treats as IC_MS.
+            if (srvCodeFirst.Equals("=") || srvCodeFirst.Equals(";") || srvCodeFirst.Equals("2") || srvCodeFirst.Equals("6"))
             {
                 return false;
             }
