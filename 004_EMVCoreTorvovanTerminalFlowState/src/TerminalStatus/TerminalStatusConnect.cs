@@ -33,7 +33,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus
 		public TerminalStatusConnect()
 		{
 			// Both timers fire once; the retry timer is re-armed only when OpenSession fails, and
-			// the timeout timer only by startConnectTimeout.
+			// the timeout timer by startConnectTimeout, or while the Bluetooth worker is busy.
 			timerConnect.AutoReset = false;
 			timerConnect.Elapsed += new ElapsedEventHandler(ConnectStatus);
 			timerTimeoutConnect.AutoReset = false;
@@ -76,6 +76,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus
 		{
 			if (EAManager.WokerBluetooth.IsBusy)
 			{
+				this.timerTimeoutConnect.Interval = MPIConstant.MPI_CONNECT_INTERVAL;
+				this.timerTimeoutConnect.Enabled = true;
 				return;
 			}
 
