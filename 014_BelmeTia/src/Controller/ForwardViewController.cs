@@ -273,6 +273,13 @@ namespace BelmeTia.Controller
         /// <param name="result">処理結果</param>
         protected override void DidReceiveResult(FlowState flowState, FlowStateResult result)
         {
+            // A result from a flow that is no longer the current one, such as a monitoring flow
+            // replaced by log sending, is ignored.
+            if (!ReferenceEquals(flowState, CurrentFlow))
+            {
+                return;
+            }
+
             // Cleared first so that SendLogWithCallerFlowState does not cancel a flow that has
             // already ended.
             CurrentFlow = null;
@@ -409,8 +416,9 @@ namespace BelmeTia.Controller
             // takes over.
             if (CurrentFlow != null)
             {
-
-                CurrentFlow.Cancel();
+                FlowState cancelFlow = CurrentFlow;
+                CurrentFlow = null;
+                cancelFlow.Cancel();
             }
 
             CurrentFlow = new ForwardSendLog();
