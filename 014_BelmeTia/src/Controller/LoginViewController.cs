@@ -117,8 +117,8 @@ namespace BelmeTia.Controller
       PawAppDelegate.ProcessingTime = this.m_ResultData.ResultData[PawHttpDataKey.ProcessingTime].ToString();
       // The TMS value is Base64 of UTF-8 text holding "accessKey,tmsId". A value without a comma
       // throws at index 1.
-      string l_TMSInfo = this.m_ResultData.ResultData[PawHttpDataKey.TMSInfo].ToString();
-      if (l_TMSInfo != null)
+      string l_TMSInfo = System.Convert.ToString(this.m_ResultData.ResultData[PawHttpDataKey.TMSInfo]);
+      if (!String.IsNullOrEmpty(l_TMSInfo))
       {
         byte[] l_b = System.Convert.FromBase64String(l_TMSInfo);
         string l_Info = System.Text.Encoding.UTF8.GetString(l_b);
