@@ -61,7 +61,7 @@ namespace BelmeTia.Controller
       PawAppDelegate.ProcessingTime = this.m_ResultData.ResultData[PawHttpDataKey.ProcessingTime].ToString();
       // Same Base64 "accessKey,tmsId" layout as at login; a value without a comma throws.
       string l_TMSInfo = this.m_ResultData.ResultData[PawHttpDataKey.TMSInfo].ToString();
-      if (l_TMSInfo != null)
+      if (!String.IsNullOrEmpty(l_TMSInfo))
       {
         byte[] l_b = System.Convert.FromBase64String(l_TMSInfo);
         string l_Info = System.Text.Encoding.UTF8.GetString(l_b);
