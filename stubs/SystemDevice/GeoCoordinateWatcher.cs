@@ -74,6 +74,8 @@ namespace System.Device.Location
             return false;
         }
 
+        public void Stop() { }
+
         public void Dispose() { }
     }
 }

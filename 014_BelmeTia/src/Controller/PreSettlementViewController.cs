@@ -205,6 +205,7 @@ namespace BelmeTia.Controller
             // Reset before the first flow runs so that a cancel left over from an earlier run does
             // not carry into this one.
             FlowState.CancelStatus = FlowState.FlowStateCancelStatus.NONE;
+            ReleaseWatcher();
             watcher = new GeoCoordinateWatcher(GeoPositionAccuracy.Default);
             watcher.PositionChanged += watcher_PositionChanged;
             // Waits at most 1000 ms. If the position is still unknown, only PositionChanged fills
@@ -231,7 +232,7 @@ namespace BelmeTia.Controller
         {
             try
             {
-                // Can fire at any time after TryStart, including while the card flow is running.
+                // Can fire at any time after TryStart until the connect flow finishes or fails.
                 // It writes to the same TransactionState that was handed to the flows.
                 TransactionState.Latitude = double.IsNaN(e.Position.Location.Latitude) ? 0 : float.Parse(e.Position.Location.Latitude.ToString());
                 TransactionState.Longitude = double.IsNaN(e.Position.Location.Longitude) ? 0 : float.Parse(e.Position.Location.Longitude.ToString());
@@ -239,6 +240,17 @@ namespace BelmeTia.Controller
             catch
             { }
 
+        }
+
+        private void ReleaseWatcher()
+        {
+            if (watcher != null)
+            {
+                watcher.PositionChanged -= watcher_PositionChanged;
+                watcher.Stop();
+                watcher.Dispose();
+                watcher = null;
+            }
         }
 
         /// <summary>
@@ -313,6 +325,7 @@ namespace BelmeTia.Controller
 
         protected override void CurrentFlowDidError(FlowState flowState)
         {
+            ReleaseWatcher();
             CallBack.CloseIndicator();
             TorvovanManager.CloseSession();
             // The session is closed and the manager dropped here. StartLastTransaction creates a
@@ -348,6 +361,7 @@ namespace BelmeTia.Controller
 
         protected override void CurrentFlowDidFinished(FlowState flowState)
         {
+            ReleaseWatcher();
             CallBack.CloseIndicator();
             switch (ValueState.FlowType)
             {
