@@ -94,6 +94,8 @@ namespace BelmeTia.Tests
                 Assert.DoesNotContain("<Status>C02</Status>", s.State);
                 Assert.Equal(receipt, Receipt(s.Host(StandIns.Register + "commit 500 " + receipt + " 0")));
                 Assert.Contains("<Status>C02</Status>", s.State);
+                // A second commit is refused, with the server's reason in the message.
+                Assert.Contains("the payment is not awaiting a signature", s.Host(StandIns.Register + "commit 500 " + receipt + " 0"));
             }
         }
 

@@ -210,9 +210,9 @@ namespace BelmeTia.Controller
             else
             {
                 OnDictionaryResult(ShowMessages.ShowMessage(string.Format((CoreMessage.GetMessage("Information_2306")) +
-                        "{0}" + "{0}" +
+                        "{1}" + "{1}" +
                         (CoreMessage.GetMessage("Information_2305"))
-                        + "{0}" + "(" + "{1}" + ")", (CoreMessage.GetMessage("Information_2303")), Environment.NewLine, resultData.ErrorMessage), (CoreMessage.GetMessage("Exception_2304")), MessageBoxButton.OK, MessageBoxImage.Error));
+                        + "{1}" + "(" + "{2}" + ")", (CoreMessage.GetMessage("Information_2303")), Environment.NewLine, resultData.ErrorMessage), (CoreMessage.GetMessage("Exception_2304")), MessageBoxButton.OK, MessageBoxImage.Error));
                 return false;
             }
         }
