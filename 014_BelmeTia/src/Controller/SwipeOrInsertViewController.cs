@@ -545,7 +545,12 @@ namespace BelmeTia.Controller
                     // The void request runs before the manager is released. The reader session
                     // therefore stays open until the post has returned.
                     ExecStartupTransactionEdit();
-                    ReleaseTorvovanManager();
+                    // A log flow started by a failed post owns the manager, or has already
+                    // released it.
+                    if (GetFlowState() == null && TorvovanManager != null)
+                    {
+                        ReleaseTorvovanManager();
+                    }
                     break;
                 default:
                     ReleaseTorvovanManager();
