@@ -112,10 +112,9 @@ namespace PaymentApi
         }
 
         // HttpCommunicationEx joins "key=value" with '&' without URL-encoding; a '&' inside a value is sent as
-        // "&amp;" and '\' as "\\", and "appInfo" is appended to the last value with no '&' before it.
+        // "&amp;" and '\' as "\\".
         static Dictionary<string, string> ParseForm(string body)
         {
-            if (body.EndsWith("appInfo") && !body.EndsWith("&appInfo")) body = body.Substring(0, body.Length - 7);
             Dictionary<string, string> form = new Dictionary<string, string>();
             string last = null;
             foreach (string part in body.Split('&'))

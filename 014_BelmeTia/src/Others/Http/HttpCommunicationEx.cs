@@ -70,7 +70,7 @@ namespace BelmeTia.Others.Http
             {
                 stringBuilder.AppendFormat(HttpCommunicationEx.paramFormat, current.Key, (!string.IsNullOrEmpty(current.Value)) ? current.Value.Replace("&", "&amp;").Replace("\\", "\\\\") : string.Empty);
             }
-            stringBuilder.Append(HttpCommunicationEx.appInfoKey);
+            stringBuilder.AppendFormat(HttpCommunicationEx.paramFormat, HttpCommunicationEx.appInfoKey, string.Empty);
 
             return stringBuilder.ToString();
         }
@@ -96,7 +96,7 @@ namespace BelmeTia.Others.Http
             {
                 HttpCommunicationEx.certificateValidationCallback = new RemoteCertificateValidationCallback(HttpCommunicationEx.ValidateServerCertificate);
             }
-            ServicePointManager.ServerCertificateValidationCallback = (RemoteCertificateValidationCallback)Delegate.Combine(currentCallback, HttpCommunicationEx.certificateValidationCallback);
+            ServicePointManager.ServerCertificateValidationCallback = (RemoteCertificateValidationCallback)Delegate.Combine(Delegate.Remove(currentCallback, HttpCommunicationEx.certificateValidationCallback), HttpCommunicationEx.certificateValidationCallback);
             Uri uri = new Uri(base.Url);
             ServicePointManager.FindServicePoint(uri).Expect100Continue = true;
             ServicePointManager.SecurityProtocol = (SecurityProtocolType.Tls | SecurityProtocolType.Tls11 | SecurityProtocolType.Tls12);
