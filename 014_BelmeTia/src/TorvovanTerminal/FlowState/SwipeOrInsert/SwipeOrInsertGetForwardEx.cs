@@ -318,10 +318,11 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             else
             {
                 String errorMessage = String.Empty;
-                // This one full code gets a fixed local message. Only codes not matched here set
-                // withErrForward and show the server's own text.
+                // This one full code gets a fixed local message. Codes not matched here show the
+                // server's own text. Both set withErrForward.
                 if (resultCode.Equals(HttpPawConstant.DEFAULT_00001_09_00002))
                 {
+                    this.SetEMVForwardFlow(EMVForwardFlow.withErrForward);
                     errorMessage = EMVCore.Common.CoreMessage.GetMessage(
                             CoreMessageConstant.CM9_05);
                 }
