@@ -176,8 +176,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.InputPIN
         /// </summary>
         private void ConnectTimeOut(object senderTimer, ElapsedEventArgs e)
         {
-            // Skipped while Bluetooth work is busy, in the same way as the retry handler.
-            if (EMVCore.TorvovanTerminal.TorvovanManager.EAManager.WokerBluetooth.IsBusy == true) return;
+            // Put off while Bluetooth work is busy: the one-shot timer is armed again.
+            if (EMVCore.TorvovanTerminal.TorvovanManager.EAManager.WokerBluetooth.IsBusy == true)
+            {
+                ((System.Timers.Timer)senderTimer).Enabled = true;
+                return;
+            }
 
             StopTimer();
 

@@ -120,9 +120,13 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
         // timer timeout
         private void OnTimeout(Object source, ElapsedEventArgs e)
         {
-            // While the Bluetooth worker is busy the tick is dropped; with AutoReset off the timer
-            // does not fire again on its own.
-            if (EAManager.WokerBluetooth.IsBusy == true) return;
+            // While the Bluetooth worker is busy the timeout is put off: with AutoReset off the
+            // timer is armed again.
+            if (EAManager.WokerBluetooth.IsBusy == true)
+            {
+                (source as Timer).Enabled = true;
+                return;
+            }
 
             HandleTimer();
             // If a connection arrived first the state has already moved on, and the timeout must
