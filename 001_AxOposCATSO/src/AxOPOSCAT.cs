@@ -97,8 +97,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOProcessID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.SOProcessID();
-            return value;
+            return this.ocx.SOProcessID();
         }
 
 
@@ -108,8 +107,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckHealth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.CheckHealth(level);
-            return value;
+            return this.ocx.CheckHealth(level);
         }
 
 
@@ -119,8 +117,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClaimDevice", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.ClaimDevice(timeout);
-            return value;
+            return this.ocx.ClaimDevice(timeout);
         }
 
 
@@ -130,8 +127,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClearOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.ClearOutput();
-            return value;
+            return this.ocx.ClearOutput();
         }
 
 
@@ -145,8 +141,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DirectIO", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.DirectIO(command, ref pData, ref pString);
-            return value;
+            return this.ocx.DirectIO(command, ref pData, ref pString);
         }
 
 
@@ -156,8 +151,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReleaseDevice", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.ReleaseDevice();
-            return value;
+            return this.ocx.ReleaseDevice();
         }
 
 
@@ -167,8 +161,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AccessDailyLog", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.AccessDailyLog(sequenceNumber, type, timeout);
-            return value;
+            return this.ocx.AccessDailyLog(sequenceNumber, type, timeout);
         }
 
 
@@ -183,8 +176,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AuthorizeCompletion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.AuthorizeCompletion(sequenceNumber, amount, taxOthers, timeout);
-            return value;
+            return this.ocx.AuthorizeCompletion(sequenceNumber, amount, taxOthers, timeout);
         }
 
 
@@ -194,8 +186,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AuthorizePreSales", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.AuthorizePreSales(sequenceNumber, amount, taxOthers, timeout);
-            return value;
+            return this.ocx.AuthorizePreSales(sequenceNumber, amount, taxOthers, timeout);
         }
 
 
@@ -205,8 +196,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AuthorizeRefund", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.AuthorizeRefund(sequenceNumber, amount, taxOthers, timeout);
-            return value;
+            return this.ocx.AuthorizeRefund(sequenceNumber, amount, taxOthers, timeout);
         }
 
 
@@ -216,8 +206,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AuthorizeSales", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.AuthorizeSales(sequenceNumber, amount, taxOthers, timeout);
-            return value;
+            return this.ocx.AuthorizeSales(sequenceNumber, amount, taxOthers, timeout);
         }
 
 
@@ -227,8 +216,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AuthorizeVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.AuthorizeVoid(sequenceNumber, amount, taxOthers, timeout);
-            return value;
+            return this.ocx.AuthorizeVoid(sequenceNumber, amount, taxOthers, timeout);
         }
 
 
@@ -238,8 +226,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AuthorizeVoidPreSales", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.AuthorizeVoidPreSales(sequenceNumber, amount, taxOthers, timeout);
-            return value;
+            return this.ocx.AuthorizeVoidPreSales(sequenceNumber, amount, taxOthers, timeout);
         }
 
 
@@ -249,8 +236,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckCard", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.CheckCard(sequenceNumber, timeout);
-            return value;
+            return this.ocx.CheckCard(sequenceNumber, timeout);
         }
 
 
@@ -260,8 +246,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CreditSales", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.CreditSales(sequenceNumber, amount, taxOthers, timeout);
-            return value;
+            return this.ocx.CreditSales(sequenceNumber, amount, taxOthers, timeout);
         }
 
 
@@ -271,8 +256,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StartService", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.StartService();
-            return value;
+            return this.ocx.StartService();
         }
 
 
@@ -282,8 +266,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRetry", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.PrintRetry(sequenceNumber);
-            return value;
+            return this.ocx.PrintRetry(sequenceNumber);
         }
 
 
@@ -293,8 +276,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResetStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.ResetStatistics(statisticsBuffer);
-            return value;
+            return this.ocx.ResetStatistics(statisticsBuffer);
         }
 
 
@@ -308,8 +290,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RetrieveStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.RetrieveStatistics(ref pStatisticsBuffer);
-            return value;
+            return this.ocx.RetrieveStatistics(ref pStatisticsBuffer);
         }
 
 
@@ -319,8 +300,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UpdateStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.UpdateStatistics(statisticsBuffer);
-            return value;
+            return this.ocx.UpdateStatistics(statisticsBuffer);
         }
 
 
@@ -334,8 +314,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CompareFirmwareVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.CompareFirmwareVersion(firmwareFileName, out pResult);
-            return value;
+            return this.ocx.CompareFirmwareVersion(firmwareFileName, out pResult);
         }
 
 
@@ -345,8 +324,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UpdateFirmware", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.UpdateFirmware(firmwareFileName);
-            return value;
+            return this.ocx.UpdateFirmware(firmwareFileName);
         }
 
 
@@ -360,8 +338,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CashDeposit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.CashDeposit(sequenceNumber, amount, timeout);
-            return value;
+            return this.ocx.CashDeposit(sequenceNumber, amount, timeout);
         }
 
 
@@ -371,8 +348,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LockTerminal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.LockTerminal();
-            return value;
+            return this.ocx.LockTerminal();
         }
 
 
@@ -382,8 +358,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UnlockTerminal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.UnlockTerminal();
-            return value;
+            return this.ocx.UnlockTerminal();
         }
 
 
@@ -396,8 +371,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenService", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.OpenService(deviceClass, deviceName, pDispatch);
-            return value;
+            return this.ocx.OpenService(deviceClass, deviceName, pDispatch);
         }
 
 
@@ -407,8 +381,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CloseService", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.CloseService();
-            return value;
+            return this.ocx.CloseService();
         }
 
 
@@ -422,8 +395,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_CoFreezeEvents", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool value = this.ocx.CoFreezeEvents;
-            return value;
+            return this.ocx.CoFreezeEvents;
         }
 
 
@@ -451,8 +423,7 @@ namespace AxOposCAT_SO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetPropertyNumber", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int value = this.ocx.GetPropertyNumber(propIndex);
-            return value;
+            return this.ocx.GetPropertyNumber(propIndex);
         }
         
         /// <summary>
