@@ -1283,8 +1283,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ImportKey", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ImportKey(sequenceNumber, timeout);
-            return result;
+            return this.ocx.ImportKey(sequenceNumber, timeout);
         }
         
         /// <summary>
@@ -1295,16 +1294,14 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("RetrieveResultInformationByIndex", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.RetrieveResultInformationByIndex(name, index, ref pValue);
-            return result;
+            return this.ocx.RetrieveResultInformationByIndex(name, index, ref pValue);
         }
         
         public virtual int ReadMultiMedia(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ReadMultiMedia", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ReadMultiMedia(sequenceNumber, timeout);
-            return result;
+            return this.ocx.ReadMultiMedia(sequenceNumber, timeout);
         }
         
         /// <summary>
@@ -1315,8 +1312,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetDeviceReadDataCount", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetDeviceReadDataCount(out count);
-            return result;
+            return this.ocx.GetDeviceReadDataCount(out count);
         }
         
         /// <summary>
@@ -1327,24 +1323,21 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetDeviceReadDataValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetDeviceReadDataValue(out id, ref hexString);
-            return result;
+            return this.ocx.GetDeviceReadDataValue(out id, ref hexString);
         }
         
         public virtual int WriteFeliCa(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("WriteFeliCa", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.WriteFeliCa(sequenceNumber, timeout);
-            return result;
+            return this.ocx.WriteFeliCa(sequenceNumber, timeout);
         }
         
         public virtual int ClearDeviceWriteData() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ClearDeviceWriteData", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ClearDeviceWriteData();
-            return result;
+            return this.ocx.ClearDeviceWriteData();
         }
         
         /// <summary>
@@ -1355,64 +1348,56 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AddDeviceWriteData", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AddDeviceWriteData(id, hexString);
-            return result;
+            return this.ocx.AddDeviceWriteData(id, hexString);
         }
         
         public virtual int CheckLastTransaction(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CheckLastTransaction", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CheckLastTransaction(sequenceNumber, timeout);
-            return result;
+            return this.ocx.CheckLastTransaction(sequenceNumber, timeout);
         }
         
         public virtual int GetLastAlarmSuccessReceipt(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetLastAlarmSuccessReceipt", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetLastAlarmSuccessReceipt(sequenceNumber, timeout);
-            return result;
+            return this.ocx.GetLastAlarmSuccessReceipt(sequenceNumber, timeout);
         }
         
         public virtual int GetTerminalSettingInfo(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetTerminalSettingInfo", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetTerminalSettingInfo(sequenceNumber, timeout);
-            return result;
+            return this.ocx.GetTerminalSettingInfo(sequenceNumber, timeout);
         }
         
         public virtual int GetTerminalSysInfo(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetTerminalSysInfo", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetTerminalSysInfo(sequenceNumber, timeout);
-            return result;
+            return this.ocx.GetTerminalSysInfo(sequenceNumber, timeout);
         }
         
         public virtual int Ping(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("Ping", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.Ping(sequenceNumber, timeout);
-            return result;
+            return this.ocx.Ping(sequenceNumber, timeout);
         }
         
         public virtual int ChangeNetworkSettings(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ChangeNetworkSettings", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ChangeNetworkSettings(sequenceNumber, timeout);
-            return result;
+            return this.ocx.ChangeNetworkSettings(sequenceNumber, timeout);
         }
         
         public virtual int GetTerminalNetworkRouteInfo(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetTerminalNetworkRouteInfo", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetTerminalNetworkRouteInfo(sequenceNumber, timeout);
-            return result;
+            return this.ocx.GetTerminalNetworkRouteInfo(sequenceNumber, timeout);
         }
         
         /// <summary>
@@ -1423,16 +1408,14 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CYRONORCreditSales", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CYRONORCreditSales(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.CYRONORCreditSales(sequenceNumber, amount, taxOthers, timeout);
         }
         
         public virtual int CYRONORCreditRefund(int sequenceNumber, decimal amount, decimal taxOthers, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CYRONORCreditRefund", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CYRONORCreditRefund(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.CYRONORCreditRefund(sequenceNumber, amount, taxOthers, timeout);
         }
         
         /// <summary>
@@ -1449,32 +1432,28 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AuthorizeReversal", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AuthorizeReversal(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.AuthorizeReversal(sequenceNumber, amount, taxOthers, timeout);
         }
         
         public virtual int ResetStatistics(string statisticsBuffer) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ResetStatistics", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ResetStatistics(statisticsBuffer);
-            return result;
+            return this.ocx.ResetStatistics(statisticsBuffer);
         }
         
         public virtual int RetrieveStatistics(ref string pStatisticsBuffer) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("RetrieveStatistics", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.RetrieveStatistics(ref pStatisticsBuffer);
-            return result;
+            return this.ocx.RetrieveStatistics(ref pStatisticsBuffer);
         }
         
         public virtual int UpdateStatistics(string statisticsBuffer) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("UpdateStatistics", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.UpdateStatistics(statisticsBuffer);
-            return result;
+            return this.ocx.UpdateStatistics(statisticsBuffer);
         }
         
         /// <summary>
@@ -1485,8 +1464,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CompareFirmwareVersion", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CompareFirmwareVersion(firmwareFileName, out pResult);
-            return result;
+            return this.ocx.CompareFirmwareVersion(firmwareFileName, out pResult);
         }
         
         /// <summary>
@@ -1497,8 +1475,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("UpdateFirmware", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.UpdateFirmware(firmwareFileName);
-            return result;
+            return this.ocx.UpdateFirmware(firmwareFileName);
         }
         
         /// <summary>
@@ -1508,24 +1485,21 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CashDeposit", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CashDeposit(sequenceNumber, amount, timeout);
-            return result;
+            return this.ocx.CashDeposit(sequenceNumber, amount, timeout);
         }
         
         public virtual int LockTerminal() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("LockTerminal", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.LockTerminal();
-            return result;
+            return this.ocx.LockTerminal();
         }
         
         public virtual int UnlockTerminal() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("UnlockTerminal", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.UnlockTerminal();
-            return result;
+            return this.ocx.UnlockTerminal();
         }
         
         /// <summary>
@@ -1535,8 +1509,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AccessLog", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AccessLog(sequenceNumber, type, timeout);
-            return result;
+            return this.ocx.AccessLog(sequenceNumber, type, timeout);
         }
         
         /// <summary>
@@ -1547,16 +1520,14 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ActivateService", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ActivateService(ref pData, ref pObj);
-            return result;
+            return this.ocx.ActivateService(ref pData, ref pObj);
         }
         
         public virtual int AddValue(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AddValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AddValue(sequenceNumber, timeout);
-            return result;
+            return this.ocx.AddValue(sequenceNumber, timeout);
         }
         
         /// <summary>
@@ -1566,72 +1537,63 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("BeginDetection", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.BeginDetection(type, timeout);
-            return result;
+            return this.ocx.BeginDetection(type, timeout);
         }
         
         public virtual int BeginRemoval(int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("BeginRemoval", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.BeginRemoval(timeout);
-            return result;
+            return this.ocx.BeginRemoval(timeout);
         }
         
         public virtual int CancelValue(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CancelValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CancelValue(sequenceNumber, timeout);
-            return result;
+            return this.ocx.CancelValue(sequenceNumber, timeout);
         }
         
         public virtual int CaptureCard() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CaptureCard", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CaptureCard();
-            return result;
+            return this.ocx.CaptureCard();
         }
         
         public virtual int EndDetection() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("EndDetection", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.EndDetection();
-            return result;
+            return this.ocx.EndDetection();
         }
         
         public virtual int EndRemoval() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("EndRemoval", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.EndRemoval();
-            return result;
+            return this.ocx.EndRemoval();
         }
         
         public virtual int EnumerateCardServices() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("EnumerateCardServices", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.EnumerateCardServices();
-            return result;
+            return this.ocx.EnumerateCardServices();
         }
         
         public virtual int ReadValue(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ReadValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ReadValue(sequenceNumber, timeout);
-            return result;
+            return this.ocx.ReadValue(sequenceNumber, timeout);
         }
         
         public virtual int SubtractValue(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("SubtractValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.SubtractValue(sequenceNumber, timeout);
-            return result;
+            return this.ocx.SubtractValue(sequenceNumber, timeout);
         }
         
         /// <summary>
@@ -1641,8 +1603,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("TransactionAccess", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.TransactionAccess(control);
-            return result;
+            return this.ocx.TransactionAccess(control);
         }
         
         /// <summary>
@@ -1652,32 +1613,28 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("UpdateKey", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.UpdateKey(ref pData, ref pObj);
-            return result;
+            return this.ocx.UpdateKey(ref pData, ref pObj);
         }
         
         public virtual int WriteValue(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("WriteValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.WriteValue(sequenceNumber, timeout);
-            return result;
+            return this.ocx.WriteValue(sequenceNumber, timeout);
         }
         
         public virtual int RetrieveResultInformation(string name, ref string pValue) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("RetrieveResultInformation", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.RetrieveResultInformation(name, ref pValue);
-            return result;
+            return this.ocx.RetrieveResultInformation(name, ref pValue);
         }
         
         public virtual int SetParameterInformation(string name, string value) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("SetParameterInformation", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.SetParameterInformation(name, value);
-            return result;
+            return this.ocx.SetParameterInformation(name, value);
         }
         
         /// <summary>
@@ -1688,8 +1645,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("Reserved_001", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.Reserved_001(name, index, ref pValue);
-            return result;
+            return this.ocx.Reserved_001(name, index, ref pValue);
         }
         
         /// <summary>
@@ -1699,40 +1655,35 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("SendRequest", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.SendRequest(jsonStr);
-            return result;
+            return this.ocx.SendRequest(jsonStr);
         }
         
         public virtual int GetCustomerReceiptCount(int mode) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetCustomerReceiptCount", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetCustomerReceiptCount(mode);
-            return result;
+            return this.ocx.GetCustomerReceiptCount(mode);
         }
         
         public virtual int GetMerchantReceiptCount(int mode) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetMerchantReceiptCount", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetMerchantReceiptCount(mode);
-            return result;
+            return this.ocx.GetMerchantReceiptCount(mode);
         }
         
         public virtual int GetCreditCompanyReceiptCount(int mode) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetCreditCompanyReceiptCount", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetCreditCompanyReceiptCount(mode);
-            return result;
+            return this.ocx.GetCreditCompanyReceiptCount(mode);
         }
         
         public virtual int GetTenantReceiptCount(int mode) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetTenantReceiptCount", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetTenantReceiptCount(mode);
-            return result;
+            return this.ocx.GetTenantReceiptCount(mode);
         }
         
         /// <summary>
@@ -1742,8 +1693,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptRowid", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetReceiptRowid(__MIDL__IOPOSCAT_1_110000);
-            return result;
+            return this.ocx.GetReceiptRowid(__MIDL__IOPOSCAT_1_110000);
         }
         
         /// <summary>
@@ -1753,8 +1703,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptLabel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string result = this.ocx.GetReceiptLabel(__MIDL__IOPOSCAT_1_110001);
-            return result;
+            return this.ocx.GetReceiptLabel(__MIDL__IOPOSCAT_1_110001);
         }
         
         /// <summary>
@@ -1764,8 +1713,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string result = this.ocx.GetReceiptValue(__MIDL__IOPOSCAT_1_110002);
-            return result;
+            return this.ocx.GetReceiptValue(__MIDL__IOPOSCAT_1_110002);
         }
         
         /// <summary>
@@ -1775,24 +1723,21 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptAttr", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string result = this.ocx.GetReceiptAttr(__MIDL__IOPOSCAT_1_110003);
-            return result;
+            return this.ocx.GetReceiptAttr(__MIDL__IOPOSCAT_1_110003);
         }
         
         public virtual int SalesReport(int seq, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("SalesReport", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.SalesReport(seq, timeout);
-            return result;
+            return this.ocx.SalesReport(seq, timeout);
         }
         
         public virtual int CardHistory(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CardHistory", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CardHistory(sequenceNumber, timeout);
-            return result;
+            return this.ocx.CardHistory(sequenceNumber, timeout);
         }
         
         /// <summary>
@@ -1803,8 +1748,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptRowid_Safecall", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GetReceiptRowid_Safecall(index);
-            return result;
+            return this.ocx.GetReceiptRowid_Safecall(index);
         }
         
         /// <summary>
@@ -1814,8 +1758,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptLabel_Safecall", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string result = this.ocx.GetReceiptLabel_Safecall(index);
-            return result;
+            return this.ocx.GetReceiptLabel_Safecall(index);
         }
         
         /// <summary>
@@ -1825,8 +1768,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptValue_Safecall", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string result = this.ocx.GetReceiptValue_Safecall(index);
-            return result;
+            return this.ocx.GetReceiptValue_Safecall(index);
         }
         
         /// <summary>
@@ -1836,24 +1778,21 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GetReceiptAttr_Safecall", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string result = this.ocx.GetReceiptAttr_Safecall(index);
-            return result;
+            return this.ocx.GetReceiptAttr_Safecall(index);
         }
         
         public virtual int RegisterCard(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("RegisterCard", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.RegisterCard(sequenceNumber, timeout);
-            return result;
+            return this.ocx.RegisterCard(sequenceNumber, timeout);
         }
         
         public virtual int GeneratePublicKey(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("GeneratePublicKey", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.GeneratePublicKey(sequenceNumber, timeout);
-            return result;
+            return this.ocx.GeneratePublicKey(sequenceNumber, timeout);
         }
         
         public virtual void SODataDummy(int status) {
@@ -1904,8 +1843,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("SOProcessID", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.SOProcessID();
-            return result;
+            return this.ocx.SOProcessID();
         }
         
         /// <summary>
@@ -1915,8 +1853,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CheckHealth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CheckHealth(level);
-            return result;
+            return this.ocx.CheckHealth(level);
         }
         
         /// <summary>
@@ -1927,16 +1864,14 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ClaimDevice", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ClaimDevice(timeout);
-            return result;
+            return this.ocx.ClaimDevice(timeout);
         }
         
         public virtual int ClearOutput() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ClearOutput", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ClearOutput();
-            return result;
+            return this.ocx.ClearOutput();
         }
         
         /// <summary>
@@ -1947,8 +1882,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("Close", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.Close();
-            return result;
+            return this.ocx.Close();
         }
         
         /// <summary>
@@ -1959,8 +1893,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("DirectIO", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.DirectIO(command, ref pData, ref pString);
-            return result;
+            return this.ocx.DirectIO(command, ref pData, ref pString);
         }
         
         /// <summary>
@@ -1971,8 +1904,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("Open", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.Open(deviceName);
-            return result;
+            return this.ocx.Open(deviceName);
         }
         
         /// <summary>
@@ -1982,8 +1914,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("ReleaseDevice", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.ReleaseDevice();
-            return result;
+            return this.ocx.ReleaseDevice();
         }
         
         /// <summary>
@@ -1993,8 +1924,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AccessDailyLog", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AccessDailyLog(sequenceNumber, type, timeout);
-            return result;
+            return this.ocx.AccessDailyLog(sequenceNumber, type, timeout);
         }
         
         /// <summary>
@@ -2004,24 +1934,21 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AuthorizeCompletion", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AuthorizeCompletion(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.AuthorizeCompletion(sequenceNumber, amount, taxOthers, timeout);
         }
         
         public virtual int AuthorizePreSales(int sequenceNumber, decimal amount, decimal taxOthers, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AuthorizePreSales", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AuthorizePreSales(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.AuthorizePreSales(sequenceNumber, amount, taxOthers, timeout);
         }
         
         public virtual int AuthorizeRefund(int sequenceNumber, decimal amount, decimal taxOthers, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AuthorizeRefund", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AuthorizeRefund(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.AuthorizeRefund(sequenceNumber, amount, taxOthers, timeout);
         }
         
         /// <summary>
@@ -2031,8 +1958,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AuthorizeSales", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AuthorizeSales(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.AuthorizeSales(sequenceNumber, amount, taxOthers, timeout);
         }
         
         /// <summary>
@@ -2043,24 +1969,21 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AuthorizeVoid", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AuthorizeVoid(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.AuthorizeVoid(sequenceNumber, amount, taxOthers, timeout);
         }
         
         public virtual int AuthorizeVoidPreSales(int sequenceNumber, decimal amount, decimal taxOthers, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("AuthorizeVoidPreSales", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.AuthorizeVoidPreSales(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.AuthorizeVoidPreSales(sequenceNumber, amount, taxOthers, timeout);
         }
         
         public virtual int CheckCard(int sequenceNumber, int timeout) {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CheckCard", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CheckCard(sequenceNumber, timeout);
-            return result;
+            return this.ocx.CheckCard(sequenceNumber, timeout);
         }
         
         /// <summary>
@@ -2071,16 +1994,14 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("CreditSales", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.CreditSales(sequenceNumber, amount, taxOthers, timeout);
-            return result;
+            return this.ocx.CreditSales(sequenceNumber, amount, taxOthers, timeout);
         }
         
         public virtual int StartService() {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("StartService", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.StartService();
-            return result;
+            return this.ocx.StartService();
         }
         
         /// <summary>
@@ -2090,8 +2011,7 @@ namespace AxOposCAT_FenradorCO {
             if ((this.ocx == null)) {
                 throw new AxHost.InvalidActiveXStateException("PrintRetry", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int result = this.ocx.PrintRetry(sequenceNumber);
-            return result;
+            return this.ocx.PrintRetry(sequenceNumber);
         }
         
         protected override void CreateSink() {
