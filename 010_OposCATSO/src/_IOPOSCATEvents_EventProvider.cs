@@ -16,13 +16,13 @@ namespace OposCAT_SO
         // Implementation
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
             System.Guid tmpGUID;
             tmpGUID = new System.Guid(new byte[] { 0x53, 0x0, 0xb9, 0xcc, 0x1e, 0xb8, 0xd2, 0x11, 0xab, 0x74, 0x0, 0x40, 0x5, 0x4c, 0x37, 0x19 });
             // The connection point is looked up by the event interface's GUID. If the container
             // does not expose it, the call fails and no handler is attached.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmpGUID, out tmp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tmp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref tmpGUID, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             // The list is created together with the connection point, and both are cleared
             // together when the last handler is removed, so they are either both null or both set.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
