@@ -69,7 +69,7 @@ namespace torbeLix
 				// untracked entry remains.
 				EventSinkHelper = new _DpCATWebConnectorActiveXEvents_SinkHelper();
 				// Advise
-				m_ConnectionPoint.Advise((object) EventSinkHelper, out dwCookie);
+				m_ConnectionPoint.Advise(EventSinkHelper, out dwCookie);
 				// The cookie is kept so the remove method can Unadvise exactly this helper.
 				EventSinkHelper.m_dwCookie = dwCookie;
 				EventSinkHelper.m_OnConnectedDelegate = eventSink;
@@ -151,7 +151,7 @@ namespace torbeLix
 				if (null == m_ConnectionPoint) Init();
 				EventSinkHelper = new _DpCATWebConnectorActiveXEvents_SinkHelper();
 				// Advise
-				m_ConnectionPoint.Advise((object) EventSinkHelper, out dwCookie);
+				m_ConnectionPoint.Advise(EventSinkHelper, out dwCookie);
 				EventSinkHelper.m_dwCookie = dwCookie;
 				EventSinkHelper.m_OnDisConnectedDelegate = eventSink;
 
@@ -223,7 +223,7 @@ namespace torbeLix
 				if (null == m_ConnectionPoint) Init();
 				EventSinkHelper = new _DpCATWebConnectorActiveXEvents_SinkHelper();
 				// Advise
-				m_ConnectionPoint.Advise((object) EventSinkHelper, out dwCookie);
+				m_ConnectionPoint.Advise(EventSinkHelper, out dwCookie);
 				EventSinkHelper.m_dwCookie = dwCookie;
 				EventSinkHelper.m_OnSuccessDelegate = eventSink;
 
@@ -295,7 +295,7 @@ namespace torbeLix
 				if (null == m_ConnectionPoint) Init();
 				EventSinkHelper = new _DpCATWebConnectorActiveXEvents_SinkHelper();
 				// Advise
-				m_ConnectionPoint.Advise((object) EventSinkHelper, out dwCookie);
+				m_ConnectionPoint.Advise(EventSinkHelper, out dwCookie);
 				EventSinkHelper.m_dwCookie = dwCookie;
 				EventSinkHelper.m_OnErrorDelegate = eventSink;
 
@@ -367,7 +367,7 @@ namespace torbeLix
 				if (null == m_ConnectionPoint) Init();
 				EventSinkHelper = new _DpCATWebConnectorActiveXEvents_SinkHelper();
 				// Advise
-				m_ConnectionPoint.Advise((object) EventSinkHelper, out dwCookie);
+				m_ConnectionPoint.Advise(EventSinkHelper, out dwCookie);
 				EventSinkHelper.m_dwCookie = dwCookie;
 				EventSinkHelper.m_OnMessageDelegate = eventSink;
 
@@ -439,7 +439,7 @@ namespace torbeLix
 				if (null == m_ConnectionPoint) Init();
 				EventSinkHelper = new _DpCATWebConnectorActiveXEvents_SinkHelper();
 				// Advise
-				m_ConnectionPoint.Advise((object) EventSinkHelper, out dwCookie);
+				m_ConnectionPoint.Advise(EventSinkHelper, out dwCookie);
 				EventSinkHelper.m_dwCookie = dwCookie;
 				EventSinkHelper.m_ReadyStateChangeDelegate = eventSink;
 
