@@ -1,7 +1,7 @@
 Partial Public Class frm10売上登録
     ''' <summary>
     ''' 全員計上：処方せんの負担金（未収金）を、BUMON_CHECK(999) が追加した明細（最終行）に設定する。
-    ''' 設定内容は個別計上（frm10____.9.vb）と同じで、施設は処方せんの施設を使う。
+    ''' 設定内容は個別計上（frm10売上登録.RegisterFunctions.vb）と同じで、施設は処方せんの施設を使う。
     ''' </summary>
     Private Sub MISYUKIN_SELECT(ByVal D_SYOHO_REC As D_SYOHO_REC)
         With URIAGE_MEISAI(URIAGE_MEISAI_CNT - 1)
