@@ -1,4 +1,0 @@
-Partial Class frm26処方せん履歴
-    Inherits System.Windows.Forms.Form
-
-End Class
