@@ -453,7 +453,7 @@ HANDLE_ERROR:
 
             TraceOut("■■CashChanger:【 CashChanger_PauseDeposit 】（入金一時停止)", 0)
             '投入停止
-            result = Opos.PauseDeposit(11)
+            result = Opos.PauseDeposit(ChanDepositPause)
             TraceOut("■■CashChanger: CashChanger_PauseDeposit result=" & result, 0)
             If result <> 0 Then
                 strERRMSG = "PauseDeposit（CHAN_DEPOSIT_PAUSE）" & result & "-" & Opos.ResultCodeExtended
@@ -467,7 +467,7 @@ HANDLE_ERROR:
                 intDIFF = intGOUKEI - intURIAGE
                 If intDIFF < 0 Then
                     '投入停止解除
-                    result = Opos.PauseDeposit(12)
+                    result = Opos.PauseDeposit(ChanDepositRestart)
                     If result <> 0 Then
                         strERRMSG = "PauseDeposit（CHAN_DEPOSIT_RESTART）" & result & "-" & Opos.ResultCodeExtended
                         GoTo HANDLE_ERROR
@@ -485,7 +485,7 @@ HANDLE_ERROR:
             TraceOut("■■CashChanger: CashChanger_FixDeposit result=" & result, 0)
             If result <> 0 Then
                 ErrorDisp(name, "FixDeposit", result, Opos.ResultCodeExtended)
-                result = Opos.PauseDeposit(12)
+                result = Opos.PauseDeposit(ChanDepositRestart)
                 If result <> 0 Then
                     strERRMSG = "PauseDeposit（CHAN_DEPOSIT_RESTART）" & result & "-" & Opos.ResultCodeExtended
                     GoTo HANDLE_ERROR
@@ -496,7 +496,7 @@ HANDLE_ERROR:
 
             '入金終了
             TraceOut("■■CashChanger:【 CashChanger_EndDeposit 】（入金終了)", 0)
-            result = Opos.EndDeposit(1)
+            result = Opos.EndDeposit(ChanDepositChange)
             TraceOut("■■CashChanger: CashChanger_EndDeposit result=" & result, 0)
             If result <> 0 Then
                 strERRMSG = "EndDeposit（CHAN_DEPOSIT_CHANGE）" & result & "-" & Opos.ResultCodeExtended
@@ -528,7 +528,7 @@ HANDLE_ERROR:
             TraceOut("■■CashChanger: CashChanger_DispenseChange result=" & result, 0)
             If result <> 0 Then
                 If result = 114 Then
-                    If Opos.ResultCodeExtended = 201 Then
+                    If Opos.ResultCodeExtended = OposEchanOverdispense Then
                         strERRMSG = "114 釣銭が不足しています"
                     Else
                         strERRMSG = ""
@@ -582,11 +582,11 @@ HANDLE_ERROR:
         Call KANRYUKO_FULL_ENPTY_SYUTOKU()
 
         ' 非同期処理の結果を通知
-        If e.data = 91 Then
+        If e.data = ChanStatusAsync Then
             If Opos.AsyncResultCode <> 0 Then
                 ErrorDisp("StatusUpdateEvent", "CHAN_STATUS_ASYNC（91）", Opos.AsyncResultCode, Opos.AsyncResultCodeExtended)
                 If Opos.AsyncResultCode = 114 Then
-                    If Opos.AsyncResultCodeExtended = 201 Then
+                    If Opos.AsyncResultCodeExtended = OposEchanOverdispense Then
                         MsgBox("装置在高が不足しています")
                     Else
                         MsgBox("異常終了")
@@ -829,7 +829,7 @@ HANDLE_ERROR:
             Dim result As Integer = Opos.DispenseChange(CInt(strKingaku))
             If result <> 0 Then
                 If result = 114 Then
-                    If Opos.ResultCodeExtended = 201 Then
+                    If Opos.ResultCodeExtended = OposEchanOverdispense Then
                         strERRMSG = "114 釣銭が不足しています"
                     Else
                         strERRMSG = ""
@@ -854,7 +854,7 @@ HANDLE_ERROR:
             Dim result As Integer = Opos.DispenseCash(strKinsyu)
             If result <> 0 Then
                 If result = 114 Then
-                    If Opos.ResultCodeExtended = 201 Then
+                    If Opos.ResultCodeExtended = OposEchanOverdispense Then
                         strERRMSG = "114 釣銭が不足しています"
                     Else
                         strERRMSG = ""
