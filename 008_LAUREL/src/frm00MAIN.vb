@@ -45,7 +45,7 @@ Public Class frm00MAIN
             'UDP Open
             Dim remoteEP As New System.Net.IPEndPoint( _
                 System.Net.IPAddress.Loopback, _
-                Int32.Parse(2002))
+                2002)
 
             udpClient = New System.Net.Sockets.UdpClient(remoteEP)
             udpClient.BeginReceive( _
@@ -318,7 +318,7 @@ Public Class frm00MAIN
         If udpClient Is Nothing Then
             udpClient = New System.Net.Sockets.UdpClient()
         End If
-        udpClient.BeginSend(data, data.Length, "localhost", Int32.Parse(2001), _
+        udpClient.BeginSend(data, data.Length, "localhost", 2001, _
             New AsyncCallback(AddressOf SendCallback), udpClient)
     End Sub
     Private Sub SendCallback(ByVal ar As System.IAsyncResult)
@@ -460,7 +460,7 @@ HANDLE_ERROR:
                 GoTo HANDLE_ERROR
             End If
             Dim intNYUKIN = Opos.DepositAmount
-            Dim intGOUKEI As Integer = intNYUKIN.ToString
+            Dim intGOUKEI As Integer = intNYUKIN
             counts = ChangeCounts(Opos.DepositCounts)
             If flgTotal = True Then
                 '金額の補正がある場合
@@ -895,8 +895,7 @@ HANDLE_ERROR:
 
 
         For Each num As Integer In {1, 5, 10, 50, 100, 500, 1000, 2000, 5000, 10000}
-            Dim c As String = num
-            If Not result.ContainsKey(c) Then result(c) = 0
+            If Not result.ContainsKey(num) Then result(num) = 0
         Next
 
         Return result
