@@ -434,9 +434,7 @@ HANDLE_ERROR:
     Private Sub Opos_DataEvent(sender As Object, e As _IOPOSCashChangerEvents_DataEventEvent) Handles Opos.DataEvent
         TraceOut("■■CashChanger:【 Send DataEvent 】" & Opos.DepositAmount.ToString, 0)
 
-        Dim STR As String = ""
-        STR = "(11)OK" & Opos.DepositAmount.ToString
-        TSURISENKI_SEND_DATA(STR)
+        TSURISENKI_SEND_DATA("(11)OK" & Opos.DepositAmount.ToString)
 
         Opos.DataEventEnabled = True
     End Sub
@@ -459,8 +457,7 @@ HANDLE_ERROR:
                 strERRMSG = "PauseDeposit（CHAN_DEPOSIT_PAUSE）" & result & "-" & Opos.ResultCodeExtended
                 GoTo HANDLE_ERROR
             End If
-            Dim intNYUKIN = Opos.DepositAmount
-            Dim intGOUKEI As Integer = intNYUKIN
+            Dim intGOUKEI As Integer = Opos.DepositAmount
             counts = ChangeCounts(Opos.DepositCounts)
             If flgTotal = True Then
                 '金額の補正がある場合
