@@ -90,7 +90,7 @@ Public Class frm00MAIN
 
         Return retBOOL
     End Function
-    Private Sub Form1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frm00MAIN_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         TSURISENKI_CLOSE()
         If Opos.CtlState <> 1 Then
             Opos.Close()

@@ -9,7 +9,7 @@ Public Class frm00MAIN
     Dim START_KUBUN As Integer
 
 
-    Private Sub frmC1CTL在高照会_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frm00MAIN_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Try
 
