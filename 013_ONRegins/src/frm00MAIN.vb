@@ -691,7 +691,7 @@ Public Class frm00MAIN
                 SYS_RSVR_EDATE = strArray(3)
                 SYS_RSVR_KAINO = CInt(strArray(4))
                 SYS_RSVR_POSNO = CInt(strArray(5))
-                SVR_SQLSVNAM = CStr(strArray(6))
+                SVR_SQLSVNAM = strArray(6)
 
                 SYS_USERID = CStr(SYS_RSVR_USRID)
 
