@@ -25,8 +25,7 @@ Module mod02MACADDR
                 ' An adapter with no hardware address gives an empty string and is left out.
                 If ddd.ToString() <> "" Then
                     Array.Resize(MAC_ADDR, MAC_ADDR_CNT + 1)
-                    Dim sssw = CStr(ddd.ToString())
-                    Select Case sssw
+                    Select Case ddd.ToString()
                         ' Addresses in this list are matched exactly and are not recorded.
                         Case "127.0.0.1", "0.0.0.0", "005345000000", "33506F453030", "505054503030", "0000FFFFFFFF", "204153594EFF", "000000000000", "00000000000000E0", "020054554e01", "204153594eff", "0000000000000000"
                         Case Else
