@@ -21,15 +21,15 @@ Module mod02MACADDR
                 'IPアドレス・プロパティ
                 nclst.GetIPProperties()
                 'MACアドレス
-                Dim ddd As PhysicalAddress = nclst.GetPhysicalAddress
+                Dim nicADDR As PhysicalAddress = nclst.GetPhysicalAddress
                 ' An adapter with no hardware address gives an empty string and is left out.
-                If ddd.ToString() <> "" Then
+                If nicADDR.ToString() <> "" Then
                     Array.Resize(MAC_ADDR, MAC_ADDR_CNT + 1)
-                    Select Case ddd.ToString()
+                    Select Case nicADDR.ToString()
                         ' Addresses in this list are matched exactly and are not recorded.
                         Case "127.0.0.1", "0.0.0.0", "005345000000", "33506F453030", "505054503030", "0000FFFFFFFF", "204153594EFF", "000000000000", "00000000000000E0", "020054554e01", "204153594eff", "0000000000000000"
                         Case Else
-                            MAC_ADDR(MAC_ADDR_CNT) = ddd.ToString()
+                            MAC_ADDR(MAC_ADDR_CNT) = nicADDR.ToString()
                             MAC_ADDR_CNT = MAC_ADDR_CNT + 1
                     End Select
                 End If
