@@ -58,7 +58,7 @@ Public Class CashChangerTests
 
     ''' <summary>
     ''' Runs body with the changer set up and its helper program running (Changer), then stops the helper
-    ''' through its end file, as 012's frm00MAIN.5.vb / mod05COMMON do. With answer, the program's
+    ''' through its end file, as 012's frm00MAIN.KeysClosing.vb / mod05COMMON do. With answer, the program's
     ''' message boxes (frm91確認, which run modal inside the screens' handlers) are closed as they come.
     ''' </summary>
     Private Shared Sub WithChanger(ByVal strLAUREL As String, ByVal strCASH As String, ByVal body As Action, Optional ByVal answer As Boolean = False)

@@ -11,7 +11,7 @@ Public Class LAURELTests
     Public Sub OnHandQuery_AnsweredOverUdp_AndEndFileStopsIt()
         Dim strDIR As String = Path.Combine(Path.GetTempPath(), "laurel-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(strDIR)
-        ' What 012 writes when the file is missing (frm00MAIN.3.vb): not development mode, log folder, collection mode 0.
+        ' What 012 writes when the file is missing (frm00MAIN.Load.vb): not development mode, log folder, collection mode 0.
         File.WriteAllText(Path.Combine(strDIR, "C:\Laurel\BIN\LAUREL.txt"), "0,C:\Laurel\LOG,0")
         Dim psi As New ProcessStartInfo("mono", """" & GetType(frm00MAIN).Assembly.Location & """")
         psi.WorkingDirectory = strDIR
@@ -32,7 +32,7 @@ Public Class LAURELTests
             Assert.StartsWith("(01)OK1:", strREPLY)
             Assert.Contains(";1000:", strREPLY)
 
-            File.WriteAllText(Path.Combine(strDIR, "C:\Laurel\BIN\LAUREL.end"), "")     ' as 012's frm00MAIN.5.vb stops it
+            File.WriteAllText(Path.Combine(strDIR, "C:\Laurel\BIN\LAUREL.end"), "")     ' as 012's frm00MAIN.KeysClosing.vb stops it
             Assert.True(p.WaitForExit(20000), "LAUREL did not end")
         End Using
     End Sub
