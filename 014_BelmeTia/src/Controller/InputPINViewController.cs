@@ -141,8 +141,7 @@ namespace BelmeTia.Controller
   /// </summary>
   protected override bool ResetProcess()
   {
-    MessageBoxResult resultMessageResult = MessageBoxResult.None;
-    resultMessageResult = ShowMessages.ShowMessage(CoreMessage.GetMessage((uint)1686480774), CoreMessage.GetMessage((uint)1686480794), MessageBoxButton.OKCancel, MessageBoxImage.Question);
+    MessageBoxResult resultMessageResult = ShowMessages.ShowMessage(CoreMessage.GetMessage((uint)1686480774), CoreMessage.GetMessage((uint)1686480794), MessageBoxButton.OKCancel, MessageBoxImage.Question);
     if (resultMessageResult == MessageBoxResult.OK)
     {
       this.m_State = InputPINState.Reset;
@@ -164,10 +163,7 @@ namespace BelmeTia.Controller
         if ((result == MessageBoxResult.OK))
         {
           this.m_bIsLogSend = true;
-          SendLogAfterTypes Obj = default(SendLogAfterTypes);
-          Obj = SendLogAfterTypes.TopMenu;
-          SendLogAfterTypes l_SendLogAfterType = Obj;
-          this.m_SendLogAfterType = l_SendLogAfterType;
+          this.m_SendLogAfterType = SendLogAfterTypes.TopMenu;
           this.StartSendLog(null);
         }
 
@@ -176,19 +172,14 @@ namespace BelmeTia.Controller
         if ((result == MessageBoxResult.OK))
         {
           this.m_bIsLogSend = true;
-          SendLogAfterTypes Obj = default(SendLogAfterTypes);
-          Obj = SendLogAfterTypes.Logout;
-                    SendLogAfterTypes l_SendLogAfterType = Obj;
-          this.m_SendLogAfterType = l_SendLogAfterType;
+          this.m_SendLogAfterType = SendLogAfterTypes.Logout;
           this.StartSendLog(null);
         }
         break;
       // Runs whatever the dialog returned, because the error notice has nothing to decline.
       case InputPINState.WaitLogout:
         {
-          SendLogAfterTypes Obj = default(SendLogAfterTypes);
-          Obj = SendLogAfterTypes.TopMenu;
-          this.m_SendLogAfterType = Obj;
+          this.m_SendLogAfterType = SendLogAfterTypes.TopMenu;
           this.StartSendLog(null);
         }
 
@@ -197,10 +188,7 @@ namespace BelmeTia.Controller
         if ((result == MessageBoxResult.OK))
         {
           this.m_bIsLogSend = true;
-          SendLogAfterTypes Obj = default(SendLogAfterTypes);
-          Obj = SendLogAfterTypes.TopMenu;
-          SendLogAfterTypes l_SendLogAfterType = Obj;
-          this.m_SendLogAfterType = l_SendLogAfterType;
+          this.m_SendLogAfterType = SendLogAfterTypes.TopMenu;
           this.StartSendLog(null);
         }
 
@@ -321,8 +309,7 @@ namespace BelmeTia.Controller
                             string sCloseTimeInfo = SettingsXML.Value.BasicSettings.DialogCloseTimeInformation;
                             if (!string.IsNullOrEmpty(sCloseTimeInfo))
                             {
-                                Task timerTask = Task.Run(new Action(ClickCloseMessage));
-                                timerTask.Wait((Int32.Parse(sCloseTimeInfo)) * 1000);
+                                Task.Run(new Action(ClickCloseMessage)).Wait((Int32.Parse(sCloseTimeInfo)) * 1000);
                                 ShowMessages.CloseMessage();
                            }
                             else
