@@ -273,7 +273,7 @@ namespace BelmeTia.Controller
                     // the same manager after the command is written.
                     case InputPINStateArgs.InputPINAfterType.Settlement:
                         {
-                            this.m_TorvovanManager.WriteData(MPICommandCreater.CommandWithType(unchecked((MPICommandType)(-771686271)), null, null, "2"));
+                            this.m_TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "2"));
                             SettlementViewController l_SettlementViewController = new SettlementViewController();
                             l_SettlementViewController.ViewType = SettlementViewController.SettlementViewTypes.IC;
                             l_SettlementViewController.TorvovanManager = this.m_TorvovanManager;
@@ -305,7 +305,7 @@ namespace BelmeTia.Controller
                             // The command is written before the completion notice is shown, so the
                             // reader is told before the user sees the dialog.
                             CallBack.CloseIndicator();
-                            this.m_TorvovanManager.WriteData(MPICommandCreater.CommandWithType(unchecked((MPICommandType)(-771686271)), null, null, "3"));
+                            this.m_TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayText, null, null, "3"));
                             string sCloseTimeInfo = SettingsXML.Value.BasicSettings.DialogCloseTimeInformation;
                             if (!string.IsNullOrEmpty(sCloseTimeInfo))
                             {
