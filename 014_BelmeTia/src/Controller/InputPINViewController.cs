@@ -141,7 +141,7 @@ namespace BelmeTia.Controller
   /// </summary>
   protected override bool ResetProcess()
   {
-    MessageBoxResult resultMessageResult = ShowMessages.ShowMessage(CoreMessage.GetMessage((uint)1686480774), CoreMessage.GetMessage((uint)1686480794), MessageBoxButton.OKCancel, MessageBoxImage.Question);
+    MessageBoxResult resultMessageResult = ShowMessages.ShowMessage(CoreMessage.GetMessage(1686480774), CoreMessage.GetMessage(1686480794), MessageBoxButton.OKCancel, MessageBoxImage.Question);
     if (resultMessageResult == MessageBoxResult.OK)
     {
       this.m_State = InputPINState.Reset;
@@ -219,7 +219,7 @@ namespace BelmeTia.Controller
             return;
           }
           this.m_State = InputPINState.WaitLogout;
-          ShowAllertMessage(ShowMessages.ShowMessage(CoreMessage.GetMessage((uint)1686479959), CoreMessage.GetMessage((uint)1686479991)));
+          ShowAllertMessage(ShowMessages.ShowMessage(CoreMessage.GetMessage(1686479959), CoreMessage.GetMessage(1686479991)));
             }
         return;
 

@@ -438,7 +438,7 @@ namespace BelmeTia.Controller
                 ValueState = new PreSettlementStateArgs();
             }
             ValueState.FlowType = flowType;
-            switch (((PreSettlementStateArgs)ValueState).FlowType)
+            switch (ValueState.FlowType)
             {
                 case PreSettlementStateArgs.PreSettlementFlowTypes.UpdateDevice:
                     if (TransactionState == null)
@@ -518,14 +518,14 @@ namespace BelmeTia.Controller
                     // Convert.FromBase64String throw.
                     TransactionState.CanFallback = String.Equals(objTripleDes.Decryptor(Convert.FromBase64String(MPISettingsXML.Value.AppConfig.App_Config_Key_Fallback)).ToUpper(), true.ToString().ToUpper()) ? true : false;
 
-                    ((PreSettlementStateArgs)ValueState).TransactionState = TransactionState;
+                    ValueState.TransactionState = TransactionState;
                     break;
 
                 case PreSettlementStateArgs.PreSettlementFlowTypes.SendLog:
 
                     break;
             }
-            return ((PreSettlementStateArgs)ValueState);
+            return ValueState;
         }
 
         public enum PreSettlementTypes : uint

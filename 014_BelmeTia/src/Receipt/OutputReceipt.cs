@@ -395,7 +395,7 @@ namespace BelmeTia.Receipt
             // Only the first table of the set is used and is copied first, so changes here do not
             // touch the caller's DataSet. Only row 0 is labelled; any further rows get no labels.
             dsReceipt.dtReceiptDataTable dtData = this.GetHTTPReceiptData(dataSet.Tables[0].Copy());
-            dsReceipt.dtReceiptRow row = (dsReceipt.dtReceiptRow)dtData[0];
+            dsReceipt.dtReceiptRow row = dtData[0];
 
             // タイトル文言
             row[dtData.Rpt_ModeTitleColumn.ColumnName] = PawMsg.MSGLBL_RP_MODETITLE;

@@ -114,7 +114,7 @@ namespace BelmeTia.Others.Http
                 System.Diagnostics.FileVersionInfo fileVersionInfo = FileVersionInfo.GetVersionInfo(execAssembly.Location);
                 HttpWebRequest httpWebRequest = (HttpWebRequest)WebRequest.Create(uri);
                 httpWebRequest.Method = "POST";
-                httpWebRequest.ContentLength = (long)bytes.Length;
+                httpWebRequest.ContentLength = bytes.Length;
                 httpWebRequest.ContentType = "application/x-www-form-urlencoded";
                 httpWebRequest.Timeout = base.Timeout;
                 httpWebRequest.UserAgent = string.Format("Pay With BelmeTia/{3} (ENG; {0}; {2} {3}; CLR {1})", System.Environment.OSVersion.VersionString, System.Environment.Version.ToString(), fileVersionInfo.FileDescription, fileVersionInfo.FileVersion);

@@ -127,7 +127,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
                 uint sw = BinaryUtil.IntWithHexString(response.SW());
                 // Both branches show the same message and set the same flag, so a 0x9F41 status
                 // word currently behaves like any other failure.
-                if (sw == (uint)(0x9f41))
+                if (sw == 0x9f41)
                 {
                     this.SetEMVForwardFlow(EMVForwardFlow.emvError);
                     this.MessageBoxlResultCheck(EMVCore.Common.ShowMessages.ShowMessage(
