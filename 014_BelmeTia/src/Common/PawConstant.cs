@@ -105,8 +105,7 @@ namespace BelmeTia.Common
         /// </summary>
         public static string GetApiName(PawAPINames name)
         {
-            string path = MapAPINames()[Enum.GetName(typeof(PawAPINames), name)];
-            return path;
+            return MapAPINames()[Enum.GetName(typeof(PawAPINames), name)];
         }
     }
 }

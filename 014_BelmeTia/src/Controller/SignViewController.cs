@@ -142,8 +142,7 @@ namespace BelmeTia.Controller
             }
             XMLParserEx responseXML = new XMLParserEx();
             TypeResultData resultData = responseXML.GetResponseData(responseData.Contents);
-            PawAPINames pawAPINames = pawApiName;
-            switch (pawAPINames)
+            switch (pawApiName)
             {
                 case PawAPINames.URL_PAYCARD_EMV:
                     if (this.SetSignWithAPIResult(resultData))

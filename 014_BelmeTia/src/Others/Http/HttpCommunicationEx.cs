@@ -50,8 +50,7 @@ namespace BelmeTia.Others.Http
         }
         public static HttpCommunicationEx httpCommunicationExWithURL(string url, Dictionary<string, string> dicParams, PawAPINames pawApiName)
         {
-            HttpCommunicationEx httpCommunicationEx = new HttpCommunicationEx(HttpCommunication.httpCommunicationWithURL(url, dicParams), pawApiName);
-            return httpCommunicationEx;
+            return new HttpCommunicationEx(HttpCommunication.httpCommunicationWithURL(url, dicParams), pawApiName);
         }
         public static HttpCommunicationEx httpCommunicationExWithURL(string url, Dictionary<string, string> dicParams, PawAPINames pawApiName, int timeout)
         {

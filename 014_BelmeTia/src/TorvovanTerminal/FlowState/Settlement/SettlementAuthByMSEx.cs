@@ -342,8 +342,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             {
                 // The type is set before the task starts, so the delayed call reads ApiError.
                 SetType(MsgTypes.ApiError);
-                TaskFactory taskFactory = Task.Factory;
-                taskFactory.StartNew(() =>
+                Task.Factory.StartNew(() =>
                 {
                     // After 200 ms AfterMessageBox runs on a thread-pool thread, not the UI
                     // thread, with a default result, which is MessageBoxResult.None.
