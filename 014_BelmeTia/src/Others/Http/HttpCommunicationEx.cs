@@ -65,9 +65,9 @@ namespace BelmeTia.Others.Http
 
             string appVer = string.Format(PawAppDelegate.AppVersion, ((AssemblyTitleAttribute)Attribute.GetCustomAttribute(System.Reflection.Assembly.GetEntryAssembly(), typeof(AssemblyTitleAttribute))).Title, System.Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString());
             stringBuilder.AppendFormat(postDataFormat, appVer, PawAppDelegate.AppId, PawAppDelegate.AppPass, PawConstant.GetApiName(pawApiName), string.Empty, PawAppDelegate.Language);
-            foreach (KeyValuePair<string, string> current in dicParams)
+            foreach (KeyValuePair<string, string> param in dicParams)
             {
-                stringBuilder.AppendFormat(HttpCommunicationEx.paramFormat, current.Key, (!string.IsNullOrEmpty(current.Value)) ? current.Value.Replace("&", "&amp;").Replace("\\", "\\\\") : string.Empty);
+                stringBuilder.AppendFormat(HttpCommunicationEx.paramFormat, param.Key, (!string.IsNullOrEmpty(param.Value)) ? param.Value.Replace("&", "&amp;").Replace("\\", "\\\\") : string.Empty);
             }
             stringBuilder.AppendFormat(HttpCommunicationEx.paramFormat, HttpCommunicationEx.appInfoKey, string.Empty);
 
@@ -163,15 +163,15 @@ namespace BelmeTia.Others.Http
             {
                 if (ex.Status == WebExceptionStatus.ProtocolError || ex.Status == WebExceptionStatus.Timeout)
                 {
-                    HttpWebResponse httpWebResponse2 = (HttpWebResponse)ex.Response;
-                    if (httpWebResponse2 == null)
+                    HttpWebResponse errorResponse = (HttpWebResponse)ex.Response;
+                    if (errorResponse == null)
                     {
                         typeResponseData.StatusCode = HttpStatusCode.RequestTimeout;
                     }
                     else
                     {
-                        typeResponseData.StatusCode = httpWebResponse2.StatusCode;
-                        typeResponseData.StatusDescription = httpWebResponse2.StatusDescription.ToString();
+                        typeResponseData.StatusCode = errorResponse.StatusCode;
+                        typeResponseData.StatusDescription = errorResponse.StatusDescription.ToString();
                     }
                     if (typeResponseData.StatusCode == HttpStatusCode.RequestTimeout)
                     {
@@ -183,9 +183,9 @@ namespace BelmeTia.Others.Http
                     }
                 }
             }
-            catch (Exception ex2)
+            catch (Exception ex)
             {
-                typeResponseData.ErrMsg = ex2.Message;
+                typeResponseData.ErrMsg = ex.Message;
             }
             finally
             {
