@@ -24,7 +24,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
         /// <summary>
         /// 所持しているクラスのデータ
         /// </summary>
-        private InputPINStateArgs op;
+        private InputPINStateArgs _ownArgs;
 
         /// <summary>
         /// 未使用
@@ -43,8 +43,8 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
         /// </summary>
         public InputPINStateArgs OwnArgs
         {
-            get { return op; }
-            set { op = value; }
+            get { return _ownArgs; }
+            set { _ownArgs = value; }
         }
 
         #endregion

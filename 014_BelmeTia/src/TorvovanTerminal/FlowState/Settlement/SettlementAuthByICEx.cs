@@ -34,7 +34,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// <summary>
         /// 所持しているクラスのデータ
         /// </summary>
-        private SettlementStateArgs op;
+        private SettlementStateArgs _ownArgs;
 
         /// <summary>
         /// 未使用
@@ -76,8 +76,8 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// </summary>
         public SettlementStateArgs OwnArgs
         {
-            get { return op; }
-            set { op = value; }
+            get { return _ownArgs; }
+            set { _ownArgs = value; }
         }
 
         #endregion
