@@ -29,7 +29,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// <summary>
         /// エラーメッセージ表示後に行なう処理
         /// </summary>
-        private MsgTypes state;
+        private MsgTypes msgType;
 
         /// <summary>
         /// 所持しているクラスのデータ
@@ -52,18 +52,18 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// エラーメッセージ表示後に行なう処理
         /// </summary>
         /// <param name="type"></param>
-        private void SetType(MsgTypes type)
+        private void SetMsgType(MsgTypes type)
         {
-            state = type;
+            msgType = type;
         }
 
         /// <summary>
         /// エラーメッセージ表示後に行なう処理
         /// </summary>
         /// <returns></returns>
-        private MsgTypes GetType()
+        private MsgTypes GetMsgType()
         {
-            return state;
+            return msgType;
         }
         #endregion
 
@@ -98,7 +98,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                 return;
             }
 
-            switch (GetType())
+            switch (GetMsgType())
             {
                 case MsgTypes.RemovingCard:
                 case MsgTypes.PoweringOff:
@@ -402,14 +402,14 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                 if (sw == 0x9F41u)
                 {
                     //カード抜き取り画面に遷移する
-                    SetType(MsgTypes.RemovingCard);
+                    SetMsgType(MsgTypes.RemovingCard);
                     AfterMessageBox(ShowMessages.ShowMessage(CoreMessage.GetMessage("AuthChipTransactionOut"),
                                                 CoreMessage.GetMessage("TitleSettlementOut")));
                 }
                 else
                 {
                     //カード抜き取り画面に遷移する
-                    SetType(MsgTypes.RemovingCard);
+                    SetMsgType(MsgTypes.RemovingCard);
                     //「カードを抜いてください」メッセージボックスへ　通知
                     AfterMessageBox(ShowMessages.ShowMessage(CoreMessage.GetMessage("AuthChipTransactionErrorOut"),
                                             CoreMessage.GetMessage("TitleSettlementOut")));
@@ -441,7 +441,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                     {
                         // These two stripe-read events count as a device communication error;
                         // every other event asks for the card to be removed.
-                        SetType(MsgTypes.PoweringOff);
+                        SetMsgType(MsgTypes.PoweringOff);
                         AfterMessageBox(ShowMessages.ShowMessage(CoreMessage.GetMessage("CommunicationErrorForDeviceOut"),
                                                 CoreMessage.GetMessage("TitleSettlementOut")));
                     }
@@ -450,7 +450,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                 default:
                     {
                         //カード抜き取り画面に遷移する
-                        SetType(MsgTypes.RemovingCard);
+                        SetMsgType(MsgTypes.RemovingCard);
                         //「カードを抜いてください」メッセージボックスへ　通知 
                         AfterMessageBox(ShowMessages.ShowMessage(CoreMessage.GetMessage("AuthChipTransactionOut"),
                                                 CoreMessage.GetMessage("TitleSettlementOut")));

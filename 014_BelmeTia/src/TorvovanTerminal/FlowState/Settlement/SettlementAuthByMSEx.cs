@@ -28,7 +28,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// <summary>
         /// エラーメッセージ表示後に行なう処理
         /// </summary>
-        private MsgTypes state;
+        private MsgTypes msgType;
 
         /// <summary>
         /// 所持しているクラスのデータ
@@ -51,18 +51,18 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
         /// エラーメッセージ表示後に行なう処理
         /// </summary>
         /// <param name="type"></param>
-        private void SetType(MsgTypes type)
+        private void SetMsgType(MsgTypes type)
         {
-            state = type;
+            msgType = type;
         }
 
         /// <summary>
         /// エラーメッセージ表示後に行なう処理
         /// </summary>
         /// <returns></returns>
-        private MsgTypes GetType()
+        private MsgTypes GetMsgType()
         {
-            return state;
+            return msgType;
         }
         #endregion
 
@@ -97,7 +97,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             }
 
             //中断後の処理候補が複数有るのでここで分岐
-            switch (GetType())
+            switch (GetMsgType())
             {
                 // Unlike the chip version, PoweringOff here cancels without closing the device
                 // session, and RemovingCard does nothing.
@@ -329,7 +329,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                 //表示メッセージ
                 //『<取引状態（未送信、送信失敗）>サーバでエラー検出しました』&改行
                 //『発生しているエラーはAPI通信が原因の可能性があります。』
-                SetType(MsgTypes.AuthError);
+                SetMsgType(MsgTypes.AuthError);
                 // The modal box blocks, and its OK or Cancel result decides re-authorization in
                 // AfterMessageBox.
                 AfterMessageBox(ShowMessages.ShowMessage(result.ErrorMessage + System.Environment.NewLine
@@ -341,7 +341,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
             else
             {
                 // The type is set before the task starts, so the delayed call reads ApiError.
-                SetType(MsgTypes.ApiError);
+                SetMsgType(MsgTypes.ApiError);
                 Task.Factory.StartNew(() =>
                 {
                     // After 200 ms AfterMessageBox runs on a thread-pool thread, not the UI
