@@ -428,9 +428,9 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Settlement
                 return;
             }
 
-            TLVObject obj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.TAG_DF4B);
+            TLVObject detectedEventTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.TAG_DF4B);
             // A missing DF4B tag gives a null array, which is passed on to ByteWithBytes as it is.
-            byte[] detectedEvent = (obj == null) ? null : obj.RawData;
+            byte[] detectedEvent = (detectedEventTlv == null) ? null : detectedEventTlv.RawData;
             byte detectedEvt = BinaryUtil.ByteWithBytes(detectedEvent);
 
             switch (detectedEvt)

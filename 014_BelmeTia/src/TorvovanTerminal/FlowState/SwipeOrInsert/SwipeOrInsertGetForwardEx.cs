@@ -159,10 +159,10 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
 
             // If the result-code tag is absent, a null array goes to ByteWithBytes, and the
             // default error branch handles whatever byte comes back.
-            TLVObject obj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Status_Code);
+            TLVObject statusCodeTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Status_Code);
 
             // エラー通知
-            byte[] error = (obj == null) ? null : obj.RawData; 
+            byte[] error = (statusCodeTlv == null) ? null : statusCodeTlv.RawData; 
             byte errorByte = BinaryUtil.ByteWithBytes(error);
             switch (errorByte)
             {
