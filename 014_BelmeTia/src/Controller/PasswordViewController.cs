@@ -63,9 +63,9 @@ namespace BelmeTia.Controller
       string l_TMSInfo = this.m_ResultData.ResultData[PawHttpDataKey.TMSInfo].ToString();
       if (!String.IsNullOrEmpty(l_TMSInfo))
       {
-        byte[] l_b = System.Convert.FromBase64String(l_TMSInfo);
-        string l_Info = System.Text.Encoding.UTF8.GetString(l_b);
-        string[] l_TMSInfoDataList = l_Info.Split(',');
+        byte[] l_TMSInfoBytes = System.Convert.FromBase64String(l_TMSInfo);
+        string l_TMSInfoText = System.Text.Encoding.UTF8.GetString(l_TMSInfoBytes);
+        string[] l_TMSInfoDataList = l_TMSInfoText.Split(',');
         EMVCore.Common.AppDelegate.TMS_Access_Key = l_TMSInfoDataList[0];
         EMVCore.Common.AppDelegate.TmsID = l_TMSInfoDataList[1];
       }
