@@ -133,12 +133,12 @@ namespace BelmeTia.Controller
             cardExpiryDate = DateTime.Parse(cardExpiryDate.ToString(MPIConstant.TIMESHEET_FORMAT4));
             if (cardExpiryDate <= endMonthOfClosingDay)
             {
-                bool flag = false;
+                bool showAlert = false;
                 // A billing count of 0 gives no end date, so a card expiring within the month
                 // always warns.
                 if (transactionState.BillingCount == 0)
                 {
-                    flag = true;
+                    showAlert = true;
                 }
                 else
                 {
@@ -162,10 +162,10 @@ namespace BelmeTia.Controller
                     // A last billing on the expiry day itself does not warn.
                     if (endOfDateBilling > cardExpiryDate)
                     {
-                        flag = true;
+                        showAlert = true;
                     }
                 }
-                if (flag)
+                if (showAlert)
                 {
                     ShowMessages.ShowMessage(CoreMessage.GetMessage(CoreMessageType.M5003), CoreMessage.GetMessage(CoreMessageType.M2007), MessageBoxButton.OK, MessageBoxImage.Asterisk);
                 }
