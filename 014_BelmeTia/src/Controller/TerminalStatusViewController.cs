@@ -239,10 +239,10 @@ namespace BelmeTia.Controller
             CallBack.CloseIndicator();
             setAlertAction(AlertActionType.None);
 
-            var aData = this.getTMLStatusArgs();
+            var statusArgs = this.getTMLStatusArgs();
             // Branches on the flow type of the last args created, not on the type of the failed
             // state.
-            switch (aData.FlowType)
+            switch (statusArgs.FlowType)
             {
                 case TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo:
                     {
@@ -338,8 +338,8 @@ namespace BelmeTia.Controller
             //処理中画面を閉じる
             CallBack.CloseIndicator();
 
-            var flow = this.getTMLStatusArgs().FlowType;
-            switch (flow)
+            var flowType = this.getTMLStatusArgs().FlowType;
+            switch (flowType)
             {
 
                 case TerminalStatusStateArgs.TerminalStatusFlowType.GetDeviceInfo:
@@ -412,7 +412,7 @@ namespace BelmeTia.Controller
                         if (directory.Exists)
                             directory.Delete(true);
                         //断端・暗号化処理
-                        var temP = new EMVCore.Utility.TripleDes();
+                        var tripleDes = new EMVCore.Utility.TripleDes();
 
                         //  SCR-012（別＊２）
                         var today = getTMLStatusArgs().UpdateState.VersionConfirmDateWithToday();
@@ -426,14 +426,14 @@ namespace BelmeTia.Controller
                         if (getTMLStatusArgs().UpdateState.ExistsConfigUpdate())
                         {
                             //MPI
-                            var dic = new System.Collections.Specialized.StringCollection();
+                            var configVersions = new System.Collections.Specialized.StringCollection();
                             foreach (var key in getTMLStatusArgs().LatestConfigVersions.Keys)
                             {
-                                var version = Convert.ToBase64String(temP.Encryptor(key + ":" + getTMLStatusArgs().LatestConfigVersions[key]));
-                                dic.Add(version);
+                                var version = Convert.ToBase64String(tripleDes.Encryptor(key + ":" + getTMLStatusArgs().LatestConfigVersions[key]));
+                                configVersions.Add(version);
                             }
-                            MPISettingsXML.Value.TermInfo.Last_Config_Version = Convert.ToBase64String(temP.Encryptor(AppDelegate.Latest_Config_Version));
-                            MPISettingsXML.Value.TermInfo.Last_Config_Versions = dic;
+                            MPISettingsXML.Value.TermInfo.Last_Config_Version = Convert.ToBase64String(tripleDes.Encryptor(AppDelegate.Latest_Config_Version));
+                            MPISettingsXML.Value.TermInfo.Last_Config_Versions = configVersions;
                         }
 
                         //「カードリーダー設定情報」の「前回更新日時」を更新する。
@@ -441,7 +441,7 @@ namespace BelmeTia.Controller
 
                         // The BDK index is saved on every successful settings update, whether or
                         // not the config changed.
-                        MPISettingsXML.Value.TermInfo.Last_BDK_Index = Convert.ToBase64String(temP.Encryptor(AppDelegate.Latest_BDK_Index));
+                        MPISettingsXML.Value.TermInfo.Last_BDK_Index = Convert.ToBase64String(tripleDes.Encryptor(AppDelegate.Latest_BDK_Index));
 
                         //Save settings
                         MPISettingsXML.Save();
