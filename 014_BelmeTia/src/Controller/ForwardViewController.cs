@@ -74,15 +74,15 @@ namespace BelmeTia.Controller
         /// </summary>
         bool checkCancel = false;
 
-        MsgTypes isMsgType;
+        MsgTypes msgType;
         void SetMsgTypes(MsgTypes value)
         {
-            isMsgType = value;
+            msgType = value;
         }
 
         MsgTypes GetMsgTypes()
         {
-            return isMsgType;
+            return msgType;
         }
 
         /// <summary>
@@ -147,23 +147,23 @@ namespace BelmeTia.Controller
                     CurrentFlow.Execute();
                 }
 
-                List<string> cardNoField = new List<string>();
-                List<string> expireDateField = new List<string>();
+                List<string> payMethodList = new List<string>();
+                List<string> payTimesList = new List<string>();
 
-                Dictionary<string, List<string>> cardDatas = new Dictionary<string, List<string>>();
+                Dictionary<string, List<string>> payChoices = new Dictionary<string, List<string>>();
 
                 // PayMethod and PayTimes must be set before this runs, because AddRange throws on
                 // null.
-                cardNoField.AddRange(PayMethod);
-                expireDateField.AddRange(PayTimes);
+                payMethodList.AddRange(PayMethod);
+                payTimesList.AddRange(PayTimes);
 
-                cardDatas.Add("PayMethod", cardNoField);
-                cardDatas.Add("PayTimes", expireDateField);
+                payChoices.Add("PayMethod", payMethodList);
+                payChoices.Add("PayTimes", payTimesList);
                 // The handler is registered before OnInitialized, so a choice made as soon as the
                 // list appears still reaches SelectedPayment.
                 CallBack.SetSelectedPayMethodProcessing(SelectedPayment);
 
-                PawCallBack.OnInitialized(cardDatas);
+                PawCallBack.OnInitialized(payChoices);
             }
             finally
             {
@@ -193,16 +193,16 @@ namespace BelmeTia.Controller
         /// </summary>
         private void SelectedPayment(Dictionary<string, string> dic)
         {
-            string cardNo = dic["PayMethod"];
-            string expireDate = dic["PayTimes"];
+            string payMethod = dic["PayMethod"];
+            string payTimes = dic["PayTimes"];
 
-            TransactionState.SelectedPayMethod = cardNo;
+            TransactionState.SelectedPayMethod = payMethod;
             // The default is "01". Only method code "03" takes the chosen count, so for example
             // "03" with "06" stores "06", and every other method stores "01".
             TransactionState.SelectedPayTimes = "01";  // 一括払い対応;
-            if (cardNo.Equals("03"))  //分割払い対応
+            if (payMethod.Equals("03"))  //分割払い対応
             {
-                TransactionState.SelectedPayTimes = expireDate;
+                TransactionState.SelectedPayTimes = payTimes;
             }
 
             if (TransactionState.CardType == TransactionStateArgs.CardTypes.IC_IC)
