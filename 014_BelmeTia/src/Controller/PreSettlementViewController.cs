@@ -371,26 +371,26 @@ namespace BelmeTia.Controller
                     {
                         di.Delete(true);
                     }
-                    SwipeOrInsertViewController SIorAW = new SwipeOrInsertViewController();
+                    SwipeOrInsertViewController swipeOrInsertController = new SwipeOrInsertViewController();
                     // Recurring uses the Settlement card-reading type. A type not listed here
                     // leaves SwipeOrInsertType at its default.
                     switch (preSettlementType)
                     {
                         case PreSettlementTypes.Settlement:
-                            SIorAW.SwipeOrInsertType = SwipeOrInsertViewController.SwipeOrInsertTypes.Settlement;
+                            swipeOrInsertController.SwipeOrInsertType = SwipeOrInsertViewController.SwipeOrInsertTypes.Settlement;
                             break;
                         case PreSettlementTypes.Recurring:
-                            SIorAW.SwipeOrInsertType = SwipeOrInsertViewController.SwipeOrInsertTypes.Settlement;
+                            swipeOrInsertController.SwipeOrInsertType = SwipeOrInsertViewController.SwipeOrInsertTypes.Settlement;
                             break;
                         case PreSettlementTypes.Cancel:
-                            SIorAW.SwipeOrInsertType = SwipeOrInsertViewController.SwipeOrInsertTypes.Cancel;
+                            swipeOrInsertController.SwipeOrInsertType = SwipeOrInsertViewController.SwipeOrInsertTypes.Cancel;
                             break;
                     }
                     // The open session is handed over and is not closed here, unlike in the
                     // LastTransaction branch.
-                    SIorAW.TorvovanManager = this.TorvovanManager;
-                    SIorAW.TransactionState = transactionState;
-                    SIorAW.Execute();
+                    swipeOrInsertController.TorvovanManager = this.TorvovanManager;
+                    swipeOrInsertController.TransactionState = transactionState;
+                    swipeOrInsertController.Execute();
                     break;
 
                 case PreSettlementStateArgs.PreSettlementFlowTypes.SendLog:

@@ -391,16 +391,16 @@ namespace BelmeTia.Controller
                     }
 
                     CloseTorvovanManagerSession();
-                    TransactionStateArgs lb_args = this.TransactionState;
+                    TransactionStateArgs transactionArgs = this.TransactionState;
                     ReceiptViewController rvc = new ReceiptViewController();
-                    rvc.TerminalSerial = lb_args.TerminalSerial;
-                    rvc.Amount = lb_args.Amount;
-                    rvc.PayMethod = lb_args.SelectedPayMethod;
-                    rvc.PayTimes = lb_args.SelectedPayTimes;
-                    rvc.ReceiptNum = lb_args.ReceiptNum;
-                    rvc.PayId = lb_args.PayId;
-                    rvc.ProcessDay = StringUtility.ConvertToDateTime(lb_args.ProcessDay);
-                    rvc.TransactionState = lb_args;
+                    rvc.TerminalSerial = transactionArgs.TerminalSerial;
+                    rvc.Amount = transactionArgs.Amount;
+                    rvc.PayMethod = transactionArgs.SelectedPayMethod;
+                    rvc.PayTimes = transactionArgs.SelectedPayTimes;
+                    rvc.ReceiptNum = transactionArgs.ReceiptNum;
+                    rvc.PayId = transactionArgs.PayId;
+                    rvc.ProcessDay = StringUtility.ConvertToDateTime(transactionArgs.ProcessDay);
+                    rvc.TransactionState = transactionArgs;
                     rvc.Execute();
                     break;
             }
