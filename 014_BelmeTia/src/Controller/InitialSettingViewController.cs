@@ -149,13 +149,13 @@ namespace BelmeTia.Controller
 
         private void ParseResult()
         {
-            string acValue = _TypeResultData.ResultCd;
-            string[] response = acValue.Split('-');
+            string resultCd = _TypeResultData.ResultCd;
+            string[] resultCode = resultCd.Split('-');
 
             // A result code counts as success only when it has exactly three parts separated by
             // '-' and the middle part is DEFAULT_00. For example "X-00-Y" succeeds when DEFAULT_00
             // is "00".
-            if (response.Length == 3 && response[1].Equals(HttpPawConstant.DEFAULT_00))
+            if (resultCode.Length == 3 && resultCode[1].Equals(HttpPawConstant.DEFAULT_00))
             {
                 PawAppDelegate.ShopCd = _TypeResultData.ResultData[HttpPawConstant.RESPONSE_SCD].ToString();
                 PawAppDelegate.BrandCd = _TypeResultData.ResultData[HttpPawConstant.RESPONSE_BCD].ToString();
@@ -238,8 +238,8 @@ namespace BelmeTia.Controller
             // serial it read as the identifier.
             if (flowState.GetType() == typeof(AuthTerminalGetDevice))
             {
-                string macAddress = ((AuthTerminalStateArgs)flowState.Args).TerminalSerial;
-                StartAPIExecute(macAddress);
+                string terminalSerial = ((AuthTerminalStateArgs)flowState.Args).TerminalSerial;
+                StartAPIExecute(terminalSerial);
             }
 
             _FlowArgs = null;
