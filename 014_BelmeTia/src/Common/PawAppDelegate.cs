@@ -432,10 +432,10 @@ namespace BelmeTia.Common
             // must tolerate duplicates. The list is empty when no Ethernet or Wi-Fi adapter has a
             // non-loopback address, and it is never null.
             List<string> macAddressList = new List<string>();
-            NetworkInterface[] ts = NetworkInterface.GetAllNetworkInterfaces();
-            for (int i = 0; i < ts.Length; i++)
+            NetworkInterface[] networkInterfaces = NetworkInterface.GetAllNetworkInterfaces();
+            for (int i = 0; i < networkInterfaces.Length; i++)
             {
-                NetworkInterface network = ts[i];
+                NetworkInterface network = networkInterfaces[i];
                 // Only Ethernet and 802.11 adapters count; loopback, tunnel, PPP and other
                 // interface types are skipped even when they carry addresses.
                 if (network.NetworkInterfaceType == NetworkInterfaceType.Ethernet
