@@ -170,28 +170,28 @@ namespace BelmeTia.Common
             var items = lstGoodsItems;
 
             BelmeTia.Utility.TripleDesEx ted = new Utility.TripleDesEx();
-            foreach (var i in items)
+            foreach (var item in items)
             {
                 // ID, GCode, GName and GClass are encrypted even when empty, so they are always
                 // Base64 ciphertext in the file.
-                i.ID = Convert.ToBase64String(ted.Encryptor(i.ID));
-                i.GCode = Convert.ToBase64String(ted.Encryptor(i.GCode));
-                i.GName = Convert.ToBase64String(ted.Encryptor(i.GName));
-                i.GClass = Convert.ToBase64String(ted.Encryptor(i.GClass));
+                item.ID = Convert.ToBase64String(ted.Encryptor(item.ID));
+                item.GCode = Convert.ToBase64String(ted.Encryptor(item.GCode));
+                item.GName = Convert.ToBase64String(ted.Encryptor(item.GName));
+                item.GClass = Convert.ToBase64String(ted.Encryptor(item.GClass));
                 // The optional amount and recurring fields stay empty when empty, so an empty
                 // value in the file means not set. DecryptorListData relies on the same rule. IsAc
                 // and DisplayOrder are left as they are.
-                i.Amount = !string.IsNullOrEmpty(i.Amount) ? Convert.ToBase64String(ted.Encryptor(i.Amount)) : string.Empty;
-                i.AcAmount = !string.IsNullOrEmpty(i.AcAmount) ? Convert.ToBase64String(ted.Encryptor(i.AcAmount)) : string.Empty;
-                i.AcNextMonth = !string.IsNullOrEmpty(i.AcNextMonth) ? Convert.ToBase64String(ted.Encryptor(i.AcNextMonth)) : string.Empty;
-                i.AcDay = !string.IsNullOrEmpty(i.AcDay) ? Convert.ToBase64String(ted.Encryptor(i.AcDay)) : string.Empty;
-                i.AcInterval = !string.IsNullOrEmpty(i.AcInterval) ? Convert.ToBase64String(ted.Encryptor(i.AcInterval)) : string.Empty;
-                i.AcTimes = !string.IsNullOrEmpty(i.AcTimes) ? Convert.ToBase64String(ted.Encryptor(i.AcTimes)) : string.Empty;
-                i.AmountDisp = !string.IsNullOrEmpty(i.AmountDisp) ? Convert.ToBase64String(ted.Encryptor(i.AmountDisp)) : string.Empty;
-                i.AcAmountDisp = !string.IsNullOrEmpty(i.AcAmountDisp) ? Convert.ToBase64String(ted.Encryptor(i.AcAmountDisp)) : string.Empty;
-                i.AcNextDateDisp = !string.IsNullOrEmpty(i.AcNextDateDisp) ? Convert.ToBase64String(ted.Encryptor(i.AcNextDateDisp)) : string.Empty;
-                i.AcIntervalDisp = !string.IsNullOrEmpty(i.AcIntervalDisp) ? Convert.ToBase64String(ted.Encryptor(i.AcIntervalDisp)) : string.Empty;
-                i.AcTimesDisp = !string.IsNullOrEmpty(i.AcTimesDisp) ? Convert.ToBase64String(ted.Encryptor(i.AcTimesDisp)) : string.Empty;
+                item.Amount = !string.IsNullOrEmpty(item.Amount) ? Convert.ToBase64String(ted.Encryptor(item.Amount)) : string.Empty;
+                item.AcAmount = !string.IsNullOrEmpty(item.AcAmount) ? Convert.ToBase64String(ted.Encryptor(item.AcAmount)) : string.Empty;
+                item.AcNextMonth = !string.IsNullOrEmpty(item.AcNextMonth) ? Convert.ToBase64String(ted.Encryptor(item.AcNextMonth)) : string.Empty;
+                item.AcDay = !string.IsNullOrEmpty(item.AcDay) ? Convert.ToBase64String(ted.Encryptor(item.AcDay)) : string.Empty;
+                item.AcInterval = !string.IsNullOrEmpty(item.AcInterval) ? Convert.ToBase64String(ted.Encryptor(item.AcInterval)) : string.Empty;
+                item.AcTimes = !string.IsNullOrEmpty(item.AcTimes) ? Convert.ToBase64String(ted.Encryptor(item.AcTimes)) : string.Empty;
+                item.AmountDisp = !string.IsNullOrEmpty(item.AmountDisp) ? Convert.ToBase64String(ted.Encryptor(item.AmountDisp)) : string.Empty;
+                item.AcAmountDisp = !string.IsNullOrEmpty(item.AcAmountDisp) ? Convert.ToBase64String(ted.Encryptor(item.AcAmountDisp)) : string.Empty;
+                item.AcNextDateDisp = !string.IsNullOrEmpty(item.AcNextDateDisp) ? Convert.ToBase64String(ted.Encryptor(item.AcNextDateDisp)) : string.Empty;
+                item.AcIntervalDisp = !string.IsNullOrEmpty(item.AcIntervalDisp) ? Convert.ToBase64String(ted.Encryptor(item.AcIntervalDisp)) : string.Empty;
+                item.AcTimesDisp = !string.IsNullOrEmpty(item.AcTimesDisp) ? Convert.ToBase64String(ted.Encryptor(item.AcTimesDisp)) : string.Empty;
             }
             return items;
         }
@@ -211,32 +211,32 @@ namespace BelmeTia.Common
             BelmeTia.Utility.TripleDesEx ted = new Utility.TripleDesEx();
             foreach (var item in gde)
             {
-                var tmp = new GoodsDitailes();
+                var decryptedItem = new GoodsDitailes();
 
                 // These four fields are decrypted unconditionally. An empty or non-Base64 value
                 // throws FormatException.
-                tmp.ID = ted.Decryptor(Convert.FromBase64String(item.ID));
-                tmp.GCode = ted.Decryptor(Convert.FromBase64String(item.GCode));
-                tmp.GName = ted.Decryptor(Convert.FromBase64String(item.GName));
-                tmp.GClass = ted.Decryptor(Convert.FromBase64String(item.GClass));
+                decryptedItem.ID = ted.Decryptor(Convert.FromBase64String(item.ID));
+                decryptedItem.GCode = ted.Decryptor(Convert.FromBase64String(item.GCode));
+                decryptedItem.GName = ted.Decryptor(Convert.FromBase64String(item.GName));
+                decryptedItem.GClass = ted.Decryptor(Convert.FromBase64String(item.GClass));
                 // An empty optional field means not set and maps back to an empty string,
                 // mirroring EncryptorListData.
-                tmp.Amount = !string.IsNullOrEmpty(item.Amount) ? ted.Decryptor(Convert.FromBase64String(item.Amount)) : string.Empty;
-                tmp.AcAmount = !string.IsNullOrEmpty(item.AcAmount) ? ted.Decryptor(Convert.FromBase64String(item.AcAmount)) : string.Empty;
-                tmp.AcNextMonth = !string.IsNullOrEmpty(item.AcNextMonth) ? ted.Decryptor(Convert.FromBase64String(item.AcNextMonth)) : string.Empty;
-                tmp.AcDay = !string.IsNullOrEmpty(item.AcDay) ? ted.Decryptor(Convert.FromBase64String(item.AcDay)) : string.Empty;
-                tmp.AcInterval = !string.IsNullOrEmpty(item.AcInterval) ? ted.Decryptor(Convert.FromBase64String(item.AcInterval)) : string.Empty;
-                tmp.AcTimes = !string.IsNullOrEmpty(item.AcTimes) ? ted.Decryptor(Convert.FromBase64String(item.AcTimes)) : string.Empty;
-                tmp.AmountDisp = !string.IsNullOrEmpty(item.AmountDisp) ? ted.Decryptor(Convert.FromBase64String(item.AmountDisp)) : string.Empty;
-                tmp.AcAmountDisp = !string.IsNullOrEmpty(item.AcAmountDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcAmountDisp)) : string.Empty;
-                tmp.AcNextDateDisp = !string.IsNullOrEmpty(item.AcNextDateDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcNextDateDisp)) : string.Empty;
-                tmp.AcIntervalDisp = !string.IsNullOrEmpty(item.AcIntervalDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcIntervalDisp)) : string.Empty;
-                tmp.AcTimesDisp = !string.IsNullOrEmpty(item.AcTimesDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcTimesDisp)) : string.Empty;
+                decryptedItem.Amount = !string.IsNullOrEmpty(item.Amount) ? ted.Decryptor(Convert.FromBase64String(item.Amount)) : string.Empty;
+                decryptedItem.AcAmount = !string.IsNullOrEmpty(item.AcAmount) ? ted.Decryptor(Convert.FromBase64String(item.AcAmount)) : string.Empty;
+                decryptedItem.AcNextMonth = !string.IsNullOrEmpty(item.AcNextMonth) ? ted.Decryptor(Convert.FromBase64String(item.AcNextMonth)) : string.Empty;
+                decryptedItem.AcDay = !string.IsNullOrEmpty(item.AcDay) ? ted.Decryptor(Convert.FromBase64String(item.AcDay)) : string.Empty;
+                decryptedItem.AcInterval = !string.IsNullOrEmpty(item.AcInterval) ? ted.Decryptor(Convert.FromBase64String(item.AcInterval)) : string.Empty;
+                decryptedItem.AcTimes = !string.IsNullOrEmpty(item.AcTimes) ? ted.Decryptor(Convert.FromBase64String(item.AcTimes)) : string.Empty;
+                decryptedItem.AmountDisp = !string.IsNullOrEmpty(item.AmountDisp) ? ted.Decryptor(Convert.FromBase64String(item.AmountDisp)) : string.Empty;
+                decryptedItem.AcAmountDisp = !string.IsNullOrEmpty(item.AcAmountDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcAmountDisp)) : string.Empty;
+                decryptedItem.AcNextDateDisp = !string.IsNullOrEmpty(item.AcNextDateDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcNextDateDisp)) : string.Empty;
+                decryptedItem.AcIntervalDisp = !string.IsNullOrEmpty(item.AcIntervalDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcIntervalDisp)) : string.Empty;
+                decryptedItem.AcTimesDisp = !string.IsNullOrEmpty(item.AcTimesDisp) ? ted.Decryptor(Convert.FromBase64String(item.AcTimesDisp)) : string.Empty;
                 // IsAc and DisplayOrder are never encrypted, so they are copied directly.
-                tmp.IsAc = item.IsAc;
-                tmp.DisplayOrder = item.DisplayOrder;
+                decryptedItem.IsAc = item.IsAc;
+                decryptedItem.DisplayOrder = item.DisplayOrder;
 
-                output.Add(tmp);
+                output.Add(decryptedItem);
             }
 
             return output;
