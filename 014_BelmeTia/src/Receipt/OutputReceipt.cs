@@ -187,8 +187,8 @@ namespace BelmeTia.Receipt
                 throw new dranoNorPrintApplicationException(PawMsg.MSGERR_TIMEOUTERR);
             }
 
-            XMLParserEx x = new XMLParserEx();
-            TypeResultDataNest resultDataInfo = x.GetResponseDataNest(responseData.Contents);
+            XMLParserEx xmlParser = new XMLParserEx();
+            TypeResultDataNest resultDataInfo = xmlParser.GetResponseDataNest(responseData.Contents);
 
             dsReceipt.dtReceiptDataTable dtData = new dsReceipt.dtReceiptDataTable();
 
@@ -259,8 +259,8 @@ namespace BelmeTia.Receipt
                 throw new dranoNorPrintApplicationException(PawMsg.MSGERR_TIMEOUTERR);
             }
 
-            XMLParserEx x = new XMLParserEx();
-            TypeResultDataNest resultDataInfo = x.GetResponseDataNest(responseData.Contents);
+            XMLParserEx xmlParser = new XMLParserEx();
+            TypeResultDataNest resultDataInfo = xmlParser.GetResponseDataNest(responseData.Contents);
 
             dsReceipt.dtReceiptDataTable dtData = new dsReceipt.dtReceiptDataTable();
 
@@ -759,23 +759,23 @@ namespace BelmeTia.Receipt
         /// <summary>
         /// DBNull判定
         /// </summary>
-        /// <param name="obj">判定元</param>
+        /// <param name="value">判定元</param>
         /// <returns>true：NULL値false：NULL以外</returns>
-        private bool IsDbNull(object obj)
+        private bool IsDbNull(object value)
         {
             // Null, DBNull and empty or whitespace-free empty strings all count as no value, so
             // the caller's empty string after Trim is treated the same as null.
-            if (obj == null)
+            if (value == null)
             {
                 return true;
             }
 
-            if (obj == DBNull.Value)
+            if (value == DBNull.Value)
             {
                 return true;
             }
 
-            return String.IsNullOrEmpty(obj.ToString());
+            return String.IsNullOrEmpty(value.ToString());
         }
         #endregion
 
