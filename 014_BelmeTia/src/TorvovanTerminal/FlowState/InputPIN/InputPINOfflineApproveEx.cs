@@ -105,18 +105,18 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
         }
 
         private
-        bool checkParseData(TypeResultData Xml_data)
+        bool checkParseData(TypeResultData resultData)
         {
             var resultDataMap = new System.Collections.Generic.Dictionary<string, string>();
 
             //ResultCd
-            var resultCode = Xml_data.ResultCd;
+            var resultCode = resultData.ResultCd;
             // The code reads code[1], so ResultCd needs at least two '-'-separated parts.
             // Dictionary.Add throws on a duplicate key, and reading "SessionID" throws if that key
             // is missing.
             var code = resultCode.Split('-');
 
-            foreach (System.Collections.DictionaryEntry entry in Xml_data.ResultData)
+            foreach (System.Collections.DictionaryEntry entry in resultData.ResultData)
             {
                 resultDataMap.Add(entry.Key.ToString(), entry.Value.ToString());
             }
@@ -131,7 +131,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.InputPIN
 				}
             else
             {
-                OkCancel_OnOKButtonClick(ShowMessages.ShowMessage(Xml_data.ErrorMessage, CoreMessage.GetMessage("MSG_CHECK_TITLE_2")));
+                OkCancel_OnOKButtonClick(ShowMessages.ShowMessage(resultData.ErrorMessage, CoreMessage.GetMessage("MSG_CHECK_TITLE_2")));
                 retValue = false;
             }
             return retValue;
