@@ -9,9 +9,9 @@ namespace EMVCore.TorvovanTerminal.Others.Http
     /// </summary>
     public class XMLParser
     {
-        public const string Is_Error = "status_cd";
-        public const string Is_Y = "OK";
-        public const string Error_Code = "status_nm";
+        public const string Status_Code = "status_cd";
+        public const string Status_OK = "OK";
+        public const string Status_Name = "status_nm";
 
         /// <summary>
         /// Server time, yyyyMMddHHmmss.
