@@ -88,10 +88,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
         private bool ParseXRes(Dictionary<string, string> responseData)
         {
             // The indexer throws if the key is absent from the parsed XML.
-            string isError = responseData[XMLParser.Status_Code];
+            string statusCode = responseData[XMLParser.Status_Code];
 
             // The status code matching Status_OK is the branch taken as success here.
-            if (isError.ToUpper().Equals(XMLParser.Status_OK))
+            if (statusCode.ToUpper().Equals(XMLParser.Status_OK))
             {
                 // Skips the century digits so the value lines up with the 12-digit terminal clock
                 // string, e.g. "20240115103000" becomes "240115103000".
@@ -106,10 +106,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
                 return true;
             }
 
-            string errorCode = responseData[XMLParser.Status_Name];
+            string statusName = responseData[XMLParser.Status_Name];
 
             CallBack.CloseIndicator();
-            HandleError(ShowMessages.ShowApiErrorMessages(API_Type.NMG_Set_Date_Time, errorCode));
+            HandleError(ShowMessages.ShowApiErrorMessages(API_Type.NMG_Set_Date_Time, statusName));
 
             return false;
         }
