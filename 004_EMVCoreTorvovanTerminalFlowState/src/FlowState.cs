@@ -134,24 +134,18 @@ namespace EMVCore.TorvovanTerminal.FlowState
 
 		private void Initialize(FlowState.DelegateDidReceiveResult method, EAManager manager, string flowName)
 		{
-			if (this != null)
-			{
-				State = FlowStateResult.RequestState.None;
-				Result = new FlowStateResult();
-				TorvovanManager = manager;
-				PrevFlowName = flowName;
-				didReceiveResult = method;
-				TorvovanManager.SetAccessoryDidDisConnect(AccessoryDidDisConnect);
-			}
+			State = FlowStateResult.RequestState.None;
+			Result = new FlowStateResult();
+			TorvovanManager = manager;
+			PrevFlowName = flowName;
+			didReceiveResult = method;
+			TorvovanManager.SetAccessoryDidDisConnect(AccessoryDidDisConnect);
 		}
 
 		public virtual FlowState InitWithDelegate(FlowState.DelegateDidReceiveResult method, EAManager manager, string strFlowName, object objArgs)
 		{
 			Initialize(method, manager, strFlowName);
-			if (this != null)
-			{
-				Args = objArgs;
-			}
+			Args = objArgs;
 			return this;
 		}
 
