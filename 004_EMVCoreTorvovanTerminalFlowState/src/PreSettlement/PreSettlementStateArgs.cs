@@ -29,35 +29,35 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		/// <summary>
 		/// Each field is read or written by the steps; defaults are false, null and UpdateDevice.
 		/// </summary>
-		private PreSettlementFlowTypes zv;
-		private bool zw;
-		private string zx;
-		private string zy;
-		private System.Collections.Generic.Dictionary<string, string> zz;
+		private PreSettlementFlowTypes flowType;
+		private bool deletedLog;
+		private string terminalOSVersion;
+		private string terminalMPIVersion;
+		private System.Collections.Generic.Dictionary<string, string> terminalConfigVersions;
 		/// <summary>
 		/// Filled by the update step, keyed by file name; it must be non-null before a config file
 		/// is streamed.
 		/// </summary>
-		private System.Collections.Generic.Dictionary<string, string> aaa;
-		private bool aab;
-		private string aac;
-		private string aad;
-		private bool aae;
-		private string aaf;
+		private System.Collections.Generic.Dictionary<string, string> latestConfigVersions;
+		private bool needsRKI;
+		private string systemTime;
+		private string systemClock;
+		private bool syncOfSystime;
+		private string versionConfirmDate;
 		/// <summary>
 		/// Created eagerly, so UpdateState is never null unless it is set to null.
 		/// </summary>
-		private EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs zu = new EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs();
-		private EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs aag;
+		private EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs updateState = new EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs();
+		private EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs transactionState;
 		public PreSettlementFlowTypes FlowType
 		{
 			get
 			{
-				return zv;
+				return flowType;
 			}
 			set
 			{
-				zv = value;
+				flowType = value;
 			}
 		}
 		///
@@ -69,11 +69,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			get
 			{
-				return zw;
+				return deletedLog;
 			}
 			set
 			{
-				zw = value;
+				deletedLog = value;
 			}
 		}
 		///
@@ -92,55 +92,55 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			get
 			{
-				return zx;
+				return terminalOSVersion;
 			}
 			set
 			{
-				zx = value;
+				terminalOSVersion = value;
 			}
 		}
 		public string TerminalMPIVersion
 		{
 			get
 			{
-				return zy;
+				return terminalMPIVersion;
 			}
 			set
 			{
-				zy = value;
+				terminalMPIVersion = value;
 			}
 		}
 		public System.Collections.Generic.Dictionary<string, string> TerminalConfigVersions
 		{
 			get
 			{
-				return zz;
+				return terminalConfigVersions;
 			}
 			set
 			{
-				zz = value;
+				terminalConfigVersions = value;
 			}
 		}
 		public System.Collections.Generic.Dictionary<string, string> LatestConfigVersions
 		{
 			get
 			{
-				return aaa;
+				return latestConfigVersions;
 			}
 			set
 			{
-				aaa = value;
+				latestConfigVersions = value;
 			}
 		}
 		public bool NeedsRKI
 		{
 			get
 			{
-				return aab;
+				return needsRKI;
 			}
 			set
 			{
-				aab = value;
+				needsRKI = value;
 			}
 		}
 		/// <summary>
@@ -150,22 +150,22 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			get
 			{
-				return aac;
+				return systemTime;
 			}
 			set
 			{
-				aac = value;
+				systemTime = value;
 			}
 		}
 		public string SystemClock
 		{
 			get
 			{
-				return aad;
+				return systemClock;
 			}
 			set
 			{
-				aad = value;
+				systemClock = value;
 			}
 		}
 		/// <summary>
@@ -175,11 +175,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			get
 			{
-				return aae;
+				return syncOfSystime;
 			}
 			set
 			{
-				aae = value;
+				syncOfSystime = value;
 			}
 		}
 		public bool IsSyncOfSystime
@@ -193,33 +193,33 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			get
 			{
-				return aaf;
+				return versionConfirmDate;
 			}
 			set
 			{
-				aaf = value;
+				versionConfirmDate = value;
 			}
 		}
 		public EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs UpdateState
 		{
 			get
 			{
-				return zu;
+				return updateState;
 			}
 			set
 			{
-				zu = value;
+				updateState = value;
 			}
 		}
 		public EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs TransactionState
 		{
 			get
 			{
-				return aag;
+				return transactionState;
 			}
 			set
 			{
-				aag = value;
+				transactionState = value;
 			}
 		}
 	}
