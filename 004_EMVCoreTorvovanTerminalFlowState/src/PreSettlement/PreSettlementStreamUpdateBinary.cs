@@ -8,45 +8,45 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		/// <summary>
 		/// Length of the chunk last sent; the size helper sets it through ref.
 		/// </summary>
-		private ulong aah;
-		private PreSettlementStateArgs aai;
-		private byte[] aaj;
-		private ulong aak;
-		private ulong aal;
+		private ulong chunkLength;
+		private PreSettlementStateArgs ownArgs;
+		private byte[] updateData;
+		private ulong updateSize;
+		private ulong currentSize;
 		public PreSettlementStreamUpdateBinary()
 		{
 		}
 		private PreSettlementStateArgs getOwnArgs()
 		{
-			return aai;
+			return ownArgs;
 		}
 		private void setOwnArgs(PreSettlementStateArgs input)
 		{
-			aai = input;
+			ownArgs = input;
 		}
 		private byte[] getUpdateData()
 		{
-			return aaj;
+			return updateData;
 		}
 		private void setUpdateData(byte[] input)
 		{
-			aaj = input;
+			updateData = input;
 		}
 		private ulong getUpdateSize()
 		{
-			return aak;
+			return updateSize;
 		}
 		private void setUpdateSize(ulong input)
 		{
-			aak = input;
+			updateSize = input;
 		}
 		private ulong getCurrentSize()
 		{
-			return aal;
+			return currentSize;
 		}
 		private void setCurrentSize(ulong input)
 		{
-			aal = input;
+			currentSize = input;
 		}
 		public override void SolicitedResponseDidReceive(EMVCore.TorvovanTerminal.TLVParser.Parser.ResponseData response)
 		{
@@ -61,7 +61,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 			}
 			State = FlowStateResult.RequestState.ReceivedResponse;
 			// Progress advances only when the device answers, so a lost reply ends in the timeout.
-			setCurrentSize(getCurrentSize() + aah);
+			setCurrentSize(getCurrentSize() + chunkLength);
 			// Uses <= so an empty file, where 0 <= 0 holds, finishes on the first response.
 			if (getUpdateSize() <= getCurrentSize())
 			{
@@ -74,14 +74,14 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			this.TorvovanManager.receiveResponseType = EMVCore.TorvovanTerminal.TorvovanManager.EAManager.ReceiveResponseType.Solicited;
 			setOwnArgs((PreSettlementStateArgs)Args);
-			string fJ = getOwnArgs().UpdateState.UpdateFilePath();
-			getFileVersion(fJ);
+			string updateFilePath = getOwnArgs().UpdateState.UpdateFilePath();
+			getFileVersion(updateFilePath);
 			// Reads the whole file into memory; a file that is missing or cannot be opened throws
 			// here.
-			System.IO.FileStream fK = new System.IO.FileStream(fJ, System.IO.FileMode.Open, System.IO.FileAccess.Read);
-			setUpdateData(new byte[fK.Length]);
-			fK.Read(getUpdateData(), 0, getUpdateData().Length);
-			fK.Close();
+			System.IO.FileStream stream = new System.IO.FileStream(updateFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read);
+			setUpdateData(new byte[stream.Length]);
+			stream.Read(getUpdateData(), 0, getUpdateData().Length);
+			stream.Close();
 			setUpdateSize((ulong)getUpdateData().Length);
 			streamUpdateBinary();
 		}
@@ -97,62 +97,62 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 			{
 				return;
 			}
-			System.IO.StreamReader fN = new System.IO.StreamReader(path, System.Text.Encoding.UTF8);
-			while (fN.Peek() > -1)
+			System.IO.StreamReader reader = new System.IO.StreamReader(path, System.Text.Encoding.UTF8);
+			while (reader.Peek() > -1)
 			{
-				string fO = fN.ReadLine();
-				if (!fO.Contains(EMVCore.Common.MPIConstant.MPI_CONFIG_KEY_REVISION_START))
+				string line = reader.ReadLine();
+				if (!line.Contains(EMVCore.Common.MPIConstant.MPI_CONFIG_KEY_REVISION_START))
 				{
 					continue;
 				}
-				string[] fP = System.Text.RegularExpressions.Regex.Split(fO, EMVCore.Common.MPIConstant.MPI_CONFIG_SPLIT_STRING);
+				string[] parts = System.Text.RegularExpressions.Regex.Split(line, EMVCore.Common.MPIConstant.MPI_CONFIG_SPLIT_STRING);
 				// Expects text after the separator; a revision line without a separator throws
 				// IndexOutOfRange.
-				string fQ = fP[1];
-				if (!fQ.Contains(EMVCore.Common.MPIConstant.MPI_CONFIG_KEY_REVISION_STOP))
+				string revisionPart = parts[1];
+				if (!revisionPart.Contains(EMVCore.Common.MPIConstant.MPI_CONFIG_KEY_REVISION_STOP))
 				{
 					continue;
 				}
-				string fR = fQ.Replace(EMVCore.Common.MPIConstant.MPI_CONFIG_KEY_REVISION_STOP, string.Empty);
-				string fS = System.IO.Path.GetFileName(path);
+				string revision = revisionPart.Replace(EMVCore.Common.MPIConstant.MPI_CONFIG_KEY_REVISION_STOP, string.Empty);
+				string fileName = System.IO.Path.GetFileName(path);
 				// A later revision line in the same file overwrites the earlier value.
-				getOwnArgs().LatestConfigVersions[fS] = fR;
+				getOwnArgs().LatestConfigVersions[fileName] = revision;
 			}
-			fN.Close();
+			reader.Close();
 		}
 		private void streamUpdateBinary()
 		{
-			// Command header first, then the raw chunk, in that order; aah holds the chunk length
-			// for both.
-			byte[] fT = EMVCore.TorvovanTerminal.TorvovanManager.MPIUtil.StreamBinaryCommandWithBinary(getUpdateData(), getCurrentSize(), ref aah);
-			this.TorvovanManager.WriteData(fT);
+			// Command header first, then the raw chunk, in that order; chunkLength holds the chunk
+			// length for both.
+			byte[] command = EMVCore.TorvovanTerminal.TorvovanManager.MPIUtil.StreamBinaryCommandWithBinary(getUpdateData(), getCurrentSize(), ref chunkLength);
+			this.TorvovanManager.WriteData(command);
 			State = FlowStateResult.RequestState.WaitResponse;
-			byte[] fU = new byte[aah];
-			System.Array.Copy((System.Array)getUpdateData(), (long)getCurrentSize(), (System.Array)fU, 0, (long)aah);
-			this.TorvovanManager.WriteData(fU);
+			byte[] chunk = new byte[chunkLength];
+			System.Array.Copy((System.Array)getUpdateData(), (long)getCurrentSize(), (System.Array)chunk, 0, (long)chunkLength);
+			this.TorvovanManager.WriteData(chunk);
 			SetTimeout(EMVCore.Common.MPIConstant.MPI_TIMEOUT_STREAM_BINARY);
 		}
 		private void goNextFlow()
 		{
-			EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs fW;
+			EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs updateState;
 			FlowStateResult fX;
-			FlowStateResult fV = Result;
-			fW = getOwnArgs().UpdateState;
+			FlowStateResult result = Result;
+			updateState = getOwnArgs().UpdateState;
 			// A reboot takes priority over selecting the next file.
-			if (fW.IsReboot())
+			if (updateState.IsReboot())
 			{
-				fV.NextFlow = new PreSettlementRebootDevice();
+				result.NextFlow = new PreSettlementRebootDevice();
 			}
-			else if (fW.SeekValidUpdateFileType())
+			else if (updateState.SeekValidUpdateFileType())
 			{
-				fV.NextFlow = new PreSettlementSelectUpdateFile();
+				result.NextFlow = new PreSettlementSelectUpdateFile();
 			}
 			else
 			{
-				fV.NextFlow = new EMVCore.TorvovanTerminal.FlowState.PreSettlement.PreSettlementCheckP2PE();
+				result.NextFlow = new EMVCore.TorvovanTerminal.FlowState.PreSettlement.PreSettlementCheckP2PE();
 			}
-			fV.NextArgs = Args;
-			fV.Continuation = true;
+			result.NextArgs = Args;
+			result.Continuation = true;
 			RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
 		}
 	}
