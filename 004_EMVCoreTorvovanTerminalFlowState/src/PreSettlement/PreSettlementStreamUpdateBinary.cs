@@ -89,7 +89,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			// Only types at or above CONFIG carry a revision; the check depends on the enum's
 			// numeric order.
-			if ((uint)getOwnArgs().UpdateState.UpdateFileType < (uint)EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs.UpdateStateUpdateFileType.Configs)
+			if (getOwnArgs().UpdateState.UpdateFileType < EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs.UpdateStateUpdateFileType.Configs)
 			{
 				return;
 			}
@@ -128,14 +128,13 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 			this.TorvovanManager.WriteData(command);
 			State = FlowStateResult.RequestState.WaitResponse;
 			byte[] chunk = new byte[chunkLength];
-			System.Array.Copy((System.Array)getUpdateData(), (long)getCurrentSize(), (System.Array)chunk, 0, (long)chunkLength);
+			System.Array.Copy(getUpdateData(), (long)getCurrentSize(), chunk, 0, (long)chunkLength);
 			this.TorvovanManager.WriteData(chunk);
 			SetTimeout(EMVCore.Common.MPIConstant.MPI_TIMEOUT_STREAM_BINARY);
 		}
 		private void goNextFlow()
 		{
 			EMVCore.TorvovanTerminal.FlowState.Common.Update.UpdateStateArgs updateState;
-			FlowStateResult fX;
 			FlowStateResult result = Result;
 			updateState = getOwnArgs().UpdateState;
 			// A reboot takes priority over selecting the next file.
