@@ -5,17 +5,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 	/// </summary>
 	public class PreSettlementSetSysClock : MPIFlowState
 	{
-		private PreSettlementStateArgs zs;
+		private PreSettlementStateArgs ownArgs;
 		public PreSettlementSetSysClock()
 		{
 		}
 		private PreSettlementStateArgs getOwnArgs()
 		{
-			return zs;
+			return ownArgs;
 		}
 		private void setOwnArgs(PreSettlementStateArgs input)
 		{
-			zs = input;
+			ownArgs = input;
 		}
 		public override void SolicitedResponseDidReceive(EMVCore.TorvovanTerminal.TLVParser.Parser.ResponseData response)
 		{
@@ -30,10 +30,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 			}
 			// Recorded only after the device answered and no cancel happened.
 			getOwnArgs().SyncOfSystime = true;
-			FlowStateResult fB = Result;
-			fB.NextFlow = new PreSettlementRebootDevice();
-			fB.NextArgs = Args;
-			fB.Continuation = true;
+			FlowStateResult result = Result;
+			result.NextFlow = new PreSettlementRebootDevice();
+			result.NextArgs = Args;
+			result.Continuation = true;
 			RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
 		}
 		public override void Execute()
@@ -55,16 +55,16 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		private byte[] sysclockData(string input)
 		{
 			new EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater();
-			byte[] fD, fF;
-			byte[] fG = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(0, 6));
-			byte[] fH = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(154, fG);
-			fD = fH;
-			byte[] fI = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(6, 6));
-			fF = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(40737, fI);
+			byte[] body, timeTlv;
+			byte[] date = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(0, 6));
+			byte[] dateTlv = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(154, date);
+			body = dateTlv;
+			byte[] time = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(6, 6));
+			timeTlv = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(40737, time);
 			// Appends the second TLV after the first, so the inner body is both TLVs in order.
-			System.Array.Resize<byte>(ref fD, fD.Length + fF.Length);
-			fF.CopyTo((System.Array)fD, fD.Length - fF.Length);
-			return EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater.CommandWithType(EMVCore.TorvovanTerminal.TorvovanManager.MPICommandType.SystemClock, null, null, EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(224, fD));
+			System.Array.Resize<byte>(ref body, body.Length + timeTlv.Length);
+			timeTlv.CopyTo((System.Array)body, body.Length - timeTlv.Length);
+			return EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater.CommandWithType(EMVCore.TorvovanTerminal.TorvovanManager.MPICommandType.SystemClock, null, null, EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(224, body));
 		}
 		private void cancel_callback()
 		{
