@@ -57,13 +57,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 			new EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater();
 			byte[] body, timeTlv;
 			byte[] date = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(0, 6));
-			byte[] dateTlv = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(154, date);
-			body = dateTlv;
+			body = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(154, date);
 			byte[] time = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(6, 6));
 			timeTlv = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(40737, time);
 			// Appends the second TLV after the first, so the inner body is both TLVs in order.
 			System.Array.Resize<byte>(ref body, body.Length + timeTlv.Length);
-			timeTlv.CopyTo((System.Array)body, body.Length - timeTlv.Length);
+			timeTlv.CopyTo(body, body.Length - timeTlv.Length);
 			return EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater.CommandWithType(EMVCore.TorvovanTerminal.TorvovanManager.MPICommandType.SystemClock, null, null, EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(224, body));
 		}
 		private void cancel_callback()
