@@ -6,8 +6,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 	/// </summary>
 	public class PreSettlementSendLog : EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogSendMPI
 	{
-		private FlowState zp;
-		private EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogStateArgs zq;
+		private FlowState currentFlow;
+		private EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogStateArgs ownArgs;
 		public PreSettlementSendLog()
 		{
 		}
@@ -15,22 +15,22 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		{
 			get
 			{
-				return zp;
+				return currentFlow;
 			}
 			set
 			{
-				zp = value;
+				currentFlow = value;
 			}
 		}
 		public EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogStateArgs OwnArgs
 		{
 			get
 			{
-				return zq;
+				return ownArgs;
 			}
 			set
 			{
-				zq = value;
+				ownArgs = value;
 			}
 		}
 		public override void Execute()
@@ -46,21 +46,21 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 				return;
 			}
 			OwnArgs = new EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogStateArgs();
-			FlowState fA = null;
+			FlowState firstFlow = null;
 			// An open connection skips the connect step and starts from reading the device.
 			if (this.TorvovanManager.IsConnected())
 			{
-				fA = new EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogGetDevice();
+				firstFlow = new EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogGetDevice();
 			}
 			else
 			{
-				fA = new EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogConnect();
+				firstFlow = new EMVCore.TorvovanTerminal.FlowState.Common.SendLog.SendLogConnect();
 			}
 			// Args must be PreSettlementStateArgs, otherwise the cast throws.
-			EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs fI = ((PreSettlementStateArgs)Args).TransactionState;
-			OwnArgs.TerminalSerial = fI.TerminalSerial;
-			OwnArgs.TerminalIdentify = fI.TerminalIdentify;
-			CurrentFlow = fA;
+			EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs transactionState = ((PreSettlementStateArgs)Args).TransactionState;
+			OwnArgs.TerminalSerial = transactionState.TerminalSerial;
+			OwnArgs.TerminalIdentify = transactionState.TerminalIdentify;
+			CurrentFlow = firstFlow;
 			// Every child step reports to didReceiveResult, which chains the next one.
 			CurrentFlow.InitWithDelegate(new FlowState.DelegateDidReceiveResult(didReceiveResult), this.TorvovanManager, null, OwnArgs);
 			CurrentFlow.Execute();
@@ -93,10 +93,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		}
 		private void clearResult()
 		{
-			FlowStateResult fB = Result;
+			FlowStateResult result = Result;
 			// Continues with this flow's own args, not the child's SendLogStateArgs.
-			fB.NextArgs = Args;
-			fB.Continuation = true;
+			result.NextArgs = Args;
+			result.Continuation = true;
 		}
 	}
 }
