@@ -6,8 +6,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 	/// </summary>
 	public class SettlementAbortTransaction : MPIFlowState
 	{
-		private SettlementStateArgs aao;
-		private bool aap;
+		private SettlementStateArgs ownArgs;
+		private bool abort;
 		public SettlementAbortTransaction()
 		{
 		}
@@ -15,22 +15,22 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 		{
 			get
 			{
-				return aao;
+				return ownArgs;
 			}
 			set
 			{
-				aao = value;
+				ownArgs = value;
 			}
 		}
 		public bool Abort
 		{
 			get
 			{
-				return aap;
+				return abort;
 			}
 			set
 			{
-				aap = value;
+				abort = value;
 			}
 		}
 		public override void SolicitedResponseDidReceive(EMVCore.TorvovanTerminal.TLVParser.Parser.ResponseData response)
@@ -39,15 +39,15 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			// before the reset is sent.
 			if (Abort)
 			{
-				EMVCore.TorvovanTerminal.TLVParser.Parser.TLVObject fY = EMVCore.TorvovanTerminal.TorvovanManager.MPIUtil.TlvObjectForDictionary(response.Tlv, EMVCore.TorvovanTerminal.TLVParser.Parser.TLVTag.Transaction_Declined);
+				EMVCore.TorvovanTerminal.TLVParser.Parser.TLVObject declinedTlv = EMVCore.TorvovanTerminal.TorvovanManager.MPIUtil.TlvObjectForDictionary(response.Tlv, EMVCore.TorvovanTerminal.TLVParser.Parser.TLVTag.Transaction_Declined);
 				// When the Transaction_Declined tag is absent, nothing happens and the timeout
 				// stays running.
-				if (fY != null)
+				if (declinedTlv != null)
 				{
-					EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs fZ = OwnArgs.TransactionState;
+					EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs transactionState = OwnArgs.TransactionState;
 					// The declined body is stored as the second AC under tag 229.
-					fZ.SecondACTag = 229;
-					fZ.SecondAC = response.Body;
+					transactionState.SecondACTag = 229;
+					transactionState.SecondAC = response.Body;
 					CancelTimeout();
 					Abort = false;
 					State = FlowStateResult.RequestState.WaitResponse;
@@ -59,12 +59,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			else
 			{
 				CancelTimeout();
-				FlowStateResult ga = Result;
+				FlowStateResult result = Result;
 				// The next step is resolved by reflection from this flow's name.
-				EMVCore.AssemblyClass.AssemblyParameters gb = h.bz((FlowState)this, i.cj(-1296120153));
-				ga.NextFlow = EMVCore.AssemblyClass.AssemblyInfo.CreateInstance(gb);
-				ga.NextArgs = Args;
-				ga.Continuation = true;
+				EMVCore.AssemblyClass.AssemblyParameters parameters = h.bz((FlowState)this, i.cj(-1296120153));
+				result.NextFlow = EMVCore.AssemblyClass.AssemblyInfo.CreateInstance(parameters);
+				result.NextArgs = Args;
+				result.Continuation = true;
 				RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
 			}
 		}
