@@ -65,11 +65,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			SettlementContinueTransaction.RequestFlowType requestFlow = this.getRequestFlow();
 			if (requestFlow == SettlementContinueTransaction.RequestFlowType.Approve || requestFlow == SettlementContinueTransaction.RequestFlowType.Decline)
 			{
-				FlowStateResult result2 = base.Result;
-				result2.NextFlow = new SettlementAbortTransaction();
-				result2.NextArgs = base.Args;
-				result2.Treated = true;
-				result2.Continuation = true;
+				FlowStateResult flowResult = base.Result;
+				flowResult.NextFlow = new SettlementAbortTransaction();
+				flowResult.NextArgs = base.Args;
+				flowResult.Treated = true;
+				flowResult.Continuation = true;
 				base.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
 				return;
 			}
@@ -92,12 +92,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 				byte secondACTag = BinaryUtil.ByteWithHexString(Enumerable.First<KeyValuePair<string, object>>(response.Tlv).Key);
 				transactionState.SecondACTag = secondACTag;
 				transactionState.SecondAC = response.Body;
-				TLVTag tLVTag = (TLVTag)Enum.ToObject(typeof(TLVTag), Convert.ToUInt32(secondACTag));
-				TLVTag tLVTag2 = tLVTag;
+				TLVTag outcomeTag = (TLVTag)Enum.ToObject(typeof(TLVTag), Convert.ToUInt32(secondACTag));
 				// A tag other than approved or declined leaves the flow waiting without moving on.
-				if (tLVTag2 != TLVTag.Transaction_Approved)
+				if (outcomeTag != TLVTag.Transaction_Approved)
 				{
-					if (tLVTag2 != TLVTag.Transaction_Declined)
+					if (outcomeTag != TLVTag.Transaction_Declined)
 					{
 						return;
 					}
@@ -109,10 +108,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 				}
 				return;
 			}
-			uint num = BinaryUtil.IntWithHexString(response.Sw);
+			uint statusWord = BinaryUtil.IntWithHexString(response.Sw);
 			// 40769 is 0x9F41; this status word gets its own operation-in-progress message, but it
 			// then closes the same way as any other failure.
-			if (num == 40769u)
+			if (statusWord == 40769u)
 			{
 				this.setRequestFlow(SettlementContinueTransaction.RequestFlowType.Approve);
 				this.showClosePopup(ShowMessages.ShowMessage(CoreMessage.GetMessage(CoreMessageType.MPI_ERROR_OPERATION_IN_PROGRESS), CoreMessage.GetMessage(CoreMessageType.COMMON_COMMON_INFO_DIALOG_TITLE)));
@@ -123,11 +122,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 		}
 		public override void UnSolicitedResponseDidReceive(ResponseData response)
 		{
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Status_Code);
-			byte[] rawData = (tLVObject != null) ? tLVObject.RawData : null;
+			TLVObject statusCodeTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Status_Code);
+			byte[] rawData = (statusCodeTlv != null) ? statusCodeTlv.RawData : null;
 			// With no Status_Code entry, the raw data passed on here is null.
-			byte b = BinaryUtil.ByteWithBytes(rawData);
-			switch (b)
+			byte statusCode = BinaryUtil.ByteWithBytes(rawData);
+			switch (statusCode)
 			{
 			// Status codes 10 and 11 are treated as a user cancel; every other unsolicited status
 			// is treated as a general error.
@@ -153,52 +152,52 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 		public void ContinueTransaction()
 		{
 			TransactionStateArgs transactionState = this.OwnArgs.TransactionState;
-			List<byte> list = new List<byte>();
+			List<byte> commandData = new List<byte>();
 			// The EMV_TLV entry in the host reply is Base64, so a missing key or malformed text
 			// throws here.
-			Dictionary<string, object> dictionary = TLVParser.Parser.TLVParser.DecodeWithBytes(Convert.FromBase64String(transactionState.Auth[WfItem.EMV_TLV]));
-			byte[] array = null;
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(dictionary, TLVTag.Authorisation_Response_Code);
-			byte[] rawData = (tLVObject != null) ? tLVObject.RawData : null;
-			if (rawData != null && rawData.Length != 0)
+			Dictionary<string, object> authTlv = TLVParser.Parser.TLVParser.DecodeWithBytes(Convert.FromBase64String(transactionState.Auth[WfItem.EMV_TLV]));
+			byte[] dataField = null;
+			TLVObject authorisationResponseCodeTlv = MPIUtil.TlvObjectForDictionary(authTlv, TLVTag.Authorisation_Response_Code);
+			byte[] authorisationResponseCode = (authorisationResponseCodeTlv != null) ? authorisationResponseCodeTlv.RawData : null;
+			if (authorisationResponseCode != null && authorisationResponseCode.Length != 0)
 			{
-				list.AddRange(BinaryUtil.SerializeWithTag(138u, rawData).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag(138u, authorisationResponseCode).ToArray());
 			}
-			TLVObject tLVObject2 = MPIUtil.TlvObjectForDictionary(dictionary, TLVTag.UNKNOWN_Q);
-			byte[] rawData2 = (tLVObject2 != null) ? tLVObject2.RawData : null;
-			if (rawData2 != null && rawData2.Length != 0)
+			TLVObject issuerAuthenticationDataTlv = MPIUtil.TlvObjectForDictionary(authTlv, TLVTag.UNKNOWN_Q);
+			byte[] issuerAuthenticationData = (issuerAuthenticationDataTlv != null) ? issuerAuthenticationDataTlv.RawData : null;
+			if (issuerAuthenticationData != null && issuerAuthenticationData.Length != 0)
 			{
-				list.AddRange(BinaryUtil.SerializeWithTag(145u, rawData2).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag(145u, issuerAuthenticationData).ToArray());
 			}
 			// When neither the 138 nor the 145 tag was supplied, a default 138 value from MPI_3F
 			// is sent in its place, so the reader always gets a tag 138 or a tag 145.
-			if (rawData == null || rawData.Length == 0)
+			if (authorisationResponseCode == null || authorisationResponseCode.Length == 0)
 			{
-				if (rawData2 == null || rawData2.Length == 0)
+				if (issuerAuthenticationData == null || issuerAuthenticationData.Length == 0)
 				{
-					list.AddRange(BinaryUtil.SerializeWithTag(138u, BinaryUtil.BytesWithHexString(WfItem.MPI_3F)).ToArray());
+					commandData.AddRange(BinaryUtil.SerializeWithTag(138u, BinaryUtil.BytesWithHexString(WfItem.MPI_3F)).ToArray());
 				}
 			}
-			TLVObject tLVObject3 = MPIUtil.TlvObjectForDictionary(dictionary, TLVTag.UNKNOWN_O);
-			byte[] rawData3 = (tLVObject3 != null) ? tLVObject3.RawData : null;
-			if (rawData3 != null && rawData3.Length != 0)
+			TLVObject issuerScriptTemplate1Tlv = MPIUtil.TlvObjectForDictionary(authTlv, TLVTag.UNKNOWN_O);
+			byte[] issuerScriptTemplate1 = (issuerScriptTemplate1Tlv != null) ? issuerScriptTemplate1Tlv.RawData : null;
+			if (issuerScriptTemplate1 != null && issuerScriptTemplate1.Length != 0)
 			{
-				list.AddRange(BinaryUtil.SerializeWithTag(113u, rawData3).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag(113u, issuerScriptTemplate1).ToArray());
 			}
-			TLVObject tLVObject4 = MPIUtil.TlvObjectForDictionary(dictionary, TLVTag.UNKNOWN_P);
-			byte[] rawData4 = (tLVObject4 != null) ? tLVObject4.RawData : null;
-			if (rawData4 != null && rawData4.Length != 0)
+			TLVObject issuerScriptTemplate2Tlv = MPIUtil.TlvObjectForDictionary(authTlv, TLVTag.UNKNOWN_P);
+			byte[] issuerScriptTemplate2 = (issuerScriptTemplate2Tlv != null) ? issuerScriptTemplate2Tlv.RawData : null;
+			if (issuerScriptTemplate2 != null && issuerScriptTemplate2.Length != 0)
 			{
-				list.AddRange(BinaryUtil.SerializeWithTag(114u, rawData4).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag(114u, issuerScriptTemplate2).ToArray());
 			}
 			// Every collected tag is wrapped in a single 224 (0xE0) container, which goes out even
 			// if only the fallback tag is inside.
-			array = BinaryUtil.SerializeWithTag(224u, list.ToArray());
+			dataField = BinaryUtil.SerializeWithTag(224u, commandData.ToArray());
 			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
 			// The state and timeout sit on either side of WriteData so that a fast reply already
 			// finds WaitResponse set.
 			this.State = FlowStateResult.RequestState.WaitResponse;
-			this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ContinueTransaction, null, null, array));
+			this.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ContinueTransaction, null, null, dataField));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_CONTINUE_TRANSACTION);
 		}
 		private void approved(ResponseData response)
@@ -249,27 +248,27 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 		/// </summary>
 		private bool checkSignature(ResponseData response)
 		{
-			byte[] array = this.getCardholderVerificationStatus(response);
-			string text = BinaryUtil.HexStringWithBytes(array);
-			bool flag = false;
+			byte[] verificationStatus = this.getCardholderVerificationStatus(response);
+			string verificationStatusHex = BinaryUtil.HexStringWithBytes(verificationStatus);
+			bool useCvmResults = false;
 			// A missing status is handled like the listed values "0000", "3F00", "0F00" and
 			// "FF00", passing the decision to the CVM results.
-			if (array == null || text.Equals("0000") || text.Equals("3F00") || text.Equals("0F00") || text.Equals("FF00"))
+			if (verificationStatus == null || verificationStatusHex.Equals("0000") || verificationStatusHex.Equals("3F00") || verificationStatusHex.Equals("0F00") || verificationStatusHex.Equals("FF00"))
 			{
-				flag = true;
+				useCvmResults = true;
 			}
-			if (this.isNeedToSignatureAboutTerminalVerificationResults(response) && !flag)
+			if (this.isNeedToSignatureAboutTerminalVerificationResults(response) && !useCvmResults)
 			{
 				return true;
 			}
-			if (flag)
+			if (useCvmResults)
 			{
-				TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Cardholder_Verification_Method_CVM_Results);
-				byte[] rawData = (tLVObject != null) ? tLVObject.RawData : null;
+				TLVObject cvmResultsTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Cardholder_Verification_Method_CVM_Results);
+				byte[] cvmResults = (cvmResultsTlv != null) ? cvmResultsTlv.RawData : null;
 				// With no CVM results tag, this converts null data, and the outcome rests on what
 				// BinaryStringWithBytes returns for it.
-				string text2 = BinaryUtil.BinaryStringWithBytes(rawData, 0u);
-				if (text2.Contains(BinarySignatureVerificationConditionBits.ALWAYS_SIGN) || text2.Contains(BinarySignatureVerificationConditionBits.ALWAYS_ON_PAPER) || text2.Contains(BinarySignatureVerificationConditionBits.SIGN_WHEN_RANDOMLY_SELECTED))
+				string cvmResultsBits = BinaryUtil.BinaryStringWithBytes(cvmResults, 0u);
+				if (cvmResultsBits.Contains(BinarySignatureVerificationConditionBits.ALWAYS_SIGN) || cvmResultsBits.Contains(BinarySignatureVerificationConditionBits.ALWAYS_ON_PAPER) || cvmResultsBits.Contains(BinarySignatureVerificationConditionBits.SIGN_WHEN_RANDOMLY_SELECTED))
 				{
 					return true;
 				}
@@ -278,24 +277,24 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 		}
 		private byte[] getCardholderVerificationStatus(ResponseData response)
 		{
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Cardholder_Verification_Status);
-			if (tLVObject != null)
+			TLVObject verificationStatusTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Cardholder_Verification_Status);
+			if (verificationStatusTlv != null)
 			{
-				return tLVObject.RawData;
+				return verificationStatusTlv.RawData;
 			}
 			return null;
 		}
 		private bool isNeedToSignatureAboutTerminalVerificationResults(ResponseData response)
 		{
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Terminal_Verification_Results);
-			byte[] array = (tLVObject != null) ? tLVObject.RawData : null;
-			if (array == null)
+			TLVObject tvrTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Terminal_Verification_Results);
+			byte[] tvr = (tvrTlv != null) ? tvrTlv.RawData : null;
+			if (tvr == null)
 			{
 				return false;
 			}
 			// Reads byte index 2 (the third byte) of the TVR and tests bit 0x08.
-			int num = (int)BinaryUtil.ByteWithBytes(array, 2u);
-			return (num & 8) == 8;
+			int thirdByte = (int)BinaryUtil.ByteWithBytes(tvr, 2u);
+			return (thirdByte & 8) == 8;
 		}
 	}
 }
