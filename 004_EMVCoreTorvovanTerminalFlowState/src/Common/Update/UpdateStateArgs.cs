@@ -362,7 +362,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 		{
 			// Widens both sides so that Limit (uint.MaxValue) compares as past the end instead of
 			// wrapping to -1 as an int.
-			return (long)this.downloadFileType >= (long)((ulong)((uint)this.downloadInfo.Count));
+			return (long)this.downloadFileType >= (long)this.downloadInfo.Count;
 		}
 
 		/// <summary>
@@ -377,9 +377,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 				return false;
 			}
 			ulong count = (ulong)this.downloadInfo.Count;
-			while ((ulong)((uint)this.downloadFileType) < count)
+			while ((ulong)this.downloadFileType < count)
 			{
-				this.downloadFileType = (UpdateStateArgs.UpdateStateDownloadFileType)(this.downloadFileType + 1u);
+				this.downloadFileType = this.downloadFileType + 1u;
 				if (this.IsDownload())
 				{
 					return true;
@@ -502,7 +502,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 			default:
 				// Example: with 7 slots, only index 6 reboots; with just the five fixed slots no
 				// config index qualifies.
-				if ((ulong)((uint)updateFileType) > 4uL && (ulong)((uint)updateFileType) == (ulong)((long)updateInfo.Count) - 1uL)
+				if ((ulong)updateFileType > 4uL && (ulong)updateFileType == (ulong)updateInfo.Count - 1uL)
 				{
 					return true;
 				}
@@ -512,7 +512,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 
 		public bool IsAllUpdated()
 		{
-			return (long)this.updateFileType >= (long)((ulong)((uint)this.updateInfo.Count));
+			return (long)this.updateFileType >= (long)this.updateInfo.Count;
 		}
 
 		/// <summary>
@@ -526,9 +526,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 				return false;
 			}
 			ulong count = (ulong)this.updateInfo.Count;
-			while ((ulong)((uint)this.updateFileType) < count)
+			while ((ulong)this.updateFileType < count)
 			{
-				this.updateFileType = (UpdateStateArgs.UpdateStateUpdateFileType)(this.updateFileType + 1u);
+				this.updateFileType = this.updateFileType + 1u;
 				if (this.IsUpdate())
 				{
 					return true;
@@ -605,11 +605,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 			if (fileType >= UpdateStateArgs.UpdateStateUpdateFileType.Configs)
 			{
 				ulong count = (ulong)this.updateInfo.Count;
-				if ((ulong)((uint)fileType) == count)
+				if ((ulong)fileType == count)
 				{
 					isNew = true;
 				}
-				else if ((ulong)((uint)fileType) > count)
+				else if ((ulong)fileType > count)
 				{
 					return;
 				}
@@ -638,8 +638,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 				this.updateInfo.Add(item);
 				return;
 			}
-			this.updateInfo[(int)(uint)fileType][UpdateStateArgs.UpdateFilePathKey] = path;
-			this.updateInfo[(int)(uint)fileType][UpdateStateArgs.UpdateFlagKey] = boolValue.ToString();
+			this.updateInfo[(int)fileType][UpdateStateArgs.UpdateFilePathKey] = path;
+			this.updateInfo[(int)fileType][UpdateStateArgs.UpdateFlagKey] = boolValue.ToString();
 		}
 
 		private uint UpdateFileCount()
