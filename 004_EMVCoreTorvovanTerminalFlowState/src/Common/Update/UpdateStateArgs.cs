@@ -685,7 +685,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 			if (this.downloadInfo == null)
 			{
 				this.downloadInfo = new List<Dictionary<string, string>>();
-				for (uint num = 0u; num <= 2u; num += 1u)
+				for (uint i = 0u; i <= 2u; i += 1u)
 				{
 					Dictionary<string, string> item = new Dictionary<string, string>
 					{
@@ -707,9 +707,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 			if (this.updateInfo == null)
 			{
 				this.updateInfo = new List<Dictionary<string, string>>();
-				for (uint num2 = 0u; num2 < 4u; num2 += 1u)
+				for (uint i = 0u; i < 4u; i += 1u)
 				{
-					Dictionary<string, string> item2 = new Dictionary<string, string>
+					Dictionary<string, string> item = new Dictionary<string, string>
 					{
 
 						{
@@ -722,7 +722,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 							false.ToString()
 						}
 					};
-					this.updateInfo.Add(item2);
+					this.updateInfo.Add(item);
 				}
 			}
 		}
@@ -744,49 +744,49 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 		/// </summary>
 		private void SetVersionConfirmDate(string terminalSerial, string confirmDate, string versionType)
 		{
-			StringCollection value = Settings.Default.VersionConfirmDate;
-			if (value == null)
+			StringCollection storedEntries = Settings.Default.VersionConfirmDate;
+			if (storedEntries == null)
 			{
-				value = new StringCollection();
+				storedEntries = new StringCollection();
 			}
 			TripleDes tripleDes = new TripleDes();
-			StringCollection stringCollection = new StringCollection();
+			StringCollection plainEntries = new StringCollection();
 			bool found = false;
-			foreach (string encrypted in value)
+			foreach (string encrypted in storedEntries)
 			{
 				string decrypted = tripleDes.Decryptor(Convert.FromBase64String(encrypted));
 				// This is a substring test, so a serial contained in another serial also matches.
 				if (decrypted.Contains(terminalSerial))
 				{
-					string[] array = decrypted.Split(new char[]
+					string[] fields = decrypted.Split(new char[]
 					{
 						','
 					});
-					string text = array[1];
-					string text2 = array[2];
-					if (text.Equals(versionType))
+					string entryType = fields[1];
+					string entryDate = fields[2];
+					if (entryType.Equals(versionType))
 					{
-						text2 = confirmDate;
+						entryDate = confirmDate;
 						found = true;
 					}
-					stringCollection.Add(string.Concat(new string[]
+					plainEntries.Add(string.Concat(new string[]
 					{
 						terminalSerial,
 						",",
-						text,
+						entryType,
 						",",
-						text2
+						entryDate
 					}));
 				}
 				else
 				{
-					stringCollection.Add(decrypted);
+					plainEntries.Add(decrypted);
 				}
 			}
 			// A serial and type with no stored entry yet gets a new entry.
 			if (!found)
 			{
-				stringCollection.Add(string.Concat(new string[]
+				plainEntries.Add(string.Concat(new string[]
 				{
 					terminalSerial,
 					",",
@@ -795,15 +795,15 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 					confirmDate
 				}));
 			}
-			else if (stringCollection.Count == 1)
+			else if (plainEntries.Count == 1)
 			{
-				string[] array2 = stringCollection[0].Split(new char[]
+				string[] onlyFields = plainEntries[0].Split(new char[]
 				{
 					','
 				});
-				if (!array2[1].Equals(versionType))
+				if (!onlyFields[1].Equals(versionType))
 				{
-					stringCollection.Add(string.Concat(new string[]
+					plainEntries.Add(string.Concat(new string[]
 					{
 						terminalSerial,
 						",",
@@ -813,12 +813,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 					}));
 				}
 			}
-			value.Clear();
-			foreach (string plain in stringCollection)
+			storedEntries.Clear();
+			foreach (string plain in plainEntries)
 			{
-				value.Add(Convert.ToBase64String(tripleDes.Encryptor(plain)));
+				storedEntries.Add(Convert.ToBase64String(tripleDes.Encryptor(plain)));
 			}
-			Settings.Default.VersionConfirmDate = value;
+			Settings.Default.VersionConfirmDate = storedEntries;
 			Settings.Default.Save();
 		}
 
