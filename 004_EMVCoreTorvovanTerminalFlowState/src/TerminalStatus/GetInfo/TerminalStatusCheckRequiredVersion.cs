@@ -53,8 +53,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 				return;
 			}
 			HttpCommunication httpCommunication = HttpCommunicationAPIUtil.httpCommunicationWithTMSGetSystime(this.GetStateArgs().TerminalSerial);
-			TypeResponseData typeResponseDatum = httpCommunication.ExecutePost();
-			if (!typeResponseDatum.Result)
+			TypeResponseData responseData = httpCommunication.ExecutePost();
+			if (!responseData.Result)
 			{
 				CallBack.CloseIndicator();
 				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0001"), CoreMessage.GetMessage("E0001")));
@@ -62,17 +62,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			}
 			// A transport-level success can still carry a 408 status, so the timeout is treated
 			// the same as a failed request.
-			if (typeResponseDatum.StatusCode.Equals(HttpStatusCode.RequestTimeout))
+			if (responseData.StatusCode.Equals(HttpStatusCode.RequestTimeout))
 			{
 				CallBack.CloseIndicator();
 				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0001"), CoreMessage.GetMessage("E0001")));
 				return;
 			}
-			XMLParser xMLParser = new XMLParser();
-			Dictionary<string, string> strs = xMLParser.ParseXML(typeResponseDatum.Contents);
+			XMLParser xmlParser = new XMLParser();
+			Dictionary<string, string> parsedData = xmlParser.ParseXML(responseData.Contents);
 			// CheckSystemTimeResponse reports its own error, so a false return just ends the chain
 			// here.
-			if (this.CheckSystemTimeResponse(strs))
+			if (this.CheckSystemTimeResponse(parsedData))
 			{
 				this.RequestRequiredEnvironment();
 			}
@@ -81,22 +81,22 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 		private void RequestRequiredEnvironment()
 		{
 			HttpCommunication httpCommunication = HttpCommunicationAPIUtil.httpCommunicationWithTMSGetRequiredEnv(this.GetStateArgs().TerminalSerial);
-			TypeResponseData typeResponseDatum = httpCommunication.ExecutePost();
-			if (!typeResponseDatum.Result)
+			TypeResponseData responseData = httpCommunication.ExecutePost();
+			if (!responseData.Result)
 			{
 				CallBack.CloseIndicator();
 				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
 				return;
 			}
-			if (typeResponseDatum.StatusCode.Equals(HttpStatusCode.RequestTimeout))
+			if (responseData.StatusCode.Equals(HttpStatusCode.RequestTimeout))
 			{
 				CallBack.CloseIndicator();
 				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
 				return;
 			}
-			XMLParser xMLParser = new XMLParser();
-			Dictionary<string, string> strs = xMLParser.ParseXML(typeResponseDatum.Contents);
-			if (this.CheckRequiredEnvironmentResponse(strs))
+			XMLParser xmlParser = new XMLParser();
+			Dictionary<string, string> parsedData = xmlParser.ParseXML(responseData.Contents);
+			if (this.CheckRequiredEnvironmentResponse(parsedData))
 			{
 				// The serial comes from the state args filled by TerminalStatusGetDevice, so this
 				// state must run after it.
@@ -107,22 +107,22 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 		private void RequestConfigCheck(string terminalSerial)
 		{
 			HttpCommunication httpCommunication = HttpCommunicationAPIUtil.httpCommunicationWithTMSCheckConf(terminalSerial);
-			TypeResponseData typeResponseDatum = httpCommunication.ExecutePost();
-			if (!typeResponseDatum.Result)
+			TypeResponseData responseData = httpCommunication.ExecutePost();
+			if (!responseData.Result)
 			{
 				CallBack.CloseIndicator();
 				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
 				return;
 			}
-			if (typeResponseDatum.StatusCode.Equals(HttpStatusCode.RequestTimeout))
+			if (responseData.StatusCode.Equals(HttpStatusCode.RequestTimeout))
 			{
 				CallBack.CloseIndicator();
 				this.OnErrorMessageClosed(ShowMessages.ShowMessage(CoreMessage.GetMessage("FT0002"), CoreMessage.GetMessage("E0001")));
 				return;
 			}
-			XMLParser xMLParser = new XMLParser();
-			Dictionary<string, string> strs = xMLParser.ParseXML(typeResponseDatum.Contents);
-			if (this.CheckConfigResponse(strs))
+			XMLParser xmlParser = new XMLParser();
+			Dictionary<string, string> parsedData = xmlParser.ParseXML(responseData.Contents);
+			if (this.CheckConfigResponse(parsedData))
 			{
 				// The cancel check is repeated after the network calls because the user may have
 				// asked to cancel while they were running.
@@ -208,55 +208,55 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
             // UpdateState is cleared first so that a failure part way through never leaves the
             // previous run's state in place.
             this.GetStateArgs().UpdateState = null;
-            TripleDes tripleDe = new TripleDes();
+            TripleDes tripleDes = new TripleDes();
             if (GetStateArgs().LatestConfigVersions == null)
             {
                 GetStateArgs().LatestConfigVersions = new Dictionary<string, string>();
             }
             StringCollection last_Config_Versions = MPISettingsXML.Value.TermInfo.Last_Config_Versions;
-            foreach (string versions in last_Config_Versions)
+            foreach (string encrypted in last_Config_Versions)
             {
                 // Each stored entry is Base64 of a TripleDes-encrypted "name,version" pair, for
                 // example "EMV,12" gives name "EMV" and version "12". An entry without a comma
                 // throws IndexOutOfRangeException, and a repeated name keeps the last version.
-                string item = tripleDe.Decryptor(System.Convert.FromBase64String(versions));
-                string configName = item.Split(',')[0];
-                string configVersion = item.Split(',')[1];
+                string decrypted = tripleDes.Decryptor(System.Convert.FromBase64String(encrypted));
+                string configName = decrypted.Split(',')[0];
+                string configVersion = decrypted.Split(',')[1];
                 GetStateArgs().LatestConfigVersions[configName] = configVersion;
             }
-            UpdateStateArgs updateStateArg = new UpdateStateArgs();
-			this.GetStateArgs().VersionConfirmDate = updateStateArg.VersionConfirmDateWithToday();
-			updateStateArg.SetDownloadFileInfoWithOSVersion(this.GetStateArgs().TerminalOSVersion, this.GetStateArgs().TerminalMPIVersion);
-			updateStateArg.SetDownloadFileInfoWithConfigVersions(this.GetStateArgs().TerminalConfigVersions);
+            UpdateStateArgs updateState = new UpdateStateArgs();
+			this.GetStateArgs().VersionConfirmDate = updateState.VersionConfirmDateWithToday();
+			updateState.SetDownloadFileInfoWithOSVersion(this.GetStateArgs().TerminalOSVersion, this.GetStateArgs().TerminalMPIVersion);
+			updateState.SetDownloadFileInfoWithConfigVersions(this.GetStateArgs().TerminalConfigVersions);
 			// The confirm date is recorded only for components that need no update, so a pending
 			// update is checked again on the next run.
-			if (!updateStateArg.ExistsOSUpdate())
+			if (!updateState.ExistsOSUpdate())
 			{
-				updateStateArg.SetLastOSConfirmDateWithTerminalSerial(this.GetStateArgs().TerminalSerial, this.GetStateArgs().VersionConfirmDate);
+				updateState.SetLastOSConfirmDateWithTerminalSerial(this.GetStateArgs().TerminalSerial, this.GetStateArgs().VersionConfirmDate);
 			}
-			if (!updateStateArg.ExistsMPIUpdate())
+			if (!updateState.ExistsMPIUpdate())
 			{
-				updateStateArg.SetLastMPIConfirmDateWithTerminalSerial(this.GetStateArgs().TerminalSerial, this.GetStateArgs().VersionConfirmDate);
+				updateState.SetLastMPIConfirmDateWithTerminalSerial(this.GetStateArgs().TerminalSerial, this.GetStateArgs().VersionConfirmDate);
 			}
 			// Config_Updated is set only when neither the MPI nor the configuration needs an
 			// update; OS updates are not part of this test.
-			if (!updateStateArg.ExistsMPIUpdate() && !updateStateArg.ExistsConfigUpdate())
+			if (!updateState.ExistsMPIUpdate() && !updateState.ExistsConfigUpdate())
 			{
 				AppDelegate.Config_Updated = true;
 			}
-			this.GetStateArgs().UpdateState = updateStateArg;
+			this.GetStateArgs().UpdateState = updateState;
 		}
 
 		private void CheckBDKIndex()
 		{
-			TripleDes tripleDe = new TripleDes();
-			string str = tripleDe.Decryptor(System.Convert.FromBase64String(MPISettingsXML.Value.TermInfo.Last_BDK_Index));
-            TerminalStatusInfo.BDKIndex = str;
+			TripleDes tripleDes = new TripleDes();
+			string lastBdkIndex = tripleDes.Decryptor(System.Convert.FromBase64String(MPISettingsXML.Value.TermInfo.Last_BDK_Index));
+            TerminalStatusInfo.BDKIndex = lastBdkIndex;
 			// NeedsRKI may already be true from the P2PE status check; this comparison can only
 			// set it, never clear it.
 			if (!this.GetStateArgs().NeedsRKI)
 			{
-				this.GetStateArgs().NeedsRKI = !AppDelegate.Latest_BDK_Index.Equals(str);
+				this.GetStateArgs().NeedsRKI = !AppDelegate.Latest_BDK_Index.Equals(lastBdkIndex);
 			}
 			base.Result.Continuation = true;
 		}
