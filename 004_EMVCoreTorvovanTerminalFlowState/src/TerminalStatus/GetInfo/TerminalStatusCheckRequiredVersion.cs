@@ -213,8 +213,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
             {
                 GetStateArgs().LatestConfigVersions = new Dictionary<string, string>();
             }
-            StringCollection last_Config_Versions = MPISettingsXML.Value.TermInfo.Last_Config_Versions;
-            foreach (string encrypted in last_Config_Versions)
+            foreach (string encrypted in MPISettingsXML.Value.TermInfo.Last_Config_Versions)
             {
                 // Each stored entry is Base64 of a TripleDes-encrypted "name,version" pair, for
                 // example "EMV,12" gives name "EMV" and version "12". An entry without a comma
