@@ -64,8 +64,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{
 			byte[] item;
-			Dictionary<string, object> tlv = response.Tlv;
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.UNKNOWN_L);
+			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.UNKNOWN_L);
 			if (tLVObject == null)
 			{
 				item = null;
@@ -74,10 +73,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				item = tLVObject.RawData;
 			}
-			byte[] numArray = item;
 			// Replies without the battery tag are ignored and the timeout stays active, so an
 			// unrelated reply cannot advance the flow.
-			if (numArray == null || numArray.Length == 0)
+			if (item == null || item.Length == 0)
 			{
 				return;
 			}
@@ -90,7 +88,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				return;
 			}
-			this.SetBatteryLevel((uint)BinaryUtil.ByteWithBytes(numArray));
+			this.SetBatteryLevel((uint)BinaryUtil.ByteWithBytes(item));
 			if (this.GetBatteryLevel() >= 0 && this.GetBatteryLevel() <= MPIConstant.TERMINAL_BATTERY_ERROR_BORDER)
 			{
 				CallBack.CloseIndicator();
@@ -113,8 +111,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Solicited;
 			this.SetStateArgs((TerminalStatusStateArgs)base.Args);
 			base.State = FlowStateResult.RequestState.WaitResponse;
-			byte[] numArray = MPICommandCreater.CommandWithType(MPICommandType.BatteryStatus);
-			base.TorvovanManager.WriteData(numArray);
+			base.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.BatteryStatus));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_BATTERY_STATUS);
 		}
 
@@ -122,8 +119,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 		{
 			TerminalStatusInfo.BatteryPercent = this.GetBatteryLevel();
 			FlowStateResult result = base.Result;
-			TerminalStatusGetDevice terminalStatusGetDevice = new TerminalStatusGetDevice();
-			result.NextFlow = terminalStatusGetDevice;
+			result.NextFlow = new TerminalStatusGetDevice();
             result.NextArgs = this.Args;
 			base.Result.Continuation = true;
 			base.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);

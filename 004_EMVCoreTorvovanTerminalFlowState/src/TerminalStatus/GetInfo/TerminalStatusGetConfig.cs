@@ -45,8 +45,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			}
 			this.GetStateArgs().TerminalConfigVersions = MPIUtil.ConfigVersionsWithConfigRoot(tLVObject.ConstructedTLVObject);
 			FlowStateResult result = base.Result;
-			TerminalStatusGetP2PE terminalStatusGetP2PE = new TerminalStatusGetP2PE();
-			result.NextFlow = terminalStatusGetP2PE;
+			result.NextFlow = new TerminalStatusGetP2PE();
             result.NextArgs = this.Args;
 			base.Result.Continuation = true;
 			base.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
@@ -57,8 +56,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Solicited;
 			this.SetStateArgs((TerminalStatusStateArgs)base.Args);
 			base.State = FlowStateResult.RequestState.WaitResponse;
-			byte[] numArray = MPICommandCreater.CommandWithType(MPICommandType.GetConfiguration);
-			base.TorvovanManager.WriteData(numArray);
+			base.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.GetConfiguration));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_GET_CONFIGURATION);
 		}
 	}

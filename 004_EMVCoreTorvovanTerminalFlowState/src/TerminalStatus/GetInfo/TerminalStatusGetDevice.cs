@@ -29,9 +29,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{
-			string serialData;
-			string mpiVersionData;
-			string osVersionData;
+			string terminalSerial;
+			string mpiVersion;
+			string osVersion;
 			Dictionary<string, object> tlv = response.Tlv;
 			if (tlv == null)
 			{
@@ -40,13 +40,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			TLVObject serialTlv = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.Interface_Device_Serial_tagber);
 			if (serialTlv == null)
 			{
-				serialData = null;
+				terminalSerial = null;
 			}
 			else
 			{
-				serialData = serialTlv.Data;
+				terminalSerial = serialTlv.Data;
 			}
-			string terminalSerial = serialData;
 			if (terminalSerial == null || terminalSerial.Length == 0)
 			{
 				return;
@@ -54,13 +53,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			TLVObject mpiVersionTlv = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.Version);
 			if (mpiVersionTlv == null)
 			{
-				mpiVersionData = null;
+				mpiVersion = null;
 			}
 			else
 			{
-				mpiVersionData = mpiVersionTlv.Data;
+				mpiVersion = mpiVersionTlv.Data;
 			}
-			string mpiVersion = mpiVersionData;
 			if (mpiVersion == null || mpiVersion.Length == 0)
 			{
 				return;
@@ -70,13 +68,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			TLVObject osVersionTlv = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.Version, (uint)1);
 			if (osVersionTlv == null)
 			{
-				osVersionData = null;
+				osVersion = null;
 			}
 			else
 			{
-				osVersionData = osVersionTlv.Data;
+				osVersion = osVersionTlv.Data;
 			}
-			string osVersion = osVersionData;
 			if (osVersion == null || osVersion.Length == 0)
 			{
 				return;
@@ -103,8 +100,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Solicited;
 			this.SetStateArgs((TerminalStatusStateArgs)base.Args);
 			base.State = FlowStateResult.RequestState.WaitResponse;
-			byte[] numArray = MPICommandCreater.CommandWithType(MPICommandType.ResetDevice);
-			base.TorvovanManager.WriteData(numArray);
+			base.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.ResetDevice));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_RESET_DEVICE);
 		}
 

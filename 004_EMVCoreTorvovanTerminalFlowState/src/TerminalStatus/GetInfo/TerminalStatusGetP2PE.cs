@@ -37,8 +37,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				item = tLVObject.RawData;
 			}
-			byte[] numArray = item;
-			if (numArray == null || numArray.Length == 0)
+			if (item == null || item.Length == 0)
 			{
 				return;
 			}
@@ -51,7 +50,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				return;
 			}
-			if ((BinaryUtil.ByteWithBytes(numArray) & 4) != 4)
+			if ((BinaryUtil.ByteWithBytes(item) & 4) != 4)
 			{
 				this.GetStateArgs().NeedsRKI = true;
 			}
@@ -65,8 +64,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Solicited;
 			this.SetStateArgs((TerminalStatusStateArgs)base.Args);
 			base.State = FlowStateResult.RequestState.WaitResponse;
-			byte[] numArray = MPICommandCreater.CommandWithType(MPICommandType.P2PEStatus);
-			base.TorvovanManager.WriteData(numArray);
+			base.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.P2PEStatus));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_P2PE_STATUS);
 		}
 

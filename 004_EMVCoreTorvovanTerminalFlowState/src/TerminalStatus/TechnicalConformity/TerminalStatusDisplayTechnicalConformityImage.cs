@@ -45,8 +45,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 		{
 			base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Solicited;
 			base.State = FlowStateResult.RequestState.WaitResponse;
-			byte[] numArray = MPICommandCreater.CommandWithType(MPICommandType.DisplayImage, null, null, "A");
-			base.TorvovanManager.WriteData(numArray);
+			base.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.DisplayImage, null, null, "A"));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_DISPLAY_IMAGE);
 		}
 	}

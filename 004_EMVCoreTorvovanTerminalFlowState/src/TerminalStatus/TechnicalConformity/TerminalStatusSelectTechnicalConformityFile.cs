@@ -41,9 +41,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 			{
 				item = tLVObject.RawData;
 			}
-			byte[] numArray = item;
 			// A missing, empty or zero-valued tag all lead to the upload path.
-			if (numArray == null || numArray.Length == 0 || BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(numArray)) == 0)
+			if (item == null || item.Length == 0 || BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(item)) == 0)
 			{
 				base.Result.NextFlow = new TerminalStatusStreamTechnicalConformityBinary();
 			}
@@ -59,8 +58,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 		{
 			base.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Solicited;
 			base.State = FlowStateResult.RequestState.WaitResponse;
-			byte[] numArray = MPICommandCreater.CommandWithType(MPICommandType.SelectFile, null, null, "A");
-			base.TorvovanManager.WriteData(numArray);
+			base.TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.SelectFile, null, null, "A"));
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_SELECT_FILE);
 		}
 

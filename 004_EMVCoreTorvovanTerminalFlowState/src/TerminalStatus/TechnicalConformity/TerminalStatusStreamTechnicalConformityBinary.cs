@@ -104,8 +104,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 		private void ProceedToDisplayImage()
 		{
 			FlowStateResult result = base.Result;
-			TerminalStatusDisplayTechnicalConformityImage terminalStatusDisplayTechnicalConformityImage = new TerminalStatusDisplayTechnicalConformityImage();
-			result.NextFlow = terminalStatusDisplayTechnicalConformityImage;
+			result.NextFlow = new TerminalStatusDisplayTechnicalConformityImage();
             result.NextArgs = this.Args;
 			base.Result.Continuation = true;
 			base.RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
