@@ -63,19 +63,19 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{
-			byte[] item;
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.UNKNOWN_L);
-			if (tLVObject == null)
+			byte[] batteryData;
+			TLVObject batteryTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.UNKNOWN_L);
+			if (batteryTlv == null)
 			{
-				item = null;
+				batteryData = null;
 			}
 			else
 			{
-				item = tLVObject.RawData;
+				batteryData = batteryTlv.RawData;
 			}
 			// Replies without the battery tag are ignored and the timeout stays active, so an
 			// unrelated reply cannot advance the flow.
-			if (item == null || item.Length == 0)
+			if (batteryData == null || batteryData.Length == 0)
 			{
 				return;
 			}
@@ -88,7 +88,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				return;
 			}
-			this.SetBatteryLevel((uint)BinaryUtil.ByteWithBytes(item));
+			this.SetBatteryLevel((uint)BinaryUtil.ByteWithBytes(batteryData));
 			if (this.GetBatteryLevel() >= 0 && this.GetBatteryLevel() <= MPIConstant.TERMINAL_BATTERY_ERROR_BORDER)
 			{
 				CallBack.CloseIndicator();

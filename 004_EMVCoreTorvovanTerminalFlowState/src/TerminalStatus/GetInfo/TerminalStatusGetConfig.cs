@@ -27,10 +27,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Response_Data);
+			TLVObject responseDataTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Response_Data);
 			// Replies without a non-empty Response_Data container are ignored and the timeout
 			// keeps running.
-			if (tLVObject == null || tLVObject.ConstructedTLVObject == null || tLVObject.ConstructedTLVObject.Count == 0)
+			if (responseDataTlv == null || responseDataTlv.ConstructedTLVObject == null || responseDataTlv.ConstructedTLVObject.Count == 0)
 			{
 				return;
 			}
@@ -43,7 +43,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				return;
 			}
-			this.GetStateArgs().TerminalConfigVersions = MPIUtil.ConfigVersionsWithConfigRoot(tLVObject.ConstructedTLVObject);
+			this.GetStateArgs().TerminalConfigVersions = MPIUtil.ConfigVersionsWithConfigRoot(responseDataTlv.ConstructedTLVObject);
 			FlowStateResult result = base.Result;
 			result.NextFlow = new TerminalStatusGetP2PE();
             result.NextArgs = this.Args;

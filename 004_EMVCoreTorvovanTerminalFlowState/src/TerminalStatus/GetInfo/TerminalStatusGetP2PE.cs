@@ -27,17 +27,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{
-			byte[] item;
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.P2PE_Status);
-			if (tLVObject == null)
+			byte[] p2peStatus;
+			TLVObject p2peStatusTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.P2PE_Status);
+			if (p2peStatusTlv == null)
 			{
-				item = null;
+				p2peStatus = null;
 			}
 			else
 			{
-				item = tLVObject.RawData;
+				p2peStatus = p2peStatusTlv.RawData;
 			}
-			if (item == null || item.Length == 0)
+			if (p2peStatus == null || p2peStatus.Length == 0)
 			{
 				return;
 			}
@@ -50,7 +50,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				return;
 			}
-			if ((BinaryUtil.ByteWithBytes(item) & 4) != 4)
+			if ((BinaryUtil.ByteWithBytes(p2peStatus) & 4) != 4)
 			{
 				this.GetStateArgs().NeedsRKI = true;
 			}

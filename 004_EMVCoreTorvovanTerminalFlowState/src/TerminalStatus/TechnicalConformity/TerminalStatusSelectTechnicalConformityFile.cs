@@ -16,7 +16,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{
-			byte[] item;
+			byte[] fileSize;
 			Dictionary<string, object> tlv = response.Tlv;
 			if (tlv == null)
 			{
@@ -32,17 +32,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 				return;
 			}
 			base.State = FlowStateResult.RequestState.ReceivedResponse;
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.UNKNOWN_H);
-			if (tLVObject == null)
+			TLVObject fileSizeTlv = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.UNKNOWN_H);
+			if (fileSizeTlv == null)
 			{
-				item = null;
+				fileSize = null;
 			}
 			else
 			{
-				item = tLVObject.RawData;
+				fileSize = fileSizeTlv.RawData;
 			}
 			// A missing, empty or zero-valued tag all lead to the upload path.
-			if (item == null || item.Length == 0 || BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(item)) == 0)
+			if (fileSize == null || fileSize.Length == 0 || BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(fileSize)) == 0)
 			{
 				base.Result.NextFlow = new TerminalStatusStreamTechnicalConformityBinary();
 			}

@@ -95,9 +95,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 			// to copy and send the data bytes; the header must therefore go out before the copy.
 			base.TorvovanManager.WriteData(MPIUtil.StreamBinaryCommandWithBinary(this.GetImageBinary(), this.GetSentLength(), ref this.chunkLength));
 			base.State = FlowStateResult.RequestState.WaitResponse;
-			byte[] numArray = new byte[this.chunkLength];
-			Array.Copy(this.GetImageBinary(), (long)this.GetSentLength(), numArray, (long)0, (long)this.chunkLength);
-			base.TorvovanManager.WriteData(numArray);
+			byte[] chunk = new byte[this.chunkLength];
+			Array.Copy(this.GetImageBinary(), (long)this.GetSentLength(), chunk, (long)0, (long)this.chunkLength);
+			base.TorvovanManager.WriteData(chunk);
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_STREAM_BINARY);
 		}
 
