@@ -70,9 +70,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Forward
 			if (!response.IsSuccess())
 			{
 				State = FlowStateResult.RequestState.Error;
-				uint num = BinaryUtil.IntWithHexString(response.Sw);
+				uint statusWord = BinaryUtil.IntWithHexString(response.Sw);
 				// Both branches currently show the same message.
-				if (num == 40769u)
+				if (statusWord == 40769u)
 				{
 					this.alertType = ForwardMonitoringTerminalStatus.AlertType.MonitorTerminalStatus;
 					this.MessageDidClose(ShowMessages.ShowMessage(CoreMessage.GetMessage("ERROR_STATUS_WORD"), CoreMessage.GetMessage("MONITOR_TERMINAL_STATUS_ERROR")));
@@ -90,12 +90,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.Forward
 				return;
 			}
 			State = FlowStateResult.RequestState.Error;
-			TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Status_Code);
+			TLVObject statusCodeTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Status_Code);
 			// A missing Status_Code tag passes null on; the value then falls to the generic error
 			// message unless it is 10 or 11.
-			byte[] rawData = (tLVObject == null) ? null : tLVObject.RawData;
-			int num = BinaryUtil.ByteWithBytes(rawData);
-			switch (num)
+			byte[] rawData = (statusCodeTlv == null) ? null : statusCodeTlv.RawData;
+			int statusCode = BinaryUtil.ByteWithBytes(rawData);
+			switch (statusCode)
 			{
 			case 10:
 			case 11:
