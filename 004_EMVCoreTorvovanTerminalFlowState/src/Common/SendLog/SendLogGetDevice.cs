@@ -25,12 +25,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
         {
             // The serial number comes back in the reply to the ResetDevice command sent from
             // Execute.
-            TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Interface_Device_Serial_tagber);
-            string text = (tLVObject != null) ? tLVObject.Data : null;
+            TLVObject serialTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.Interface_Device_Serial_tagber);
+            string terminalSerial = (serialTlv != null) ? serialTlv.Data : null;
 
             // A reply without a serial is ignored. The timeout is not cancelled, so this step
             // keeps waiting and the reply timer still runs.
-            if (text == null || text.Length == 0)
+            if (terminalSerial == null || terminalSerial.Length == 0)
             {
                 return;
             }
@@ -38,7 +38,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
             CancelTimeout();
             // The serial is stored on the shared args object, and that object is passed on as
             // NextArgs. Later steps and later runs of this step then see it.
-            OwnArgs.TerminalSerial = text;
+            OwnArgs.TerminalSerial = terminalSerial;
 
             FlowStateResult result = Result;
             result.NextFlow = new SendLogArchive();

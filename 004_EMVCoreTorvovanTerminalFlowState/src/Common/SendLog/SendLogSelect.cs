@@ -22,14 +22,14 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
         {
             // The file size comes from this tag in the reply to SelectFile. A reply without it
             // leaves the step waiting until the timeout.
-            TLVObject tLVObject = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.UNKNOWN_H);
-            byte[] array = (tLVObject != null) ? tLVObject.RawData : null;
+            TLVObject fileSizeTlv = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.UNKNOWN_H);
+            byte[] fileSize = (fileSizeTlv != null) ? fileSizeTlv.RawData : null;
 
-            if (array != null && array.Length != 0)
+            if (fileSize != null && fileSize.Length != 0)
             {
                 // The raw bytes are turned into hex text and then parsed as hex, which reads them
                 // big-endian. For example, 00 01 2C becomes "00012C", which is 300.
-                GetOwnArgs().LogFileSize = BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(array));
+                GetOwnArgs().LogFileSize = BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(fileSize));
 
                 CancelTimeout();
 
