@@ -40,11 +40,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
             // NextArgs. Later steps and later runs of this step then see it.
             OwnArgs.TerminalSerial = terminalSerial;
 
-            FlowStateResult result = Result;
-            result.NextFlow = new SendLogArchive();
+            Result.NextFlow = new SendLogArchive();
             Result.NextArgs = Args;
-            FlowStateResult result2 = Result;
-            result2.Continuation = true;
+            Result.Continuation = true;
 
             RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
         }
@@ -63,11 +61,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
             // sent to the reader.
             if (!string.IsNullOrEmpty(OwnArgs.TerminalSerial))
             {
-                FlowStateResult result = Result;
-                result.NextFlow = new SendLogArchive();
+                Result.NextFlow = new SendLogArchive();
                 Result.NextArgs = Args;
-                FlowStateResult result2 = Result;
-                result2.Continuation = true;
+                Result.Continuation = true;
 
                 RaiseResultWithLastState(FlowStateResult.RequestState.ReceivedResponse);
             }

@@ -106,14 +106,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
             // dropped.
             GetOwnArgs().LogFile = GetLogData();
             SetLogData(null);
-            FlowStateResult result = Result;
             // The next step is created from an assembly identity looked up by name, not
             // constructed directly.
             AssemblyParameters assemblyIdentify = ((FlowState)this).GetAssemblyIdentify("SendLogSendResult64");
-            result.NextFlow = AssemblyInfo.CreateInstance(assemblyIdentify);
+            Result.NextFlow = AssemblyInfo.CreateInstance(assemblyIdentify);
             Result.NextArgs = Args;
-            FlowStateResult result2 = Result;
-            result2.Continuation = true;
+            Result.Continuation = true;
             RaiseResult();
         }
     }

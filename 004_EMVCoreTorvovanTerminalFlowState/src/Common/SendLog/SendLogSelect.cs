@@ -33,8 +33,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
 
                 CancelTimeout();
 
-                FlowStateResult result = Result;
-                result.NextFlow = new SendLogRead();
+                Result.NextFlow = new SendLogRead();
                 Result.Continuation = true;
                 Result.NextArgs = Args;
 
