@@ -293,7 +293,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 				return false;
 			}
 			// Reads byte index 2 (the third byte) of the TVR and tests bit 0x08.
-			int thirdByte = (int)BinaryUtil.ByteWithBytes(tvr, 2u);
+			int thirdByte = BinaryUtil.ByteWithBytes(tvr, 2u);
 			return (thirdByte & 8) == 8;
 		}
 	}

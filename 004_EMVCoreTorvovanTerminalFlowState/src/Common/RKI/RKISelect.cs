@@ -28,7 +28,7 @@ namespace  EMVCore.TorvovanTerminal.FlowState.Common.RKI
                     return;
                 }
                 // The size bytes are read as hex digits, so bytes 01 F4 give 500.
-                rkiStateArgs.CurrentReadFileSize = (uint)BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(fileInfo));
+                rkiStateArgs.CurrentReadFileSize = BinaryUtil.IntWithHexString(BinaryUtil.HexStringWithBytes(fileInfo));
             }
             
             CancelTimeout();

@@ -108,7 +108,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
             SetLogData(null);
             // The next step is created from an assembly identity looked up by name, not
             // constructed directly.
-            AssemblyParameters assemblyIdentify = ((FlowState)this).GetAssemblyIdentify("SendLogSendResult64");
+            AssemblyParameters assemblyIdentify = this.GetAssemblyIdentify("SendLogSendResult64");
             Result.NextFlow = AssemblyInfo.CreateInstance(assemblyIdentify);
             Result.NextArgs = Args;
             Result.Continuation = true;

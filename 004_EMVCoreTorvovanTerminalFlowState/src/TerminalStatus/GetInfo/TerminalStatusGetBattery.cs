@@ -88,7 +88,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			{
 				return;
 			}
-			this.SetBatteryLevel((uint)BinaryUtil.ByteWithBytes(batteryData));
+			this.SetBatteryLevel(BinaryUtil.ByteWithBytes(batteryData));
 			if (this.GetBatteryLevel() >= 0 && this.GetBatteryLevel() <= MPIConstant.TERMINAL_BATTERY_ERROR_BORDER)
 			{
 				CallBack.CloseIndicator();

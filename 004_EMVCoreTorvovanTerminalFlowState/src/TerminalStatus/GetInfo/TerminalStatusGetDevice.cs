@@ -65,7 +65,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.GetInfo
 			}
 			// The OS version is the second Version tag (index 1); the first one is the MPI
 			// version.
-			TLVObject osVersionTlv = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.Version, (uint)1);
+			TLVObject osVersionTlv = MPIUtil.TlvObjectForDictionary(tlv, TLVTag.Version, 1);
 			if (osVersionTlv == null)
 			{
 				osVersion = null;

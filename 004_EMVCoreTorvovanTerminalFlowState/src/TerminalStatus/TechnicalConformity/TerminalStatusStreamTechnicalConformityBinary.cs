@@ -96,7 +96,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.TechnicalConformity
 			base.TorvovanManager.WriteData(MPIUtil.StreamBinaryCommandWithBinary(this.GetImageBinary(), this.GetSentLength(), ref this.chunkLength));
 			base.State = FlowStateResult.RequestState.WaitResponse;
 			byte[] chunk = new byte[this.chunkLength];
-			Array.Copy(this.GetImageBinary(), (long)this.GetSentLength(), chunk, (long)0, (long)this.chunkLength);
+			Array.Copy(this.GetImageBinary(), (long)this.GetSentLength(), chunk, 0, (long)this.chunkLength);
 			base.TorvovanManager.WriteData(chunk);
 			base.SetTimeout(MPIConstant.MPI_TIMEOUT_STREAM_BINARY);
 		}

@@ -82,7 +82,7 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                     throw new ArgumentException("TLV length exceeds the available data.");
                 }
 
-                TLVObject obj = TLVObject.TlvObjectWithTag(objTag, dataLen, (uint)lenInBytes, (uint)lengthLen);
+                TLVObject obj = TLVObject.TlvObjectWithTag(objTag, dataLen, lenInBytes, lengthLen);
 
                 if (obj.IsConstructed())
                 {
@@ -90,7 +90,7 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                     // form.
                     obj.RawData = new Byte[lenInBytes];
                     Array.Copy(bytes, i, obj.RawData, 0, lenInBytes);
-                    obj.ConstructedTLVObject = getConstructedTLVObjectWithBytes(bytes, (UInt32)i, (UInt32)lenInBytes);
+                    obj.ConstructedTLVObject = getConstructedTLVObjectWithBytes(bytes, (UInt32)i, lenInBytes);
                     // The cursor moves on by the size rebuilt from the children, not by the
                     // declared length, so both figures have to agree for the next tag to be read
                     // from the right place.
