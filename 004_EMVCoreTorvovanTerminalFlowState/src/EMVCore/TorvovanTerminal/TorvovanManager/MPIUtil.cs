@@ -59,15 +59,15 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             }
             foreach (KeyValuePair<string, object> item in dictionary)
             {
-                foreach (TLVObject obj in TlvObjects(item.Value))
+                foreach (TLVObject tlvObject in TlvObjects(item.Value))
                 {
-                    if (obj.Tag.TagDescription.TagID == tagID)
+                    if (tlvObject.Tag.TagDescription.TagID == tagID)
                     {
-                        found.Add(obj);
+                        found.Add(tlvObject);
                     }
-                    if (obj.IsConstructed())
+                    if (tlvObject.IsConstructed())
                     {
-                        CollectTlvObjects(obj.ConstructedTLVObject, tagID, found);
+                        CollectTlvObjects(tlvObject.ConstructedTLVObject, tagID, found);
                     }
                 }
             }
@@ -81,9 +81,9 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             }
             else if (value is ArrayList)
             {
-                foreach (TLVObject obj in (ArrayList)value)
+                foreach (TLVObject tlvObject in (ArrayList)value)
                 {
-                    yield return obj;
+                    yield return tlvObject;
                 }
             }
         }

@@ -125,13 +125,13 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
 
         private static TLVObject tlvObjectWithTag(Tag tag, UInt32 tagLen, UInt32 length, UInt32 lenLen)
         {
-            TLVObject obj = new TLVObject();
-            obj.tag = tag;
+            TLVObject result = new TLVObject();
+            result.tag = tag;
            
-            obj.length = length;
-            obj.tagLen = tagLen;
-            obj.lenLen = lenLen;
-            return obj;
+            result.length = length;
+            result.tagLen = tagLen;
+            result.lenLen = lenLen;
+            return result;
         }
 
         private TLVObject(){
@@ -174,25 +174,25 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
             UInt32 value = 0;
             foreach (KeyValuePair<string, object> item in constructedTLVObject) {
                 if (item.Value.GetType() == typeof(TLVObject)) {
-                    TLVObject obj = item.Value as TLVObject;
-                    if (obj.IsConstructed())
+                    TLVObject child = item.Value as TLVObject;
+                    if (child.IsConstructed())
                     {
-                        value += obj.TagLen + obj.LenLen + obj.ConstructedTLVLength();
+                        value += child.TagLen + child.LenLen + child.ConstructedTLVLength();
                     }
                     else {
-                        value += obj.FullLength;
+                        value += child.FullLength;
                     }
                 }
                 else if (item.Value.GetType() == typeof(ArrayList))
                 {
                     ArrayList tlvArray = item.Value as ArrayList;
-                    foreach (TLVObject obj in tlvArray) {
-                        if (obj.IsConstructed())
+                    foreach (TLVObject child in tlvArray) {
+                        if (child.IsConstructed())
                         {
-                            value += obj.TagLen + obj.LenLen + obj.ConstructedTLVLength();
+                            value += child.TagLen + child.LenLen + child.ConstructedTLVLength();
                         }
                         else {
-                            value += obj.FullLength;
+                            value += child.FullLength;
                         }
                     }
                 }
@@ -228,11 +228,11 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                 {
                     if (item.Value.GetType() == typeof(TLVObject))
                     {
-                        TLVObject obj = item.Value as TLVObject;
+                        TLVObject child = item.Value as TLVObject;
 
-                        if (obj.IsConstructed())
+                        if (child.IsConstructed())
                         {
-                            builder.Append(obj.OutlineWithLevel(level + 1));
+                            builder.Append(child.OutlineWithLevel(level + 1));
                         }
                         else
                         {
@@ -240,17 +240,17 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                             {
                                 builder.Append("--");
                             }
-                            builder.AppendFormat("Tag：{0}  ", TagString(obj.Tag.TagDescription.Tag));
-                            builder.AppendFormat("TagLen：{0}  ", obj.TagLen);
-                            builder.AppendFormat("TagID：{0}  ", BinaryUtil.HexStringWithInt(obj.Tag.TagDescription.TagID));
-                            builder.AppendFormat("Length：{0}  ", obj.Length);
-                            builder.AppendFormat("rawData：{0}  ", BinaryUtil.HexStringWithBytes(obj.RawData));
+                            builder.AppendFormat("Tag：{0}  ", TagString(child.Tag.TagDescription.Tag));
+                            builder.AppendFormat("TagLen：{0}  ", child.TagLen);
+                            builder.AppendFormat("TagID：{0}  ", BinaryUtil.HexStringWithInt(child.Tag.TagDescription.TagID));
+                            builder.AppendFormat("Length：{0}  ", child.Length);
+                            builder.AppendFormat("rawData：{0}  ", BinaryUtil.HexStringWithBytes(child.RawData));
                             builder.AppendLine();
                             // The text form is printed only when the bytes read as printable, so
                             // binary values appear in hex alone.
-                            if (isPrintableString(obj.RawData))
+                            if (isPrintableString(child.RawData))
                             {
-                                builder.AppendFormat("stringData：{0}  ", obj.Data);
+                                builder.AppendFormat("stringData：{0}  ", child.Data);
                             }
                             builder.AppendLine();
                             
@@ -259,10 +259,10 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                     else if (item.Value.GetType() == typeof(ArrayList))
                     {
                         ArrayList TLVArray = item.Value as ArrayList;
-                        foreach (TLVObject obj in TLVArray) {
-                            if (obj.IsConstructed())
+                        foreach (TLVObject child in TLVArray) {
+                            if (child.IsConstructed())
                             {
-                                builder.Append(obj.OutlineWithLevel(level + 1));
+                                builder.Append(child.OutlineWithLevel(level + 1));
                             }
                             else
                             {
@@ -270,15 +270,15 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                                 {
                                     builder.Append("--");
                                 }
-                                builder.AppendFormat("Tag：{0}  ", TagString(obj.Tag.TagDescription.Tag));
-                                builder.AppendFormat("TagLen：{0}  ", obj.TagLen);
-                                builder.AppendFormat("TagID：{0}  ", BinaryUtil.HexStringWithInt(obj.Tag.TagDescription.TagID));
-                                builder.AppendFormat("Length：{0}  ", obj.Length);
-                                builder.AppendFormat("rawData：{0}  ", BinaryUtil.HexStringWithBytes(obj.RawData));
+                                builder.AppendFormat("Tag：{0}  ", TagString(child.Tag.TagDescription.Tag));
+                                builder.AppendFormat("TagLen：{0}  ", child.TagLen);
+                                builder.AppendFormat("TagID：{0}  ", BinaryUtil.HexStringWithInt(child.Tag.TagDescription.TagID));
+                                builder.AppendFormat("Length：{0}  ", child.Length);
+                                builder.AppendFormat("rawData：{0}  ", BinaryUtil.HexStringWithBytes(child.RawData));
                                 builder.AppendLine();
-                                if (isPrintableString(obj.RawData))
+                                if (isPrintableString(child.RawData))
                                 {
-                                    builder.AppendFormat("stringData：{0}  ", obj.Data);
+                                    builder.AppendFormat("stringData：{0}  ", child.Data);
                                 }
                                 builder.AppendLine();
 

@@ -82,28 +82,28 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                     throw new ArgumentException("TLV length exceeds the available data.");
                 }
 
-                TLVObject obj = TLVObject.TlvObjectWithTag(objTag, dataLen, lenInBytes, lengthLen);
+                TLVObject tlvObject = TLVObject.TlvObjectWithTag(objTag, dataLen, lenInBytes, lengthLen);
 
-                if (obj.IsConstructed())
+                if (tlvObject.IsConstructed())
                 {
                     // A constructed record keeps its whole value as raw bytes as well as in parsed
                     // form.
-                    obj.RawData = new Byte[lenInBytes];
-                    Array.Copy(bytes, i, obj.RawData, 0, lenInBytes);
-                    obj.ConstructedTLVObject = getConstructedTLVObjectWithBytes(bytes, (UInt32)i, lenInBytes);
+                    tlvObject.RawData = new Byte[lenInBytes];
+                    Array.Copy(bytes, i, tlvObject.RawData, 0, lenInBytes);
+                    tlvObject.ConstructedTLVObject = getConstructedTLVObjectWithBytes(bytes, (UInt32)i, lenInBytes);
                     // The cursor moves on by the size rebuilt from the children, not by the
                     // declared length, so both figures have to agree for the next tag to be read
                     // from the right place.
-                    i += (int)obj.ConstructedTLVLength();
+                    i += (int)tlvObject.ConstructedTLVLength();
                 }
                 else
                 {
-                    Byte[] value = new Byte[obj.Length];
-                    Array.Copy(bytes, i, value, 0, obj.Length);
-                    obj.RawData = value;
-                    i += (int)obj.Length;
+                    Byte[] value = new Byte[tlvObject.Length];
+                    Array.Copy(bytes, i, value, 0, tlvObject.Length);
+                    tlvObject.RawData = value;
+                    i += (int)tlvObject.Length;
                 }
-                String key = BinaryUtil.HexStringWithInt(obj.Tag.TagDescription.TagID);
+                String key = BinaryUtil.HexStringWithInt(tlvObject.Tag.TagDescription.TagID);
                 Object subObj = null;
                 // The first time a tag is seen it is stored as a single object; the second time
                 // turns the entry into a list; later repeats are added to that list in input
@@ -113,22 +113,22 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
                 }
                 if (subObj == null)
                 {
-                    result[key] = obj;
+                    result[key] = tlvObject;
                 }
                 else
                 {
                     if (subObj.GetType() == typeof(TLVObject))
                     {
-                        ArrayList array = new ArrayList();
-                        array.Add(subObj);
-                        array.Add(obj);
-                        result[key] = array;
+                        ArrayList repeats = new ArrayList();
+                        repeats.Add(subObj);
+                        repeats.Add(tlvObject);
+                        result[key] = repeats;
                     }
                     else if (subObj.GetType() == typeof(ArrayList))
                     {
-                        ArrayList array = (ArrayList)subObj;
-                        array.Add(obj);
-                        result[key] = array;
+                        ArrayList repeats = (ArrayList)subObj;
+                        repeats.Add(tlvObject);
+                        result[key] = repeats;
                     }
                 }
                 
@@ -143,9 +143,9 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
         /// </summary>
         private static Dictionary<String, Object> getConstructedTLVObjectWithBytes(Byte[] bytes, UInt32 offset, UInt32 len)
         {
-            Byte[] b = new Byte[len];
-            Array.Copy(bytes, offset, b, 0, len);
-            return DecodeWithBytes(b);
+            Byte[] value = new Byte[len];
+            Array.Copy(bytes, offset, value, 0, len);
+            return DecodeWithBytes(value);
         }
 
     }

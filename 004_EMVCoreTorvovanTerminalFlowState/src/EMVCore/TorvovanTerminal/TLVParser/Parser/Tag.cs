@@ -35,9 +35,9 @@ namespace EMVCore.TorvovanTerminal.TLVParser.Parser
 
         private static Tag tagWithTag(TLVTag tag)
         {
-            Tag obj = new Tag();
-            obj.TagDescription = Description.DescriptionWithTag(tag);
-            return obj;
+            Tag result = new Tag();
+            result.TagDescription = Description.DescriptionWithTag(tag);
+            return result;
         }
 
         public String Outline() {
