@@ -63,7 +63,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 			// Appends the second TLV after the first, so the inner body is both TLVs in order.
 			System.Array.Resize<byte>(ref body, body.Length + timeTlv.Length);
 			timeTlv.CopyTo(body, body.Length - timeTlv.Length);
-			return EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater.CommandWithType(EMVCore.TorvovanTerminal.TorvovanManager.MPICommandType.SystemClock, null, null, EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(224, body));
+			return EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater.CommandWithType(EMVCore.TorvovanTerminal.TorvovanManager.MPICommandType.SystemClock, null, null, EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag((uint)EMVCore.TorvovanTerminal.TLVParser.Parser.TLVTag.Command_Data, body));
 		}
 		private void cancel_callback()
 		{

@@ -46,7 +46,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 				{
 					EMVCore.TorvovanTerminal.FlowState.Common.TransactionStateArgs transactionState = OwnArgs.TransactionState;
 					// The declined body is stored as the second AC under tag 229.
-					transactionState.SecondACTag = 229;
+					transactionState.SecondACTag = (byte)EMVCore.TorvovanTerminal.TLVParser.Parser.TLVTag.Transaction_Declined;
 					transactionState.SecondAC = response.Body;
 					CancelTimeout();
 					Abort = false;

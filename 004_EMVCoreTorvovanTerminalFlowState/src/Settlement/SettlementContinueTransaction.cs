@@ -161,7 +161,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			byte[] authorisationResponseCode = (authorisationResponseCodeTlv != null) ? authorisationResponseCodeTlv.RawData : null;
 			if (authorisationResponseCode != null && authorisationResponseCode.Length != 0)
 			{
-				commandData.AddRange(BinaryUtil.SerializeWithTag(138u, authorisationResponseCode).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag((uint)TLVTag.Authorisation_Response_Code, authorisationResponseCode).ToArray());
 			}
 			TLVObject issuerAuthenticationDataTlv = MPIUtil.TlvObjectForDictionary(authTlv, TLVTag.UNKNOWN_Q);
 			byte[] issuerAuthenticationData = (issuerAuthenticationDataTlv != null) ? issuerAuthenticationDataTlv.RawData : null;
@@ -175,7 +175,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			{
 				if (issuerAuthenticationData == null || issuerAuthenticationData.Length == 0)
 				{
-					commandData.AddRange(BinaryUtil.SerializeWithTag(138u, BinaryUtil.BytesWithHexString(WfItem.MPI_3F)).ToArray());
+					commandData.AddRange(BinaryUtil.SerializeWithTag((uint)TLVTag.Authorisation_Response_Code, BinaryUtil.BytesWithHexString(WfItem.MPI_3F)).ToArray());
 				}
 			}
 			TLVObject issuerScriptTemplate1Tlv = MPIUtil.TlvObjectForDictionary(authTlv, TLVTag.UNKNOWN_O);
@@ -192,7 +192,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			}
 			// Every collected tag is wrapped in a single 224 (0xE0) container, which goes out even
 			// if only the fallback tag is inside.
-			dataField = BinaryUtil.SerializeWithTag(224u, commandData.ToArray());
+			dataField = BinaryUtil.SerializeWithTag((uint)TLVTag.Command_Data, commandData.ToArray());
 			this.TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
 			// The state and timeout sit on either side of WriteData so that a fast reply already
 			// finds WaitResponse set.
