@@ -215,9 +215,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
             }
             foreach (string rVersion in MPISettingsXML.Value.TermInfo.Last_Config_Versions)
             {
-                string str = tripleDes.Decryptor(Convert.FromBase64String(rVersion));
-                string jpDevice = str.Split(',')[0];
-                string version = str.Split(',')[1];
+                string decrypted = tripleDes.Decryptor(Convert.FromBase64String(rVersion));
+                string jpDevice = decrypted.Split(',')[0];
+                string version = decrypted.Split(',')[1];
 
                 Args().LatestConfigVersions[jpDevice] = version;
             }

@@ -159,10 +159,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
                 // ["x", "12STOP"] stores "12" once the stop marker is removed.
                 if (line.Contains(MPIConstant.MPI_CONFIG_KEY_REVISION_START))
                 {
-                    string[] array = Regex.Split(line, MPIConstant.MPI_CONFIG_SPLIT_STRING);
+                    string[] parts = Regex.Split(line, MPIConstant.MPI_CONFIG_SPLIT_STRING);
                     // A start-marker line with no split marker has only one element, and indexing
                     // element 1 throws.
-                    string value = array[1];
+                    string value = parts[1];
                     if (value.Contains(MPIConstant.MPI_CONFIG_KEY_REVISION_STOP))
                     {
                         value = value.Replace(MPIConstant.MPI_CONFIG_KEY_REVISION_STOP, string.Empty);
