@@ -52,8 +52,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 				flowState = new SendLogConnect();
 			}
 			// Base.Args has to be a SettlementStateArgs, or this cast throws.
-			SettlementStateArgs settlementStateArgs = (SettlementStateArgs)base.Args;
-			TransactionStateArgs transactionState = settlementStateArgs.TransactionState;
+			TransactionStateArgs transactionState = ((SettlementStateArgs)base.Args).TransactionState;
 			this.OwnArgs.TerminalSerial = transactionState.TerminalSerial;
 			this.OwnArgs.TerminalIdentify = transactionState.TerminalIdentify;
 			this.CurrentFlow = flowState.InitWithDelegate(new FlowState.DelegateDidReceiveResult(this.DidReceiveResult), this.TorvovanManager, null, OwnArgs);
