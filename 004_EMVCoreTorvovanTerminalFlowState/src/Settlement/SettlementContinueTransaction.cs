@@ -32,9 +32,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 		public SettlementContinueTransaction()
 		{
 		}
-		private void setRequestFlow(SettlementContinueTransaction.RequestFlowType sender)
+		private void setRequestFlow(SettlementContinueTransaction.RequestFlowType value)
 		{
-			this._RequestFlow = sender;
+			this._RequestFlow = value;
 		}
 		private SettlementContinueTransaction.RequestFlowType getRequestFlow()
 		{

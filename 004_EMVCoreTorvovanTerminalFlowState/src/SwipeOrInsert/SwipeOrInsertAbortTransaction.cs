@@ -23,17 +23,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 		public SwipeOrInsertAbortTransaction()
 		{
 		}
-		private void setOwnArgs(SwipeOrInsertStateArgs sender)
+		private void setOwnArgs(SwipeOrInsertStateArgs value)
 		{
-			this._OwnArgs = sender;
+			this._OwnArgs = value;
 		}
 		private SwipeOrInsertStateArgs getOwnArgs()
 		{
 			return this._OwnArgs;
 		}
-		private void setIsAbortTransaction(bool sender)
+		private void setIsAbortTransaction(bool value)
 		{
-			this._IsAbortTransaction = sender;
+			this._IsAbortTransaction = value;
 		}
 		private bool isAbortTransaction()
 		{

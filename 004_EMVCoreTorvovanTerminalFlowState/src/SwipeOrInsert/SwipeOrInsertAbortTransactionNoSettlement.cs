@@ -34,9 +34,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 		{
 			return this._IsAbortTransaction;
 		}
-		private void setIsAbortTransaction(bool sender)
+		private void setIsAbortTransaction(bool value)
 		{
-			this._IsAbortTransaction = sender;
+			this._IsAbortTransaction = value;
 		}
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{

@@ -34,9 +34,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
             return logData;
         }
 
-        private void SetFileSize(uint s)
+        private void SetFileSize(uint size)
         {
-            fileSize = s;
+            fileSize = size;
         }
 
         private uint GetFileSize()
@@ -44,9 +44,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
             return fileSize;
         }
 
-        private void SetReadSize(uint r)
+        private void SetReadSize(uint size)
         {
-            readSize = r;
+            readSize = size;
         }
 
         private uint GetReadSize()
