@@ -191,7 +191,10 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
                 }
                 else
                 {
-                    originalVCDates[Args.TransactionState.TerminalSerial] = currentVersionDict;
+                    if (!originalVCDates.ContainsKey(Args.TransactionState.TerminalSerial))
+                    {
+                        originalVCDates[Args.TransactionState.TerminalSerial] = currentVersionDict;
+                    }
                     foreach (string terminalID in originalVCDates.Keys)
                     {
                         versionDict = originalVCDates[terminalID];

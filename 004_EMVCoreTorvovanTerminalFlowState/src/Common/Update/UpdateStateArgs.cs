@@ -795,24 +795,6 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.Update
 					confirmDate
 				}));
 			}
-			else if (plainEntries.Count == 1)
-			{
-				string[] onlyFields = plainEntries[0].Split(new char[]
-				{
-					','
-				});
-				if (!onlyFields[1].Equals(versionType))
-				{
-					plainEntries.Add(string.Concat(new string[]
-					{
-						terminalSerial,
-						",",
-						versionType,
-						",",
-						confirmDate
-					}));
-				}
-			}
 			storedEntries.Clear();
 			foreach (string plain in plainEntries)
 			{
