@@ -152,19 +152,15 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
         /// </summary>
         public EAManager()
         {
-            // Later instances reuse the existing worker and do not rebind its handlers to
-            // themselves.
+            // Later instances reuse the existing worker; its handlers are bound by
+            // SelectPriorityDevice to the instance that starts it.
             if (WokerBluetooth != null)
             {
                 return;
             }
 
             WokerBluetooth = new BackgroundWorker();
-            WokerBluetooth.DoWork += this.AsyncSelectBluetoothDevice_DoWork;
             WokerBluetooth.WorkerReportsProgress = true;
-            WokerBluetooth.ProgressChanged += new ProgressChangedEventHandler(AsyncSelectBluetoothDevice_ProgressChanged);
-            WokerBluetooth.RunWorkerCompleted += AsyncSelectBluetoothDevice_RunWorkerCompleted;
-            workerOwner = this;
         }
 
         /// <summary>
