@@ -318,18 +318,17 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             else
             {
                 String errorMessage = String.Empty;
+                this.SetEMVForwardFlow(EMVForwardFlow.withErrForward);
                 // This one full code gets a fixed local message. Codes not matched here show the
-                // server's own text. Both set withErrForward.
+                // server's own text.
                 if (resultCode.Equals(HttpPawConstant.DEFAULT_00001_09_00002))
                 {
-                    this.SetEMVForwardFlow(EMVForwardFlow.withErrForward);
                     errorMessage = EMVCore.Common.CoreMessage.GetMessage(
                             CoreMessageConstant.CM9_05);
                 }
                 // 未定義エラー
                 else
                 {
-                    this.SetEMVForwardFlow(EMVForwardFlow.withErrForward);
                     errorMessage = TRD.ErrorMessage;
                 }
                 // forward側のエラー 
