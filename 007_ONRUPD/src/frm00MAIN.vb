@@ -185,7 +185,7 @@ Public Class frm00MAIN
                     '------------------------------------------------------------------------------------
                     '　Laurel関連のファイルコピー
                     '------------------------------------------------------------------------------------
-                    If System.IO.Directory.Exists("C:\Laurel") Then
+                    If System.IO.Directory.Exists("C:\Laurel") AndAlso System.IO.Directory.Exists(Path.Combine(strDOWNLOAD, "Laurel")) Then
 
                         If Not System.IO.Directory.Exists("C:\Laurel\BIN") Then
                             System.IO.Directory.CreateDirectory("C:\Laurel\BIN")
@@ -254,7 +254,6 @@ Public Class frm00MAIN
     Public Function CREATE_DIRECTORY(ByVal strDIRECTORY As String) As Boolean
 
         If Not Directory.Exists(strDIRECTORY) Then
-            Directory.Delete(strDIRECTORY, True)
             Directory.CreateDirectory(strDIRECTORY)
         End If
 
@@ -303,7 +302,7 @@ Public Class frm00MAIN
 
             End If
 
-            If Not System.IO.Directory.Exists(SYS_SVR_PATH & "\IxneVik") Then
+            If Not System.IO.Directory.Exists(SYS_SVR_PATH & "\" & SYS_SYS_NAME) Then
                 lblSAIKIDOU.Text = SYS_ProductName & "フォルダエラー"
                 lblSAIKIDOU.BackColor = Color.Red
                 lblSAIKIDOU.ForeColor = Color.White
