@@ -101,6 +101,14 @@ Public Class frm00MAIN
         End If
     End Sub
     Private Sub ReceiveCallback(ByVal ar As System.IAsyncResult)
+        If Me.InvokeRequired Then
+            Try
+                Me.Invoke(New AsyncCallback(AddressOf ReceiveCallback), ar)
+            Catch ex As System.ObjectDisposedException
+            Catch ex As System.InvalidOperationException
+            End Try
+            Return
+        End If
         Dim udp As System.Net.Sockets.UdpClient = _
             CType(ar.AsyncState, System.Net.Sockets.UdpClient)
 
@@ -112,6 +120,8 @@ Public Class frm00MAIN
         Catch ex As System.Net.Sockets.SocketException
             System.Console.WriteLine( _
                 "受信エラー({0}/{1})", ex.Message, ex.ErrorCode)
+            udp.BeginReceive( _
+                New AsyncCallback(AddressOf ReceiveCallback), udp)
             Return
         Catch ex As System.ObjectDisposedException
             '既に閉じている時は終了
@@ -396,6 +406,10 @@ LBM_OPEN_END:
             Exit Try
         End Try
 
+        If TSURISENKI_OPEN_RET = False AndAlso Opos.CtlState <> 1 Then
+            TSURISENKI_CLOSE()
+        End If
+
         '戻り値
         TSURISENKI_OPEN = TSURISENKI_OPEN_RET
 
@@ -576,7 +590,9 @@ HANDLE_ERROR:
         TextBoxPower.Text = CodePower(Opos.PowerState)
         TraceOut("■■Opos.PowerState 　■■：" & TextBoxPower.Text, 0)
         '釣銭庫情報の取得
+        Dim strSAVE As String = strERRMSG
         Call KANRYUKO_FULL_ENPTY_SYUTOKU()
+        strERRMSG = strSAVE
 
         ' 非同期処理の結果を通知
         If e.data = ChanStatusAsync Then
