@@ -225,9 +225,13 @@ Public Class frm00MAIN
             ' The timer is off during the check, so no tick starts another check while one runs.
             timCashChanger.Enabled = False      '在高要求ファイルが存在します。
 
-            CashChanger_Aridaka_Check()
-
-            timCashChanger.Enabled = True
+            Try
+                CashChanger_Aridaka_Check()
+            Catch ex As Exception
+                TraceOut("■■　在高照会　エラー：" & ex.Message, 0)
+            Finally
+                timCashChanger.Enabled = True
+            End Try
 
         End If
 
