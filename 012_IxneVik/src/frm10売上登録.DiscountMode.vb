@@ -306,6 +306,7 @@ Partial Public Class frm10売上登録
                 ' The frm92KAKUNIN values must be set before the dialog opens; its answer comes
                 ' back in frm92KAKUNIN_STS.
                 frm01.ShowDialog()
+                frm01.Dispose()
 
                 ' Only "NO" cancels. Any other answer goes ahead, and the capped amount is written
                 ' back through the ByRef intNEBUKI.
@@ -587,6 +588,8 @@ Partial Public Class frm10売上登録
                         '枚数登録不可の小計値引き
                         If ShoNebiKeisan(iOtherCodeIndex, 1, 1, SNEBKEY(iOtherCodeIndex).DATA) = True Then
                             INPUT_MODE = 0
+                        Else
+                            Exit Function
                         End If
                     Else
                         '枚数登録可の小計値引き
