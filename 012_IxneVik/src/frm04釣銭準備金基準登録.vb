@@ -217,6 +217,16 @@ Public Class frm04釣銭準備金基準登録
 
         Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "", True)
 
+        Dim MAISU_SHT As Short
+        For INT_COUNTER As Integer = 0 To 9
+            If txtMAISU2(INT_COUNTER).Text <> "" AndAlso Not Short.TryParse(txtMAISU2(INT_COUNTER).Text, MAISU_SHT) Then
+                Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "枚数は数字で入力してください", True)
+                txtMAISU2(INT_COUNTER).Focus()
+                txtMAISU2(INT_COUNTER).SelectAll()
+                Exit Sub
+            End If
+        Next INT_COUNTER
+
         For INT_COUNTER As Integer = 0 To 9
             If txtMAISU2(INT_COUNTER).Text = "" Then
                 D_TURI_TB(INT_COUNTER).D0020 = 0
