@@ -7,12 +7,14 @@ Partial Module mod10売上計上
     '--------------------------------------------------------------------------------
     Public Function MISYU_URIAGE_KOUSIN(ByVal strKANJYA As Integer, ByVal strRECEPT As String) As Boolean
         MISYU_URIAGE_KOUSIN = False
+        Dim rs1 As ADODB.Recordset = Nothing
+        Dim RsGOUKEI As ADODB.Recordset = Nothing
+        Dim RsWork As ADODB.Recordset = Nothing
         Try
             Call TraceOut("***** 未収金計算 *****", 0)
 
             Dim strSQL As String = ""
             Dim SYU_URIAGE, MISYU_KIN As Integer
-            Dim RsGOUKEI, RsWork As ADODB.Recordset
 
             ' These are reset first so a missing receipt leaves the totals at zero rather than the
             ' previous receipt's values.
@@ -32,7 +34,7 @@ Partial Module mod10売上計上
             strSQL = strSQL & " WHERE D0010 =  " & strKANJYA
             strSQL = strSQL & "   AND D0020 = '" & Replace(strRECEPT, "'", "''") & "'"
 
-            Dim rs1 As ADODB.Recordset = MSTDB.Execute(strSQL)
+            rs1 = MSTDB.Execute(strSQL)
 
             If rs1.EOF = False Then
                 If IsDBNull(rs1.Fields("D0180").Value) Then
@@ -93,15 +95,15 @@ Partial Module mod10売上計上
                 strSQL = strSQL & "   AND D_URIF.D0080 = '0'"
                 strSQL = strSQL & "   AND D_URIF.D0090 =  0"
 
+                RsGOUKEI.Close()
                 RsGOUKEI = MSTDB.Execute(strSQL)
                 If RsGOUKEI.EOF = False Then
                     If IsDBNull(RsGOUKEI.Fields("GOUKEI").Value) Then
                         MISYU_URIAGE_URIKAKE = MISYU_URIAGE_URIKAKE
                     Else
-                        ' A non-NULL total here replaces the facility-range total rather than
-                        ' adding to it. The earlier value survives only when this query matches
-                        ' nothing.
-                        MISYU_URIAGE_URIKAKE = RsGOUKEI.Fields("GOUKEI").Value
+                        ' A non-NULL total here is added to the facility-range total. The
+                        ' earlier value is kept as is when this query matches nothing.
+                        MISYU_URIAGE_URIKAKE = MISYU_URIAGE_URIKAKE + RsGOUKEI.Fields("GOUKEI").Value
                     End If
                 End If
 
@@ -122,6 +124,7 @@ Partial Module mod10売上計上
                 strSQL = strSQL & "   AND D_URIF.D0080 = '0'"
                 strSQL = strSQL & "   AND D_URIF.D0090 =  0"
 
+                RsGOUKEI.Close()
                 RsGOUKEI = MSTDB.Execute(strSQL)
 
                 ' Because this aggregate always returns a row, the UPDATE runs on every call. It
@@ -156,6 +159,7 @@ Partial Module mod10売上計上
                 strSQL = strSQL & "   AND D_URIF.D0080 = '0'"
                 strSQL = strSQL & "   AND D_URIF.D0090 =  0"
 
+                RsGOUKEI.Close()
                 RsGOUKEI = MSTDB.Execute(strSQL)
                 If RsGOUKEI.EOF = False Then
                     If IsDBNull(RsGOUKEI.Fields("GOUKEI").Value) Then
@@ -205,6 +209,7 @@ Partial Module mod10売上計上
                     strSQL = strSQL & "   AND D_URIF.D0080 = '0'"
                     strSQL = strSQL & "   AND D_URIF.D0090 =  0"
 
+                    RsGOUKEI.Close()
                     RsGOUKEI = MSTDB.Execute(strSQL)
                     If RsGOUKEI.EOF = False Then
                         If IsDBNull(RsGOUKEI.Fields("GOUKEI").Value) Then
@@ -238,6 +243,10 @@ Partial Module mod10売上計上
             MISYU_URIAGE_KOUSIN = True
         Catch ex As Exception
             Call ERROR_MESSAGE("", "MISYU_URIAGE_KOUSIN", ex.Message)
+        Finally
+            If rs1 IsNot Nothing AndAlso rs1.State = ADODB.ObjectStateEnum.adStateOpen Then rs1.Close()
+            If RsGOUKEI IsNot Nothing AndAlso RsGOUKEI.State = ADODB.ObjectStateEnum.adStateOpen Then RsGOUKEI.Close()
+            If RsWork IsNot Nothing AndAlso RsWork.State = ADODB.ObjectStateEnum.adStateOpen Then RsWork.Close()
         End Try
     End Function
 
