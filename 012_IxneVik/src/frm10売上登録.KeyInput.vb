@@ -53,7 +53,7 @@ Partial Public Class frm10売上登録
                     e.Handled = True
 
                     If D_UREG_GET_SUBPOS() = "0" Then
-                        Exit Sub
+                        Exit Try
                     End If
 
                     ' In mode "S", Enter only checks the barcode in item entry and never reaches
@@ -172,7 +172,7 @@ NEXT_PO:
                         ' A True result means member selection took the key, so item processing is
                         ' skipped.
                         If POINT_KAIIN_SENTAKU() = True Then
-                            Exit Sub
+                            Exit Try
                         End If
                     End If
 
@@ -393,7 +393,9 @@ EndSub:
                     frm92KAKUNIN_MSG2 = ""
                     frm92KAKUNIN_MSG3 = ""
                     SYS_BLACKBACK_FORM = "frm92KAKUNIN"
-                    Call New frm01BACKFORM().ShowDialog()
+                    Using frmBACK As New frm01BACKFORM()
+                        Call frmBACK.ShowDialog()
+                    End Using
 
                 End If
 
