@@ -176,6 +176,7 @@ Partial Public Class frm26処方せん履歴
                 lblNYUKN(I).Text = ""
                 lblMISYU(I).Text = ""
                 lblBIKOU(I).Text = ""
+                lblRIYU(I).Text = ""
 
                 GYO_COLOR_SET(I, Color.White)
 
