@@ -100,10 +100,10 @@ Partial Module mod30OTCレシート印刷
                     WK_TEXT = WK_TEXT & Space(2) '//****** mod 2015/01/20
                 End If '//****** add 2014/10/10
                 Dim WK_KIN As Integer '//****** add 2015/01/27
-                ' Amount is face value times the sum of SLF and ARI, e.g. KIN 1000, SLF 3, ARI 5
-                ' gives 8,000. Integer overflow raises an exception, which the Catch reports, and
+                ' Amount is face value times ARI, e.g. KIN 1000, SLF 3, ARI 5
+                ' gives 5,000. Integer overflow raises an exception, which the Catch reports, and
                 ' the slip is then not printed.
-                WK_KIN = PRT_GENKINZAI(I).KIN * (PRT_GENKINZAI(I).SLF + PRT_GENKINZAI(I).ARI)
+                WK_KIN = PRT_GENKINZAI(I).KIN * PRT_GENKINZAI(I).ARI
                 WK_TEXT = WK_TEXT & SP22 & NUM_FORMAT(WK_KIN, "##,###,##0", "\")
                 REPORT_WRITE(WK_TEXT, 1, "", 0)
             Next I
