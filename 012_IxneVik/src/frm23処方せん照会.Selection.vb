@@ -154,6 +154,7 @@ Partial Public Class frm23処方せん照会
                                 Dim D_SYOHO_CNT_OLD As Integer = D_SYOHO_CNT
                                 If SYOHO_GETALL(NYUKIN_D0010) = False Then
                                     lblERRMSG.Text = "未収金の呼出しに失敗しました。"
+                                    .Close()
                                     Exit Sub
                                 End If
                                 ' The difference is the number of rows this SYOHO_GETALL call
@@ -183,6 +184,7 @@ Partial Public Class frm23処方せん照会
                                         Dim frmInstance As New frm01BACKFORM
                                         frmInstance.ShowDialog()
                                     End If
+                                    .Close()
                                     Exit Sub
                                 End If
 
@@ -200,6 +202,7 @@ Partial Public Class frm23処方せん照会
                                     Dim frmInstance As New frm01BACKFORM
                                     frmInstance.ShowDialog()
                                     If frm92KAKUNIN_STS = "NO" Then
+                                        .Close()
                                         Exit Sub
                                     End If
                                 Else
@@ -207,7 +210,7 @@ Partial Public Class frm23処方せん照会
                                     Dim NYUKIN_CHECK As Integer = 0
                                     ' Looks for the ticket's own prescription among the loaded
                                     ' rows by date and receipt number.
-                                    For I = 0 To D_SYOHO_CNT - 1
+                                    For I = D_SYOHO_CNT_OLD To D_SYOHO_CNT - 1
 
                                         If D_SYOHO_TB(I).CHDAT = CHDAT And D_SYOHO_TB(I).UKENO = UKENO Then
                                             NYUKIN_CHECK = 1
@@ -231,6 +234,7 @@ Partial Public Class frm23処方せん照会
                                             frmInstance.ShowDialog()
                                             If frm92KAKUNIN_STS = "NO" Then
                                                 picKAKO_ON_Click(sender, e)         '処方箋読込を完済に表示す
+                                                .Close()
                                                 Exit Sub
                                             End If
                                         Else
@@ -245,6 +249,7 @@ Partial Public Class frm23処方せん照会
                                             frmInstance.ShowDialog()
                                             If frm92KAKUNIN_STS = "NO" Then
                                                 picKAKO_ON_Click(sender, e)         '処方箋読込を完済に表示す
+                                                .Close()
                                                 Exit Sub
                                             End If
                                         End If
