@@ -133,6 +133,8 @@ Partial Public Class frm58月間実績帳票
                 Else
                     W_UMEI_TB(ZI).D1110 = 0
                 End If
+                RS_D_UMEI_SEI.Close()
+                RS_D_UMEI_SEI = Nothing
                 ' The remaining receivable is the original amount minus the payments, e.g. 5000
                 ' owed with 2000 paid prints 3000.
                 If W_UMEI_TB(ZI).D1110 > 0 Then
@@ -319,6 +321,7 @@ Partial Public Class frm58月間実績帳票
                 .MoveNext()
 
             Loop
+            .Close()
         End With
 
         If ZRECODE_CHK = 0 Then
