@@ -312,14 +312,18 @@ Partial Public Class frm58月間実績帳票
                     .MoveNext()
                     L = L + 1
                 Loop
-                ' Set only after the loop finishes. After an exception the count keeps its earlier
-                ' value.
+                ' Set only after the loop finishes. After an exception the Catch sets the count
+                ' to 0.
                 PRT_PRTDATA_CNT = L
 
                 .Close()
             End With
         Catch ex As Exception
+            PRT_PRTDATA_CNT = 0
+            rtn = 1
             ERROR_MESSAGE("", "ＱＲコード決済一覧表_集計", ex.Message)
+        Finally
+            If RS_DM_RZPT IsNot Nothing AndAlso RS_DM_RZPT.State = ObjectStateEnum.adStateOpen Then RS_DM_RZPT.Close()
         End Try
 TEST_JUMP:
         OLDKEY = 0
@@ -366,7 +370,7 @@ TEST_JUMP:
             Y = Y + 22
             E_X = X
             e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9, "", ""), Brushes.Black, E_X, Y)  'SYS_PRINT_JYOKEN
-            e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7, "", ""), Brushes.Black, ED, Y, sft)
+            e.Graphics.DrawString("PAGE " & (m_Page \ PRT_PRTDATA_GYOSU + 1) & " / " & m_Pmax, F(7, "", ""), Brushes.Black, ED, Y, sft)
             '罫線-----------------------------------------------------------------------------
             Y = Y + 18
             e.Graphics.DrawLine(P1B, X, Y, ED, Y)
