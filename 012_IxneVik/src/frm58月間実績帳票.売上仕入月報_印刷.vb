@@ -36,7 +36,7 @@ Partial Public Class frm58月間実績帳票
             XP = MLP
             e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9), Brushes.Black, XP, YP)
             '頁の表示
-            e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7), Brushes.Black, MRP, YP, TA)
+            e.Graphics.DrawString("PAGE " & (m_Page \ PRT_PRTDATA_GYOSU + 1) & " / " & m_Pmax, F(7), Brushes.Black, MRP, YP, TA)
 
             YP = YP + 18
             e.Graphics.DrawLine(P1B, MLP, YP, MRP, YP)
@@ -68,11 +68,13 @@ Partial Public Class frm58月間実績帳票
             YP = YP + 4
             XP = MLP + 10
 
-            OLDKEY = PRT_URISHI(0).BGRP
+            OLDKEY = PRT_URISHI(m_Page - 1).BGRP
 
             PRT_URISHI_KEI.URI1 = 0
+            PRT_URISHI_KEI.URI2 = 0
             PRT_URISHI_KEI.URI3 = 0
             PRT_URISHI_KEI.SHI1 = 0
+            PRT_URISHI_KEI.SHI2 = 0
             PRT_URISHI_KEI.SHI3 = 0
 
             ' PRT_URISHI_ZEN is zeroed at the start of every page, so the 合計 row covers only what
@@ -87,7 +89,7 @@ Partial Public Class frm58月間実績帳票
             PRT_URISHI_ZEN.GEN1 = 0
             PRT_URISHI_ZEN.ARA1 = 0
 
-            OLDKEY = PRT_URISHI(0).BGRP
+            OLDKEY = PRT_URISHI(m_Page - 1).BGRP
             ' At most PRT_PRTDATA_GYOSU detail rows are printed per page, plus the subtotal and
             ' total rows.
             For I As Integer = 0 To PRT_PRTDATA_GYOSU - 1
@@ -168,20 +170,20 @@ Partial Public Class frm58月間実績帳票
                     PRT_URISHI_KEI.SHI2 = 0
                 End If
 
-                If PRT_URISHI(I).URI2 = 0 Then
-                    PRT_URISHI(I).RIT1 = 0
+                If PRT_URISHI(DataIdx).URI2 = 0 Then
+                    PRT_URISHI(DataIdx).RIT1 = 0
                 Else
                     ' A zero denominator prints 0.0 instead of dividing by zero. For example, URI1
                     ' 1,200 and URI2 1,000 give 1200 / 1000 * 100 = 120.0. The ratio is stored
                     ' back into the row.
-                    PRT_URISHI(I).RIT1 = PRT_URISHI(I).URI1 / PRT_URISHI(I).URI2 * 100
+                    PRT_URISHI(DataIdx).RIT1 = PRT_URISHI(DataIdx).URI1 / PRT_URISHI(DataIdx).URI2 * 100
                 End If
 
-                If PRT_URISHI(I).SHI2 = 0 Then
-                    PRT_URISHI(I).RIT3 = 0
+                If PRT_URISHI(DataIdx).SHI2 = 0 Then
+                    PRT_URISHI(DataIdx).RIT3 = 0
                 Else
                     ' Same rule for purchases: SHI1 300 and SHI2 400 give 75.0.
-                    PRT_URISHI(I).RIT3 = PRT_URISHI(I).SHI1 / PRT_URISHI(I).SHI2 * 100
+                    PRT_URISHI(DataIdx).RIT3 = PRT_URISHI(DataIdx).SHI1 / PRT_URISHI(DataIdx).SHI2 * 100
                 End If
 
                 ' Each detail row takes 4 + 14 = 18 units of height.
@@ -190,18 +192,18 @@ Partial Public Class frm58月間実績帳票
                 XP = MLP + 10
                 XP = XP + PRT_RETSU(1).RHABA
 
-                e.Graphics.DrawString(PRT_URISHI(I).BUMN, F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).BUMN, F(8), Brushes.Black, XP, YP, TA)
                 XP = XP + 5
-                e.Graphics.DrawString(PRT_URISHI(I).BNAM, F(8), Brushes.Black, XP, YP)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).BNAM, F(8), Brushes.Black, XP, YP)
 
                 XP = XP + PRT_RETSU(2).RHABA
                 XP = XP + PRT_RETSU(3).RHABA
 
-                e.Graphics.DrawString(PRT_URISHI(I).URI1.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).URI1.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
                 XP = XP + PRT_RETSU(4).RHABA + 5
-                e.Graphics.DrawString(PRT_URISHI(I).URI2.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).URI2.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
                 XP = XP + PRT_RETSU(5).RHABA + 5
-                e.Graphics.DrawString(PRT_URISHI(I).RIT1.ToString("0.0"), F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).RIT1.ToString("0.0"), F(8), Brushes.Black, XP, YP, TA)
 
                 ' Columns 6 and 7 are filled only on total rows. The cursor still advances so that
                 ' later figures stay under their headings.
@@ -209,11 +211,11 @@ Partial Public Class frm58月間実績帳票
                 XP = XP + PRT_RETSU(7).RHABA + 5
 
                 XP = XP + PRT_RETSU(8).RHABA + 5
-                e.Graphics.DrawString(PRT_URISHI(I).SHI1.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).SHI1.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
                 XP = XP + PRT_RETSU(9).RHABA + 5
-                e.Graphics.DrawString(PRT_URISHI(I).SHI2.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).SHI2.ToString("#,0"), F(8), Brushes.Black, XP, YP, TA)
                 XP = XP + PRT_RETSU(10).RHABA + 5
-                e.Graphics.DrawString(PRT_URISHI(I).RIT3.ToString("0.0"), F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).RIT3.ToString("0.0"), F(8), Brushes.Black, XP, YP, TA)
 
                 ' Columns 11 and 12 are skipped in the same way, and ZAI1 lands at the right edge
                 ' of column 13.
@@ -222,7 +224,7 @@ Partial Public Class frm58月間実績帳票
                 XP = XP + PRT_RETSU(13).RHABA + 5
                 ' "#,#" prints nothing for a zero stock value, while the total rows use "#,0" and
                 ' print 0.
-                e.Graphics.DrawString(PRT_URISHI(I).ZAI1.ToString("#,#"), F(8), Brushes.Black, XP, YP, TA)
+                e.Graphics.DrawString(PRT_URISHI(DataIdx).ZAI1.ToString("#,#"), F(8), Brushes.Black, XP, YP, TA)
 
                 ' Columns 14 to 17 stay blank on detail rows.
                 XP = XP + PRT_RETSU(14).RHABA + 5
@@ -230,10 +232,10 @@ Partial Public Class frm58月間実績帳票
 
                 YP = YP + 14
 
-                PRT_URISHI_KEI.URI1 += PRT_URISHI(I).URI1
-                PRT_URISHI_KEI.URI2 += PRT_URISHI(I).URI2
-                PRT_URISHI_KEI.SHI1 += PRT_URISHI(I).SHI1
-                PRT_URISHI_KEI.SHI2 += PRT_URISHI(I).SHI2
+                PRT_URISHI_KEI.URI1 += PRT_URISHI(DataIdx).URI1
+                PRT_URISHI_KEI.URI2 += PRT_URISHI(DataIdx).URI2
+                PRT_URISHI_KEI.SHI1 += PRT_URISHI(DataIdx).SHI1
+                PRT_URISHI_KEI.SHI2 += PRT_URISHI(DataIdx).SHI2
 
 
             Next
