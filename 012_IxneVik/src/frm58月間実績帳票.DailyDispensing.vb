@@ -306,6 +306,11 @@ Partial Public Class frm58月間実績帳票
 
         Catch ex As Exception
             ERROR_MESSAGE("", "日別調剤報酬実績_集計", ex.Message)
+            日別調剤報酬実績_集計 = 1 'エラー
+        Finally
+            If RS_HOUSYU_SYUKEI IsNot Nothing AndAlso RS_HOUSYU_SYUKEI.State = ObjectStateEnum.adStateOpen Then
+                RS_HOUSYU_SYUKEI.Close()
+            End If
         End Try
 
     End Function
