@@ -285,7 +285,7 @@ Partial Public Class frm58月間実績帳票
                     Case "2"
                         strSQL = strSQL & "  FROM D_UMEI WHERE D0060 <> ''"
                 End Select
-                strSQL = strSQL & " GROUP BY MID(D0010, 1, 6), D0050, D0060"
+                strSQL = strSQL & " GROUP BY MID(D0010, 1, 6), D0060"
             End If
 
             Dim strSQLM As String
@@ -311,7 +311,7 @@ Partial Public Class frm58月間実績帳票
 
             ' The loop below starts a new product only when D0060 changes, so all rows of one JAN
             ' code must arrive next to each other. This ordering is what keeps them together.
-            strSQLM = strSQLM & "  ORDER BY B.D0020"
+            strSQLM = strSQLM & "  ORDER BY B.D0020, A.G0060"
 
             RS_D_UMEI = MSTDB.Execute(strSQLM)       'レコードセットオブジェクトを返す。
 
@@ -466,6 +466,9 @@ Partial Public Class frm58月間実績帳票
 
         Catch ex As Exception
             ERROR_MESSAGE("", "ＯＴＣ管理表_集計", ex.Message)
+            If Not RS_D_UMEI Is Nothing Then
+                If RS_D_UMEI.State <> 0 Then RS_D_UMEI.Close()
+            End If
         End Try
 
         Return 1
