@@ -213,6 +213,7 @@ Partial Public Class frm58月間実績帳票
             End If
             iSQL2 &= " ORDER BY M_PMST.D0030"
 
+            PRT_PRTDATA_CNT = 0
             RS_M_PMST = MSTDB.Execute(iSQL2)
 
             ' Holds rows 0 to 3000 and columns 0 to 10.
@@ -292,6 +293,9 @@ Partial Public Class frm58月間実績帳票
 
         Catch ex As Exception
 
+            If RS_M_PMST IsNot Nothing AndAlso RS_M_PMST.State <> 0 Then
+                RS_M_PMST.Close()
+            End If
             ERROR_MESSAGE("", "ポイント実績表_集計", ex.Message)
 
         End Try
