@@ -194,6 +194,7 @@ Partial Public Class frm58月間実績帳票
                 ' An empty result prints "※該当なし" and two blank lines. Every section except the
                 ' last uses this pattern.
                 If RS_D_UTRI.EOF = True Then
+                    RS_D_UTRI.Close()
                     '　※該当なし
                     Call REPORT_WRITE("　　※該当なし", 0, "", 0)
                     Call REPORT_WRITE("", 0, "", 0)
@@ -589,6 +590,7 @@ Partial Public Class frm58月間実績帳票
                         K_CNT_出金 += 1
                         .MoveNext()
                     End While
+                    .Close()
                 End With
                 If K_CNT_出金 = 0 Then
                     '　※該当なし
@@ -669,6 +671,7 @@ Partial Public Class frm58月間実績帳票
                         K_CNT_出金 += 1
                         .MoveNext()
                     End While
+                    .Close()
                 End With
                 If K_CNT_出金 = 0 Then
                     '　※該当なし
@@ -800,6 +803,7 @@ Partial Public Class frm58月間実績帳票
                                 End If
 
                             End If
+                            RS_UMEI2.Close()
                             ' A row is kept when either D1200 differs from SYS_EDATE or the net
                             ' amount differs from D1110, and D_UMEI_ZERO_CHECK is also False. Any
                             ' other row's slot is reused by the next row.
@@ -814,6 +818,7 @@ Partial Public Class frm58月間実績帳票
 
                         .MoveNext()
                     End While
+                    .Close()
                     W_UMEI_COUNT = W_UMEI_CNT
 
                 End With
@@ -949,6 +954,7 @@ Partial Public Class frm58月間実績帳票
                         W_UMEI_CNT = W_UMEI_CNT + 1
                         .MoveNext()
                     End While
+                    .Close()
                     W_UMEI_COUNT = W_UMEI_CNT
                 End With
                 ' When there are no rows, this section prints nothing, not even its heading.
