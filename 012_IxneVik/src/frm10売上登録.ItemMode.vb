@@ -139,6 +139,8 @@ Partial Public Class frm10売上登録
                             '--------------------------------------------------------------------------------
                             Call TraceOut("GAMEN_MODE_SYOHIN", 0)
 
+                            Dim wMEISAI_CNT As Integer = URIAGE_MEISAI_CNT
+
                             Try
                                 Dim MeisaiKen As Integer
 
@@ -238,9 +240,17 @@ Partial Public Class frm10売上登録
                                 strSEL_MEISAI = URIAGE_MEISAI_CNT
 
                             Catch ex As Exception
-                                ' Any exception during registration is only logged. Flow then
-                                ' falls through to CONTINUE1, which redraws and returns 1.
+                                ' Any exception during registration is logged and shown, a line
+                                ' appended by the lookup is dropped, and the key returns -1.
                                 Call TraceOut("GAMEN_MODE_SYOHIN ERROR " & ex.Message, 0)
+                                Call DISP_ERRMSG("商品の登録に失敗しました。", "Error")
+                                If URIAGE_MEISAI_CNT > wMEISAI_CNT Then
+                                    URIAGE_MEISAI_CNT = wMEISAI_CNT
+                                    KINGAKU_KEISAN() '合計計算
+                                End If
+                                INPUT_MODE = 0
+                                Call GAMEN_HYOUJI(0)  '画面表示
+                                Exit Function
                             End Try
 
 CONTINUE1:
