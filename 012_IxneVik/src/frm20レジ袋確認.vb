@@ -14,11 +14,6 @@ Public Class frm20レジ袋確認
             resizeForm(frm00MAIN, Me, Me.Height, Me.Width)
         End If
 
-        If SYS_BAI_RITSU <> 1 Then
-            btnKAKUTEI.Image = Magnify(btnKAKUTEI.Image, SYS_BAI_RITSU, Drawing2D.InterpolationMode.HighQualityBicubic)
-            resizeForm(frm00MAIN, Me, Me.Height, Me.Width)
-        End If
-
         ' A bag row is shown only when row 88 has a non-empty name and the matching row 89 entry
         ' is numeric. Otherwise its whole panel is hidden.
         If M_SYSF_TB(88).PARA1 <> "" And IsNumeric(M_SYSF_TB(89).PARA1) Then
@@ -144,6 +139,7 @@ Public Class frm20レジ袋確認
             intFUKURO1 = 1
         Else
             btnMAISU11.BackColor = Color.LightSteelBlue
+            intFUKURO1 = 0
         End If
     End Sub
 
@@ -156,6 +152,7 @@ Public Class frm20レジ袋確認
             intFUKURO1 = 2
         Else
             btnMAISU12.BackColor = Color.LightSteelBlue
+            intFUKURO1 = 0
         End If
 
     End Sub
@@ -169,6 +166,7 @@ Public Class frm20レジ袋確認
             intFUKURO1 = 3
         Else
             btnMAISU13.BackColor = Color.LightSteelBlue
+            intFUKURO1 = 0
         End If
     End Sub
 
@@ -181,6 +179,7 @@ Public Class frm20レジ袋確認
             intFUKURO2 = 1
         Else
             btnMAISU21.BackColor = Color.LightSteelBlue
+            intFUKURO2 = 0
         End If
     End Sub
 
@@ -193,6 +192,7 @@ Public Class frm20レジ袋確認
             intFUKURO2 = 2
         Else
             btnMAISU22.BackColor = Color.LightSteelBlue
+            intFUKURO2 = 0
         End If
     End Sub
 
@@ -205,6 +205,7 @@ Public Class frm20レジ袋確認
             intFUKURO2 = 3
         Else
             btnMAISU23.BackColor = Color.LightSteelBlue
+            intFUKURO2 = 0
         End If
     End Sub
 
@@ -217,6 +218,7 @@ Public Class frm20レジ袋確認
             intFUKURO3 = 1
         Else
             btnMAISU31.BackColor = Color.LightSteelBlue
+            intFUKURO3 = 0
         End If
     End Sub
 
@@ -229,6 +231,7 @@ Public Class frm20レジ袋確認
             intFUKURO3 = 2
         Else
             btnMAISU32.BackColor = Color.LightSteelBlue
+            intFUKURO3 = 0
         End If
     End Sub
 
@@ -241,6 +244,7 @@ Public Class frm20レジ袋確認
             intFUKURO3 = 3
         Else
             btnMAISU33.BackColor = Color.LightSteelBlue
+            intFUKURO3 = 0
         End If
     End Sub
 
@@ -253,6 +257,7 @@ Public Class frm20レジ袋確認
             intFUKURO4 = 1
         Else
             btnMAISU41.BackColor = Color.LightSteelBlue
+            intFUKURO4 = 0
         End If
     End Sub
 
@@ -265,6 +270,7 @@ Public Class frm20レジ袋確認
             intFUKURO4 = 2
         Else
             btnMAISU42.BackColor = Color.LightSteelBlue
+            intFUKURO4 = 0
         End If
     End Sub
 
@@ -277,6 +283,7 @@ Public Class frm20レジ袋確認
             intFUKURO4 = 3
         Else
             btnMAISU43.BackColor = Color.LightSteelBlue
+            intFUKURO4 = 0
         End If
     End Sub
 
