@@ -90,6 +90,8 @@ Partial Public Class frm58月間実績帳票
                             HOUSYU_SYUKEI(cnt).M0030 = rsIN.Fields("D0020").Value
                         End If
                     End If
+                    rsIN.Close()
+                    rsIN = Nothing
 
                     ' M0050 and M0060 are both filled from the same visit count G0030.
                     If IsDBNull(rs.Fields("G0030").Value) = True Then
@@ -217,6 +219,11 @@ Partial Public Class frm58月間実績帳票
 
         Catch ex As Exception
             ERROR_MESSAGE("", "医療機関別実績_集計", ex.Message)
+            Return 1
+        Finally
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+                rs.Close()
+            End If
         End Try
     End Function
 
