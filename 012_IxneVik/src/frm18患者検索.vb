@@ -88,6 +88,16 @@ Partial Public Class frm18患者検索
                 'ポイント会員転送
                 DM_KNJA_GETALL("", "", "", "")
 
+            Case "ポイント会員設定"
+
+                btnKAKUTEI.Image = btnPOINT.Image
+                btnBARCDSET.Visible = True
+
+                lblHDMSG.Text = "設定変更する会員を選んでください。"
+
+                'ポイント会員転送
+                DM_KNJA_GETALL("", "", "", "")
+
 
             Case "患者購買履歴検索"
 
