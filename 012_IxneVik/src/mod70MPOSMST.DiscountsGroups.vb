@@ -259,6 +259,10 @@ Partial Module mod70MPOSMST
 
         Catch oExcept As Exception
             Call ERROR_MESSAGE("", "M_NEBI_GETALL", oExcept.Message)
+            If Not RS_M_NEBI Is Nothing Then
+                RS_M_NEBI.Close()
+                RS_M_NEBI = Nothing
+            End If
         End Try
     End Function
 
