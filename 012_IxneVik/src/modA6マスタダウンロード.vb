@@ -130,6 +130,9 @@ Module modA6マスタダウンロード
                         M_TANT.D0060 = strRECS(7)
                         M_TANT.D0070 = strRECS(8)
                         M_TANT.D0080 = strRECS(9)
+                        M_TANT.KENGEN = strRECS(10)
+                        M_TANT.D0090 = strRECS(11)
+                        M_TANT.DELKBN = strRECS(12)
                         ' Exit Function returns False because b is still False, and it skips the
                         ' closing trace line.
                         If mod70MPOSMST.M_TANT_INS() = False Then
@@ -237,6 +240,7 @@ Module modA6マスタダウンロード
                     End If
                     If mod70MPOSMST.M_BUMN_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -281,6 +285,7 @@ Module modA6マスタダウンロード
                     M_BRUI.D0020 = strRECS(2)
                     If mod70MPOSMST.M_BRUI_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -939,6 +944,7 @@ Module modA6マスタダウンロード
                     M_TENP.D0050 = strRECS(5)
                     If mod70MPOSMST.M_TENP_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -1059,7 +1065,7 @@ Module modA6マスタダウンロード
                     End If
                     If M_SWAK_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
-                        Exit For
+                        Exit Function
                     End If
                 Next
                 If M_CHAIN.CHADTEN = "1" Then
@@ -1114,6 +1120,9 @@ Module modA6マスタダウンロード
             MySQL_SQL = MySQL_SQL & "   %a% tencode = " & intTENCD
             frm09IxneVikDB.ShowDialog()
             If MySQL_REC(MySQL_CNT - 1) <> MySQL_OK Then
+                Exit Try
+            End If
+            If MySQL_CNT < 3 Then
                 Exit Try
             End If
             ' Only the first row is read, and here field 0 is the chain code and is kept.
