@@ -30,7 +30,7 @@ Partial Public Class frm00MAIN
                 ' nothing happens, including the wait file.
                 If strTime >= strTIME1 Or strTime <= strTIME3 Then Exit Do
                 ' The wait file exists from the start of the window until the master copy is done.
-                ' If a later step throws, the empty Catch below leaves it in place.
+                ' If a later step throws, the Catch below logs the error and removes it.
                 If File.Exists(SYS_SYS_PATH & "\DBM\BACKUP.txt") = False Then
                     Call TraceOut("バックアップ中待機ファイル作成", 0)
                     Dim writerBACKUP = New System.IO.StreamWriter(SYS_SYS_PATH & "\DBM\BACKUP.txt", False, System.Text.Encoding.GetEncoding("shift_jis"))
@@ -122,7 +122,7 @@ Partial Public Class frm00MAIN
                 Dim strPath As String
                 Call TraceOut(SYS_ProductName & "再起動", 0)
                 ' Only "IxneVik" and "KPOS" set strPath. For any other name Process.Start throws,
-                ' and the outer empty Catch sends the tick on to the daytime part without closing
+                ' and the outer Catch sends the tick on to the daytime part without closing
                 ' the form.
                 Select Case SYS_SYS_NAME
                     Case "IxneVik"
@@ -138,6 +138,16 @@ Partial Public Class frm00MAIN
                 Exit Sub
             Loop
         Catch ex As Exception
+            Call TraceOut("■■■　夜間処理　異常　■■■", 0)
+            Call TraceOut(ex.Message, 0)
+            Try
+                If File.Exists(SYS_SYS_PATH & "\DBM\BACKUP.txt") = True Then
+                    Call TraceOut("バックアップ中待機ファイル削除", 0)
+                    File.Delete(SYS_SYS_PATH & "\DBM\BACKUP.txt")
+                End If
+            Catch ex2 As Exception
+                Call TraceOut(ex2.Message, 0)
+            End Try
         End Try
         ''-----------------------------------------------------
 
@@ -343,10 +353,14 @@ Partial Public Class frm00MAIN
                 lvs = lvwOSHIRASE.SelectedItems(0).Index
                 Call HELP_GAMEN("お知らせ掲示板", D_OSHI_TB(lvs).D0070)
                 Call D_OSHI_KIDOKU(D_OSHI_TB(lvs).D0010)
-                ' Reloads the list after marking the notice read. D_OSHI_CNT then counts the
-                ' reloaded entries that the new-notice flag is based on.
+                ' Reloads the list after marking the notice read. The new-notice flag is then
+                ' based on the unread entries among the reloaded ones.
                 picOSHIRASE_Click(sender, e)
-                If D_OSHI_CNT > 0 Then
+                Dim intNEW As Integer = 0
+                For I As Integer = 0 To D_OSHI_CNT - 1
+                    If D_OSHI_TB(I).D0080 <> 1 Then intNEW += 1
+                Next
+                If intNEW > 0 Then
                     SYS_OSHIRASE_NEW = True
                 Else
                     SYS_OSHIRASE_NEW = False
