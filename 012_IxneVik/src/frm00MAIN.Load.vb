@@ -306,7 +306,7 @@ Partial Public Class frm00MAIN
                 SVR_POS_KBN8 = 1 '8:基礎情報設定機能
                 ' The SQL Server name is taken from the first line only when that line starts with
                 ' "IXNEVIK". Anything else, including an empty file, falls back to ONREGISVR.
-                If Mid(str, 1, 6) = "IXNEVIK" Then
+                If Mid(str, 1, 7) = "IXNEVIK" Then
                     SVR_SQLSVNAM = str
                 Else
                     SVR_SQLSVNAM = "ONREGISVR"
@@ -1327,17 +1327,19 @@ Partial Public Class frm00MAIN
                                 CRTABLE_FLG = 1
                             End If
                     End Select
-                    ' The statements run in order inside one Try, and the first one that throws
-                    ' ends the block without a message. A later CREATE therefore runs only if
-                    ' every earlier DROP succeeded. While the flag holds, D_NIPO and W_NIPO are
-                    ' dropped and rebuilt on every start, so their rows do not survive a restart.
-                    ' D_NIPX is only dropped, never recreated.
+                    ' The statements run in order inside one Try. A DROP of D_NIPO or W_NIPO that
+                    ' fails is ignored, so each CREATE still runs, and any other failure ends the
+                    ' block without a message. D_NIPX is only dropped, never recreated, so once it
+                    ' is gone its DROP fails and D_NIPO and W_NIPO are kept with their rows.
                     If CRTABLE_FLG = 1 Then
                         Try
                             Wk_sql = "DROP TABLE D_NIPX"
                             MSTDB.Execute(Wk_sql)
                             Wk_sql = "DROP TABLE D_NIPO"
-                            MSTDB.Execute(Wk_sql)
+                            Try
+                                MSTDB.Execute(Wk_sql)
+                            Catch ex As Exception
+                            End Try
                             Wk_sql = ""
                             ' D_NIPO and W_NIPO are built with the same column list. If a column
                             ' changes in one of them, make the same change in the other.
@@ -1378,7 +1380,10 @@ Partial Public Class frm00MAIN
                             Wk_sql = Wk_sql & ")"
                             MSTDB.Execute(Wk_sql)
                             Wk_sql = "DROP TABLE W_NIPO"
-                            MSTDB.Execute(Wk_sql)
+                            Try
+                                MSTDB.Execute(Wk_sql)
+                            Catch ex As Exception
+                            End Try
                             Wk_sql = ""
                             Wk_sql = Wk_sql & "CREATE TABLE W_NIPO"
                             Wk_sql = Wk_sql & "(D0010 " & TEXT_KOMOKU(8)
