@@ -158,16 +158,19 @@ Partial Public Class frm00MAIN
                         ' register number gets its own file on the server path.
                         path = SVR_SYS_PATH & "\BUP\" & SYS_DBM_NAME & "_" & SYS_POS_NO & ".mdb"    'コピー先
                         newName = SYS_DBM_PATH & "\" & SYS_DBM_NAME & ".mdb"                        'コピー元
-                        ' File.Copy without overwrite throws when the target exists, so the old
-                        ' backup is deleted first. Each register keeps one backup, replaced on
-                        ' every exit.
+                        ' The database is first copied to a temporary file. The old backup is
+                        ' deleted only after that copy succeeds. Each register keeps one backup,
+                        ' replaced on every exit.
+                        Dim tmpName As String = path & ".tmp"
+                        System.IO.File.Copy(newName, tmpName, True)
                         If System.IO.File.Exists(path) Then
                             System.IO.File.Delete(path)
                         End If
-                        ' A failed delete or copy is swallowed, so a failed backup never stops the
-                        ' form from closing.
-                        System.IO.File.Copy(newName, path)
+                        ' A failed delete or copy is traced and not raised, so a failed backup never
+                        ' stops the form from closing.
+                        System.IO.File.Move(tmpName, path)
                     Catch ex As Exception
+                        Call TraceOut("バックアップ失敗：" & ex.Message, 0)
                     End Try
 
                 End If
