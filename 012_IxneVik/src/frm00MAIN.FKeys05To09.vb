@@ -116,6 +116,7 @@ Partial Public Class frm00MAIN
                                 SYS_BLACKBACK_FORM = "frm43点検精算_子レジ確認"
                                 Dim frmCHECK As New frm01BACKFORM
                                 frmCHECK.ShowDialog()
+                                SYS_FORM_NAME = Me.Name     '変更せず
                                 ' Zero means the operator backed out on the child-register screen;
                                 ' any other value goes on to close with children still open.
                                 If SYS_KYOSEI_SEISAN = 0 Then
