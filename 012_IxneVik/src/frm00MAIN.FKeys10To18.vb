@@ -245,6 +245,7 @@ Partial Public Class frm00MAIN
                     Else
                         Call TraceOut("Fenrador : " + frm37Fenrador_RET, 0)
                     End If
+                    SYS_FORM_NAME = Me.Name
                 Else
                     SYS_BLACKBACK_FORM = "frm69オンライン決済一覧"
                     Dim FRM As New frm01BACKFORM
