@@ -64,6 +64,7 @@ Partial Public Class frm00MAIN
                             ' D1000.
                             strSELECT += " WHERE ((D_UMEI.D0010 > '20190123') And (D_UMEI.D1020 <> DM_RZPT.D0010))"
 
+                            RS_D_UMEI = Nothing
                             RS_D_UMEI = MSTDB.Execute(strSELECT)
 
                             With RS_D_UMEI
@@ -102,6 +103,7 @@ Partial Public Class frm00MAIN
 
                                 .Close()
                             End With
+                            RS_D_UMEI = Nothing
 
                             frm91KAKUNIN_TITLE = "結果"
                             frm91KAKUNIN_MSG1 = "リカバリ処理完了"
@@ -113,8 +115,20 @@ Partial Public Class frm00MAIN
 
                         Catch ex As Exception
 
-                            ' Errors are only traced, and no result dialog is shown.
+                            ' Errors are traced, the recordset is closed, and an error result dialog is shown.
                             TraceOut("UPDATE ERROR " & ex.Message, 0)
+                            If RS_D_UMEI IsNot Nothing Then
+                                RS_D_UMEI.Close()
+                                RS_D_UMEI = Nothing
+                            End If
+
+                            frm91KAKUNIN_TITLE = "結果"
+                            frm91KAKUNIN_MSG1 = "リカバリ処理でエラーが発生しました。"
+                            frm91KAKUNIN_MSG2 = ex.Message
+                            frm91KAKUNIN_MSG3 = ""
+                            SYS_BLACK1100_FORM = "frm91KAKUNIN"
+                            Dim b3 = New frm03BACKFRM2()
+                            b3.ShowDialog()
 
                         End Try
                     End If
