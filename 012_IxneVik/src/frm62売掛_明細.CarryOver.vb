@@ -44,9 +44,11 @@ Partial Public Class frm62売掛_明細
             ' The check runs before any delete, so nothing is removed once the next period's
             ' record exists.
             If RS_D_KAIG.EOF = False Then
+                RS_D_KAIG.Close()
                 lblERRMSG.Text = "翌月の残高繰越が実施済のため取り消すことができません。"
                 Exit Sub
             End If
+            RS_D_KAIG.Close()
             '当月分は削除（前残）
             SQL = ""
             SQL = SQL & "DELETE FROM D_KAIG"
@@ -195,7 +197,7 @@ UPD_SKIP:
                     End If
                 End If
             Else
-                If D_KAKE.D0050 <> 0 Then  'データなかった場合は０円でなければ登録
+                If Me.lblKIN4.Text <> "" AndAlso CInt(Me.lblKIN4.Text) <> 0 Then  'データなかった場合は０円でなければ登録
                     D_KAKE.D0010 = SYS_KAKE_SIMEBI
                     D_KAKE.D0020 = "2"
                     D_KAKE.D0030 = KAKE_SSET.D0010
@@ -378,7 +380,7 @@ UPD_SKIP:
 
             '---------------------------------------------------------------
         Catch ex As Exception
-
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "更新に失敗しました", True)
         End Try
 
     End Sub
