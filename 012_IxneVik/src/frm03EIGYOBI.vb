@@ -163,7 +163,7 @@ Public Class frm03EIGYOBI
             lblEDATE2.Text = Mid(SYS_TDATE, 1, 4) & "/" & Mid(SYS_TDATE, 5, 2) & "/" & Mid(SYS_TDATE, 7, 2)
 
         Catch ex As Exception
-
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, ex.Message, True)
         End Try
     End Sub
 
