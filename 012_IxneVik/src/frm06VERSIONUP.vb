@@ -57,7 +57,9 @@ Public Class frm06VERSIONUP
                 End If
             'F12（決定）
             Case Keys.F12
-                Call btnNEXT_Click(sender, e)
+                If btnNEXT.Enabled = True AndAlso btnNEXT.Visible = True Then
+                    Call btnNEXT_Click(sender, e)
+                End If
         End Select
     End Sub
 
@@ -171,6 +173,12 @@ Public Class frm06VERSIONUP
                         Call TraceOut("◆ダウンロード解凍完了", 0)
                     Catch ex As Exception
                         Call ERROR_MESSAGE("frm06VERSIONUP", "Timer1", ex.Message)
+                        lblMSG1.Text = SYS_ProductName & "のバージョンアップに失敗しました。"
+                        Panel1.Visible = False
+                        btnBACK.Visible = True
+                        btnNEXT.Enabled = False
+                        btnBACK.Left = btnNEXT.Left
+                        Exit Sub
                     End Try
 
                 Case 8
