@@ -143,6 +143,7 @@ Public Class frm07OperationManual
             lblURL.Text = txtURL
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
 
@@ -240,7 +241,11 @@ Public Class frm07OperationManual
         ' The timestamp query makes each refresh a distinct URL, so the page is fetched again
         ' instead of served from cache. It reloads the current page held in lblURL, not the start
         ' page.
-        WebBrowser1.Navigate(lblURL.Text & "?dummy=" & Now.ToString("yyyyMMddHHmmss"))
+        Dim url As String = lblURL.Text
+        Dim pos As Integer = url.IndexOf("?dummy=")
+        If pos < 0 Then pos = url.IndexOf("&dummy=")
+        If pos >= 0 Then url = url.Substring(0, pos)
+        WebBrowser1.Navigate(url & If(url.Contains("?"), "&", "?") & "dummy=" & Now.ToString("yyyyMMddHHmmss"))
     End Sub
 
     Private Sub picTOIAWASE_Click(sender As Object, e As EventArgs) Handles picTOIAWASE.Click
