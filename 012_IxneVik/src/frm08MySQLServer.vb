@@ -9,7 +9,7 @@ Public Class frm08MySQLServer
         ElseIf MySQL_MODE = "SENDMAIL" Then
             WebURL = "https://server.example/" & MySQL_SQL
         Else
-            WebURL = "http://server.example/" & "phpdev/" & "mysql.php?mode=" & MySQL_MODE & "&sql=" & MySQL_SQL
+            WebURL = "http://server.example/" & "phpdev/" & "mysql.php?mode=" & MySQL_MODE & "&sql=" & Uri.EscapeDataString(MySQL_SQL)
         End If
         WebURL = Replace(WebURL, "server.example", If(Environment.GetEnvironmentVariable("IXNEVIK_SERVER"), "server.example"))
 
@@ -37,7 +37,7 @@ Public Class frm08MySQLServer
         If MySQL_MODE = "CHECK" Then
             ' 成功したら インターネット利用可 サーバーとネットワークの状態
             Dim titleParts As String() = Split(res, "TITLE")
-            If titleParts.Length > 1 AndAlso Mid(titleParts(1), 2, 7) = "BELSANIX" Then
+            If titleParts.Length > 1 AndAlso Mid(titleParts(1), 2, 8) = "BELSANIX" Then
                 SYS_OFFLINE_MODE = False
             Else
                 SYS_OFFLINE_MODE = True
