@@ -18,11 +18,11 @@ Public Class frm09IxneVikDB
             Dim ix As Integer = 0
 
             For ix = 0 To MySQL_SQL_CNT - 1
-                WebURL = WebURL & "&sql" & lnCount.ToString & "=" & MySQL_SQL_TB(lnCount)
+                WebURL = WebURL & "&sql" & lnCount.ToString & "=" & Uri.EscapeDataString(MySQL_SQL_TB(lnCount))
                 lnCount = lnCount + 1
             Next
         Else
-            WebURL = WebURL & "&sql=" & MySQL_SQL
+            WebURL = WebURL & "&sql=" & Uri.EscapeDataString(MySQL_SQL)
         End If
 
         If Environment.OSVersion.Platform = PlatformID.Unix Then
@@ -45,7 +45,7 @@ Public Class frm09IxneVikDB
         res = If(m_PAGE, WebBrowser1.DocumentText)
 
         ' ブラウザに表示された文字列から SQLの処理結果を読む
-        lines = res.Split(vbLf)
+        lines = res.Replace(vbCr, "").Split(vbLf)
         For lineCount = 0 To lines.Length - 1
 
             Select Case Trim(lines(lineCount))
