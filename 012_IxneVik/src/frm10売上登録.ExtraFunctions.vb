@@ -114,6 +114,7 @@ Partial Public Class frm10売上登録
             ' unfinished. The drawer is not opened in that case.
             If SYS_EDATE_JYOTAI = "100" Then
                 DISP_ERRMSG("昨日の精算が終了していません。" & "売上画面を終了し精算を行ってください。", "Error")
+                JIKKOU = 0
                 Return
             End If
 
@@ -331,10 +332,13 @@ Partial Public Class frm10売上登録
                 ''2017.10.30 停止機器が発行した負担金ロックも接続していない文は解除する
                 SQLs = SQLs & "   AND D0205 =  " & SYS_POS_NO
 
-                ' Any exception from this UPDATE is swallowed, and the log below is still written.
+                ' An exception from this UPDATE is reported, and the log below is not written.
                 MSTDB.Execute(SQLs)
 
             Catch EX As Exception
+                ERROR_MESSAGE(Me.Name, "KINOU_FUTANKIN_LOCK_KAIJYO", EX.Message)
+                Call KINOU_KIRIKAE(1)
+                Exit Sub
             End Try
 
             ''ログ
@@ -590,6 +594,14 @@ Partial Public Class frm10売上登録
 
             ' ''' 返品連携処理
             If HENKIN_RENKEI(1) = "CANCEL" Then
+                lblSYORI.Visible = False
+                Application.DoEvents()
+                SYS_SUBDSPLAY_TORIKKESHI = ""
+                URIAGE_MAIN.RESNO = 0
+                URIAGE_MAIN.DELNO = 0
+                URIAGE_MEISAI_CNT = 0
+                TOUROKU_CHUSHI()
+                Exit Sub
             Else
                 ' ------------------------------------------------------------------------------
                 If frm37Fenrador_UNMACH <> "" Then
@@ -638,6 +650,7 @@ Partial Public Class frm10売上登録
                                             Call MISYU_URIAGE_KOUSIN(rs.Fields("D0010").Value, URIAGE_MEISAI(j).D1000)
                                         End If
                                     End If
+                                    rs.Close()
 
                                 End If
                             Next j
