@@ -277,6 +277,7 @@ Partial Public Class frm10売上登録
 
                                         End If
                                         txtINDATA.Text = ""
+                                        Exit Sub
                                     End If
 
                                 Case 3
