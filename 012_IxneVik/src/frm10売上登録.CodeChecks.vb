@@ -301,6 +301,7 @@ Partial Public Class frm10売上登録
 
         SYS_RESCON_MODE = 1
         SYS_DATA_KOUSINCHU = 0
+        Dim DB_RD As ADODB.Recordset = Nothing
 
         Try
             ' Cleared before parsing, so even a rejected scan drops the previous settlement state.
@@ -331,7 +332,6 @@ Partial Public Class frm10売上登録
             D_SYOHO_TB = Nothing
             D_SYOHO_CNT = 0
             Dim wSQL As String = ""
-            Dim DB_RD As ADODB.Recordset
 
             wSQL = ""
             wSQL += "SELECT"
@@ -458,11 +458,18 @@ Partial Public Class frm10売上登録
 
         Catch ex As Exception
             Call ERROR_MESSAGE(Me.Name, "FUTANKIN_BARCODE_CHECK", ex.Message)
+        Finally
+            If DB_RD IsNot Nothing Then
+                If DB_RD.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                    DB_RD.Close()
+                End If
+                DB_RD = Nothing
+            End If
         End Try
 
-        SYS_RESCON_MODE = 0
-
 Exit_Function:
+
+        SYS_RESCON_MODE = 0
 
         Return wSYS_MSG
 
