@@ -192,6 +192,7 @@ Partial Public Class frm10売上登録
                     SYS_BLACKBACK_FORM = "frm92KAKUNIN"
                     Dim wFORM As New frm01BACKFORM
                     wFORM.ShowDialog()
+                    wFORM.Dispose()
                     If frm92KAKUNIN_STS = "NO" Then
                         SendKeys.Send("/")
                         Exit Function
@@ -231,8 +232,8 @@ Partial Public Class frm10売上登録
                                 ' from seeing an excess.
                                 URIAGE_MAIN.KINTR = wTURI - TORIKEY(i).SKIN
                                 wZANKIN = iSiharaiKin
-                                TORIKEY(i).SKIN = 0
                                 TORIKEY(i).TURI = TORIKEY(i).SKIN
+                                TORIKEY(i).SKIN = 0
                             End If
                         End If
                     Next
