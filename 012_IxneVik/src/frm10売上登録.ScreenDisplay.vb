@@ -159,6 +159,7 @@ Partial Public Class frm10売上登録
                                         End If
                                     End If
                                 End If
+                                RS_DM_RZPT.Close()
                             Else
                                 If DM_KNJA_GET(CStr(DISP_MEISAI(i).D1020), "") Then
                                     MEISAI_ST = MEISAI_ST & vbNewLine & "　[" & DM_KNJA.D0030 & "]"
@@ -295,6 +296,7 @@ Partial Public Class frm10売上登録
                         ' (black) is the text color, and fColor is the row background.
                         lst.SubItems.Add(MEISAI_NO, bColor, fColor, fw12)        '0 add 20080828
                         lst.SubItems.Add(MEISAI_ST, bColor, fColor, fw14)        '0 add 20080828
+                        lvwUriage.Items.Add(lst)
 
                     Case Else
                         Dim lst As ListViewItem = New ListViewItem("") '1
