@@ -183,7 +183,7 @@ Partial Public Class frm10売上登録
                         If .D0110 = "1" Then
                             ' Lines without KINNB keep the INTAX they already hold. That tax is
                             ' subtracted from the group total further down.
-                            If .KINNB = 0 Then
+                            If .KINNB = 0 AndAlso .D0115 = intRATE Then
                                 intSAGA = intSAGA + .INTAX
                             End If
                         End If
@@ -390,6 +390,7 @@ Partial Public Class frm10売上登録
                 SYS_BLACKBACK_FORM = "frm92KAKUNIN"
                 Dim frm98 As New frm01BACKFORM
                 frm98.ShowDialog()
+                frm98.Dispose()
 
                 ' The flag changes only on YES; any other answer leaves the linkage state as it
                 ' was.
@@ -408,6 +409,7 @@ Partial Public Class frm10売上登録
                 SYS_BLACKBACK_FORM = "frm92KAKUNIN"
                 Dim frm98 As New frm01BACKFORM
                 frm98.ShowDialog()
+                frm98.Dispose()
 
                 If frm92KAKUNIN_STS = "YES" Then
                     INFOX_ONETIME_OFF = False
