@@ -26,7 +26,7 @@ Partial Public Class frm10売上登録
                     If BUMON_CHECK(999) = False Then
                         TraceOut("BUMON_CHECK ERROR:" & D_SYOHO_TB(I).SYNUM & "," & D_SYOHO_TB(I).KANJA, 0)
                         ' The department master is reloaded and checked once more. If the reload
-                        ' itself returns False, FLG stays True and booking continues.
+                        ' itself returns False, FLG is set to False and the entry is not booked.
                         If M_BUMN_GETALL("") = True Then
                             If BUMON_CHECK(999) = False Then
                                 TraceOut("BUMON_CHECK RETRY ERROR", 0)
@@ -34,6 +34,8 @@ Partial Public Class frm10売上登録
                             Else
                                 TraceOut("BUMON_CHECK RETRY OK", 0)
                             End If
+                        Else
+                            FLG = False
                         End If
                     End If
 
@@ -249,9 +251,9 @@ Partial Public Class frm10売上登録
                 URIAGE_MAIN.CPNT3 = 0
                 URIAGE_MAIN.CRAIT = POINT_KAIIN.D0130
 
-                ' The header labels are written only while lblHEAD1 is empty. A later member
-                ' change updates URIAGE_MAIN but leaves the shown member unchanged.
-                If lblHEAD1.Text = "" Then
+                ' The header labels are written while lblHEAD1 is empty or already shows a
+                ' member, so a later member change also updates the shown member.
+                If lblHEAD1.Text = "" OrElse lblHEAD1.Text.StartsWith("会員：") Then
                     lblHEAD1.Text = "会員：" & URIAGE_MAIN.KCODE
                     lblHEAD2.Text = "名前：" & URIAGE_MAIN.CCNAM
                     lblHEAD3.Text = "現在ポイント： " & CStr(URIAGE_MAIN.CPNT1) & " P"
@@ -544,6 +546,7 @@ Partial Public Class frm10売上登録
                                                     Call MISYU_URIAGE_KOUSIN(CInt(RS.Fields("D0010").Value), URIAGE_MEISAI(N).D1000)
                                                 End If
                                             End If
+                                            RS.Close()
 
                                         End If
                                     Next
