@@ -158,11 +158,15 @@ Public Class frm11売掛_施設
             Case Keys.Escape
                 Call btnCANCEL_Click(sender, e)
             Case Keys.F9
-                Call btnSISETSU_Click(sender, e)
+                If btnSISETSU.Visible Then
+                    Call btnSISETSU_Click(sender, e)
+                End If
             ' F12 and the numeric keypad plus key both open the patient search. KeyPreview lets
             ' the form see these keys even when the text box has focus.
             Case Keys.F12, Keys.Add
-                Call btnKANJYA_Click(sender, e)
+                If btnKANJYA.Visible Then
+                    Call btnKANJYA_Click(sender, e)
+                End If
         End Select
 
     End Sub
@@ -304,6 +308,7 @@ Public Class frm11売掛_施設
         Dim kanjya18 As New frm18患者検索
 
         kanjya18.ShowDialog()
+        kanjya18.Dispose()
         ' A nonzero patient code after the dialog closes this form as well. Zero keeps the
         ' facility list open for another choice.
         If KAKE_KNJA.D0010 <> 0 Then
