@@ -104,6 +104,7 @@ Public Class frm12購買履歴
         '   リストビュークリア
         '------------------------------------------------------------------------------
         lvwUriage.Items.Clear()
+        btnSENTAKU.Enabled = False
 
         ' Every rebuild clears all marks and makes fresh rows, so filtering or showing all drops
         ' any earlier selection.
