@@ -80,6 +80,7 @@ Public Class frm13商品検索
 
             lblERRMSG.Text = ""
             lvwMasterList.Items.Clear()
+            SYS_KANAKEY_VAL = ""
 
             If KENSAKU_KBN = "KANA" Then
                 If M_ITEM_GET_KANA(KENSAKU_KEY, 0) = False Then
@@ -136,6 +137,9 @@ Public Class frm13商品検索
 
         Catch ex As Exception
 
+            Call SPKBEEP(4)
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "処理に失敗しました。", True)
+            Call TraceOut(Me.FindForm.ToString & " " & ex.Message, 0)
             Exit Sub
 
         End Try
@@ -246,6 +250,7 @@ Public Class frm13商品検索
             ' when it ends with "Enter".
             If SYS_KANAKEY_RET = "Enter" Then
                 txtKAKANAME.Text = SYS_KANAKEY_VAL
+                SYS_KANAKEY_VAL = ""
 
                 Call btnKENSAKU_Click(sender, e)
             End If
