@@ -832,6 +832,7 @@ Public Class frm15返品
     End Sub
 
     Private Sub timAUTODEL_Tick(sender As Object, e As System.EventArgs) Handles timAUTODEL.Tick
+        timAUTODEL.Enabled = False
         ' SYS_NYUDEL_D0010 is read as yyyyMMdd: 4 characters of year, then 2 of month, then 2 of
         ' day. The register number keeps whatever value Load put in.
         txtEDATEY.Text = Mid(SYS_NYUDEL_D0010, 1, 4)
