@@ -191,10 +191,10 @@ Partial Public Class frm18患者検索
         ' later redraws in step with the new barcode.
         DM_KNJA_TB(DM_KNJA_SEL) = KAKE_KNJA
 
-        If KAKE_KNJA.D0160 <> "" Then
-            Me.picBARCD(DM_KNJA_SEL).Visible = True
-        Else
-            Me.picBARCD(DM_KNJA_SEL).Visible = False
+        ' The mark is redrawn only when the chosen row is on the page shown.
+        Dim intSLOT As Integer = DM_KNJA_SEL - (intPAGE - 1) * 10
+        If intSLOT >= 0 And intSLOT <= 9 Then
+            Me.picBARCD(intSLOT).Visible = (KAKE_KNJA.D0160 <> "")
         End If
 
         ' In point-grant mode the search ends as soon as barcode setup returns.
