@@ -257,7 +257,7 @@ Public Class frm18ポイント照会
             Exit Sub
         End If
 
-        If IsNumeric(txtPOINT.Text) = False Then
+        If IsNumeric(txtPOINT.Text) = False OrElse CDbl(txtPOINT.Text) < 0 OrElse CDbl(txtPOINT.Text) > Integer.MaxValue Then
             lblERRMSG.Text = "加減するポイントの値が不正です"
             Exit Sub
         End If
