@@ -290,16 +290,24 @@ Public Class frm18ポイント会員登録
                 M_PMST.D0130 = ""
                 If M_PMST_INS() = True Then
                 Else
-
+                    SPKBEEP(4)
+                    DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "会員マスタの登録に失敗しました。", True)
+                    Exit Sub
                 End If
             Else
-                M_PMST_UPD()
+                If M_PMST_UPD() = False Then
+                    SPKBEEP(4)
+                    DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "会員マスタの更新に失敗しました。", True)
+                    Exit Sub
+                End If
             End If
 
         Catch ex As Exception
+            Call ERROR_MESSAGE(Me.Name, "btnUPDATE_Click", ex.Message)
+            Exit Sub
         End Try
-        ' This runs after any save attempt, including one that threw. Only failed validation keeps
-        ' the dialog open.
+        ' This runs only after a successful save. Failed validation, a failed save or an error
+        ' keeps the dialog open.
         Call Close()
     End Sub
 
