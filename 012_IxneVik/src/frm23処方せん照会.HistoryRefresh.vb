@@ -16,6 +16,7 @@ Partial Public Class frm23処方せん照会
         D_SYOHO_SELECT_KENSU = 0
         D_SYOHO_TB = Nothing
         D_SYOHO_CNT = 0
+        Dim REC8 As ADODB.Recordset = Nothing
 
         Try
 
@@ -59,12 +60,12 @@ Partial Public Class frm23処方せん照会
             strSQL8 &= ",DM_RZPT.D0050"
             strSQL8 &= ",DM_RZPT.D0070"
             strSQL8 &= ",DM_RZPT.D0200"
+            strSQL8 &= ",DM_RZPT.D0140"
             strSQL8 &= " FROM (" & strSQL7 & ") A, DM_KNJA, DM_RZPT"
             strSQL8 &= " WHERE A.D1020 = DM_KNJA.D0010"
-            strSQL8 &= "   AND A.D1020 = DM_RZPT.D0010 And A.T1000 = DM_RZPT.D0020"
+            strSQL8 &= "   AND A.D1020 = DM_RZPT.D0010 And A.D1000 = DM_RZPT.D0020"
             strSQL8 &= " ORDER BY DM_RZPT.D0020"
 
-            Dim REC8 As ADODB.Recordset
             REC8 = MSTDB.Execute(strSQL8)
             Dim iLoop8 As Integer
             ' This starts at D_SYOHO_CNT, which is 0 here. The table is rebuilt from index 0 and
@@ -73,15 +74,15 @@ Partial Public Class frm23処方せん照会
             Do Until REC8.EOF
                 ReDim Preserve D_SYOHO_TB(iLoop8)
                 ' Null fields become "" or 0, so the table never holds DBNull.
-                If IsDBNull(REC8.Fields("D0010").Value) = True Then
+                If IsDBNull(REC8.Fields("S0020").Value) = True Then
                     D_SYOHO_TB(iLoop8).KANJA = ""
                 Else
-                    D_SYOHO_TB(iLoop8).KANJA = REC8.Fields("D0010").Value
+                    D_SYOHO_TB(iLoop8).KANJA = REC8.Fields("S0020").Value
                 End If
-                If IsDBNull(REC8.Fields("D0020").Value) = True Then
+                If IsDBNull(REC8.Fields("S0010").Value) = True Then
                     D_SYOHO_TB(iLoop8).SYNUM = ""
                 Else
-                    D_SYOHO_TB(iLoop8).SYNUM = REC8.Fields("D0020").Value
+                    D_SYOHO_TB(iLoop8).SYNUM = REC8.Fields("S0010").Value
                 End If
                 If IsDBNull(REC8.Fields("K0020").Value) = True Then
                     D_SYOHO_TB(iLoop8).KANKA = ""           '漢字氏名
@@ -157,6 +158,10 @@ Partial Public Class frm23処方せん照会
 
         Catch ex As Exception
             ERROR_MESSAGE(Me.Name, "SYOHO_RIREKI_GETALL", ex.Message)
+            If Not REC8 Is Nothing Then
+                REC8.Close()
+            End If
+            REC8 = Nothing
         End Try
 
     End Sub
