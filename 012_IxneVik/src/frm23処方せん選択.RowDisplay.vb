@@ -33,9 +33,9 @@ Partial Public Class frm23処方せん選択
                 btnDOWN.ForeColor = Color.Black
                 btnDOWN.BackColor = Color.LightBlue
                 btnDOWN.Enabled = True
-                btnUP.ForeColor = Color.Black
-                btnUP.BackColor = Color.LightBlue
-                btnUP.Enabled = True
+                btnUP.ForeColor = Color.DimGray
+                btnUP.BackColor = Color.Silver
+                btnUP.Enabled = False
                 '---編集ページ
             ElseIf intPAGE = intPAGE_MAX Then
                 btnDOWN.ForeColor = Color.Black
@@ -412,6 +412,8 @@ Partial Public Class frm23処方せん選択
                         lblHOKEN(intGYO_CNT).Text = "介護"
                     Case "A"
                         lblHOKEN(intGYO_CNT).Text = "後高"
+                    Case Else
+                        lblHOKEN(intGYO_CNT).Text = ""
                 End Select
 
                 lblSEXKB(intGYO_CNT).Text = strSEXKB                        '性別
