@@ -60,9 +60,14 @@ Partial Public Class frm23処方せん選択
                     Next
                 Else
                     ' When the entered amount is not below the selected total, the surplus goes
-                    ' onto the first row of the list. Example: total 5000, entered 6000, so row 0
-                    ' gains 1000.
-                    D_SYOHO_TB(0).FUTAN += D_SYOHO.FUTAN - wSYOHO_GOUKEI
+                    ' onto the first selected row of the list. Example: total 5000, entered 6000,
+                    ' so the first selected row gains 1000.
+                    For w_CNT As Integer = 0 To D_SYOHO_CNT - 1
+                        If D_SYOHO_TB(w_CNT).SELKB = "1" Then
+                            D_SYOHO_TB(w_CNT).FUTAN += D_SYOHO.FUTAN - wSYOHO_GOUKEI
+                            Exit For
+                        End If
+                    Next
                 End If
             End If
             For w_CNT As Integer = 0 To D_SYOHO_CNT - 1
