@@ -214,8 +214,8 @@ Partial Public Class frm23処方せん照会
                     ' sees the table without that row.
                     MISYU_URIAGE_KOUSIN(D_UMEI.D1020, _
                                          D_UMEI.D1000)
-                    .Close()
                 End If
+                .Close()
             End With
 
             RS_D_UMEI = Nothing
