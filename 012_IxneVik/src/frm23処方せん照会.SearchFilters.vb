@@ -139,6 +139,7 @@ Partial Public Class frm23処方せん照会
                         SYS_BLACKBACK_FORM = "frm91KAKUNIN"
                         Dim frmTmp As New frm01BACKFORM
                         frmTmp.ShowDialog()
+                        frmTmp.Dispose()
                     Else
                         lblERRMSG.Text = "■ この処方せんは会計中のため選択できません。"
                     End If
@@ -620,9 +621,10 @@ Partial Public Class frm23処方せん照会
                     ' Enter is marked handled before searching so it is not also typed into the
                     ' box.
                     Call btnKENSAKU_Click(sender, e)
+                Case "0"c To "9"c
                 Case Else
-                    ' Outside the kana filter, every key but Backspace and Enter is discarded,
-                    ' digits included.
+                    ' Outside the kana filter, every key but digits, Backspace and Enter is
+                    ' discarded.
                     If picJYOEN1_ON.Visible = False Then
                         '数字モード
                         e.Handled = True
