@@ -44,6 +44,7 @@ Public Class frm24お薬手帳有無変更
 
         If DM_KNJA_GET(SYS_SANTEI_KANJA, "") Then
             DM_RZPT_PRT.KNAME = DM_KNJA.D0030
+            DM_RZPT_BAK.KNAME = DM_KNJA.D0030
             lblKNAME.Text = DM_KNJA.D0030
         Else
             lblKNAME.Text = "？？？？？？？？"
@@ -188,7 +189,7 @@ Public Class frm24お薬手帳有無変更
                 ' The receipt here is shown as 20 points, and removing it shows -20. Selecting it
                 ' again in HENKOU_KEISAN sets 30.
                 lblTENSU4.Text = "-20点"
-            ElseIf DM_RZPT_PRT.D1226 = 20 Then
+            ElseIf DM_RZPT_PRT.D1226 = 20 OrElse DM_RZPT_PRT.D1226 = 30 Then
                 picARI4_ON.Visible = True
                 picNASHI4_ON.Visible = False
                 lblTENSU4.Text = ""
@@ -210,13 +211,17 @@ Public Class frm24お薬手帳有無変更
         strBDAY = Mid$(DM_KNJA.D0050, 1, 4) & "/" & Mid$(DM_KNJA.D0050, 5, 2) & "/" & Mid$(DM_KNJA.D0050, 7, 2)
 
         '生年月日をセット
-        Dim dtBDAY As Date = strBDAY
+        Dim dtBDAY As Date
+        If Date.TryParse(strBDAY, dtBDAY) Then
 
-        '年齢（歳）を計算
-        Dim intAGE As Integer = DateDiff(DateInterval.Year, dtBDAY, strHenkouYMD)
+            '年齢（歳）を計算
+            Dim intAGE As Integer = strHenkouYMD.Year - dtBDAY.Year
+            If strHenkouYMD < dtBDAY.AddYears(intAGE) Then intAGE -= 1
 
-        '算定レコードへ保存
-        DM_RZPT_PRT.D1030 = intAGE
+            '算定レコードへ保存
+            DM_RZPT_PRT.D1030 = intAGE
+            DM_RZPT_BAK.D1030 = intAGE
+        End If
 
     End Sub
 
@@ -388,9 +393,7 @@ Public Class frm24お薬手帳有無変更
 
         lblERRMSG.Text = ""
 
-        ' D1030 comes from DateDiff by year at load, which counts calendar-year boundaries rather
-        ' than birthdays. Born 2018/12/31 and dispensed 2024/01/01 gives 6, so the change is
-        ' refused.
+        ' D1030 is set at load to the age in completed years on the dispensing date.
         If DM_RZPT_PRT.D1030 < 6 Then
             '２：乳幼児服薬指導加算 
             picARI2_ON.Visible = True
