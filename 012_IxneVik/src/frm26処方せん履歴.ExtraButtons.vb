@@ -24,7 +24,7 @@ Partial Public Class frm26処方せん履歴
             ' Single quotes are doubled so the value stays inside the SQL string literal.
             SQL = SQL & " WHERE D0010 = '" & Replace(SEL_CHDAT, "'", "''") & "'"
             SQL = SQL & "   AND D0030 >  10000"
-            SQL = SQL & "   AND D0040 <  88888"
+            SQL = SQL & "   AND D0030 <  88888"
             SQL = SQL & "   AND D1000 = '" & Replace(SEL_RNO, "'", "''") & "'"
 
             RS_D_UMEI = MSTDB.Execute(SQL)
@@ -90,6 +90,7 @@ Partial Public Class frm26処方せん履歴
                 MISYU_GAMEN_EDIT()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
             Exit Sub
         End Try
     End Sub
