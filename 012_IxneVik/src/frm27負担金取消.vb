@@ -275,7 +275,8 @@ Public Class frm27負担金取消
                 lblERRMSG.Text = "削除方法を選んでください。"
             End If
         Catch ex As Exception
-
+            TraceOut("** " & ex.ToString(), 0)
+            lblERRMSG.Text = ex.Message
         End Try
 
     End Sub
