@@ -80,7 +80,7 @@ Public Class frm30入出金登録
                     If M_RIYU_GETALL("3", "", 0) = True Then
                         ' Short lists get exactly 11 rows (index 0 to 10). Slots past M_RIYU_CNT
                         ' are blank filler that keep the striped background filled.
-                        If M_RIYU_CNT < 13 Then
+                        If M_RIYU_CNT < 12 Then
                             lblLISTHEAD.Width = 440
                             lvwRIYU.Width = 440
 
@@ -138,7 +138,7 @@ Public Class frm30入出金登録
 
                     '出金科目取得
                     If M_RIYU_GETALL("4", "", 0) = True Then
-                        If M_RIYU_CNT < 13 Then
+                        If M_RIYU_CNT < 12 Then
                             lblLISTHEAD.Width = 440
                             lvwRIYU.Width = 440
 
