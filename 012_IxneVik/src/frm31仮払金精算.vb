@@ -427,7 +427,7 @@ Public Class frm31仮払金精算
 
 
         For i = 0 To D_KARI_CNT - 1
-            For i2 = 1 To 7
+            For i2 = 1 To 8
 
                 If D_KARI_TB(i).精算日 = "" Then
                     If (i Mod 2) = 0 Then
