@@ -180,6 +180,7 @@ Public Class frm33pCAT
     End Sub
 
     Private Sub btnRETRY_Click(sender As Object, e As EventArgs) Handles btnRETRY.Click
+        btnRETRY.Visible = False
         CARD_READER_CONNECT()
     End Sub
 
