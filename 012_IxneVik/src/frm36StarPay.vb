@@ -365,7 +365,9 @@ Public Class frm36StarPay
                             Case "POS_NEED_SIGNIN"
                                 Call SIGNIN_SYORI()
                                 If STARPAY_SIGNIN_RESULT.Result <> STARPAY_RESULT_SUCCESS Then
-                                    lblERRMSG2.Text = ""
+                                    Call REVOKE_SYORI()
+                                    lblERRMSG2.Text = "サインインに失敗しました"
+                                    btnCANCEL.Visible = True
                                     Exit Sub
                                 End If
 
@@ -373,7 +375,7 @@ Public Class frm36StarPay
                             Case "USERPAYING"
                             Case Else
                                 TraceOut("★StarPay 支払状況確認 失敗", 0)
-                                lblERRMSG2.Text = STARPAY_PAY_RESULT.Result & " " & STARPAY_PAY_RESULT.ResultDesc
+                                lblERRMSG2.Text = STARPAY_PAYQUERY_RESULT.Result & " " & STARPAY_PAYQUERY_RESULT.ResultDesc
                                 Exit Sub
                         End Select
 
@@ -521,44 +523,46 @@ Public Class frm36StarPay
             ' PARA4 must end with "/" for the path to join correctly.
             Dim uri As New Uri(M_SYSF_TB(77).PARA4 & "mchpos/" & strKUBUN)
 
-            Dim client As New System.Net.Http.HttpClient
-            client.DefaultRequestHeaders.Accept.Add(
-                New System.Net.Http.Headers.MediaTypeWithQualityHeaderValue("application/json"))
-            client.DefaultRequestHeaders.Host = uri.Host
-            Dim content = New System.Net.Http.StringContent(sendcontent, System.Text.Encoding.UTF8, "application/json")
+            Using client As New System.Net.Http.HttpClient
+                client.DefaultRequestHeaders.Accept.Add(
+                    New System.Net.Http.Headers.MediaTypeWithQualityHeaderValue("application/json"))
+                client.DefaultRequestHeaders.Host = uri.Host
+                Dim content = New System.Net.Http.StringContent(sendcontent, System.Text.Encoding.UTF8, "application/json")
 
-            ' Blocks the UI thread until the gateway answers. The HTTP status code is not checked;
-            ' whatever body comes back goes to the parsers.
-            Dim result0 = client.PostAsync(uri, content)
+                ' Blocks the UI thread until the gateway answers. The HTTP status code is not checked;
+                ' whatever body comes back goes to the parsers.
+                Dim result0 = client.PostAsync(uri, content)
 
-            result0.Wait()
+                result0.Wait()
 
-            Dim result1 = result0.Result.Content.ReadAsStringAsync()
+                Dim result1 = result0.Result.Content.ReadAsStringAsync()
 
-            result1.Wait()
+                result1.Wait()
 
-            '戻り値
-            Dim result As String = result1.Result
-            If strKUBUN <> "signin" Then
-                TraceOut(result, 0)
-            End If
-            ' Only these endpoints update a result structure. When the POST or the read throws,
-            ' the catch below shows the message and nothing is parsed (pay and refund clear their
-            ' result before sending, so a failure leaves an empty Result).
-            Select Case strKUBUN
-                Case "signin"
-                    Call STARPAY_SIGNIN_RESULT_PARA_SET(result)
-                Case "pay"
-                    Call STARPAY_PAY_RESULT_PARA_SET(result)
-                Case "payQuery"
-                    Call STARPAY_PAYQUERY_RESULT_PARA_SET(result)
-                Case "revoke"
-                    Call STARPAY_REVOKE_RESULT_PARA_SET(result)
-                Case "refund"
-                    Call STARPAY_REFUND_RESULT_PARA_SET(result)
-                Case "serviceDetect"
-                    Call STARPAY_SERVICEDETECT_RESULT_PARA_SET(result)
-            End Select
+                '戻り値
+                Dim result As String = result1.Result
+                result0.Result.Dispose()
+                If strKUBUN <> "signin" Then
+                    TraceOut(result, 0)
+                End If
+                ' Only these endpoints update a result structure. When the POST or the read throws,
+                ' the catch below shows the message and nothing is parsed (pay and refund clear their
+                ' result before sending, so a failure leaves an empty Result).
+                Select Case strKUBUN
+                    Case "signin"
+                        Call STARPAY_SIGNIN_RESULT_PARA_SET(result)
+                    Case "pay"
+                        Call STARPAY_PAY_RESULT_PARA_SET(result)
+                    Case "payQuery"
+                        Call STARPAY_PAYQUERY_RESULT_PARA_SET(result)
+                    Case "revoke"
+                        Call STARPAY_REVOKE_RESULT_PARA_SET(result)
+                    Case "refund"
+                        Call STARPAY_REFUND_RESULT_PARA_SET(result)
+                    Case "serviceDetect"
+                        Call STARPAY_SERVICEDETECT_RESULT_PARA_SET(result)
+                End Select
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
