@@ -387,10 +387,11 @@ Public Class frm37Fenrador
 
                     AxOP.TrainingMode = False
                     ' Daily totals run with no payment media defined. The value returned by
-                    ' AccessDailyLog is not assigned to FENRADOR_KESSAI_RET.
+                    ' AccessDailyLog is assigned to FENRADOR_KESSAI_RET.
                     AxOP.PaymentMedia = CAT_MEDIA_NONDEFINE
                     AxOP.SetParameterInformation("Type", TYPEKBN)
                     Dim cssa As Double = AxOP.AccessDailyLog(TYPEKBN, BRANKBN, DATAKBN)
+                    FENRADOR_KESSAI_RET = CInt(cssa)
 
 
             End Select
@@ -506,9 +507,14 @@ Public Class frm37Fenrador
                 TraceOut("AxOP.TCP_Addr  :" & M_SYSF_TB(78).PARA3, 0)
                 TraceOut("AxOP.TCP_PortNo:3647", 0)
             Else
-                ' This path returns False without calling AxOP.Close.
+                ' This path closes the device and returns False.
                 Me.lblERRMSG.Text = "通信インターフェイス区分が不正です（" & FENRADOR_CONECT_MODE & "）"
                 TraceOut(lblERRMSG.Text, 0)
+                BUTTON_ENABLED(True)
+                RET = AxOP.Close()
+                If RET <> 0 Then
+                    TraceOut("Close Error " & RET & " " & FENRADOR_ERRMSG(RET), 0)
+                End If
                 Exit Function
             End If
 
@@ -906,7 +912,7 @@ Public Class frm37Fenrador
                 HELP_GAMEN(lblTITLE.Text, "H37E.pdf")
             Case "ＱＲコード"
                 HELP_GAMEN(lblTITLE.Text, "H37Q.pdf")
-            Case "日計処理"
+            Case "マルチ決済端末日計処理"
                 HELP_GAMEN(lblTITLE.Text, "H37N.pdf")
         End Select
     End Sub
