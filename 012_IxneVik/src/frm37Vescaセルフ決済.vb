@@ -133,7 +133,7 @@ Public Class frm37Vescaセルフ決済
                     picREI1.Visible = False
                     picIMG.Width = 400
                     picIMG.Image = picREI3.Image
-                    btnKAISHI.Visible = False
+                    btnKAISHI.Visible = (FENRADOR_KESSAI_KINOU = "取消")
 
             End Select
 
@@ -394,6 +394,7 @@ Public Class frm37Vescaセルフ決済
         timKESSAI.Enabled = False
 
         Dim ret As Integer = 0
+        FENRADOR_KESSAI_RET = 0
 
         Try
 
@@ -724,6 +725,14 @@ Public Class frm37Vescaセルフ決済
                 lblERRMSG.Text = "通信インターフェイス区分が不正です（" & FENRADOR_CONECT_MODE & "）"
                 TraceOut(lblERRMSG.Text, 0)
 
+                ret = AxOP.Close()
+
+                If ret <> 0 Then
+
+                    TraceOut("Close Error " & ret & " " & FENRADOR_ERRMSG(ret), 0)
+
+                End If
+
                 Exit Function
 
             End If
@@ -901,6 +910,7 @@ Public Class frm37Vescaセルフ決済
         Try
 
             TraceOut("AxOP_ErrorEvent", 0)
+            e.pErrorResponse = 12
 
             D_VCAT.D0040 = FENRADOR_KESSAI_MODE
             D_VCAT.D0050 = FENRADOR_KESSAI_BRAND
