@@ -212,7 +212,11 @@ Public Class frm38Stera
             ' block below still runs.
             If DEVICE_OPEN() = False Then
                 lblERRMSG.Text = "Stera端末で操作中です。（Stera端末の操作が終わるまでレジは操作できません）"
-                If DEVICE_OPEN() = False Then Exit Sub
+                If DEVICE_OPEN() = False Then
+                    FENRADOR_KESSAI_BRAND = ""
+                    EPAY_BUTTON_SELECT(True)
+                    Exit Sub
+                End If
             End If
 
             TraceOut(lblERRMSG.Text)
@@ -355,6 +359,8 @@ Public Class frm38Stera
                         timCHECK.Enabled = True
                     Case Else
                         lblERRMSG.Text = FENRADOR_KESSAI_RET & " " & FENRADOR_ERRMSG(FENRADOR_KESSAI_RET)
+                        FENRADOR_KESSAI_BRAND = ""
+                        EPAY_BUTTON_SELECT(True)
                 End Select
 
                 TraceOut(lblERRMSG.Text)
@@ -637,7 +643,7 @@ Public Class frm38Stera
 
             Select Case D_VCAT.KEKKA
                 Case 106
-                    D_VCAT.MESGE &= "】アプリケーションは該当のデバイスへの排他アクセス権を持っていません。"
+                    D_VCAT.MESGE &= "】" & FENRADOR_ERRMSG(D_VCAT.KEKKA)
                 Case 112
                     D_VCAT.MESGE &= "】サービスオブジェクトがタイムアウトしました"
                 Case 113
@@ -673,6 +679,7 @@ Public Class frm38Stera
                             D_VCAT.MESGE &= "】"
                     End Select
                 Case Else
+                    D_VCAT.MESGE &= "】" & FENRADOR_ERRMSG(D_VCAT.KEKKA)
             End Select
 
             lblERRMSG.Text = D_VCAT.MESGE
