@@ -89,7 +89,11 @@ Public Class frm39ポイント支払
         lblERRMSG.Text = ""
 
         SYS_BLACKBACK_FORM = "frm96テンキーボード"
-        SYS_TENKEY_MAX = POINT_KAIIN.D0120
+        If frm39POINT_AMOUNT > POINT_KAIIN.D0120 Then
+            SYS_TENKEY_MAX = POINT_KAIIN.D0120
+        Else
+            SYS_TENKEY_MAX = frm39POINT_AMOUNT
+        End If
         SYS_TENKEY_KBN = "使用ポイント"
         SYS_TENKEY_MSG = "使用ポイントを入力してください"
 
