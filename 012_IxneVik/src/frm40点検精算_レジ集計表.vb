@@ -759,8 +759,9 @@ Public Class frm40点検精算_レジ集計表
                     End If
                     ' SYS_BLACKBACK_FORM is set before the modal frm01BACKFORM opens.
                     SYS_BLACKBACK_FORM = "frm59帳票印刷"
-                    Dim frm As New frm01BACKFORM
-                    frm.ShowDialog()
+                    Using frm As New frm01BACKFORM
+                        frm.ShowDialog()
+                    End Using
 
                 End If
             End If
