@@ -242,6 +242,7 @@ Public Class frm43点検精算_精算
                         DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "精算日付更新に失敗しました。", True)
                         TraceOut("精算日付更新に失敗しました。")
                         AllEnabled(2)
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
 
@@ -334,6 +335,7 @@ Public Class frm43点検精算_精算
                         DB_SQL += ", D_UMEI.D1020  AS S0010"
                         DB_SQL += ", DM_RZPT.D0030 AS S0030"
                         DB_SQL += ", DM_RZPT.D1280 AS S1280"
+                        DB_SQL += ", D_UMEI.D0270  AS S0180"
                         DB_SQL += "  FROM D_UMEI LEFT JOIN DM_RZPT"
                         DB_SQL += "   On (D_UMEI.D0270 = DM_RZPT.D0180)"
                         DB_SQL += "  And (D_UMEI.D1150 = DM_RZPT.D0030)"
@@ -356,23 +358,27 @@ Public Class frm43点検精算_精算
                                     DM_RZPT.D0020 = .Fields("S0020").Value
                                 End If
                                 ' Because of the LEFT JOIN, a detail row with no matching DM_RZPT
-                                ' row gives a null S0030, and an empty string is written.
+                                ' row gives a null S0030, and no update is made for it.
                                 If IsDBNull(.Fields("S0030").Value) Then
                                     DM_RZPT.D0030 = ""
                                 Else
                                     DM_RZPT.D0030 = .Fields("S0030").Value
                                 End If
-                                ' The UPDATE matches on D0010 and D0020 only. Every DM_RZPT row
-                                ' with those two keys gets the value, whatever its D0180 or D0030.
-                                DB_SQL = ""
-                                DB_SQL += "UPDATE DM_RZPT"
-                                ' String values have their quotes doubled. D0010 is inserted
-                                ' unquoted as a number, and a null source gives 0.
-                                DB_SQL += "   SET D1280 = '" & Replace(DM_RZPT.D0030, "'", "''") & "'"
-                                DB_SQL += " WHERE D0010 =  " & DM_RZPT.D0010
-                                DB_SQL += "   AND D0020 = '" & Replace(DM_RZPT.D0020, "'", "''") & "'"
+                                ' The UPDATE matches on D0010, D0020, D0180 and D0030, so only the
+                                ' joined DM_RZPT row gets the value.
+                                If Not IsDBNull(.Fields("S0030").Value) Then
+                                    DB_SQL = ""
+                                    DB_SQL += "UPDATE DM_RZPT"
+                                    ' String values have their quotes doubled. D0010 is inserted
+                                    ' unquoted as a number, and a null source gives 0.
+                                    DB_SQL += "   SET D1280 = '" & Replace(DM_RZPT.D0030, "'", "''") & "'"
+                                    DB_SQL += " WHERE D0010 =  " & DM_RZPT.D0010
+                                    DB_SQL += "   AND D0020 = '" & Replace(DM_RZPT.D0020, "'", "''") & "'"
+                                    DB_SQL += "   AND D0180 =  " & .Fields("S0180").Value
+                                    DB_SQL += "   AND D0030 = '" & Replace(DM_RZPT.D0030, "'", "''") & "'"
 
-                                MSTDB.Execute(DB_SQL)
+                                    MSTDB.Execute(DB_SQL)
+                                End If
                                 .MoveNext()
                             Loop
                             .Close()
