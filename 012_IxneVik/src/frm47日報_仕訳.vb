@@ -11,13 +11,13 @@ Public Class frm47日報_仕訳
 
         '開始日付
         If M_SYSF_TB(115).PARA4 = "" Then
-            SQLSTR = "SELECT D0010 FROM D_NIPO GROUP BY D0010"
+            SQLSTR = "SELECT D0010 FROM D_NIPO GROUP BY D0010 ORDER BY D0010"
 
         Else
             ' Start from the first report date after the last exported one. D0010 holds yyyyMMdd
             ' strings, so the string comparison keeps date order. Quotes are doubled for the SQL
             ' literal.
-            SQLSTR = "SELECT D0010 FROM D_NIPO WHERE D0010 > '" & Replace(M_SYSF_TB(115).PARA4, "'", "''") & "' GROUP BY D0010"
+            SQLSTR = "SELECT D0010 FROM D_NIPO WHERE D0010 > '" & Replace(M_SYSF_TB(115).PARA4, "'", "''") & "' GROUP BY D0010 ORDER BY D0010"
 
         End If
 
@@ -30,6 +30,7 @@ Public Class frm47日報_仕訳
                 startDate = RSTBL.Fields("D0010").Value
             End If
         End If
+        RSTBL.Close()
 
         '終了日付
         SQLSTR = "SELECT D0010 FROM D_NIPO GROUP BY D0010 ORDER BY D0010 DESC"
@@ -43,6 +44,7 @@ Public Class frm47日報_仕訳
                 endDate = RSTBL.Fields("D0010").Value
             End If
         End If
+        RSTBL.Close()
 
         lblFORMAT.Text = " " & M_SYSF_TB(113).PARA1
 
@@ -212,8 +214,10 @@ Public Class frm47日報_仕訳
 
         If txtSAVE_PATH.Text = "" Then
             sfd.InitialDirectory = "C:\"
-        Else
+        ElseIf System.IO.Directory.Exists(txtSAVE_PATH.Text) Then
             sfd.InitialDirectory = txtSAVE_PATH.Text
+        Else
+            sfd.InitialDirectory = Mid(txtSAVE_PATH.Text, 1, InStrRev(txtSAVE_PATH.Text, "\"))
         End If
 
         sfd.FilterIndex = 1
