@@ -180,7 +180,9 @@ Friend Class frm49ジャーナル検索
             Case Keys.Escape
                 Call btnEnd_Click(sender, e)
             Case Keys.F4
-                Call cmdPrint_Click(sender, e)
+                If btnPrint.Enabled Then
+                    Call cmdPrint_Click(sender, e)
+                End If
             Case Keys.F12, Keys.Add
                 Call btnKENSAKU_Click(sender, e)
         End Select
@@ -383,12 +385,14 @@ Friend Class frm49ジャーナル検索
                     If Not D_JRNL_SELECT_REPORT(K_EDATE1, K_EDATE2, K_POSNO, K_USERID, 0) Then
                         Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "ジャーナルの読込みに失敗しました。", True)
                         Call KOMOKU_ENABLED(True)
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
                 Else
                     If Not D_JRNL_SELECT_REPORT(K_EDATE1, K_EDATE2, K_POSNO, K_USERID, 1) Then
                         Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "ジャーナルの読込みに失敗しました。", True)
                         Call KOMOKU_ENABLED(True)
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
                 End If
@@ -416,6 +420,7 @@ Friend Class frm49ジャーナル検索
 
         Catch ex As Exception
             Call ERROR_MESSAGE(Me.Name, "btnKENSAKU_Click", ex.Message)
+            Call KOMOKU_ENABLED(True)
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -471,6 +476,7 @@ Friend Class frm49ジャーナル検索
 
                 '----- リストビュー１行目の表示
                 Dim lvi As ListViewItem = New ListViewItem("")
+                lvi.Tag = I
 
                 'サブアイテムごとに書式を設定する
                 lvi.UseItemStyleForSubItems = False
@@ -517,7 +523,7 @@ Friend Class frm49ジャーナル検索
         btnFOCUS.Focus()
 
         If lvwJNLDSP.SelectedItems.Count = 0 Then Exit Sub
-        Dim spitsno As Short = CShort(lvwJNLDSP.SelectedItems(0).Index)
+        Dim spitsno As Short = CShort(lvwJNLDSP.SelectedItems(0).Tag)
         If D_JRNL(spitsno).RSNO <> "" And D_JRNL(spitsno).RSNO <> "0000" Then
             ' A left click makes the clicked receipt the start of the range and widens the end if
             ' needed. A right click makes it the end and widens the start downward. Both clicks
@@ -673,8 +679,8 @@ Friend Class frm49ジャーナル検索
         txtMOJI.Enabled = KUBUN
         btnCLEAR.Enabled = KUBUN
         btnKENSAKU.Enabled = KUBUN
-        ' The print button can be enabled only when the journal holds lines.
-        If D_JRNL_COUNT > 0 Then
+        ' The print button can be enabled only when the journal holds lines and printing is allowed.
+        If D_JRNL_COUNT > 0 And M_SYSF_TB(61).PARA1 <> "0" Then
             btnPrint.Enabled = KUBUN
         Else
             btnPrint.Enabled = False
