@@ -225,15 +225,15 @@ Partial Public Class frm26処方せん履歴
 
             If D_UMEI_GET_IDOU(D_UMEI.D1020, D_UMEI.D1010, "", 0, "", D_UMEI.D1000) Then
                 Call URIKAKE_KAIJYO(D_UMEI.D1010, 0)
-            End If
 
-            '＊＊＊ 未収保持エリア更新 ****
-            D_MISYU_TB(SEL_KANJA_IDX).MISYU += D_KANJYA_RIREKI_TB(D_KANJYA_RIREKI_SEL).KAKE
-            D_MISYU_TB(SEL_KANJA_IDX).KAKE -= D_KANJYA_RIREKI_TB(D_KANJYA_RIREKI_SEL).KAKE
-            ' This must stay after the two total updates above, because they read this KAKE. For
-            ' example, with a KAKE of 1,200, the patient's MISYU goes up by 1,200 and their KAKE
-            ' goes down by 1,200 before this row is cleared.
-            D_KANJYA_RIREKI_TB(D_KANJYA_RIREKI_SEL).KAKE = 0
+                '＊＊＊ 未収保持エリア更新 ****
+                D_MISYU_TB(SEL_KANJA_IDX).MISYU += D_KANJYA_RIREKI_TB(D_KANJYA_RIREKI_SEL).KAKE
+                D_MISYU_TB(SEL_KANJA_IDX).KAKE -= D_KANJYA_RIREKI_TB(D_KANJYA_RIREKI_SEL).KAKE
+                ' This must stay after the two total updates above, because they read this KAKE. For
+                ' example, with a KAKE of 1,200, the patient's MISYU goes up by 1,200 and their KAKE
+                ' goes down by 1,200 before this row is cleared.
+                D_KANJYA_RIREKI_TB(D_KANJYA_RIREKI_SEL).KAKE = 0
+            End If
 
             Call MISYU_GAMEN_EDIT()
 
@@ -311,7 +311,7 @@ Partial Public Class frm26処方せん履歴
             End If
 
         Catch ex As Exception
-
+            Call ERROR_MESSAGE(Me.Name, "btnKAKE_RECOVER_Click", ex.Message)
         End Try
 
     End Sub
