@@ -34,7 +34,7 @@ Partial Public Class frm50仕入伝票登録
                     ' values whatever that handler set.
                     cmbBUMON.SelectedIndex = I
                     cmbTAXKBN.SelectedIndex = M_BUMN_TB(I).D0050
-                    lblTAXRIT.Text = M_BUMN_TB(I).D0070 & "%"
+                    lblTAXRIT.Text = M_BUMN_TB(I).D0090 & "%"
                     Exit For
                 End If
             Next
