@@ -78,21 +78,21 @@ Partial Public Class frm50仕入伝票登録
 
             Dim W_KIJITU_FLAG As Integer
             Dim W_SQL As String
+            Dim W_SQL2 As String = ""
 
-            ' This must run before D_SIRE is overwritten below. The stock rows are matched on the
+            ' These statements must be built before D_SIRE is overwritten below; they run once the
+            ' header update succeeds. The stock rows are matched on the
             ' slip's stored date, supplier and number, and those are then replaced by the edited
             ' values. The D0040 = 1 condition matches the value the stock rows are written with
             ' further down.
             If txtKUBUN.Text = "1" Then
                 W_SQL = "DELETE FROM D_SMEI WHERE D0010 = " & D_SIRE.D0010
-                MSTDB.Execute(W_SQL)
-                W_SQL = ""
-                W_SQL = W_SQL & "DELETE FROM D_ZMEI"
-                W_SQL = W_SQL & " WHERE D0030 = '" & Replace(D_SIRE.D0020, "'", "''") & "'"
-                W_SQL = W_SQL & "   AND D0040 =  1"
-                W_SQL = W_SQL & "   AND D0090 =  " & D_SIRE.D0040
-                W_SQL = W_SQL & "   AND D0100 = '" & Replace(D_SIRE.D0050, "'", "''") & "'"
-                MSTDB.Execute(W_SQL)
+                W_SQL2 = ""
+                W_SQL2 = W_SQL2 & "DELETE FROM D_ZMEI"
+                W_SQL2 = W_SQL2 & " WHERE D0030 = '" & Replace(D_SIRE.D0020, "'", "''") & "'"
+                W_SQL2 = W_SQL2 & "   AND D0040 =  1"
+                W_SQL2 = W_SQL2 & "   AND D0090 =  " & D_SIRE.D0040
+                W_SQL2 = W_SQL2 & "   AND D0100 = '" & Replace(D_SIRE.D0050, "'", "''") & "'"
             End If
 
             D_SIRE.D0020 = txtDENDT.Text
@@ -141,7 +141,7 @@ Partial Public Class frm50仕入伝票登録
 
             D_SIRE.D0070 = CInt(txtGENKAKEI.Text) * W_KIJITU_FLAG
             ' The fourth type always stores zero tax, whatever was entered.
-            If cmbDENKBN.SelectedIndex > 2 Then
+            If cmbDENKBN.SelectedIndex > 2 OrElse txtTAXKEI.Text = "" Then
                 D_SIRE.D0080 = 0
             Else
                 D_SIRE.D0080 = CInt(txtTAXKEI.Text) * W_KIJITU_FLAG
@@ -197,6 +197,8 @@ Partial Public Class frm50仕入伝票登録
                     Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "仕入データの変更に失敗しました", True)
                     Return
                 End If
+                MSTDB.Execute(W_SQL)
+                MSTDB.Execute(W_SQL2)
             End If
 
             For W_GYO = 0 To SYS_DENPYO_GYOSU - 1
