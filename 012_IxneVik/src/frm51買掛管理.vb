@@ -47,7 +47,7 @@ Public Class frm51買掛管理
             Loop
             .Close()
             D_SIREYM_CNT = i
-            cmbSIMEYM.SelectedIndex = -1
+            cmbSIMEYM.SelectedIndex = If(D_SIREYM_CNT > 0, 0, -1)
         End With
         START_KBN = 0
         If D_SIREYM_CNT > 0 Then
