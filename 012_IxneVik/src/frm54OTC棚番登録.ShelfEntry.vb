@@ -72,7 +72,7 @@ Partial Public Class frm54OTC棚番登録
             GoTo SETFCS
         End If
 
-        If txtTANADAN.Text = "1" Then Exit Sub
+        If IsNumeric(txtTANADAN.Text) AndAlso Val(txtTANADAN.Text) <= 1 Then Exit Sub
 
         If IsNumeric(txtTANADAN.Text) Then
             txtTANADAN.Text = CInt(txtTANADAN.Text) - 1
@@ -567,7 +567,12 @@ SETFCS:
                         lvwTanaDataList.Items.Clear()
                         If D_TBAN_GETALL(txtTANABAN.Text, txtTANADAN.Text, 0) Then
                             For I = 0 To D_TBAN_CNT - 1
-                                lvwTanaDataList_ADD(D_TBAN_TB(I), Color.White)
+                                If D_TBAN_TB(I).D0010 = RENBAN Then
+                                    SELIDX = I
+                                    lvwTanaDataList_ADD(D_TBAN_TB(I), Color.LightPink)
+                                Else
+                                    lvwTanaDataList_ADD(D_TBAN_TB(I), Color.White)
+                                End If
                             Next
                         End If
                     End If
