@@ -103,8 +103,8 @@ Partial Public Class frm54OTC棚番登録
         SYS_PRINT_GYOMAX = 40
 
         ReDim SYS_PRINT_KOUTB(SYS_PRINT_KOUSU)
-        ReDim SYS_PRINT_SEIGYO(D_TANA_CNT)
-        ReDim SYS_PRINT_GYOTB(D_TANA_CNT, SYS_PRINT_KOUSU)
+        ReDim SYS_PRINT_SEIGYO(M_BUMN_CNT)
+        ReDim SYS_PRINT_GYOTB(M_BUMN_CNT, SYS_PRINT_KOUSU)
 
         SYS_PRINT_KOUTB(0).KNAME = "部門コード"
         SYS_PRINT_KOUTB(0).KSIZE = 60
@@ -203,6 +203,7 @@ Partial Public Class frm54OTC棚番登録
             Me.txtTANABAN.Text = ""
             Me.txtTANABAN.Focus()
         Catch ex As Exception
+            ERROR_MESSAGE(Me.Name, "btnCLEAR_Click", ex.Message)
         End Try
     End Sub
 
@@ -504,7 +505,7 @@ Partial Public Class frm54OTC棚番登録
                         ' added and KENSU becomes 40. Filler rows set only the break key; their
                         ' cells and control flag stay unset.
                         KENSU5 = KENSU \ SYS_PRINT_GYOMAX
-                        KENSU6 = SYS_PRINT_GYOMAX - (KENSU - (SYS_PRINT_GYOMAX * KENSU5)) - 1
+                        KENSU6 = (SYS_PRINT_GYOMAX - (KENSU - (SYS_PRINT_GYOMAX * KENSU5))) Mod SYS_PRINT_GYOMAX - 1
                         For J = 0 To KENSU6
                             SYS_PRINT_BREKE(KENSU) = SYS_PRINT_BREKE(KENSU - 1)
                             KENSU = KENSU + 1
