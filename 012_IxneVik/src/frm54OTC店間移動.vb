@@ -175,7 +175,7 @@ Public Class frm54OTC店間移動
         Select Case e.KeyData
             ' Esc closes the form when nothing is pending; otherwise it acts as the cancel button.
             Case Keys.Escape : If btnCLOSE.Visible = True Then btnCLOSE_Click(sender, e) Else btnCANCEL_Click(sender, e)
-            Case Keys.F12, Keys.Add : btnTOUROKU_Click(sender, e)
+            Case Keys.F12, Keys.Add : If cmbTENPO.SelectedIndex >= 0 Then btnTOUROKU_Click(sender, e)
         End Select
     End Sub
 
@@ -357,8 +357,21 @@ Public Class frm54OTC店間移動
                 txtSURYO.Text = INPUT_SURYO
                 ' 前の商品のデフォルト有
                 Call DATA_TOUROKU()
+                If D_IOSU_CNT >= SYS_DENPYO_GYOSU Then
+                    txtJANCD.Text = ""
+                    txtSURYO.Text = ""
+                    pnlJAN.Visible = False
+                    lblMSG1.Text = StrConv(SYS_DENPYO_GYOSU, VbStrConv.Wide) & "行目まで登録したので【 登録（伝票印刷）】を行ってください。"
+                    lblMSG1.ForeColor = Color.Red
+                    Exit Sub
+                End If
                 txtJANCD.Text = INPUT_JAN
-                JAN_CODE_CHECK()
+                If JAN_CODE_CHECK() = False Then
+                    pnlSYOHIN.Visible = False
+                    txtSURYO.Text = ""
+                    txtJANCD.Focus()
+                    Exit Sub
+                End If
                 txtSURYO.Text = "1"
                 txtSURYO.SelectAll()
                 txtSURYO.Focus()
@@ -377,6 +390,11 @@ Public Class frm54OTC店間移動
 
             If CInt(txtSURYO.Text) = 0 Then
                 lblERRMSG.Text = "数量０は入力できません"
+                Exit Sub
+            End If
+
+            If CInt(txtSURYO.Text) < 0 Then
+                lblERRMSG.Text = "数量が不正です"
                 Exit Sub
             End If
 
@@ -493,7 +511,19 @@ Public Class frm54OTC店間移動
 
         lblERRMSG.Text = ""
 
-        If txtJANCD.Text <> "" Then Call DATA_TOUROKU()
+        If txtJANCD.Text <> "" Then
+            ' A code typed without Enter is looked up here; a quantity already typed is kept.
+            If pnlSYOHIN.Visible = False Then
+                Dim suryo As String = txtSURYO.Text
+                If JAN_CODE_CHECK() = False Then Exit Sub
+                If suryo <> "" Then txtSURYO.Text = suryo
+            End If
+            If IsNumeric(txtSURYO.Text) = False OrElse CInt(txtSURYO.Text) <= 0 Then
+                lblERRMSG.Text = "数量が不正です"
+                Exit Sub
+            End If
+            Call DATA_TOUROKU()
+        End If
 
         If D_IOSU_CNT = 0 Then
             lblERRMSG.Text = MSG1
@@ -738,7 +768,7 @@ Public Class frm54OTC店間移動
                 ' The fields start at offsets 1, 17, 22 and 30 of each 31-character record,
                 ' matching the ToString("D5"), ("D8") and ("D2") formats used when saving.
                 Dim yan As String = Trim(Mid(ln, 1 + (i * 31), 16))
-                If M_ITEM_GET(yan) = False Then M_ITEM.D0020 = "登録無し"
+                If M_ITEM_GET(yan) = False Then M_ITEM.D0020 = "登録無し" : M_ITEM.D0050 = 0
                 Dim su1 As Integer = CInt(Mid(ln, 17 + (i * 31), 5))
                 Dim tan As Integer = CInt(Mid(ln, 22 + (i * 31), 8))
                 Dim ken As Integer = tan * su1
@@ -801,6 +831,8 @@ Public Class frm54OTC店間移動
             If D_TENIDO_GET() Then
                 If D_TENIDO.ukedat = "" Then
                     If D_TENIDO_DEL() = False Then
+                        Call TraceOut("店間移動データのサーバ削除処理に失敗しました", 0)
+                        lblERRMSG.Text = "店間移動データのサーバ削除処理に失敗しました。"
                     End If
                 Else
                     Call D_TENIDO_UPD2()
