@@ -209,7 +209,7 @@ Partial Public Class frm54OTC棚番登録
             End If
 
         Catch ex As Exception
-
+            lblERRMSG.Text = ex.Message
         End Try
 
     End Sub
