@@ -240,7 +240,7 @@ Public Class frm55月間実績登録
             txtSIIRE1.Text = M_YSAN.D0160.ToString("#,#")          '仕入実績・調剤
             txtSIIRE2.Text = M_YSAN.D0170.ToString("#,#")          '仕入実績・ＯＴＣ
             lblARARI1.Text = 0
-            lblARARI2.Text = M_YSAN.D0150 + M_YSAN.D0040 + M_YSAN.D0050
+            lblARARI2.Text = 0
             Panel1.Visible = True
             txtZAIKO1.Focus()
             btnHYOUJI.Visible = False
