@@ -50,7 +50,7 @@ Partial Public Class frm58月間実績帳票
                 W_ZENGETU_KURI = CType(txtKURIKOSHI.Text, Integer)
             End If
 
-            ' This buffer holds at most 1001 entries, indexes 0 to 1000.
+            ' This buffer starts with 1001 entries, indexes 0 to 1000, and grows as rows are read.
             ReDim D_NIPO_TB(1000)
             Try
                 Dim SQLTXT As String
@@ -92,6 +92,7 @@ Partial Public Class frm58月間実績帳票
 
                     I = 0
                     Do While Not .EOF
+                        If I > UBound(D_NIPO_TB) Then ReDim Preserve D_NIPO_TB(I + 1000)
                         ' A NULL field becomes "" or 0, so later string and number steps always
                         ' get a value.
                         If IsDBNull(.Fields("D0010").Value) Then
@@ -136,17 +137,19 @@ Partial Public Class frm58月間実績帳票
 
                     Dim J As Integer
                     J = 0
+                    If UBound(W_NIPO_TB) < D_NIPO_COUNT Then ReDim Preserve W_NIPO_TB(D_NIPO_COUNT)
                     For I = 0 To D_NIPO_COUNT - 1
                         If I = 0 Then
                             W_NIPO_TB(J) = D_NIPO_TB(I)
                             J = J + 1
                         Else
                             ' Only adjacent rows with the same date (D0010) and the same D0030 are
-                            ' merged, so the ORDER BY decides what gets merged. Only D0090 is
-                            ' added up; D0095 stays as it was on the first row of the group.
+                            ' merged, so the ORDER BY decides what gets merged. D0090 and D0095
+                            ' are both added up.
                             If (W_NIPO_TB(J - 1).D0010 = D_NIPO_TB(I).D0010) And
                                (W_NIPO_TB(J - 1).D0030 = D_NIPO_TB(I).D0030) Then
                                 W_NIPO_TB(J - 1).D0090 += D_NIPO_TB(I).D0090
+                                W_NIPO_TB(J - 1).D0095 += D_NIPO_TB(I).D0095
                             Else
                                 W_NIPO_TB(J) = D_NIPO_TB(I)
                                 J = J + 1
@@ -187,17 +190,17 @@ Partial Public Class frm58月間実績帳票
                                 W_SYUU = W_SYUU + (D_NIPO_TB(I).D0090 + D_NIPO_TB(I).D0095)
                                 PRT_PRTDATA(W_GYOU_CNT, 3) = (D_NIPO_TB(I).D0090 + D_NIPO_TB(I).D0095).ToString("#,0")
                                 PRT_PRTDATA(W_GYOU_CNT, 4) = CType(0, String)
-                                ' The running balance is read back from column 5 of the row above,
-                                ' so that row must hold a number. For example, a carry of 10,000
+                                ' The running balance is the carry-over plus income less payments
+                                ' so far. For example, a carry of 10,000
                                 ' and income of 2,500 give "12,500".
-                                PRT_PRTDATA(W_GYOU_CNT, 5) = (CType(PRT_PRTDATA(W_GYOU_CNT - 1, 5), Integer) + CType(PRT_PRTDATA(W_GYOU_CNT, 3), Integer)).ToString("#,0")
+                                PRT_PRTDATA(W_GYOU_CNT, 5) = (W_ZENGETU_KURI + W_SYUU - W_SIHARAI).ToString("#,0")
                             Case 2, 4, 20 '支払
                                 W_SIHARAI = W_SIHARAI + (D_NIPO_TB(I).D0090 + D_NIPO_TB(I).D0095)
                                 PRT_PRTDATA(W_GYOU_CNT, 3) = CType(0, String)
                                 PRT_PRTDATA(W_GYOU_CNT, 4) = (D_NIPO_TB(I).D0090 + D_NIPO_TB(I).D0095).ToString("#,0")
                                 ' A payment lowers the balance the same way. For example, 12,500
                                 ' less 3,000 gives "9,500".
-                                PRT_PRTDATA(W_GYOU_CNT, 5) = (CType(PRT_PRTDATA(W_GYOU_CNT - 1, 5), Integer) - CType(PRT_PRTDATA(W_GYOU_CNT, 4), Integer)).ToString("#,0")
+                                PRT_PRTDATA(W_GYOU_CNT, 5) = (W_ZENGETU_KURI + W_SYUU - W_SIHARAI).ToString("#,0")
                         End Select
 
                         PRT_PRTLINE(W_GYOU_CNT) = ""
@@ -274,6 +277,7 @@ Partial Public Class frm58月間実績帳票
                 End With
 
             Catch ex As Exception
+                If RS_D_NIPO IsNot Nothing AndAlso RS_D_NIPO.State = 1 Then RS_D_NIPO.Close()
                 ERROR_MESSAGE("", "D_DRANONOR_GET", ex.Message)
             End Try
         End If
