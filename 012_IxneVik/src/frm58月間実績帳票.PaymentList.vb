@@ -134,7 +134,7 @@ Partial Public Class frm58月間実績帳票
 #Region "入金一覧表_印刷"
     Public Sub 入金一覧表_印刷(ByVal e As PrintPageEventArgs)
 
-        Dim SF As StringFormat
+        Dim SF As StringFormat = Nothing
         Dim VS As Integer, VL As Integer, VL1 As Integer, VL2 As Integer, VL3 As Integer, VX As Integer
         Dim VMODE1 As String, VJYOKEN As String
         Dim I2 As Integer, IC As Integer
@@ -182,7 +182,7 @@ Partial Public Class frm58月間実績帳票
                 ' SYS_EDATE is read as yyyyMMdd.
                 VTARGET = "集計日 ： 当日分（" & Mid(SYS_EDATE, 1, 4) & "/" & Mid(SYS_EDATE, 5, 2) & "/" & Mid(SYS_EDATE, 7, 2) & ")"
             Else
-                VTARGET = "集計日 ： 前日以前（"
+                VTARGET = "集計日 ： 前日以前"
             End If
             e.Graphics.DrawString(VTARGET, F(9, "", ""), Brushes.Black, VX, VL2)
 
@@ -278,6 +278,8 @@ Partial Public Class frm58月間実績帳票
 
             ERROR_MESSAGE("", "入金一覧表_印刷", ex.Message)
 
+        Finally
+            If SF IsNot Nothing Then SF.Dispose()
         End Try
 
     End Sub
