@@ -67,12 +67,14 @@ Partial Public Class frm58月間実績帳票
             strSQL = strSQL & " GROUP BY D0030"
             strSQL = strSQL & " ORDER BY D0030"
 
+            RS_HOUSYU_SYUKEI = Nothing
             RS_HOUSYU_SYUKEI = MSTDB.Execute(strSQL)
 
             With RS_HOUSYU_SYUKEI
                 'データセットが取得できたかのチェック
                 If .EOF Then
                     SYS_PRINT_ERROR = "該当データは存在しません"
+                    .Close()
                     Return 1
                 End If
 
@@ -234,9 +236,11 @@ Partial Public Class frm58月間実績帳票
             Return 0
 
         Catch ex As Exception
-            ' After the error is reported, the function ends without a Return, so it yields
-            ' Integer's default of 0.
+            ' After the error is reported, the open recordset is closed and the function
+            ' returns the same non-zero code used when no data is found.
             ERROR_MESSAGE("", "保険種別別実績_集計", ex.Message)
+            If RS_HOUSYU_SYUKEI IsNot Nothing Then RS_HOUSYU_SYUKEI.Close()
+            Return 1
         End Try
 
     End Function
