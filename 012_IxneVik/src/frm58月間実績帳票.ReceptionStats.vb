@@ -67,6 +67,7 @@ Partial Public Class frm58月間実績帳票
                             MSTDB.Execute(strSQL)
                             .MoveNext()
                         Loop
+                        .Close()
 
                     End With
                     ' The flag is saved only after every row is updated. It is copied into the
@@ -162,12 +163,15 @@ Partial Public Class frm58月間実績帳票
 
                     .MoveNext()
                 Loop
+                .Close()
             End With
 
             PRT_PRTDATA_CNT = 1
             Return 0
 
         Catch ex As Exception
+            Call ERROR_MESSAGE("", "時間帯別実績_集計", ex.Message)
+            Return 1
         End Try
 
     End Function
@@ -336,6 +340,7 @@ Partial Public Class frm58月間実績帳票
                 ' filled.
                 If .EOF Then
                     SYS_PRINT_ERROR = "該当データは存在しません"
+                    .Close()
                     Return 1
                 End If
 
@@ -401,6 +406,7 @@ Partial Public Class frm58月間実績帳票
 
         Catch ex As Exception
             Call ERROR_MESSAGE("", "年齢別性別受付状況_集計", ex.Message)
+            Return 1
         End Try
 
     End Function
