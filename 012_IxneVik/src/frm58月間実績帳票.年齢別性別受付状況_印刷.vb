@@ -144,6 +144,7 @@ Partial Public Class frm58月間実績帳票
         e.Graphics.DrawString("合計", F(9, "", ""), Brushes.Black, X, Y + 36)
 
         Dim I As Integer
+        Dim T As Double = CDbl(SEI_NENREI_SYUKEI(2, 8))
 
         ' X carries on from 65, so the first column's count ends at 165 and its percentage ends at
         ' 207, just inside the border at 210.
@@ -152,14 +153,14 @@ Partial Public Class frm58月間実績帳票
             e.Graphics.DrawString(CStr(SEI_NENREI_SYUKEI(0, I)), F(9, "", ""), Brushes.Black, X, Y, M_StringFormat)
             ' Every percentage divides by SEI_NENREI_SYUKEI(2, 8), the total row's total column,
             ' so the male and female rows are shares of the grand total, not of their own row.
-            ' When that total is zero, Double division raises no error and prints a non-number.
-            e.Graphics.DrawString((CDbl(SEI_NENREI_SYUKEI(0, I)) / CDbl(SEI_NENREI_SYUKEI(2, 8)) * 100).ToString("#0.0") + "%", F(8, "", ""), Brushes.Black, X + 42, Y + 1, M_StringFormat)
+            ' When that total is zero, the percentage is printed as 0.0%.
+            e.Graphics.DrawString((If(T = 0, 0.0, CDbl(SEI_NENREI_SYUKEI(0, I)) / T * 100)).ToString("#0.0") + "%", F(8, "", ""), Brushes.Black, X + 42, Y + 1, M_StringFormat)
 
             e.Graphics.DrawString(CStr(SEI_NENREI_SYUKEI(1, I)), F(9, "", ""), Brushes.Black, X, Y + 18, M_StringFormat)
-            e.Graphics.DrawString((CDbl(SEI_NENREI_SYUKEI(1, I)) / CDbl(SEI_NENREI_SYUKEI(2, 8)) * 100).ToString("#0.0") + "%", F(8, "", ""), Brushes.Black, X + 42, Y + 19, M_StringFormat)
+            e.Graphics.DrawString((If(T = 0, 0.0, CDbl(SEI_NENREI_SYUKEI(1, I)) / T * 100)).ToString("#0.0") + "%", F(8, "", ""), Brushes.Black, X + 42, Y + 19, M_StringFormat)
 
             e.Graphics.DrawString(CStr(SEI_NENREI_SYUKEI(2, I)), F(9, "", ""), Brushes.Black, X, Y + 36, M_StringFormat)
-            e.Graphics.DrawString((CDbl(SEI_NENREI_SYUKEI(2, I)) / CDbl(SEI_NENREI_SYUKEI(2, 8)) * 100).ToString("#0.0") + "%", F(8, "", ""), Brushes.Black, X + 42, Y + 37, M_StringFormat)
+            e.Graphics.DrawString((If(T = 0, 0.0, CDbl(SEI_NENREI_SYUKEI(2, I)) / T * 100)).ToString("#0.0") + "%", F(8, "", ""), Brushes.Black, X + 42, Y + 37, M_StringFormat)
         Next
 
         e.Graphics.DrawLine(P1B, XI, YD, XPOS, YD)
