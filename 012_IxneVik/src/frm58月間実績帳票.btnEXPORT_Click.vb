@@ -57,7 +57,7 @@ Partial Public Class frm58月間実績帳票
                 Dim WK_DATA As String
                 ' False truncates any existing file of the same name. Shift-JIS is the encoding
                 ' for every line of every report.
-                Dim writer As New System.IO.StreamWriter(
+                Using writer As New System.IO.StreamWriter(
                     saveFileDialog1.FileName, False,
                     System.Text.Encoding.GetEncoding("shift_jis"))
 
@@ -346,6 +346,7 @@ Partial Public Class frm58月間実績帳票
                             ' times the sign-flipped M0080. For example, 300 × 4 gives 1200 in the
                             ' 今月売上原価 column.
                             WK_M0090 = (WK_M0110 * WK_M0080)
+                            WK_KORITU = (WK_M0030 * WK_M0080)
                             ' 月末在庫数 is M0050 − M0080 + M0140 + M0120 + M0130. For example, 10 − 4
                             ' + 6 + 0 + 0 gives 12. The 月末在庫額 column is then 12 × M0110, so 12 ×
                             ' 300 gives 3600.
@@ -357,8 +358,8 @@ Partial Public Class frm58月間実績帳票
                             WK_DATA = WK_DATA & "," & WK_M0030
                             WK_DATA = WK_DATA & "," & WK_M0110
                             WK_DATA = WK_DATA & "," & WK_M0080
-                            ' WK_KORITU is declared as 0 and never assigned, so the 今月売上額 column
-                            ' is always written as 0.
+                            ' WK_KORITU is the selling price times the sign-flipped M0080, written
+                            ' in the 今月売上額 column.
                             WK_DATA = WK_DATA & "," & WK_KORITU
                             WK_DATA = WK_DATA & "," & WK_M0090
                             WK_DATA = WK_DATA & "," & WK_M0050
@@ -759,9 +760,9 @@ Partial Public Class frm58月間実績帳票
                             writer.WriteLine(WK_DATA)
                         Next
                 End Select
-                ' Close flushes the buffered text to the file. The confirmation below is shown
-                ' only after it.
-                writer.Close()
+                ' End Using closes the writer and flushes the buffered text to the file. The
+                ' confirmation below is shown only after it.
+                End Using
 
                 frm91KAKUNIN_MSG1 = SYS_PRINT_MODE & ".csv を出力しました。"
                 frm91KAKUNIN_MSG2 = ""
