@@ -85,7 +85,7 @@ Partial Public Class frm58月間実績帳票
                 If PRT_RETSU_CNT <= 11 Then
                     EE = S + PRT_RETSU_CNT
                 Else
-                    EE = S + 11
+                    EE = S + 9
                 End If
             ElseIf m_Psub = 1 Then
                 S = 12
