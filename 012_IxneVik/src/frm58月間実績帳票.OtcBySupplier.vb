@@ -150,7 +150,10 @@ Partial Public Class frm58月間実績帳票
                     .Close()
                 End With
             Catch ex As Exception
-                ' A failure is only reported, and the function still returns 0.
+                ' A failure is reported, and the function returns -1 with no rows.
+                rtn = -1
+                PRT_PRTDATA_CNT = 0
+                If (RS_DM_RZPT IsNot Nothing) AndAlso (RS_DM_RZPT.State <> 0) Then RS_DM_RZPT.Close()
                 Call ERROR_MESSAGE("", "ＯＴＣ仕入先別集計表_集計", ex.Message)
             End Try
         End If
@@ -192,21 +195,21 @@ Partial Public Class frm58月間実績帳票
 
         Dim sSMEI1 As String
         sSMEI1 = ""
-        sSMEI1 = sSMEI1 & "SELECT D_SIRE.D0040, D_SMEI.D0030, SUM(D_SMEI.D0050) As TENSU, SUM(D_SMEI.D0050*D_SMEI.D0060) AS KINGA"
+        sSMEI1 = sSMEI1 & "SELECT D_SMEI.D0030, SUM(D_SMEI.D0050) As TENSU, SUM(D_SMEI.D0050*D_SMEI.D0060) AS KINGA"
         sSMEI1 = sSMEI1 & "  FROM D_SIRE INNER JOIN D_SMEI ON D_SIRE.D0010 = D_SMEI.D0010"
         sSMEI1 = sSMEI1 & " WHERE D_SIRE.D0020 >= '" & sWHERE & "'"
         sSMEI1 = sSMEI1 & "   AND D_SIRE.D0020 <= '" & sSIR & "'"
         sSMEI1 = sSMEI1 & "   AND D_SIRE.D0030 = 10"
-        sSMEI1 = sSMEI1 & " GROUP BY D_SIRE.D0040, D_SMEI.D0030"
+        sSMEI1 = sSMEI1 & " GROUP BY D_SMEI.D0030"
 
         Dim sSMEI2 As String
         sSMEI2 = ""
-        sSMEI2 = sSMEI2 & "SELECT D_SIRE.D0040, D_SMEI.D0030, SUM(D_SMEI.D0050) As TENSU, SUM(D_SMEI.D0050*D_SMEI.D0060) AS KINGA"
+        sSMEI2 = sSMEI2 & "SELECT D_SMEI.D0030, SUM(D_SMEI.D0050) As TENSU, SUM(D_SMEI.D0050*D_SMEI.D0060) AS KINGA"
         sSMEI2 = sSMEI2 & "  FROM D_SIRE INNER JOIN D_SMEI ON D_SIRE.D0010 = D_SMEI.D0010"
         sSMEI2 = sSMEI2 & " WHERE D_SIRE.D0020 >= '" & sWHERE & "'"
         sSMEI2 = sSMEI2 & "   AND D_SIRE.D0020 <= '" & sSIR & "'"
         sSMEI2 = sSMEI2 & "   AND D_SIRE.D0030 = 20"
-        sSMEI2 = sSMEI2 & " GROUP BY D_SIRE.D0040, D_SMEI.D0030"
+        sSMEI2 = sSMEI2 & " GROUP BY D_SMEI.D0030"
         sSQL = ""
         sSQL = sSQL & "SELECT"
         sSQL = sSQL & "  M_ITEM.D0010 AS M0010"
@@ -266,6 +269,8 @@ Partial Public Class frm58月間実績帳票
             '検索条件等
             Dim wTitle As String = SYS_PRINT_JYOKEN2
             Dim WTITLE2 As String = ""
+            ' The heading shows the supplier of the first row this page prints.
+            If (PRT_PRTDATA_START + 1 < PRT_PRTDATA_CNT) Then OLD_SHISETSU = PRT_PRTDATA(PRT_PRTDATA_START + 1, 8)
             ' An empty supplier code prints "no supplier set". A code missing from M_SIRE prints
             ' the code with "not registered".
             If (OLD_SHISETSU = "") Then
