@@ -234,7 +234,9 @@ Partial Public Class frm58月間実績帳票
                         ' as "25.0".
                         PRT_PRTDATA(IDX, 6) = (Value4 - (Value2 * Value3))
 
-                        PRT_PRTDATA(IDX, 7) = ((CDbl(Value4 - (Value2 * Value3))) / CDbl(Value4) * 100).ToString("0.0")
+                        If Value4 <> 0 Then
+                            PRT_PRTDATA(IDX, 7) = ((CDbl(Value4 - (Value2 * Value3))) / CDbl(Value4) * 100).ToString("0.0")
+                        End If
 
                         ' Regular sales are the total less the discounted part. With 25 sold and
                         ' 10 discounted, 15 prints as the regular count and Value4 - Value7 as its
@@ -264,9 +266,15 @@ Partial Public Class frm58月間実績帳票
                 End With
 
             Catch e As Exception
-                ' The error is only reported. The function still returns 0, and the page count
-                ' uses whatever PRT_PRTDATA_CNT holds.
+                ' The error is reported and the row count is cleared, so no rows are printed.
+                ' The function returns 1.
                 Call ERROR_MESSAGE("", "ＯＴＣ値引管理表_集計", e.Message)
+                PRT_PRTDATA_CNT = 0
+                Try
+                    If RS_DM_RZPT IsNot Nothing Then RS_DM_RZPT.Close()
+                Catch
+                End Try
+                Return 1
             End Try
         End If
 
@@ -314,6 +322,9 @@ Partial Public Class frm58月間実績帳票
         wCreSQL_2 = ""
         wCreSQL_2 = wCreSQL_2 & "SELECT"
         wCreSQL_2 = wCreSQL_2 & "  D_UMEI.D0060      AS N0010"
+        wCreSQL_2 = wCreSQL_2 & ", D_UMEI.D0070      AS N0020"
+        wCreSQL_2 = wCreSQL_2 & ", D_UMEI.D0090      AS N0030"
+        wCreSQL_2 = wCreSQL_2 & ", D_UMEI.D0100      AS N0040"
         wCreSQL_2 = wCreSQL_2 & ", Sum(D_UMEI.D0080) As N0080"
         wCreSQL_2 = wCreSQL_2 & ", Sum(D_UMEI.D0150) As N0150"
         wCreSQL_2 = wCreSQL_2 & ", Sum(D_UMEI.D0180) As N0180"
@@ -346,9 +357,9 @@ Partial Public Class frm58月間実績帳票
 
         wCreSQL = wCreSQL & " From (" & wCreSQL_1 & ") C_UMEI1 "
         wCreSQL = wCreSQL & " LEFT JOIN (" & wCreSQL_2 & ") C_UMEI2"
-        ' C_UMEI2 is grouped by four columns but joined on the code alone, so a code sold under
-        ' two names, prices or costs gives one output row for each matching pair.
-        wCreSQL = wCreSQL & " ON C_UMEI1.M0010 = C_UMEI2.N0010"
+        ' C_UMEI2 is grouped by four columns and joined on the same four, so each row of C_UMEI1
+        ' picks up only the discount totals of its own name, price and cost.
+        wCreSQL = wCreSQL & " ON (C_UMEI1.M0010 = C_UMEI2.N0010) AND (C_UMEI1.M0020 = C_UMEI2.N0020) AND (C_UMEI1.M0030 = C_UMEI2.N0030) AND (C_UMEI1.M0040 = C_UMEI2.N0040)"
 
         ＯＴＣ値引管理表_集計_SQL = wCreSQL
 
@@ -458,9 +469,9 @@ Partial Public Class frm58月間実績帳票
                     wCreSql = wCreSql & " WHERE D_UMEI.D0140 =  '" & Replace(iKikaku, "'", "''") & "'"
                 End If
 
-                ' D0100 is grouped on but not selected, so one product sold at two D0100 values
-                ' prints as two rows that look alike.
-                wCreSql = wCreSql & " GROUP BY D_UMEI.D0140, D_UMEI.D0190, D_UMEI.D0070, D_UMEI.D0060, M_ITEM.D0050, D_UMEI.D0090, D_UMEI.D0100"
+                ' Only selected columns are grouped on, so a product sold at several D0100 values
+                ' prints as one row.
+                wCreSql = wCreSql & " GROUP BY D_UMEI.D0140, D_UMEI.D0190, D_UMEI.D0070, D_UMEI.D0060, M_ITEM.D0050, D_UMEI.D0090"
                 ' Ordering by D0140 first keeps each promotion's rows together, and OLD_KIKAKU is
                 ' later set from row 0's promotion.
                 wCreSql = wCreSql & " ORDER BY D_UMEI.D0140, D_UMEI.D0190, D_UMEI.D0060"
@@ -546,6 +557,12 @@ Partial Public Class frm58月間実績帳票
 
             Catch e As Exception
                 Call ERROR_MESSAGE("", "企画実績集計表_集計", e.Message)
+                PRT_PRTDATA_CNT = 0
+                Try
+                    If RS_DM_RZPT IsNot Nothing Then RS_DM_RZPT.Close()
+                Catch
+                End Try
+                Return 1
             End Try
         End If
 
