@@ -59,7 +59,7 @@ Partial Public Class frm58月間実績帳票
         '
         Try
             ' Holds rows 0 to 3000, including the total line. More than 3000 printed detail rows
-            ' make an index fail into the Catch, so PRT_PRTDATA_CNT is not set by this call.
+            ' make an index fail into the Catch, so PRT_PRTDATA_CNT is set to 0 by this call.
             ReDim PRT_PRTDATA(3000, SYS_PRINT_KOUSU)    '明細行
             ReDim PRT_PRTLINE(3000)                     '明細行
             '
@@ -146,6 +146,8 @@ Partial Public Class frm58月間実績帳票
 
         Catch ex As Exception
             ERROR_MESSAGE("", "入出庫一覧表_集計", ex.Message)
+            PRT_PRTDATA_CNT = 0
+            rtn = 1
         End Try
         '
         '印刷ページ情報退避
@@ -155,7 +157,7 @@ Partial Public Class frm58月間実績帳票
         ' -1 means no row has been printed yet. The print routine sets it to the last row drawn.
         PRT_PRTDATA_START = -1                                      '先頭行
 
-        ' Returns 0 in every case, including after a caught error.
+        ' Returns 0, or 1 after a caught error.
         Return rtn
     End Function
     '----------------------------------------------------------------------------
