@@ -26,6 +26,7 @@ Partial Public Class frm58月間実績帳票
                 txtKURIKOSHI.Text = RS_D_KURI.Fields("D0030").Value
             End If
         Else
+            RS_D_KURI.Close()
             LW_SQL = "SELECT * FROM D_KURI WHERE D0010 = '" & DateAdd(DateInterval.Month, -1, LW_DATE).ToString("yyyyMM") & "'"
             RS_D_KURI = MSTDB.Execute(LW_SQL)
             If RS_D_KURI.EOF = False Then
@@ -35,7 +36,7 @@ Partial Public Class frm58月間実績帳票
             End If
         End If
 
-        ' Either branch leaves RS_D_KURI assigned, so closing here covers both lookups.
+        ' Either branch leaves RS_D_KURI assigned, so closing here covers the last lookup.
         RS_D_KURI.Close() : RS_D_KURI = Nothing
 
     End Sub
