@@ -60,7 +60,11 @@ Partial Public Class frm58月間実績帳票
             If PRT_PAGE_COUNT > 1 Then
                 ' Second and later pages print only the rest of the third column's buffer at its
                 ' usual x. No totals are recomputed and nothing else is drawn.
-                OTC_RYOSYUSYO_PRINT(e, 110, 55 + SYS_TENKEN_WIDTH * 2)  '商品行位置
+                If M_SYSF_TB(148).PARA4 = "1" Then
+                    OTC_RYOSYUSYO_PRINT(e, 110, 95 + SYS_TENKEN_WIDTH * 2)
+                Else
+                    OTC_RYOSYUSYO_PRINT(e, 110, 55 + SYS_TENKEN_WIDTH * 2)  '商品行位置
+                End If
                 Exit Sub
             End If
 
@@ -432,12 +436,11 @@ Partial Public Class frm58月間実績帳票
                                     Dim SNMB As String = ""
                                     Dim SNYU As String = ""
                                     While .EOF = False
-                                        ' CStr of a DBNull value throws, so a null name, type or
-                                        ' date here ends this column through the inner Catch.
-                                        If SSNMCHK <> CStr(.Fields("S0010").Value) Or SNMB <> CStr(.Fields("S0020").Value) Or SNYU <> CStr(.Fields("S0025").Value) Then
-                                            SSNMCHK = .Fields("S0010").Value
-                                            SNMB = .Fields("S0020").Value
-                                            SNYU = .Fields("S0025").Value
+                                        ' A null name, type or date is read as an empty string.
+                                        If SSNMCHK <> Convert.ToString(.Fields("S0010").Value) Or SNMB <> Convert.ToString(.Fields("S0020").Value) Or SNYU <> Convert.ToString(.Fields("S0025").Value) Then
+                                            SSNMCHK = Convert.ToString(.Fields("S0010").Value)
+                                            SNMB = Convert.ToString(.Fields("S0020").Value)
+                                            SNYU = Convert.ToString(.Fields("S0025").Value)
                                             AAA = ""
                                             AAA += LeftB(SSNMCHK & Space(20), 18) & Space(1)
                                             AAA += 保険種別(SNMB)
@@ -678,6 +681,7 @@ Partial Public Class frm58月間実績帳票
                     ' W_UMEI_TB is shared and is reused by the refund section; W_UMEI_COUNT, not
                     ' the array length, marks how many entries are current.
                     W_UMEI_COUNT = SHOHINA
+                    .Close()
                 End With
                 If W_UMEI_COUNT = 0 Then                        '該当無し
                     Call REPORT_WRITE("　　※該当なし", 0, "", 0)  '項目
@@ -715,6 +719,7 @@ Partial Public Class frm58月間実績帳票
                                     strNAME = .Fields("D0080").Value
                                 End If
                             End If
+                            .Close()
                         End With
 
                         '２行折り返し項目名印刷
@@ -833,6 +838,7 @@ Partial Public Class frm58月間実績帳票
                         W += 1
                         .MoveNext()
                     Loop
+                    .Close()
                 End With
                 If W = 0 Then                 '該当無し
                     Call REPORT_WRITE("　　※該当なし", 0, "", 0)
@@ -874,6 +880,7 @@ Partial Public Class frm58月間実績帳票
                 strSQL += "  C_UMEI.S0270  AS T0270"
                 strSQL += ", C_UMEI.S1020  AS T1020"
                 strSQL += ", C_UMEI.S1150  AS T1150"
+                strSQL += ", C_UMEI.S1000  AS T1000"
                 strSQL += ", DM_KNJA.D0030 AS K0030"
                 strSQL += "  FROM((" & sSQLA & ") C_UMEI INNER JOIN D_URIF On (C_UMEI.S0030 = D_URIF.D0030) And (C_UMEI.S0020 = D_URIF.D0020) And (C_UMEI.S0010 = D_URIF.D0010)) INNER JOIN DM_KNJA On C_UMEI.S1020 = DM_KNJA.D0010"
                 strSQL += " WHERE C_UMEI.S0270 <  0"
@@ -903,6 +910,11 @@ Partial Public Class frm58月間実績帳票
                         Else
                             W_UMEI_TB(SHOHINA).D1150 = .Fields("T1150").Value    '負担種別
                         End If
+                        If IsDBNull(.Fields("T1000").Value) Then
+                            W_UMEI_TB(SHOHINA).D1000 = ""
+                        Else
+                            W_UMEI_TB(SHOHINA).D1000 = .Fields("T1000").Value
+                        End If
                         If IsDBNull(.Fields("K0030").Value) Then
                             W_UMEI_TB(SHOHINA).KNAME = ""
                         Else
@@ -912,6 +924,7 @@ Partial Public Class frm58月間実績帳票
                         .MoveNext()
                     Loop
                     W_UMEI_COUNT = SHOHINA
+                    .Close()
                 End With
 
                 If W_UMEI_COUNT = 0 Then                        '該当無し
@@ -1017,6 +1030,7 @@ Partial Public Class frm58月間実績帳票
                         .MoveNext()
                     Loop
                     W_UMEX_CNT = SHOHINA
+                    .Close()
                 End With
 
                 If W_UMEX_CNT > 0 Then
