@@ -190,7 +190,7 @@ Partial Public Class frm58月間実績帳票
                         PRT_PRTDATA(iGYO, 3) = CStr(BIRTHDAY(.Fields("S0060").Value, .Fields("S0061").Value, "/"))
 
                         '調剤日
-                        If IsDBNull(.Fields("R0065").Value) = True Then
+                        If IsDBNull(.Fields("R0060").Value) = True Then
                             PRT_PRTDATA(iGYO, 4) = ""
                         Else
                             ' Eight-digit text becomes "yyyy/mm/dd".
@@ -243,7 +243,7 @@ Partial Public Class frm58月間実績帳票
                             PRT_PRTDATA(iGYO, 9) = CInt(.Fields("K0110").Value).ToString("#,0")
                         End If
 
-                        If PRT_PRTDATA(iGYO, 11) = "" Then
+                        If IsDBNull(.Fields("R1130").Value) OrElse CStr(.Fields("R1130").Value) = "" Then
                             '未収理由
                             If IsDBNull(.Fields("R1120").Value) = True Then
                                 PRT_PRTDATA(iGYO, 10) = ""
@@ -306,8 +306,8 @@ Partial Public Class frm58月間実績帳票
 
                     PRT_PRTDATA_CNT = iGYO
 
-                    ' The recordset is closed only after every row has been read. If an error
-                    ' occurs earlier, the Catch below skips this call.
+                    ' The recordset is closed here after every row has been read. If an error
+                    ' occurs earlier, the Catch below closes it instead.
                     .Close()
                 End With
 
@@ -315,6 +315,9 @@ Partial Public Class frm58月間実績帳票
             Catch ex As Exception
                 ' Errors are only reported here, so the caller still receives 0.
                 Call ERROR_MESSAGE("", "D_UNEB_GET", ex.Message)
+                If Not RS_DM_RZPT Is Nothing AndAlso RS_DM_RZPT.State <> 0 Then
+                    RS_DM_RZPT.Close()
+                End If
             End Try
 
         End If
