@@ -62,8 +62,8 @@ Partial Public Class frm58月間実績帳票
         Else
             Try
                 If D_KAIN_GETALL(cmbYYMM_MATSU.Text) = True Then
-                    ' With no records, PRT_PRTDATA_CNT and both arrays keep whatever they held
-                    ' before.
+                    ' With no records, PRT_PRTDATA_CNT is set to 0 and both arrays keep whatever
+                    ' they held before.
                     If D_KAIN_CNT > 0 Then
 
                         ' ReDim gives upper bounds, so each array holds D_KAIN_CNT + 1 rows.
@@ -94,6 +94,8 @@ Partial Public Class frm58月間実績帳票
                         Next gi
                         ' After the loop, gi equals D_KAIN_CNT.
                         PRT_PRTDATA_CNT = gi
+                    Else
+                        PRT_PRTDATA_CNT = 0
                     End If
                 End If
 
