@@ -330,8 +330,8 @@ Partial Public Class frm58月間実績帳票
                             ' 11, and columns 10 and 12 are zeroed.
                             PRT_PRTDATA(PRTROW, 11) = PRT_PRTDATA(PRTROW, 8)
                             PRT_PRTDATA(PRTROW, 12) = "0"
-                            ' If M_SSET_GET fails, column 13 is not written in this pass and keeps
-                            ' whatever that cell held before.
+                            ' If M_SSET_GET fails, column 13 is left blank.
+                            PRT_PRTDATA(PRTROW, 13) = ""
                             If M_SSET_GET(UNPAID_NO) = True Then
                                 PRT_PRTDATA(PRTROW, 13) = M_SSET.D0020
                             End If
@@ -344,6 +344,9 @@ Partial Public Class frm58月間実績帳票
                 End With
             Catch ex As Exception
                 ' On failure PRT_PRTDATA_CNT is not set in this pass and keeps its earlier value.
+                If RS_DM_RZPT IsNot Nothing AndAlso (RS_DM_RZPT.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                    RS_DM_RZPT.Close()
+                End If
                 ERROR_MESSAGE("", "調剤売上一覧表_集計", ex.Message)
             End Try
         End If
