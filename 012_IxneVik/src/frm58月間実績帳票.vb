@@ -706,6 +706,7 @@ Partial Public Class frm58月間実績帳票
                         intCNT = intCNT + 1
                         .MoveNext()
                     Loop
+                    .Close()
                 End With
                 SYS_EIGYO_CNT = intCNT
 
