@@ -146,7 +146,9 @@ Public Class frm59帳票印刷
             Case Keys.Escape
                 Call btnCANCEL_Click(sender, e)
             Case Keys.F3
-                Call btnCSVFILE_Click(sender, e)
+                If btnCSVFILE.Visible Then
+                    Call btnCSVFILE_Click(sender, e)
+                End If
             Case Keys.F4
                 Call btnPRINT_Click(sender, e)
             Case Keys.F5
@@ -190,97 +192,98 @@ Public Class frm59帳票印刷
                         Call M_SYSF_UPD(0)
                         ' Shift_JIS is used whatever the system code page is.
                         Dim Encording As Encoding = Encoding.GetEncoding("shift_jis")
-                        Dim objFl As New System.IO.StreamWriter(dlg.FileName, False, Encording)
-                        ' Every record in this file is 120 characters. The header is
-                        ' 1+2+1+10+40+4+4+15+3+15+1+7+17 = 120.
-                        Dim buffer As String = ""
-                        buffer &= "1"   'データ区分
-                        buffer &= "91"  'コード区分(91:JIS)
-                        buffer &= "0"   '依頼人コードの区分
-                        ' Pads with zeros on the left and keeps the last 10 characters, so "123"
-                        ' gives "0000000123". Left(... & Space(n), n) likewise pads with spaces or
-                        ' cuts to n.
-                        buffer &= Microsoft.VisualBasic.Right("0000000000" & M_SYSF_TB(231).PARA1, 10)  '委託者コード
-                        buffer &= Microsoft.VisualBasic.Left(M_SYSF_TB(231).PARA2 & Space(40), 40)      '委託者名
-                        ' Only month and day are written; the year is not part of the record.
-                        buffer &= txtDATE.Value.ToString("MMdd")                                  '振替日
-                        buffer &= Microsoft.VisualBasic.Right("0000" & M_SYSF_TB(231).PARA3, 4) '取扱金融機関コード
-                        M_BANK.D0010 = M_SYSF_TB(231).PARA3
-                        If (M_BANK_GET()) Then
-                            buffer &= Microsoft.VisualBasic.Left(M_BANK.D0020 & Space(15), 15)  '取扱金融機関名
-                        Else
-                            buffer &= Microsoft.VisualBasic.Space(15)  '取扱金融機関名
-                        End If
-                        buffer &= Microsoft.VisualBasic.Right("000" & M_SYSF_TB(231).PARA4, 3) '取扱支店コード
-                        M_BSTN.D0010 = M_SYSF_TB(231).PARA3
-                        M_BSTN.D0020 = M_SYSF_TB(231).PARA4
-                        If (M_BSTN_GET()) Then
-                            buffer &= Microsoft.VisualBasic.Left(M_BSTN.D0030 & Space(15), 15) '取扱支店名
-                        Else
-                            buffer &= Microsoft.VisualBasic.Space(15) '取扱支店名
-                        End If
-                        ' Keeps the last character only. An empty setting gives "0".
-                        buffer &= Microsoft.VisualBasic.Right("0" & M_SYSF_TB(232).PARA1, 1)      '預金種目
-                        buffer &= Microsoft.VisualBasic.Right("0000000" & M_SYSF_TB(232).PARA2, 7) '口座番号
-                        '被委託者コード
-                        buffer &= Space(17)
-                        buffer &= vbCrLf
-
-                        Dim KSU As Integer = 0
-                        Dim KNG As Integer = 0
-                        For ii As Int16 = 0 To SYS_PRINT_GYOSU - 1
-                            '２レコード目　口座振替データ
-                            If (SYS_PRINT_GYOTB(ii, 0) <> "") Then
-                                buffer &= "2"   'データ区分
-                                ' Bank code, branch code and account number are written as given,
-                                ' so they must arrive as exactly 4, 3 and 7 characters to keep the
-                                ' width: 1+4+15+3+15+4+1+7+30+10+1+10+10+1+8 = 120.
-                                buffer &= SYS_PRINT_GYOTB(ii, 3)       '銀行コード
-                                buffer &= Microsoft.VisualBasic.Left(SYS_PRINT_GYOTB(ii, 4) & Space(15), 15)  '銀行名
-                                buffer &= SYS_PRINT_GYOTB(ii, 5)       '支店コード
-                                buffer &= Microsoft.VisualBasic.Left(SYS_PRINT_GYOTB(ii, 6) & Space(15), 15) '支店名
-                                buffer &= Space(4) '手形交換所　枝番
-                                If (SYS_PRINT_GYOTB(ii, 7) = "当座預金") Then
-                                    buffer &= "2"  '預金種目　当座預金
-                                Else
-                                    buffer &= "1"  '預金種目　普通預金
-                                End If
-                                buffer &= SYS_PRINT_GYOTB(ii, 8) '口座番号
-                                buffer &= Microsoft.VisualBasic.Left(SYS_PRINT_GYOTB(ii, 9) & Space(30), 30) '預金者名
-                                ' CInt throws on a non-numeric amount, and the running total
-                                ' throws once it passes Integer.MaxValue. Both end in the Catch
-                                ' below.
-                                buffer &= CInt(SYS_PRINT_GYOTB(ii, 2)).ToString("D10") '引落額
-                                KSU += 1
-                                KNG += SYS_PRINT_GYOTB(ii, 2)
-                                buffer &= "1"   '新規コード
-                                buffer &= CInt(SYS_PRINT_GYOTB(ii, 0)).ToString("D10") '顧客コード
-                                buffer &= Microsoft.VisualBasic.Space(10) '振替結果コード
-                                buffer &= "0"   '引落額変更コード
-                                buffer &= Microsoft.VisualBasic.Space(8)  '予備
-                                buffer &= vbCrLf
+                        Using objFl As New System.IO.StreamWriter(dlg.FileName, False, Encording)
+                            ' Every record in this file is 120 characters. The header is
+                            ' 1+2+1+10+40+4+4+15+3+15+1+7+17 = 120.
+                            Dim buffer As String = ""
+                            buffer &= "1"   'データ区分
+                            buffer &= "91"  'コード区分(91:JIS)
+                            buffer &= "0"   '依頼人コードの区分
+                            ' Pads with zeros on the left and keeps the last 10 characters, so "123"
+                            ' gives "0000000123". Left(... & Space(n), n) likewise pads with spaces or
+                            ' cuts to n.
+                            buffer &= Microsoft.VisualBasic.Right("0000000000" & M_SYSF_TB(231).PARA1, 10)  '委託者コード
+                            buffer &= Microsoft.VisualBasic.Left(M_SYSF_TB(231).PARA2 & Space(40), 40)      '委託者名
+                            ' Only month and day are written; the year is not part of the record.
+                            buffer &= txtDATE.Value.ToString("MMdd")                                  '振替日
+                            buffer &= Microsoft.VisualBasic.Right("0000" & M_SYSF_TB(231).PARA3, 4) '取扱金融機関コード
+                            M_BANK.D0010 = M_SYSF_TB(231).PARA3
+                            If (M_BANK_GET()) Then
+                                buffer &= Microsoft.VisualBasic.Left(M_BANK.D0020 & Space(15), 15)  '取扱金融機関名
+                            Else
+                                buffer &= Microsoft.VisualBasic.Space(15)  '取扱金融機関名
                             End If
-                        Next
-                        '８レコード目
-                        buffer &= "8"   'データ区分
-                        ' Trailer: 1+6+12+6+12+6+12+65 = 120. The other-bank and same-bank
-                        ' breakdowns are always written as zeros.
-                        buffer &= KSU.ToString("D6")   '合計件数
-                        buffer &= KNG.ToString("D12") '引き落とし額合計
-                        buffer &= "000000"            '他行合計件数
-                        buffer &= "000000000000"           '他行振替額合計
-                        buffer &= "000000"            '当行合計件数
-                        buffer &= "000000000000"           '当行振替額合計
-                        buffer &= Microsoft.VisualBasic.Space(65)
-                        buffer &= vbCrLf
-                        '９レコード目
-                        buffer &= "9"   'データ区分
-                        ' End record: 1 + 119 spaces = 120.
-                        buffer &= Microsoft.VisualBasic.Space(119)
-                        ' The whole file is built as one string. WriteLine adds a final CrLf after
-                        ' the end record.
-                        objFl.WriteLine(buffer)
-                        objFl.Close()
+                            buffer &= Microsoft.VisualBasic.Right("000" & M_SYSF_TB(231).PARA4, 3) '取扱支店コード
+                            M_BSTN.D0010 = M_SYSF_TB(231).PARA3
+                            M_BSTN.D0020 = M_SYSF_TB(231).PARA4
+                            If (M_BSTN_GET()) Then
+                                buffer &= Microsoft.VisualBasic.Left(M_BSTN.D0030 & Space(15), 15) '取扱支店名
+                            Else
+                                buffer &= Microsoft.VisualBasic.Space(15) '取扱支店名
+                            End If
+                            ' Keeps the last character only. An empty setting gives "0".
+                            buffer &= Microsoft.VisualBasic.Right("0" & M_SYSF_TB(232).PARA1, 1)      '預金種目
+                            buffer &= Microsoft.VisualBasic.Right("0000000" & M_SYSF_TB(232).PARA2, 7) '口座番号
+                            '被委託者コード
+                            buffer &= Space(17)
+                            buffer &= vbCrLf
+
+                            Dim KSU As Integer = 0
+                            Dim KNG As Integer = 0
+                            For ii As Int16 = 0 To SYS_PRINT_GYOSU - 1
+                                '２レコード目　口座振替データ
+                                If (SYS_PRINT_GYOTB(ii, 0) <> "") Then
+                                    buffer &= "2"   'データ区分
+                                    ' Bank code, branch code and account number are written as given,
+                                    ' so they must arrive as exactly 4, 3 and 7 characters to keep the
+                                    ' width: 1+4+15+3+15+4+1+7+30+10+1+10+10+1+8 = 120.
+                                    buffer &= SYS_PRINT_GYOTB(ii, 3)       '銀行コード
+                                    buffer &= Microsoft.VisualBasic.Left(SYS_PRINT_GYOTB(ii, 4) & Space(15), 15)  '銀行名
+                                    buffer &= SYS_PRINT_GYOTB(ii, 5)       '支店コード
+                                    buffer &= Microsoft.VisualBasic.Left(SYS_PRINT_GYOTB(ii, 6) & Space(15), 15) '支店名
+                                    buffer &= Space(4) '手形交換所　枝番
+                                    If (SYS_PRINT_GYOTB(ii, 7) = "当座預金") Then
+                                        buffer &= "2"  '預金種目　当座預金
+                                    Else
+                                        buffer &= "1"  '預金種目　普通預金
+                                    End If
+                                    buffer &= SYS_PRINT_GYOTB(ii, 8) '口座番号
+                                    buffer &= Microsoft.VisualBasic.Left(SYS_PRINT_GYOTB(ii, 9) & Space(30), 30) '預金者名
+                                    ' CInt throws on a non-numeric amount, and the running total
+                                    ' throws once it passes Integer.MaxValue. Both end in the Catch
+                                    ' below.
+                                    buffer &= CInt(SYS_PRINT_GYOTB(ii, 2)).ToString("D10") '引落額
+                                    KSU += 1
+                                    KNG += SYS_PRINT_GYOTB(ii, 2)
+                                    buffer &= "1"   '新規コード
+                                    buffer &= CInt(SYS_PRINT_GYOTB(ii, 0)).ToString("D10") '顧客コード
+                                    buffer &= Microsoft.VisualBasic.Space(10) '振替結果コード
+                                    buffer &= "0"   '引落額変更コード
+                                    buffer &= Microsoft.VisualBasic.Space(8)  '予備
+                                    buffer &= vbCrLf
+                                End If
+                            Next
+                            '８レコード目
+                            buffer &= "8"   'データ区分
+                            ' Trailer: 1+6+12+6+12+6+12+65 = 120. The other-bank and same-bank
+                            ' breakdowns are always written as zeros.
+                            buffer &= KSU.ToString("D6")   '合計件数
+                            buffer &= KNG.ToString("D12") '引き落とし額合計
+                            buffer &= "000000"            '他行合計件数
+                            buffer &= "000000000000"           '他行振替額合計
+                            buffer &= "000000"            '当行合計件数
+                            buffer &= "000000000000"           '当行振替額合計
+                            buffer &= Microsoft.VisualBasic.Space(65)
+                            buffer &= vbCrLf
+                            '９レコード目
+                            buffer &= "9"   'データ区分
+                            ' End record: 1 + 119 spaces = 120.
+                            buffer &= Microsoft.VisualBasic.Space(119)
+                            ' The whole file is built as one string. WriteLine adds a final CrLf after
+                            ' the end record.
+                            objFl.WriteLine(buffer)
+                            objFl.Close()
+                        End Using
                         frm91KAKUNIN_MSG1 = System.IO.Path.GetFileName(dlg.FileName) & " を出力しました。"
                         frm91KAKUNIN_MSG2 = ""
                         frm91KAKUNIN_MSG3 = ""
@@ -325,15 +328,15 @@ Public Class frm59帳票印刷
                                     buffer &= ","
                                 End If
                                 If SYS_PRINT_KOUTB(jj).KTYPE = 1 Then
-                                    ' Numeric text shorter than 9 characters goes through CInt,
+                                    ' Numeric text shorter than 9 characters goes through CDec,
                                     ' which drops the thousands separators added by "#,0", so
-                                    ' "1,234" is written as 1234. Longer values are written as
-                                    ' they are.
+                                    ' "1,234" is written as 1234. Longer values are written
+                                    ' with their separators removed.
                                     If IsNumeric(SYS_PRINT_GYOTB(ii, jj)) Then
                                         If (SYS_PRINT_GYOTB(ii, jj).Length < 9) Then
-                                            buffer &= CInt(SYS_PRINT_GYOTB(ii, jj)).ToString   '商品コードは－が消えてしまうので修正
+                                            buffer &= CDec(SYS_PRINT_GYOTB(ii, jj)).ToString   '商品コードは－が消えてしまうので修正
                                         Else
-                                            buffer &= SYS_PRINT_GYOTB(ii, jj)
+                                            buffer &= SYS_PRINT_GYOTB(ii, jj).Replace(",", "")
                                         End If
                                     Else
                                         buffer &= SYS_PRINT_GYOTB(ii, jj)
@@ -375,30 +378,31 @@ Public Class frm59帳票印刷
         'ダイアログを表示する
         If dlg.ShowDialog() = DialogResult.OK Then
             'OKボタンがクリックされたとき
-            Dim sr As New System.IO.StreamReader(dlg.FileName, System.Text.Encoding.Default)
-            ' The file is read in the system ANSI code page. A line is kept only when it splits
-            ' into exactly SYS_PRINT_KOUSU fields and the first field is numeric, so header and
-            ' blank lines are skipped. Every comma splits a field. Rows go into SYS_PRINT_GYOTB
-            ' from index 0 without resizing it, so the array must already have room for every kept
-            ' line.
-            Dim LNo As Integer = 0
-            While (sr.Peek() >= 0)
-                Dim line As String = sr.ReadLine()
-                'カンマ区切りで分割して配列に格納する
-                Dim values As String() = line.Split(CChar(","))
-                If (values.Length = SYS_PRINT_KOUSU) Then
-                    If IsNumeric(values(0)) Then
-                        For ii As Integer = 0 To SYS_PRINT_KOUSU - 1
-                            SYS_PRINT_GYOTB(LNo, ii) = values(ii)
-                        Next
-                        LNo += 1
+            Using sr As New System.IO.StreamReader(dlg.FileName, System.Text.Encoding.Default)
+                ' The file is read in the system ANSI code page. A line is kept only when it splits
+                ' into exactly SYS_PRINT_KOUSU fields and the first field is numeric, so header and
+                ' blank lines are skipped. Every comma splits a field. Rows go into SYS_PRINT_GYOTB
+                ' from index 0 without resizing it, so the array must already have room for every kept
+                ' line.
+                Dim LNo As Integer = 0
+                While (sr.Peek() >= 0)
+                    Dim line As String = sr.ReadLine()
+                    'カンマ区切りで分割して配列に格納する
+                    Dim values As String() = line.Split(CChar(","))
+                    If (values.Length = SYS_PRINT_KOUSU) Then
+                        If IsNumeric(values(0)) Then
+                            For ii As Integer = 0 To SYS_PRINT_KOUSU - 1
+                                SYS_PRINT_GYOTB(LNo, ii) = values(ii)
+                            Next
+                            LNo += 1
+                        End If
                     End If
-                End If
-            End While
-            ' The imported count replaces the row count. Older rows past it stay in the array but
-            ' are ignored.
-            SYS_PRINT_GYOSU = LNo
-            sr.Close()
+                End While
+                ' The imported count replaces the row count. Older rows past it stay in the array but
+                ' are ignored.
+                SYS_PRINT_GYOSU = LNo
+                sr.Close()
+            End Using
 
         Else
             'キャンセルされた
@@ -429,6 +433,8 @@ Public Class frm59帳票印刷
             m_Page_To = m_Pmax
             If (Not SET_PAPER_SIZE(M_SYSF_TB(71).PARA1, SYS_PRINT_PAPER_SIZE, SYS_PRINT_PAPER_MUKI)) Then
                 MessageBox.Show("指定の用紙サイズが設定できませんでした。")
+                lblERRMSG.Text = ""
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
 
@@ -633,6 +639,7 @@ Public Class frm59帳票印刷
                 If (PrintDialog1.ShowDialog(Me) <> DialogResult.OK) Then
                     'キャンセル
                     e.Cancel = True
+                    Exit Sub
                 End If
                 ' When all pages are chosen, FromPage and ToPage keep the 1 to m_Pmax set above.
                 m_Page_From = PrintDialog1.PrinterSettings.FromPage
