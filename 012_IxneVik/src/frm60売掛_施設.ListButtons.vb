@@ -272,6 +272,8 @@ Partial Public Class frm60売掛_施設
                         WIDX = WIDX + 1
                     Next I
                     NYUKIN_KNJA_CNT = WIDX
+                Else
+                    Exit Sub
                 End If
             End If
             SYS_BLACK1100_FORM = "frm68KAK_NYUKIN"
@@ -320,6 +322,10 @@ Partial Public Class frm60売掛_施設
         ' An individual facility is invoiced as one row taken from KAKE_KNJA, without loading
         ' residents.
         If KAKE_SSET.D0120 = "1" Then
+            KAKE_KNJA.D0010 = 0
+            KAKE_KNJA.売掛金額 = KAKE_SSET.S1010
+            KAKE_KNJA.入金金額 = KAKE_SSET.S1020
+            KAKE_KNJA.売掛残高 = KAKE_SSET.S1030
             ReDim Preserve SEIKYU_KNJA_TB(0)
             SEIKYU_KNJA_TB(0) = KAKE_KNJA
             SEIKYU_KNJA_CNT = 1
