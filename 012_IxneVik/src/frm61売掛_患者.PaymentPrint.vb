@@ -132,7 +132,7 @@ Partial Public Class frm61売掛_患者
                     D2_KNJA_TB(KNJAIDX).売掛残高 = KAKE_KNJA.売掛残高
 
                     ' The closing date has its single quotes doubled for the SQL literal, and the
-                    ' numeric IDs go in unquoted. Any error from the update is discarded, and the
+                    ' numeric IDs go in unquoted. Any error from the update is reported, and the
                     ' screen keeps the new amounts either way.
                     Try
                         '         ***** ＤＢへの書き込み *****
@@ -148,7 +148,7 @@ Partial Public Class frm61売掛_患者
                         MSTDB.Execute(SQLSRT2)
 
                     Catch ex As Exception
-
+                        ERROR_MESSAGE(Me.Name, "btnNYUKIN_Click", ex.Message)
                     End Try
 
 
@@ -250,8 +250,11 @@ Partial Public Class frm61売掛_患者
                             MSTDB.Execute(SQLSRT2)
 
                         Catch ex As Exception
-
+                            ERROR_MESSAGE(Me.Name, "btnNYUKIN_Click", ex.Message)
                         End Try
+
+                        WSSELSEQ = D2_KNJA_TB(WSARRAY2).SELSEQ
+                        DM_KNJA_TB(WSSELSEQ) = D2_KNJA_TB(WSARRAY2)
 
                     End If
                     ' This runs for every D2_KNJA_TB row, selected or not, so both totals are
@@ -547,9 +550,9 @@ Partial Public Class frm61売掛_患者
 
         frm.ShowDialog()
 
-        ' The past balance from the closing-date dialog goes into DM_KNJA_TB at KNJAIDX and into
-        ' column 8 of the list.
-        DM_KNJA_TB(KNJAIDX).過去残高 = SYS_KAKE_ZANGAKU
+        ' The past balance from the closing-date dialog goes into DM_KNJA_TB at the row's SELSEQ
+        ' and into column 8 of the list at KNJAIDX.
+        DM_KNJA_TB(D2_KNJA_TB(KNJAIDX).SELSEQ).過去残高 = SYS_KAKE_ZANGAKU
         lvwICHIRAN.Items(KNJAIDX).SubItems(8).Text = CStr(SYS_KAKE_ZANGAKU.ToString("#,#"))
 
     End Sub
