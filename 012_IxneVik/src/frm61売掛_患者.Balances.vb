@@ -57,7 +57,8 @@ Partial Public Class frm61売掛_患者
 
                     D2_KNJA_TB(KNJAIDX).入金金額 += D2_KNJA_TB(KNJAIDX).売掛金額
                     D2_KNJA_TB(KNJAIDX).売掛金額 = 0
-                    KAKE_KNJA.入金金額 = D2_KNJA_TB(KNJAIDX).入金金額 ^ KAKE_KNJA.売掛残高 = D2_KNJA_TB(KNJAIDX).売掛金額
+                    KAKE_KNJA.入金金額 = D2_KNJA_TB(KNJAIDX).入金金額
+                    KAKE_KNJA.売掛残高 = D2_KNJA_TB(KNJAIDX).売掛金額
 
                     lvwICHIRAN.Items(KNJAIDX).SubItems(6).Text = Format(KAKE_KNJA.入金金額, "#,#")
                     lvwICHIRAN.Items(KNJAIDX).SubItems(7).Text = ""
@@ -112,7 +113,7 @@ Partial Public Class frm61売掛_患者
 
 
         Catch ex As Exception
-
+            Call ERROR_MESSAGE("", "btnKURIKOSHI_Click", ex.Message)
         End Try
     End Sub
 
@@ -204,7 +205,7 @@ Partial Public Class frm61売掛_患者
 
 
         Catch ex As Exception
-
+            Call ERROR_MESSAGE("", "btnCHOSEI_Click", ex.Message)
         End Try
     End Sub
 
@@ -225,7 +226,7 @@ Partial Public Class frm61売掛_患者
             MSTDB.Execute(SQL)
 
             SQL = ""
-            SQL = SQL & "SELECT *"
+            SQL = SQL & "SELECT DISTINCT D0010"
             SQL = SQL & "  FROM D_KAKE"
             SQL = SQL & " WHERE D0020 = '1'"
             SQL = SQL & "   AND D0030 =  " & KAKE_SSET.D0010
