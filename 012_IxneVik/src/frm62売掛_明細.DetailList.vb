@@ -46,7 +46,7 @@ Partial Public Class frm62売掛_明細
                 wDATE = Mid(D_KMEI_TB(cnt).計上日付, 1, 4) & "/" & Mid(D_KMEI_TB(cnt).計上日付, 5, 2) & "/" & Mid(D_KMEI_TB(cnt).計上日付, 7, 2)
                 ' The suffix is appended to the D_KMEI_TB entry itself, not only to the list text,
                 ' so later reads of 明細名称 include it.
-                If D_KMEI_TB(D_KMEI_CNT).調剤日付 <> "" Then
+                If D_KMEI_TB(cnt).調剤日付 <> "" Then
                     ' The first six characters of the two yyyyMMdd dates are compared, so the
                     ' label is added only when the year or month differs.
                     If Mid(D_KMEI_TB(cnt).計上日付, 1, 6) <> Mid(D_KMEI_TB(cnt).調剤日付, 1, 6) Then
@@ -287,6 +287,7 @@ Partial Public Class frm62売掛_明細
             End If
 
         Catch ex As Exception
+            Call ERROR_MESSAGE(Me.Name, "btnDELETE_Click", ex.Message)
         End Try
     End Sub
 
@@ -340,6 +341,7 @@ Partial Public Class frm62売掛_明細
                 Call KOUSIN_BUTTON_HYOUJI(0)
             End If
         Catch ex As Exception
+            Call ERROR_MESSAGE(Me.Name, "btnZENKURI_Click", ex.Message)
         End Try
     End Sub
 End Class
