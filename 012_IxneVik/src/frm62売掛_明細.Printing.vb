@@ -95,8 +95,9 @@ Partial Public Class frm62売掛_明細
             '(5)ブラックバックフォームから起動されたフォーム名
             SYS_BLACKBACK_FORM = "frm59帳票印刷"
             ' All SYS_PRINT_* values must be set before this dialog opens.
-            Dim frmBACK As New frm01BACKFORM
-            frmBACK.ShowDialog()
+            Using frmBACK As New frm01BACKFORM
+                frmBACK.ShowDialog()
+            End Using
 
         Catch ex As Exception
             ERROR_MESSAGE(Me.Name, "btnPRINT_Click", ex.Message)
