@@ -339,13 +339,15 @@ Public Class frm64売掛_納品書
                 MessageBox.Show("指定の用紙サイズが設定できませんでした。")
             End If
 
-            Cursor = Cursors.Default
-
-            lblERRMSG.Text = ""
-
         Catch ex As Exception
 
             ERROR_MESSAGE("frm64売掛_納品書", "btnPRINT_Click", ex.Message)
+
+        Finally
+
+            Cursor = Cursors.Default
+
+            lblERRMSG.Text = ""
 
         End Try
 
