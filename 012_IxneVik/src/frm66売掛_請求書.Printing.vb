@@ -134,9 +134,9 @@ Partial Public Class frm66売掛_請求書
             .PrinterName = M_SYSF_TB(71).PARA1
         End With
 
-        ' m_kubun here still holds the value from the previous run (0 before any), because
-        ' BeginPrint sets it only after orientation is chosen.
-        If m_kubun = 3 And M_SYSF_TB(293).PARA3 = "1" Then
+        ' The mode BeginPrint will choose is worked out here from the same settings, because
+        ' BeginPrint sets m_kubun only after orientation is chosen.
+        If (KAKE_SSET.D0120 = "1" Or KAKE_KNJA.D0010 <> 0) And M_SYSF_TB(293).PARA3 = "1" Then
             PrintDocument1.DefaultPageSettings.Landscape = True '横印刷
         Else
             PrintDocument1.DefaultPageSettings.Landscape = False '縦印刷
@@ -153,11 +153,12 @@ Partial Public Class frm66売掛_請求書
             .PrintPreviewControl.Zoom = 1.2
         End With
 
-        ' Errors from the preview dialog are dropped, so the status text and cursor are still
-        ' reset.
+        ' Errors from the preview dialog are reported and caught, so the status text and cursor
+        ' are still reset.
         Try
             PrintPreviewDialog1.ShowDialog(Me)
         Catch ex As Exception
+            Call ERROR_MESSAGE(Me.Name, "btnPREVIEW_Click", ex.Message) 'エラーメッセージ処理
         End Try
 
 
@@ -253,6 +254,8 @@ Partial Public Class frm66売掛_請求書
                 Me.Refresh()
             End If
         Catch ex As Exception
+            e.Cancel = True
+            Call ERROR_MESSAGE(Me.Name, "PrintDocument1_BeginPrint", ex.Message) 'エラーメッセージ処理
         End Try
 
     End Sub
@@ -261,6 +264,7 @@ Partial Public Class frm66売掛_請求書
     ''' calls. m_kubun 1 starts the summary, 2 continues it, and 3 prints the per-customer invoices.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim bLOAD As Boolean = False
 LOOP_SEIKYU_SYO:        '請求書印刷ループ
         Select Case m_kubun
             Case 1
@@ -314,6 +318,7 @@ LOOP_KANJA:     '患者請求書印刷ループ
                 Call D_UMEI_KAKE_MEISAI(KAKE_SSET.D0010, 0, SYS_KAKE_SIMEBI, "1", "1", "")
                 OLD_KEY = 0
                 mk_Page = 1
+                bLOAD = True
                 ' This is the detail pages for the customer at Pk1_GYO lines per page; for
                 ' example, 40 lines at 18 per page gives 3 pages.
                 mk_MaxPage = Math.Ceiling(D_KMEI_CNT / Pk1_GYO)
@@ -324,56 +329,61 @@ LOOP_KANJA:     '患者請求書印刷ループ
                 Call D_UMEI_KAKE_MEISAI(KAKE_SSET.D0010, SEIKYU_KNJA_TB(m_Page - 1).D0010, SYS_KAKE_SIMEBI, "1", "1", PRTKBN)
                 OLD_KEY = SEIKYU_KNJA_TB(m_Page - 1).D0010
                 mk_Page = 1
+                bLOAD = True
                 mk_MaxPage = Math.Ceiling(D_KMEI_CNT / Pk1_GYO)
             End If
         End If
 
-        ' Each detail line whose care-insurance amount is nonzero and differs from its receivable
-        ' is split in two: the line keeps the remainder, and a new line named 介護保険負担金 carries the
-        ' care amount. For example, 10000 with 3000 care becomes a 7000 line and a 3000 line. The
-        ' split keeps the customer total unchanged.
-        ReDim D_KMEI_WK(D_KMEI_CNT)
-        For i As Integer = 0 To D_KMEI_CNT - 1
-            D_KMEI_WK(i) = D_KMEI_TB(i)
-        Next
-        Dim K As Integer
-        K = 0
-        ' The total is summed from the unsplit copy into slot 0, whichever customer is printing.
-        SEIKYU_KNJA_TB(0).売掛金額 = 0
-        For i As Integer = 0 To D_KMEI_CNT - 1
-            ReDim Preserve D_KMEI_TB(K)
-            SEIKYU_KNJA_TB(0).売掛金額 = SEIKYU_KNJA_TB(0).売掛金額 + D_KMEI_WK(i).売掛金額
+        ' Once, when a customer's lines have just been loaded, each detail line whose
+        ' care-insurance amount is nonzero and differs from its receivable is split in two: the
+        ' line keeps the remainder, and a new line named 介護保険負担金 carries the care amount. For
+        ' example, 10000 with 3000 care becomes a 7000 line and a 3000 line. The split keeps the
+        ' customer total unchanged.
+        If bLOAD Then
+            ReDim D_KMEI_WK(D_KMEI_CNT)
+            For i As Integer = 0 To D_KMEI_CNT - 1
+                D_KMEI_WK(i) = D_KMEI_TB(i)
+            Next
+            Dim K As Integer
+            K = 0
+            ' The total is summed from the unsplit copy into slot 0, whichever customer is printing.
+            SEIKYU_KNJA_TB(0).売掛金額 = 0
+            For i As Integer = 0 To D_KMEI_CNT - 1
+                ReDim Preserve D_KMEI_TB(K)
+                SEIKYU_KNJA_TB(0).売掛金額 = SEIKYU_KNJA_TB(0).売掛金額 + D_KMEI_WK(i).売掛金額
 
-            If D_KMEI_WK(i).介護金額 = 0 Then
-                D_KMEI_TB(K) = D_KMEI_WK(i)
-                K = K + 1
-            Else
-                If D_KMEI_WK(i).売掛金額 = D_KMEI_WK(i).介護金額 Then
+                If D_KMEI_WK(i).介護金額 = 0 Then
                     D_KMEI_TB(K) = D_KMEI_WK(i)
                     K = K + 1
                 Else
-                    D_KMEI_TB(K) = D_KMEI_WK(i)
-                    D_KMEI_TB(K).売掛金額 = D_KMEI_TB(K).売掛金額 - D_KMEI_TB(K).介護金額
-                    K = K + 1
-                    ReDim Preserve D_KMEI_TB(K)
-                    D_KMEI_TB(K) = D_KMEI_WK(i)
-                    D_KMEI_TB(K).明細名称 = "介護保険負担金"
-                    D_KMEI_TB(K).売掛金額 = D_KMEI_TB(K).介護金額
-                    K = K + 1
+                    If D_KMEI_WK(i).売掛金額 = D_KMEI_WK(i).介護金額 Then
+                        D_KMEI_TB(K) = D_KMEI_WK(i)
+                        K = K + 1
+                    Else
+                        D_KMEI_TB(K) = D_KMEI_WK(i)
+                        D_KMEI_TB(K).売掛金額 = D_KMEI_TB(K).売掛金額 - D_KMEI_TB(K).介護金額
+                        K = K + 1
+                        ReDim Preserve D_KMEI_TB(K)
+                        D_KMEI_TB(K) = D_KMEI_WK(i)
+                        D_KMEI_TB(K).明細名称 = "介護保険負担金"
+                        D_KMEI_TB(K).売掛金額 = D_KMEI_TB(K).介護金額
+                        K = K + 1
+                    End If
                 End If
-            End If
 
-        Next
-
-        D_KMEI_CNT = K
-
-        ' For 総あたり the total is summed again from the split lines, which gives the same figure
-        ' because the split preserves the sum.
-        If KAKE_SSET.D0120 = "1" Then
-            SEIKYU_KNJA_TB(0).売掛金額 = 0
-            For K = 0 To D_KMEI_CNT - 1
-                SEIKYU_KNJA_TB(0).売掛金額 = SEIKYU_KNJA_TB(0).売掛金額 + D_KMEI_TB(K).売掛金額
             Next
+
+            D_KMEI_CNT = K
+            mk_MaxPage = Math.Ceiling(D_KMEI_CNT / Pk1_GYO)
+
+            ' For 総あたり the total is summed again from the split lines, which gives the same figure
+            ' because the split preserves the sum.
+            If KAKE_SSET.D0120 = "1" Then
+                SEIKYU_KNJA_TB(0).売掛金額 = 0
+                For K = 0 To D_KMEI_CNT - 1
+                    SEIKYU_KNJA_TB(0).売掛金額 = SEIKYU_KNJA_TB(0).売掛金額 + D_KMEI_TB(K).売掛金額
+                Next
+            End If
         End If
 
         If m_Ryosyu = 0 Then
