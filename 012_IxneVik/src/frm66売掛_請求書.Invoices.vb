@@ -185,8 +185,9 @@ Partial Public Class frm66売掛_請求書
             '-------------------------------------------------------------------------------------------
             If System.IO.File.Exists(M_SYSF_TB(297).PARA4) = True Then
                 e.Graphics.DrawString(M_SYSF_TB(287).PARA1, F(11), Brushes.Black, WLEFT + 640, WTOP, targetString)
-                Dim imageNew As Image = Image.FromFile(M_SYSF_TB(297).PARA4)
-                e.Graphics.DrawImage(imageNew, WLEFT + 635, WTOP - 10, imageNew.Width, imageNew.Height)
+                Using imageNew As Image = Image.FromFile(M_SYSF_TB(297).PARA4)
+                    e.Graphics.DrawImage(imageNew, WLEFT + 635, WTOP - 10, imageNew.Width, imageNew.Height)
+                End Using
 
             Else
                 e.Graphics.DrawString(M_SYSF_TB(287).PARA1, F(11), Brushes.Black, WLEFT + 650, WTOP, targetString)
@@ -239,8 +240,9 @@ Partial Public Class frm66売掛_請求書
             '-------------------------------------------------------------------------------------------
             If System.IO.File.Exists(M_SYSF_TB(297).PARA4) = True Then
                 e.Graphics.DrawString(M_SYSF_TB(290).PARA1, F(11), Brushes.Black, WLEFT + 640, WTOP, targetString)
-                Dim imageNew As Image = Image.FromFile(M_SYSF_TB(297).PARA4)
-                e.Graphics.DrawImage(imageNew, WLEFT + 635, WTOP - 10, imageNew.Width, imageNew.Height)
+                Using imageNew As Image = Image.FromFile(M_SYSF_TB(297).PARA4)
+                    e.Graphics.DrawImage(imageNew, WLEFT + 635, WTOP - 10, imageNew.Width, imageNew.Height)
+                End Using
 
             Else
                 e.Graphics.DrawString(M_SYSF_TB(290).PARA1, F(11), Brushes.Black, WLEFT + 650, WTOP, targetString)
