@@ -287,6 +287,7 @@ Partial Public Class frm66売掛_請求書
                 e.Graphics.DrawString(M_SYSF_TB(287).PARA1, F(11, "", ""), Brushes.Black, w_indent + 640, w_top, sf)
                 Dim img As Image = Image.FromFile(M_SYSF_TB(297).PARA4)
                 e.Graphics.DrawImage(img, w_left + 635, w_top - 10, img.Width, img.Height)
+                img.Dispose()
             Else
                 e.Graphics.DrawString(M_SYSF_TB(287).PARA1, F(11, "", ""), Brushes.Black, w_indent + 650, w_top, sf)
             End If
@@ -302,9 +303,9 @@ Partial Public Class frm66売掛_請求書
             End If
             ' FAX is appended only when its value is longer than one character.
             If M_SYSF_TB(246).PARA1.Length > 1 Then
-                e.Graphics.DrawString(M_SYSF_TB(287).PARA4 & "  FAX " & M_SYSF_TB(246).PARA1, F(8, "", ""), Brushes.Black, w_left + 650, w_top, sf)
+                e.Graphics.DrawString(M_SYSF_TB(287).PARA4 & "  FAX " & M_SYSF_TB(246).PARA1, F(8, "", ""), Brushes.Black, w_indent + 650, w_top, sf)
             Else
-                e.Graphics.DrawString(M_SYSF_TB(287).PARA4, F(9, "", ""), Brushes.Black, w_left + 650, w_top, sf)
+                e.Graphics.DrawString(M_SYSF_TB(287).PARA4, F(9, "", ""), Brushes.Black, w_indent + 650, w_top, sf)
             End If
 
             '支払
@@ -339,6 +340,7 @@ Partial Public Class frm66売掛_請求書
                 e.Graphics.DrawString(M_SYSF_TB(290).PARA1, F(11, "", ""), Brushes.Black, w_indent + 640, w_top, sf)
                 Dim img As Image = Image.FromFile(M_SYSF_TB(297).PARA4)
                 e.Graphics.DrawImage(img, w_left + 635, w_top - 10, img.Width, img.Height)
+                img.Dispose()
             Else
                 e.Graphics.DrawString(M_SYSF_TB(290).PARA1, F(11, "", ""), Brushes.Black, w_indent + 650, w_top, sf) ' 20/10/09
             End If
@@ -489,6 +491,7 @@ Partial Public Class frm66売掛_請求書
                 e.Graphics.DrawString(M_SYSF_TB(290).PARA1, F(11, "", ""), Brushes.Black, w_left + 640, w_top, sf) ' 20/10/09
                 Dim img As Image = Image.FromFile(M_SYSF_TB(297).PARA4)
                 e.Graphics.DrawImage(img, w_left + 635, w_top - 10, img.Width, img.Height)
+                img.Dispose()
             Else
                 e.Graphics.DrawString(M_SYSF_TB(290).PARA1, F(11, "", ""), Brushes.Black, w_left + 650, w_top, sf) ' 20/10/09
             End If
@@ -518,6 +521,7 @@ Partial Public Class frm66売掛_請求書
             w_top = w_top + 200
             e.Graphics.DrawLine(P1B, w_left, w_top, w_left + 650, w_top)
         End If
+        sf.Dispose()
 
     End Sub
 
