@@ -191,13 +191,11 @@ Public Class frm68売掛_入金
         If KAKE_SSET.D0120 <> "1" And KAKE_KNJA.D0010 = 0 Then
             PRT_NYUSYUKIN_KEI = intNYUKIN
         Else
-            ' The typed amount replaces the defaults set in Load. It is also added to the
-            ' patient's paid total and taken off the balance.
+            ' The typed amount replaces the defaults set in Load. It is added to the
+            ' patient's paid total and taken off the balance once the payment goes through.
             PRT_NYUSYUKIN_KEI = CInt(txtNYUKIN.Text)
             URIAGE_MAIN.HARAI = PRT_NYUSYUKIN_KEI
             URIAGE_MAIN_TRI(0).KING = PRT_NYUSYUKIN_KEI
-            KAKE_KNJA.入金金額 = KAKE_KNJA.入金金額 + PRT_NYUSYUKIN_KEI
-            KAKE_KNJA.売掛残高 = KAKE_KNJA.売掛残高 - PRT_NYUSYUKIN_KEI
         End If
 
         '決済処理（金種別）
@@ -478,6 +476,11 @@ Public Class frm68売掛_入金
                 '処理なし
 
         End Select
+
+        If Not (KAKE_SSET.D0120 <> "1" And KAKE_KNJA.D0010 = 0) Then
+            KAKE_KNJA.入金金額 = KAKE_KNJA.入金金額 + PRT_NYUSYUKIN_KEI
+            KAKE_KNJA.売掛残高 = KAKE_KNJA.売掛残高 - PRT_NYUSYUKIN_KEI
+        End If
 
         ' The receipt prints before the data is recorded, so it exists even if recording fails.
         NYUSYUKIN_REPORT_PRINT()                '入出金レシートの印刷
