@@ -17,8 +17,8 @@ Public Class frm69自賠責請求書印刷
     m_Pmax = D_JBAI_PRINT_CNT
     '-------------------------------------
     m_Page_From = m_Page
-    ' The page range is set only on load. Both buttons close the form after one run, so m_Page is
-    ' never reused for a second pass.
+    ' The page range is set only on load. m_Page goes back to m_Page_From at the start of every
+    ' print run.
     m_Page_To = m_Pmax
 
     'Resize
@@ -60,9 +60,12 @@ Public Class frm69自賠責請求書印刷
 
       Me.Cursor = Cursors.WaitCursor
 
+      SYS_PRINT_DATE = Now.ToString("yyyy年MM月dd日")
+
       ' The printer name comes from system setting row 71.
       If SET_PAPER_SIZE(M_SYSF_TB(71).PARA1, SYS_PRINT_PAPER_SIZE, SYS_PRINT_PAPER_MUKI) = False Then
         MessageBox.Show("指定の用紙サイズが設定できませんでした。")
+        Me.Cursor = Cursors.Default
         Exit Sub
       End If
 
@@ -72,6 +75,7 @@ Public Class frm69自賠責請求書印刷
       Me.Close()
 
     Catch ex As Exception
+      Me.Cursor = Cursors.Default
       Call ERROR_MESSAGE("frm59帳票印刷", "btnPRINT_Click", ex.Message)
     End Try
 
@@ -87,8 +91,7 @@ Public Class frm69自賠責請求書印刷
 
       Me.Cursor = Cursors.WaitCursor
 
-      ' Only the preview path sets the date drawn at the top of the letter. btnPRINT_Click draws
-      ' whatever SYS_PRINT_DATE already holds.
+      ' Both the preview and print paths set the date drawn at the top of the letter.
       SYS_PRINT_DATE = Now.ToString("yyyy年MM月dd日")
 
       If SET_PAPER_SIZE(M_SYSF_TB(71).PARA1, SYS_PRINT_PAPER_SIZE, SYS_PRINT_PAPER_MUKI) = False Then
@@ -139,6 +142,10 @@ Public Class frm69自賠責請求書印刷
       e.HasMorePages = False  '印刷ページ継続 TRUE:印刷継続  FALSE:印刷終了
     End If
 
+  End Sub
+
+  Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+    m_Page = m_Page_From
   End Sub
 
   Private Sub REPORT_PRINT(e As System.Drawing.Printing.PrintPageEventArgs)
@@ -268,11 +275,11 @@ Public Class frm69自賠責請求書印刷
     End If
 
     ' The date update is done here, inside page drawing, so each claim is stamped only when its
-    ' insurer's page is actually rendered.
+    ' insurer's page is actually printed.
     For i As Integer = 0 To D_JBAI_CNT - 1
       ' Claims belonging to this page's insurer are matched on both D0020 and D0025, stamped with
-      ' today's date in D0060, and written through D_JBAI_DATE_UPD. This runs on every page
-      ' render, so a preview also stamps and saves the dates.
+      ' today's date in D0060, and written through D_JBAI_DATE_UPD. A preview render skips this.
+      If PrintDocument1.PrintController.IsPreview Then Exit For
       If D_JBAI_TB(i).D0020 = D_JBAI_PRINT_TB(m_Page - 1).D0020 And D_JBAI_TB(i).D0025 = D_JBAI_PRINT_TB(m_Page - 1).D0025 Then
         D_JBAI_TB(i).D0060 = Now.ToString("yyyy/MM/dd")
         D_JBAI = D_JBAI_TB(i)
