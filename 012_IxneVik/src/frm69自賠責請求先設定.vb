@@ -239,6 +239,8 @@ Public Class frm69自賠責請求先設定
             End If
 
         Catch ex As Exception
+            lblERRMSG.Text = ex.Message
+            Me.btnKOSIN.Enabled = False
 
         End Try
     End Sub
@@ -361,6 +363,7 @@ Public Class frm69自賠責請求先設定
                     'すでに登録済み
                     If Not .EOF Then
                         lblERRMSG.Text = "この会社名は登録済みです。"
+                        .Close()
                         Exit Sub
                     End If
 
@@ -425,6 +428,7 @@ Public Class frm69自賠責請求先設定
                 With RS_D_JBST
                     If Not .EOF Then
                         lblERRMSG.Text = "この担当者は登録済みです。"
+                        .Close()
                         Exit Sub
                     End If
 
@@ -476,12 +480,12 @@ Public Class frm69自賠責請求先設定
                 End With
             End If
 
-            D_JBAI.D0030 = D_JBST_TB(Me.cmbTANTOU.SelectedIndex).D0010
+            D_JBAI.D0030 = D_JBST.D0010
             D_JBAI.D0040 = Me.txtCHOZAI.Text
             D_JBAI.D0050 = Me.txtBUNSYO.Text
             D_JBAI.D0060 = ""
             D_JBAI.KENSU = Me.lblKENSU.Text
-            D_JBAI.SEIKY = Me.cmbKAISYA.Text
+            D_JBAI.SEIKY = D_JBSK.D0020
             D_JBAI.TANTO = Me.cmbTANTOU.Text
 
 
@@ -508,6 +512,7 @@ Public Class frm69自賠責請求先設定
             Me.Close()
 
         Catch ex As Exception
+            lblERRMSG.Text = ex.Message
 
         End Try
     End Sub
