@@ -55,6 +55,7 @@ Partial Public Class frm70MNT_KIHON
                     M_SYSF_TB(75).PARA1 = "0"
                 Else
                     M_SYSF_TB(78).PARA1 = CStr(pOposKey.GetValue("Port"))
+                    pOposKey.Close()
                 End If
             End If
 
