@@ -62,10 +62,10 @@ Partial Public Class frm70MNT_KIHON
         ' Index 40 exists after the ReDim but is never filled, so this loop must stop at 39 or
         ' AddHandler would hit a null element.
         For i As Integer = 0 To 39
-            ' MouseDown fires on any mouse press but never on Enter or Space, so these buttons
-            ' cannot be triggered from the keyboard. Each call adds another handler, so this
-            ' routine must run only once per form.
-            AddHandler btnKINOU(i).MouseDown, AddressOf btnKINOU_Click
+            ' Click fires on a completed left-button click and on Enter or Space, so these
+            ' buttons can also be triggered from the keyboard. Each call adds another handler,
+            ' so this routine must run only once per form.
+            AddHandler btnKINOU(i).Click, AddressOf btnKINOU_Click
         Next
         '20150720 ADD END
     End Sub

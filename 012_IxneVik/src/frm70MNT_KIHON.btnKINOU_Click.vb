@@ -4,7 +4,7 @@ Partial Public Class frm70MNT_KIHON
     ''' it, as frm70MNT_基本_子機 does; the chosen "R,G,B" and text colour go to strKINOU, which
     ''' the save writes to slots 101-110. An empty colour after the picker closes leaves the key.
     ''' </summary>
-    Private Sub btnKINOU_Click(sender As Object, e As MouseEventArgs)
+    Private Sub btnKINOU_Click(sender As Object, e As EventArgs)
         For i As Integer = 0 To 39
             If btnKINOU(i).Equals(sender) Then
                 frm81MNT_キー割付_COLOR = strKINOU(i)
