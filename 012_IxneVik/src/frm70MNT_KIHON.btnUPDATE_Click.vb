@@ -32,7 +32,7 @@ Partial Public Class frm70MNT_KIHON
         End If
         ' A valid hour is later stored in row 33 as two digits followed by "00". For example, 7
         ' becomes "0700".
-        If CInt(txtKIRIKAE.Text) > 23 Then
+        If CInt(txtKIRIKAE.Text) > 23 OrElse CInt(txtKIRIKAE.Text) < 0 Then
             lblERRMSG.Text = "■営業切替時間は０～２３で設定してください。"
             Exit Sub
         End If
@@ -86,11 +86,11 @@ Partial Public Class frm70MNT_KIHON
                 Exit Sub
             End If
             ' The department must already exist in the department master.
-            If Not M_BUMN_GET(CInt(txtNSIPS_URIBMN2.Text)) Then
+            If Not IsNumeric(txtNSIPS_URIBMN2.Text) OrElse Not M_BUMN_GET(CInt(txtNSIPS_URIBMN2.Text)) Then
                 lblERRMSG.Text = "容器代の部門が未登録です。"
                 Exit Sub
             End If
-            If Not M_BUMN_GET(CInt(txtNSIPS_URIBMN3.Text)) Then
+            If Not IsNumeric(txtNSIPS_URIBMN3.Text) OrElse Not M_BUMN_GET(CInt(txtNSIPS_URIBMN3.Text)) Then
                 lblERRMSG.Text = "その他の部門が未登録です。"
                 Exit Sub
             End If
