@@ -40,7 +40,7 @@ Partial Public Class frm70MNT_KIHON
             frm.ShowDialog()
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message)
         End Try
 
     End Sub
