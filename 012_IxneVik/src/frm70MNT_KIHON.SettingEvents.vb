@@ -59,6 +59,7 @@ Partial Public Class frm70MNT_KIHON
             SYS_BLACKBACK_FORM = "frm94IMPORT"
             BACKFORM = New frm01BACKFORM
             BACKFORM.ShowDialog()
+            BACKFORM.Dispose()
 
         Catch ex As Exception
 
@@ -551,7 +552,7 @@ Partial Public Class frm70MNT_KIHON
 
     Private Sub btnREGUPD_Click(sender As Object, e As EventArgs) Handles btnREGUPD.Click
 
-        Dim REG As RegistryKey
+        Dim REG As RegistryKey = Nothing
 
         Try
             lblERRMSG.Text = ""
@@ -563,7 +564,9 @@ Partial Public Class frm70MNT_KIHON
                 If REG Is Nothing Then
                     ' A missing key is created with the value stored as a string. The existing-key
                     ' path below stores it as a DWord.
-                    Registry.CurrentUser.CreateSubKey("Software\Fenrador\Config\Device").SetValue("DevType", txtFENRADOR_MODE.Text)
+                    Using NEWREG As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Fenrador\Config\Device")
+                        NEWREG.SetValue("DevType", txtFENRADOR_MODE.Text)
+                    End Using
                     FENRADOR_CONECT_MODE = txtFENRADOR_MODE.Text
                 Else
                     FENRADOR_CONECT_MODE = REG.GetValue("DevType")
@@ -581,6 +584,8 @@ Partial Public Class frm70MNT_KIHON
             End If
         Catch ex As Exception
 
+        Finally
+            If REG IsNot Nothing Then REG.Close()
         End Try
 
     End Sub
@@ -660,6 +665,7 @@ Partial Public Class frm70MNT_KIHON
         SYS_BLACK1100_FORM = "frm91KAKUNIN"
         Dim BACKFORM As New frm03BACKFRM2
         BACKFORM.ShowDialog()
+        BACKFORM.Dispose()
 
     End Sub
 
