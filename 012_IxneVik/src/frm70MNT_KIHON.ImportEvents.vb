@@ -38,35 +38,37 @@ Partial Public Class frm70MNT_KIHON
 
                     ' Encoding.Default is the machine's ANSI code page, so the CSV must be saved
                     ' in that code page for the Japanese names to read correctly.
-                    Dim sr As New System.IO.StreamReader(DIALOG_CSV.FileName, System.Text.Encoding.Default)
-                    Do While sr.Peek() >= 0
-                        csvSplit(sr.ReadLine())
+                    Using sr As New System.IO.StreamReader(DIALOG_CSV.FileName, System.Text.Encoding.Default)
+                        Do While sr.Peek() >= 0
+                            csvSplit(sr.ReadLine())
 
-                        arrCSV_DATA = New String(CSV_DATA.Length) {}
-                        arrCSV_DATA = CSV_DATA
+                            arrCSV_DATA = New String(CSV_DATA.Length) {}
+                            arrCSV_DATA = CSV_DATA
 
-                        ' Column 4 picks the row type: "1" fills M_BANK from columns 0, 2 and 3,
-                        ' "2" fills M_BSTN from columns 0 to 3, and any other value skips the
-                        ' line. A line with fewer than five fields throws, and the empty Catch
-                        ' ends the import with no message.
-                        Select Case arrCSV_DATA(4)
-                            Case Is = "1"
-                                M_BANK.D0010 = arrCSV_DATA(0)
-                                M_BANK.D0020 = arrCSV_DATA(2)
-                                M_BANK.D0030 = arrCSV_DATA(3)
-                                If M_BANK_INS() = False Then
-                                End If
-                            Case Is = "2"
-                                M_BSTN.D0010 = arrCSV_DATA(0)
-                                M_BSTN.D0020 = arrCSV_DATA(1)
-                                M_BSTN.D0030 = arrCSV_DATA(2)
-                                M_BSTN.D0040 = arrCSV_DATA(3)
-                                M_BSTN_INS()
+                            ' Column 4 picks the row type: "1" fills M_BANK from columns 0, 2 and 3,
+                            ' "2" fills M_BSTN from columns 0 to 3, and any other value skips the
+                            ' line. A line with fewer than five fields throws, and the Catch
+                            ' ends the import with an error message.
+                            Select Case arrCSV_DATA(4)
+                                Case Is = "1"
+                                    M_BANK.D0010 = arrCSV_DATA(0)
+                                    M_BANK.D0020 = arrCSV_DATA(2)
+                                    M_BANK.D0030 = arrCSV_DATA(3)
+                                    If M_BANK_INS() = False Then
+                                        lblERRMSG.Text = "銀行マスタの登録に失敗しました。"
+                                        Exit Sub
+                                    End If
+                                Case Is = "2"
+                                    M_BSTN.D0010 = arrCSV_DATA(0)
+                                    M_BSTN.D0020 = arrCSV_DATA(1)
+                                    M_BSTN.D0030 = arrCSV_DATA(2)
+                                    M_BSTN.D0040 = arrCSV_DATA(3)
+                                    M_BSTN_INS()
 
-                        End Select
+                            End Select
 
-                    Loop
-                    sr.Close()
+                        Loop
+                    End Using
                     frm91KAKUNIN_MSG1 = "銀行・支店マスタをインポートしました。"
                     frm91KAKUNIN_MSG2 = ""
                     frm91KAKUNIN_MSG3 = ""
@@ -77,7 +79,7 @@ Partial Public Class frm70MNT_KIHON
                 End If
             End If
         Catch ex As Exception
-
+            lblERRMSG.Text = "銀行・支店マスタのインポートに失敗しました。" & ex.Message
         End Try
     End Sub
 
