@@ -51,6 +51,7 @@ Partial Public Class frm70MNT_基本_子機
                 Else
                     'ポート値を取得
                     M_SYSF_TB(78).PARA1 = RegKey.GetValue("Port")
+                    RegKey.Close()
                 End If
 
             End If
