@@ -194,6 +194,8 @@ Partial Public Class frm70MNT_基本_子機
         iX += 1
         W_SYSF_TB(iX) = M_SYSF_TB(17)                   '店別
         iX += 1
+        W_SYSF_TB(iX) = M_SYSF_TB(57)
+        iX += 1
         W_SYSF_TB(iX) = M_SYSF_TB(61)                   '機器①
         iX += 1
         W_SYSF_TB(iX) = M_SYSF_TB(63)                   '機器③
@@ -229,7 +231,7 @@ Partial Public Class frm70MNT_基本_子機
             iX += 1                                 'パケットありﾃﾞｰﾀ面時のみ
             W_SYSF_TB(iX) = M_SYSF_TB(252)          'パケット通番
         End If
-        ' Count, not last index. For example, 17 fixed rows give iX = 16 and a count of 17, or 18
+        ' Count, not last index. For example, 18 fixed rows give iX = 17 and a count of 18, or 19
         ' with row 252.
         W_SYSF_CNT = iX + 1
 
@@ -497,6 +499,7 @@ Partial Public Class frm70MNT_基本_子機
                         FENRADOR_CONECT_MODE = txtFENRADOR_MODE.Text
                     End If
                 End If
+                rkey.Close()
             Else
                 lblERRMSG.Text = "通信ｲﾝﾀｰﾌｪｲｽ区分エラー"
                 Exit Sub
