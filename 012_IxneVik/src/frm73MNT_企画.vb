@@ -426,6 +426,9 @@ Public Class frm73MNT_企画
             End If
 
         Catch ex As Exception
+            Call SPKBEEP(5)
+            lblERRMSG.Text = "処理に失敗しました。"
+            Call TraceOut(Me.Name & " " & ex.Message, 0)
         End Try
     End Sub
 
@@ -464,6 +467,9 @@ Public Class frm73MNT_企画
             End If
 
         Catch ex As Exception
+            Call SPKBEEP(5)
+            lblERRMSG.Text = "処理に失敗しました。"
+            Call TraceOut(Me.Name & " " & ex.Message, 0)
         End Try
     End Sub
 
