@@ -98,7 +98,9 @@ Public Class frm73MNT_企画商品
                     btnDELETE_Click(sender, e)
                 End If
             Case Keys.F12, Keys.Add
-                btnUPDATE_Click(sender, e)
+                If pnlSYOHIN_MEISAI.Visible = True Then
+                    btnUPDATE_Click(sender, e)
+                End If
         End Select
     End Sub
 
@@ -445,7 +447,7 @@ Public Class frm73MNT_企画商品
 
         ' KeyPress filtering does not cover pasted text, so the price is checked again here before
         ' saving.
-        If IsNumeric(txtHANBAI.Text) = False Then
+        If IsNumeric(txtHANBAI.Text) = False OrElse txtHANBAI.Text Like "*[!0-9]*" Then
             SPKBEEP(4)
             DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "販売価格が不正です。", True)
             Exit Sub
