@@ -71,11 +71,13 @@ Partial Public Class frm74MNT_商品
 		dialog.OverwritePrompt = True    '上書きボタン
 
 		If dialog.ShowDialog = DialogResult.OK Then
+			Dim fl As StreamWriter = Nothing
+			RS_M_ITEM = Nothing
 			Try
 
 				' Fields are written unquoted, so the column positions hold only while no value
 				' contains a comma.
-				Dim fl As New StreamWriter(dialog.FileName, False, Encoding.GetEncoding("shift_jis"))
+				fl = New StreamWriter(dialog.FileName, False, Encoding.GetEncoding("shift_jis"))
 				Dim lineBuf As String
 				'見出し
 				lineBuf = ""
@@ -93,14 +95,14 @@ Partial Public Class frm74MNT_商品
 				lineBuf = lineBuf & "販売時説明,"
 				lineBuf = lineBuf & "セルフメディ,"
 				lineBuf = lineBuf & "在庫表示,"
+				lineBuf = lineBuf & "セルフメディファナ区分,"
+				lineBuf = lineBuf & "在庫追跡,"
 				lineBuf = lineBuf & "仕入先,"
 				lineBuf = lineBuf & "入数,"
 				lineBuf = lineBuf & "箱発注商品コード,"
 				lineBuf = lineBuf & "発注点,"
 				lineBuf = lineBuf & "発注数,"
 				lineBuf = lineBuf & "バラ商品コード,"
-				lineBuf = lineBuf & "説明文書,"
-				lineBuf = lineBuf & "備考,"
 				lineBuf = lineBuf & "定価,"
 				fl.WriteLine(lineBuf)
 
@@ -276,6 +278,7 @@ Partial Public Class frm74MNT_商品
 						.MoveNext()
 					Loop
 					.Close()
+					RS_M_ITEM = Nothing
 					fl.Close()
 
 					frm91KAKUNIN_MSG1 = "M_ITEM.csv をエクスポートしました。"
@@ -283,9 +286,10 @@ Partial Public Class frm74MNT_商品
 					frm91KAKUNIN_MSG3 = ""
 					frm91確認.ShowDialog()
 				End With
-				RS_M_ITEM = Nothing
 
 			Catch ex As Exception
+				If fl IsNot Nothing Then fl.Close()
+				If RS_M_ITEM IsNot Nothing Then RS_M_ITEM.Close()
 				ERROR_MESSAGE(Me.Name, "btnCSVFILE_Click", ex.Message)
 			End Try
 		End If
@@ -296,6 +300,7 @@ Partial Public Class frm74MNT_商品
             Handles btnIMPORT.Click
 
         lblERRMSG.Text = ""
+        Dim objReader As System.IO.StreamReader = Nothing
         Try
             SYS_IMP_NAME = "商品マスタ CSVファイル インポート"
             SYS_IMP_FILE = M_SYSF_TB(208).PARA1
@@ -334,7 +339,7 @@ Partial Public Class frm74MNT_商品
 
                 ' The export writes Shift_JIS, but this reads with the system default code page,
                 ' so text survives the round trip only where the two agree.
-                Dim objReader As New System.IO.StreamReader(SYS_IMP_FILE, System.Text.Encoding.Default)
+                objReader = New System.IO.StreamReader(SYS_IMP_FILE, System.Text.Encoding.Default)
                 Dim BUF As String
                 ' The first line is read and discarded as the header row.
                 BUF = objReader.ReadLine()     ' １行を読込
@@ -433,6 +438,8 @@ Partial Public Class frm74MNT_商品
             End If
 
         Catch ex As Exception
+            If objReader IsNot Nothing Then objReader.Close()
+            pnlJIKKOU.Visible = False
             ERROR_MESSAGE("", "btnIMPORT_Click", ex.Message)
         End Try
 
@@ -469,6 +476,7 @@ Partial Public Class frm74MNT_商品
 			sealForm.ShowDialog()
 
 		Catch ex As Exception
+			ERROR_MESSAGE(Me.Name, "btnBCLIST_Click", ex.Message)
 		End Try
 
 	End Sub
@@ -514,7 +522,7 @@ Partial Public Class frm74MNT_商品
 						' form for the UPDATE.
 						WK_D0010 = CLng(WK_D0010).ToString()
 					End If
-					Dim WK_D0090 As String = .Fields("D0090").Value
+					Dim WK_D0090 As String = If(IsDBNull(.Fields("D0090").Value), "00", CStr(.Fields("D0090").Value))
 					MySQL_MODE = "select"
 					MySQL_SQL = ""
 					MySQL_SQL = MySQL_SQL & "select jancd from s_selfmedi where jancd = '" & Replace(Replace(WK_D0010, "\", "\\"), "'", "''") & "'"
