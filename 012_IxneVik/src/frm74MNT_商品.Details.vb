@@ -25,11 +25,11 @@ Partial Public Class frm74MNT_商品
         Try
             If SELIDX <> -1 Then
                 lvwICHIRAN.Items(SELIDX).BackColor = Color.White
-                SELIDX = -1
             End If
         Catch ex As Exception
 
         End Try
+        SELIDX = -1
         btnCLOSE.Visible = True
 
         txtCODE.Text = ""
@@ -425,6 +425,7 @@ Partial Public Class frm74MNT_商品
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            Call GAMEN_CLEAR()
 
             ' The error is reported under "btnHYOJI_Click" whichever caller ran this.
             Call ERROR_MESSAGE(Name, "btnHYOJI_Click", ex.Message)
