@@ -553,7 +553,7 @@ Partial Public Class frm74MNT_商品
         KENSAKU = 1
 
         cmbBUMON2.SelectedIndex = -1
-        cmbBUNRUI2.SelectedIndex = -1
+        cmbBUNRUI20.SelectedIndex = -1
         txtKENSAKU.Text = ""
 
         If M_ITEM_GET_JYOKEN("2", "0", "0", "", chkSYURYO.Checked, "", "", cmbJISSEKI.SelectedIndex) Then
