@@ -18,8 +18,11 @@ Public Class frm74MNT_商品_売価変更
             txtGENKA.Text = M_ITEM.D0060.ToString("F")
             btnDELETE.Visible = False
         Else
-            ' The stored date must fall between MinDate and MaxDate, or setting Value throws.
-            dtpHDATE.Value = M_ITEM.BAIHEN_HDATE
+            ' The stored date must fall between MinDate and MaxDate, or setting Value throws, so an
+            ' earlier date is shown as MinDate.
+            Dim hdate As Date = CDate(M_ITEM.BAIHEN_HDATE)
+            If hdate < dtpHDATE.MinDate Then hdate = dtpHDATE.MinDate
+            dtpHDATE.Value = hdate
             txtBAIKA.Text = M_ITEM.BAIHEN_BAIKA
             txtTEIKA.Text = M_ITEM.BAIHEN_TEIKA
             txtGENKA.Text = M_ITEM.BAIHEN_GENKA
@@ -28,6 +31,10 @@ Public Class frm74MNT_商品_売価変更
     End Sub
 
     Private Sub btnUPDATE_Click(sender As Object, e As EventArgs) Handles btnUPDATE.Click
+        If Not IsNumeric(txtBAIKA.Text) Or Not IsNumeric(txtTEIKA.Text) Or Not IsNumeric(txtGENKA.Text) Then
+            Call DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "数値を入力してください。", True)
+            Exit Sub
+        End If
         '変更データを反映
         M_ITEM.BAIHEN_HDATE = dtpHDATE.Value.ToString("yyyy/MM/dd")
         M_ITEM.BAIHEN_BAIKA = txtBAIKA.Text
