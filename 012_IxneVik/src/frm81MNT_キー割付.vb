@@ -235,7 +235,7 @@ Public Class frm81MNT_キー割付
                 If M_PSET.D0050 <> "" Then
                     ' CInt needs the stored code to be numeric. The code is only checked for
                     ' digits when Enter is pressed.
-                    If M_BUMN_GET(CInt(M_PSET.D0050)) = True Then
+                    If IsNumeric(M_PSET.D0050) AndAlso M_BUMN_GET(CInt(M_PSET.D0050)) = True Then
                         lblNAME.Text = M_BUMN.D0030
                     End If
                 End If
@@ -315,7 +315,7 @@ Public Class frm81MNT_キー割付
                         txtCODE.Text = M_ITEM_TB(SEL).D0010
                         txtKEYTOP.Text = M_ITEM_TB(SEL).D0020
                         lblNAME.Text = ""
-                        lblHINMEI.Text = M_ITEM_TB(SEL).D0030
+                        lblHINMEI.Text = M_ITEM_TB(SEL).D0020
                         M_PSET.TANKA = CInt(M_ITEM_TB(SEL).D0050)
 
                     Case "部門"
@@ -526,6 +526,7 @@ Public Class frm81MNT_キー割付
 
         Catch ex As Exception
             ERROR_MESSAGE("", "M_BRUI_GET", ex.Message)
+            Exit Sub
         End Try
 
 
