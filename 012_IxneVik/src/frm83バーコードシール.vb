@@ -3,8 +3,8 @@ Option Explicit On
 Public Class frm83バーコードシール
 
     ''' <summary>
-    ''' Set by the print and preview buttons. PrintPage uses it to decide whether to advance the
-    ''' counter.
+    ''' Set by the print and preview buttons and again at the start of each print job. PrintPage
+    ''' uses it to decide whether to advance the counter.
     ''' </summary>
     Dim PREVIEW_KUBUN As Boolean
     Dim intCCNT As Integer
@@ -76,8 +76,13 @@ Public Class frm83バーコードシール
 
             TraceOut("印刷クリック", 0)
 
-            'ＡＳＫ印刷済カウンタの最後のナンバーをセット
-            M_SYSF_TB(133).PARA1 = txtCOUNT.Text
+            Select Case frm83バーコードシール_KUBUN
+                Case "ログイン"
+                    M_SYSF_TB(132).PARA1 = txtCOUNT.Text
+                Case "ポイント"
+                    'ＡＳＫ印刷済カウンタの最後のナンバーをセット
+                    M_SYSF_TB(133).PARA1 = txtCOUNT.Text
+            End Select
 
             'PrintDialog設定
             With PrintDialog1
@@ -141,11 +146,13 @@ Public Class frm83バーコードシール
 
             If txtCOUNT.Text = "" Then
                 lblERRMSG.Text = "印刷済カウンタをセットしてください"
+                Cursor = Cursors.Default
                 Exit Sub
             End If
 
             If Not IsNumeric(txtCOUNT.Text) Then
                 lblERRMSG.Text = "印刷済カウンタが不正です"
+                Cursor = Cursors.Default
                 Exit Sub
             End If
 
@@ -189,6 +196,7 @@ Public Class frm83バーコードシール
     End Sub
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        PREVIEW_KUBUN = PrintDocument1.PrintController.IsPreview
         Try
 
             Select Case frm83バーコードシール_KUBUN
@@ -197,7 +205,7 @@ Public Class frm83バーコードシール
                     m_Page = 1
 
                     'ページ数セット
-                    m_Pmax = Math.Ceiling(M_ITEM_CNT / CInt(txtTATESU.Text) * CInt(txtYOKOSU.Text))
+                    m_Pmax = Math.Ceiling(M_ITEM_CNT / (CInt(txtTATESU.Text) * CInt(txtYOKOSU.Text)))
                     ' Starts at -1 so the first increment in PrintPage points at item index 0. The
                     ' value carries over between pages, so each page continues from the last item
                     ' printed.
@@ -239,6 +247,9 @@ Public Class frm83バーコードシール
             End If
 
         Catch ex As Exception
+
+            ERROR_MESSAGE("frm83バーコードシール", "PrintDocument1_BeginPrint", ex.Message)
+            e.Cancel = True
 
         End Try
     End Sub
