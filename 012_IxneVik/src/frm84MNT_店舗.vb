@@ -134,6 +134,8 @@ Public Class frm84MNT_店舗
                 Me.txtNAME.Text = ""
                 Me.txtRYAK.Text = ""
                 Me.txtUSERID.Text = ""
+                Me.lblUSERNAME.Text = ""
+                Me.txtDISP.Text = ""
                 ' The hidden add and change buttons only supply images for the update button. This
                 ' is why they are also scaled at load.
                 Me.btnUPDATE.Image = Me.btnTSUIKA.Image
@@ -297,6 +299,7 @@ Public Class frm84MNT_店舗
         SYS_BLACKBACK_FORM = "frm92KAKUNIN"
         Dim W_BLACKFORM As New frm01BACKFORM
         W_BLACKFORM.ShowDialog()
+        W_BLACKFORM.Dispose()
         RTN = frm92KAKUNIN_STS
         If RTN = "YES" Then
             M_TENP.D0010 = CInt(Me.txtCODE.Text)
