@@ -182,10 +182,11 @@ Public Class frm85MNT_売掛患者
                 If btnDELETE.Visible Then
                     Call btnDELETE_Click(sender, e)
                 End If
-            ' F12 and keypad + run the update even when no edit is open. GAMEN_CLEAR empties
-            ' txtNAME, so the name check then stops it.
+            ' F12 and keypad + run the update only while an edit is open.
             Case Keys.F12, Keys.Add
-                Call btnUPDATE_Click(sender, e)
+                If Panel1.Visible Then
+                    Call btnUPDATE_Click(sender, e)
+                End If
         End Select
     End Sub
     '------------------------------------------------------------------------------------------
@@ -442,6 +443,7 @@ Public Class frm85MNT_売掛患者
                         '履歴あり
                         lblUPDKBN.Text = "◆新規登録◆"
                         lblUPDKBN.Visible = True
+                        lblKARI.Visible = True
                         btnUPDATE.Image = btnTSUIKA.Image
                         btnUPDATE.Visible = True
                         btnIDOU.Visible = False
@@ -842,6 +844,7 @@ Public Class frm85MNT_売掛患者
         frm85MNT_患者_現在施設 = M_SSET_TB(cmbSISETSU.SelectedIndex).D0010
 
 
+        SYS_KAKE_RET = ""
         SYS_KAKE_MODE = "施設移動"
         ' frm01BACKFORM opens the form named here over a darkened background.
         SYS_BLACKBACK_FORM = "frm85MNT_患者_移動"
