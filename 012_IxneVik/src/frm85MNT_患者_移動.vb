@@ -234,11 +234,19 @@ NextRecord:
 
                     wSSETCD2 = M_SSET_TB(cmbSISETSU.SelectedIndex).D0010
                     DM_KNJA.D0120 = wSSETCD2
-                    DM_KNJA_SISETSU_UPD()
+                    If DM_KNJA_SISETSU_UPD() = False Then
+                        SPKBEEP(4)
+                        DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "患者（DM_KNJA）の施設移動に失敗しました。", True)
+                        Exit Sub
+                    End If
 
                     DM_KNJS = DM_KNJS_TB(0)
                     DM_KNJS.D0430 = dtpTAISYO.Value.ToString("yyyy/MM/dd")
-                    DM_KNJS_UPD()
+                    If DM_KNJS_UPD() = False Then
+                        SPKBEEP(4)
+                        DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "患者（DM_KNJS）の施設所属の解除に失敗しました。", True)
+                        Exit Sub
+                    End If
 
                     DM_KNJS = DM_KNJS_TB(0)
                     ' Parses the displayed entry date back, so its format must stay readable by
@@ -246,7 +254,11 @@ NextRecord:
                     DM_KNJS.D0420 = CDate(lblNYUSYO.Text).ToString("yyyy/MM/dd")
                     DM_KNJS.D0430 = "2999/12/31"
                     DM_KNJS.D0440 = M_SSET_TB(cmbSISETSU.SelectedIndex).D0010
-                    DM_KNJS_INS()
+                    If DM_KNJS_INS() = False Then
+                        SPKBEEP(4)
+                        DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "患者（DM_KNJS）の施設移動に失敗しました。", True)
+                        Exit Sub
+                    End If
 
                     '売掛開始
                     If D_UMEI_GET_IDOU(wKNO, wSKNO, wDATE, wSSETCD2, wTCODE, "") = True Then
