@@ -510,7 +510,7 @@ Partial Class frm93ユーザーＩＤ取得
         Me.txtPSWD.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.txtPSWD.Location = New System.Drawing.Point(135, 103)
         Me.txtPSWD.MaxLength = 30
-        Me.txtPSWD.Multiline = True
+        Me.txtPSWD.Multiline = False
         Me.txtPSWD.Name = "txtPSWD"
         Me.txtPSWD.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtPSWD.Size = New System.Drawing.Size(144, 30)
