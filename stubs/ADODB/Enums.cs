@@ -47,4 +47,5 @@ namespace ADODB
         adVarWChar = 202,
         adLongVarBinary = 205,
     }
+    public enum ObjectStateEnum { adStateClosed = 0, adStateOpen = 1 }
 }

@@ -31,6 +31,7 @@ namespace ADODB
         }
 
         public Fields Fields { get; private set; }
+        public int State => m_open ? 1 : 0;
 
         public Field this[object Index] => Fields[Index];
 
