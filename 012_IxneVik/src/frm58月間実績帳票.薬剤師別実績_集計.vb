@@ -70,6 +70,7 @@ Partial Public Class frm58月間実績帳票
                 If (.EOF) Then
                     SYS_PRINT_ERROR = "該当データは存在しません"
                     薬剤師別実績_集計 = 1
+                    .Close()
                     Exit Function
                 End If
 
@@ -223,6 +224,8 @@ Partial Public Class frm58月間実績帳票
 
         Catch ex As Exception
             Call ERROR_MESSAGE("", "薬剤師別実績_集計", ex.Message)
+            If RS_HOUSYU_SYUKEI IsNot Nothing AndAlso RS_HOUSYU_SYUKEI.State = ADODB.ObjectStateEnum.adStateOpen Then RS_HOUSYU_SYUKEI.Close()
+            薬剤師別実績_集計 = 1
         End Try
 
     End Function
