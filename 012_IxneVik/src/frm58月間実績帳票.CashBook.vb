@@ -316,7 +316,7 @@ Partial Public Class frm58月間実績帳票
 
             W_X3 = W_X
             e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9), Brushes.Black, W_X3, YENPOS)
-            e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7), Brushes.Black, W_X2, YENPOS, sf)
+            e.Graphics.DrawString("PAGE " & (m_Page \ PRT_PRTDATA_GYOSU + 1) & " / " & m_Pmax, F(7), Brushes.Black, W_X2, YENPOS, sf)
             YENPOS = YENPOS + 18
 
             e.Graphics.DrawLine(P1B, W_X, YENPOS, W_X2, YENPOS)
