@@ -201,8 +201,10 @@ Partial Public Class frm58月間実績帳票
 
 
             Catch ex As Exception
-                ' The error is only reported; the function still returns 0.
+                ' The error is reported, the recordset closed, and the function returns 1.
                 ERROR_MESSAGE("", "D_DRANONOR_GET", ex.Message)
+                If RS_DM_RZPT IsNot Nothing AndAlso RS_DM_RZPT.State = ADODB.ObjectStateEnum.adStateOpen Then RS_DM_RZPT.Close()
+                Return 1
             End Try
 
 

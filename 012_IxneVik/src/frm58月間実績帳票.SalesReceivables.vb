@@ -5,7 +5,7 @@ Partial Public Class frm58月間実績帳票
 
 #Region "調剤売上一覧表"
     ''' <summary>
-    ''' Returns 0 whenever it returns, including after a caught error. Results are left in
+    ''' Returns 0, or 1 after a caught error. Results are left in
     ''' PRT_RETSU, PRT_RETSU_CNT, PRT_PRTDATA and PRT_PRTDATA_CNT.
     ''' </summary>
     Public Function 調剤売上一覧表_集計(ByRef iSDay As String, ByRef iEDay As String) As Integer
@@ -348,6 +348,7 @@ Partial Public Class frm58月間実績帳票
                     RS_DM_RZPT.Close()
                 End If
                 ERROR_MESSAGE("", "調剤売上一覧表_集計", ex.Message)
+                Return 1
             End Try
         End If
 

@@ -8,7 +8,7 @@ Partial Public Class frm58月間実績帳票
     Function 未収金一覧表_集計(ByRef iSDay As String, ByRef iEDay As String, Optional ByRef iALL As String = "", Optional ByRef iJITEN As String = "") As Integer
 
         ' Fills PRT_RETSU with the column layout and PRT_PRTDATA with one text row per record,
-        ' then returns 0 whether or not the query succeeded.
+        ' then returns 0, or 1 when the query or a row fails.
         Dim SQL As String
 
         PRT_GYOU_FONT = F(8, "", "")
@@ -313,11 +313,12 @@ Partial Public Class frm58月間実績帳票
 
 
             Catch ex As Exception
-                ' Errors are only reported here, so the caller still receives 0.
+                ' Errors are reported here, and the caller receives 1.
                 Call ERROR_MESSAGE("", "D_UNEB_GET", ex.Message)
                 If Not RS_DM_RZPT Is Nothing AndAlso RS_DM_RZPT.State <> 0 Then
                     RS_DM_RZPT.Close()
                 End If
+                Return 1
             End Try
 
         End If
