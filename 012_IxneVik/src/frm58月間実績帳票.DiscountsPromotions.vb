@@ -252,7 +252,9 @@ Partial Public Class frm58月間実績帳票
                             PRT_PRTDATA(IDX, 12) = (Value5).ToString("#,0")
                             ' This margin covers discounted sales only. With Value7 2,800 and a
                             ' cost of 200 × 10, (2,800 - 2,000) / 2,800 × 100 prints "28.6".
-                            PRT_PRTDATA(IDX, 13) = ((CDbl(Value7 - Value2 * Value6)) / CDbl(Value7) * 100).ToString("0.0")
+                            If Value7 <> 0 Then
+                                PRT_PRTDATA(IDX, 13) = ((CDbl(Value7 - Value2 * Value6)) / CDbl(Value7) * 100).ToString("0.0")
+                            End If
                         End If
 
                         IDX = IDX + 1
