@@ -447,4 +447,120 @@ Public Class ClosingReportTests
         ' The 合計 row of 売上仕入月報 as its page drew it: sales, purchases, the month's stock.
         Assert.Equal({500, 300, 7000}, {PRT_URISHI_ZEN.URI1, PRT_URISHI_ZEN.SHI1, PRT_URISHI_ZEN.ZAI1})
     End Sub
+
+    ' 月間実績管理's 現金出納帳 for March 2032 with a carry-over of 10,000: two receipts of one account on one
+    ' day, the second with its tax part (D0095), are one line of 3,200, and the month kept in D_KURI counts it.
+    <Fact>
+    Public Sub CashBook_KeepsTheTaxOfAnAccountsSecondEntryOfTheDay()
+        IxneVikFixture.Init()
+        Exec("INSERT INTO D_NIPO (D0010, D0015, D0020, D0025, D0030, D0080, D0090, D0095, D0150) VALUES ('20320305', 1, 1, 0, 401, '雑収入', 1000, 0, ''), ('20320305', 1, 1, 1, 401, '雑収入', 2000, 200, '')")
+        Dim r As frm58月間実績帳票 = Report("現金出納帳")
+        r.cmbYYMM1.SelectedItem = "2032年03月"
+        r.txtKURIKOSHI.Text = "10000"
+        Assert.True(CBool(Run(r, "PrintDataSyukei")))
+        r.Close()
+        Assert.Equal({"3,200", "13,200"}, {PRT_PRTDATA(1, 3), PRT_PRTDATA(1, 5)})
+        Assert.Equal(3200, CInt(Scalar("SELECT D0040 FROM D_KURI WHERE D0010 = '203203'")))
+    End Sub
+
+    ' The 現金出納帳 of April 2032: a payment whose 摘要 takes a line of its own (over 40 bytes) still gets its
+    ' balance, and the month's balance is kept in D_KURI.
+    <Fact>
+    Public Sub CashBook_BalancesAnEntryWithALongDescription()
+        IxneVikFixture.Init()
+        Exec("INSERT INTO D_NIPO (D0010, D0015, D0020, D0025, D0030, D0080, D0090, D0095, D0150) VALUES ('20320405', 2, 2, 0, 402, '消耗品費', 500, 0, '" & New String("文"c, 21) & "')")
+        Dim r As frm58月間実績帳票 = Report("現金出納帳")
+        r.cmbYYMM1.SelectedItem = "2032年04月"
+        r.txtKURIKOSHI.Text = "10000"
+        Assert.True(CBool(Run(r, "PrintDataSyukei")))
+        r.Close()
+        Assert.Equal({"500", "9,500"}, {PRT_PRTDATA(2, 4), PRT_PRTDATA(2, 5)})
+        Assert.Equal(9500, CInt(Scalar("SELECT D0060 FROM D_KURI WHERE D0010 = '203204'")))
+    End Sub
+
+    ' 月間実績管理's ＯＴＣ月別売上 (all departments): an item sold in January 2033 under two departments has
+    ' one January figure, the whole 900, as its total has.
+    <Fact>
+    Public Sub OtcMonthlySales_ShowTheMonthOfAnItemSoldUnderTwoDepartments()
+        IxneVikFixture.Init()
+        Dim jan As String = "4900000330101"
+        Exec("INSERT INTO M_ITEM (D0010, D0020, D0050, D0070, D0090) VALUES ('" & jan & "', '二部門品', 300, 5, '0000')")
+        Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0240, D0270) VALUES " &
+             "('20330110', 82, 1, 1, 5, '" & jan & "', '二部門品', 1, 300, 300), ('20330111', 82, 2, 1, 6, '" & jan & "', '二部門品', 2, 600, 600)")
+        Dim r As frm58月間実績帳票 = Report("ＯＴＣ月別売上")
+        r.radALL.Checked = True
+        Assert.Equal(0, r.ＯＴＣ月別売上_集計("20330101", "20331231"))
+        r.Close()
+        Dim i As Integer = Row(0, jan)
+        Assert.Equal({"900", "900"}, {PRT_PRTDATA(i, 2), PRT_PRTDATA(i, 3)})
+    End Sub
+
+    ' 月間実績管理's ＯＴＣ値引管理表 for February 2033: an item sold at 1,000 and, discounted, at 800 shows its
+    ' discount on the 800 line only.
+    <Fact>
+    Public Sub OtcDiscounts_StayOnThePriceTheyWereGivenAt()
+        IxneVikFixture.Init()
+        Dim jan As String = "4900000330201"
+        Exec("INSERT INTO D_URIF (D0010, D0020, D0025, D0030, D0040, D0050, D0060, D0080, D0090, D0100, D0440, D1020) VALUES ('20330205', 83, 0, 1, '20330205', '101', '0', '0', 0, '1', 1000, 0), ('20330205', 83, 0, 2, '20330205', '102', '0', '0', 0, '1', 800, 0)")
+        Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0090, D0100, D0170, D0180, D0240) VALUES " &
+             "('20330205', 83, 1, 1, 5, '" & jan & "', '値引品', 1, 1000, 500, 0, 0, 1000), ('20330205', 83, 2, 1, 5, '" & jan & "', '値引品', 1, 800, 500, 1, 200, 800)")
+        Dim r As frm58月間実績帳票 = Report("ＯＴＣ値引管理表")
+        Assert.Equal(0, r.ＯＴＣ値引管理表_集計("20330201", "20330228", 0))
+        r.Close()
+        Dim lines As Integer() = Enumerable.Range(0, PRT_PRTDATA_CNT).Where(Function(x) PRT_PRTDATA(x, 0) = jan).ToArray()
+        Assert.Equal(2, lines.Length)
+        Dim full As Integer = lines.First(Function(x) PRT_PRTDATA(x, 2) = "1,000")
+        Dim cut As Integer = lines.First(Function(x) PRT_PRTDATA(x, 2) = "800")
+        Assert.True(String.IsNullOrEmpty(PRT_PRTDATA(full, 10)))
+        Assert.Equal({"1", "800"}, {PRT_PRTDATA(cut, 10), PRT_PRTDATA(cut, 11)})
+    End Sub
+
+    ' 月間実績管理's ＯＴＣ仕入先別集計表 for March 2033: an item bought from its own supplier and from another
+    ' one is one line with both purchases (5 pieces, 500) and its one sale.
+    <Fact>
+    Public Sub OtcBySupplier_ListsAnItemBoughtFromTwoSuppliersOnce()
+        IxneVikFixture.Init()
+        Dim jan As String = "4900000330301"
+        Exec("INSERT INTO M_SIRE (D0010, D0020) VALUES (850, '仕入先八五〇'), (851, '仕入先八五一')")
+        Exec("INSERT INTO M_ITEM (D0010, D0020, D0040, D0050, D0090, D0150) VALUES ('" & jan & "', '二社品', 'ﾆｼｬﾋﾝ', 200, '0000', '850')")
+        Exec("INSERT INTO D_SIRE (D0010, D0020, D0030, D0040) VALUES (8501, '2033/03/10', 10, 850), (8511, '2033/03/12', 10, 851)")
+        Exec("INSERT INTO D_SMEI (D0010, D0020, D0030, D0050, D0060) VALUES (8501, 1, '" & jan & "', 2, 100), (8511, 1, '" & jan & "', 3, 100)")
+        Sale("20330315", 84, 1, 200, 0, jan)
+        Dim r As frm58月間実績帳票 = Report("ＯＴＣ仕入先別集計表")
+        Assert.Equal(0, r.ＯＴＣ仕入先別集計表_集計("20330301", "20330331"))
+        r.Close()
+        Assert.Equal(1, Enumerable.Range(0, PRT_PRTDATA_CNT).Count(Function(x) PRT_PRTDATA(x, 1) = jan))
+        Dim i As Integer = Row(1, jan)
+        Assert.Equal({"1", "5", "500"}, {PRT_PRTDATA(i, 3), PRT_PRTDATA(i, 5), PRT_PRTDATA(i, 6)})
+    End Sub
+
+    ' 月間実績管理's 売上仕入月報 for July 2033 printed twice to the REPORT queue (as after a preview), a 調剤
+    ' department (group 1) listed before the OTC ones: each time the 合計 row holds last year's sales and
+    ' purchases of the departments once, and the month's stock of both groups (管理予算 1,000 and 7,000) once.
+    <Fact>
+    Public Sub SalesPurchaseMonthly_PrintsTheSameTotalsEachTime()
+        IxneVikFixture.Init()
+        Exec("INSERT INTO D_URIF (D0010, D0020, D0025, D0030, D0040, D0050, D0060, D0080, D0090, D0100, D0440, D1020) VALUES ('20330720', 85, 0, 1, '20330720', '101', '0', '0', 0, '1', 500, 0), ('20320720', 85, 0, 1, '20320720', '101', '0', '0', 0, '1', 400, 0)")
+        Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0240) VALUES ('20330720', 85, 1, 1, 8, '', '菓子', 1, 500), ('20320720', 85, 1, 1, 8, '', '菓子', 1, 400)")
+        Exec("INSERT INTO D_SIRE (D0010, D0020, D0030, D0040, D0060, D0070, D0130) VALUES (8520, '2032/07/10', 10, 0, 8, 300, '20320710')")
+        Exec("INSERT INTO M_BUMN (D0010, D0020, D0030, D0050, D0060, D0070) VALUES (2, 1, '調剤２', '0', '0', 10)")
+        Exec("INSERT INTO M_YSAN (D0010, D0020, D0030, D0120, D0130) VALUES (2033, 7, '2033/07', 1000, 7000)")
+        Dim kept As M_SYSF_REC = M_SYSF_TB(71)
+        M_SYSF_TB(71).PARA1 = "REPORT"
+        Try
+            Dim r As frm58月間実績帳票 = Report("売上仕入月報")
+            r.cmbYYMM1.SelectedItem = "2033年07月"
+            r.PrintDocument1.PrinterSettings.PrintToFile = True
+            For n As Integer = 1 To 2
+                r.PrintDocument1.PrinterSettings.PrintFileName = Path.Combine(IxneVikFixture.RunFolder, "urishi" & n & ".ps")
+                Run(r, "btnPRINT_Click", r, EventArgs.Empty)
+                Dim rows As PRT_URISHI_REC() = PRT_URISHI.Take(PRT_PRTDATA_CNT).ToArray()
+                Assert.Equal({rows.Sum(Function(x) x.URI2), rows.Sum(Function(x) x.SHI2), 8000}, {PRT_URISHI_ZEN.URI2, PRT_URISHI_ZEN.SHI2, PRT_URISHI_ZEN.ZAI1})
+            Next
+            Assert.True(PRT_URISHI_ZEN.URI2 >= 400 AndAlso PRT_URISHI_ZEN.SHI2 >= 300)
+            r.Close()
+        Finally
+            M_SYSF_TB(71) = kept
+        End Try
+    End Sub
 End Class
