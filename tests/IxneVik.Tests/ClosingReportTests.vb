@@ -563,4 +563,23 @@ Public Class ClosingReportTests
             M_SYSF_TB(71) = kept
         End Try
     End Sub
+
+    ' 月間実績管理's 未収金一覧 by month end (all slips): the list of a month end with an unpaid slip, then of
+    ' one without any, which comes out empty instead of repeating the first.
+    <Fact>
+    Public Sub UnpaidList_OfAMonthEndWithoutSlipsIsEmpty()
+        IxneVikFixture.Init()
+        Dim with1 As Date = DateAdd(DateInterval.Month, -5, Now())
+        Dim none As Date = DateAdd(DateInterval.Month, -6, Now())
+        Exec("INSERT INTO D_KAIN (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0100, D0110) VALUES ('" & with1.ToString("yyyyMM") & "', '970501', 9705, '1', '" & with1.ToString("yyyyMM") & "05', 1, '1', 3000, 3000, '')")
+        Dim r As frm58月間実績帳票 = Report("未収金一覧")
+        r.radALL.Checked = True
+        r.cmbYYMM_MATSU.SelectedItem = with1.ToString("yyyy年MM月") & "末"
+        Assert.True(CBool(Run(r, "PrintDataSyukei")))
+        Assert.Equal("3000", PRT_PRTDATA(Row(1, "9705"), 9))
+        r.cmbYYMM_MATSU.SelectedItem = none.ToString("yyyy年MM月") & "末"
+        Assert.True(CBool(Run(r, "PrintDataSyukei")))
+        r.Close()
+        Assert.Equal(0, PRT_PRTDATA_CNT)
+    End Sub
 End Class
