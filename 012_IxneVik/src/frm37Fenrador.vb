@@ -277,6 +277,7 @@ Public Class frm37Fenrador
     Private Sub timKESSAI_Tick(sender As Object, e As EventArgs) Handles timKESSAI.Tick
         Me.timKESSAI.Enabled = False
         Dim RET As Integer = 0
+        FENRADOR_KESSAI_RET = 0
         Try
 
             Me.lblERRMSG.Text = "Vesca端末で操作中です。（Vesca端末の操作が終わるまでレジは操作できません）"

@@ -202,6 +202,7 @@ Public Class frm38Stera
         timKESSAI.Enabled = False
 
         Dim intSTS As Integer = 0
+        FENRADOR_KESSAI_RET = 0
 
         Try
             lblERRMSG.Text = "Stera端末で操作中です。（Stera端末の操作が終わるまでレジは操作できません）"
