@@ -668,6 +668,7 @@ Public Class frm37Fenrador
     Private Sub AxOP_ErrorEvent(sender As Object, e As AxOposCAT_FenradorCO._IOPOSCATEvents_ErrorEventEvent) Handles AxOP.ErrorEvent
         Try
             TraceOut("AxOP_ErrorEvent", 0)
+            e.pErrorResponse = OposCAT_SO.OposCATConstControl.OPOS_ER_CLEAR
             D_VCAT.D0040 = FENRADOR_KESSAI_MODE
             D_VCAT.D0050 = FENRADOR_KESSAI_BRAND
             D_VCAT.D0055 = FENRADOR_KESSAI_KINOU
@@ -736,7 +737,7 @@ Public Class frm37Fenrador
 
                             ' Detail codes are read by position. For "TF06X403", characters 1-2
                             ' are "TF", 3-4 are "06" and 6-8 are "403". CInt throws if characters
-                            ' 6-8 are not digits, and the Catch then skips setting pErrorResponse.
+                            ' 6-8 are not digits, and the Catch then logs it.
                             If Mid(D_VCAT.ERRDE, 1, 2) = "TF" Then
 
                                 Select Case CInt(Mid(D_VCAT.ERRDE, 6, 3))
