@@ -378,6 +378,26 @@ Public Class SalesTests
         rs.Close()
     End Sub
 
+    ' A master of exactly twelve cash-in reasons: the list shows all twelve and the last one can be picked.
+    <Fact>
+    Public Sub CashIn_ListsAndPicksTheTwelfthReason()
+        Dim f As frm10売上登録 = NewSale(66)
+        MSTDB.Execute("DELETE FROM M_RIYU WHERE D0010 = '3'")
+        For code As Integer = 61 To 72
+            Riyu("3", code, "入金理由" & code)
+        Next
+        Dim picked As String = Nothing
+        Answer(Of frm30入出金登録)(Sub(w)
+                                         w.lvwRIYU.Items(11).Selected = True
+                                         Run(w, "lvwRIYU_Click", w, EventArgs.Empty)
+                                         picked = w.txtCODE.Text
+                                         w.Close()
+                                     End Sub)
+        Run(f, "KINOU_NYUKIN")
+        Assert.Null(Fault)
+        Assert.Equal("72", picked)
+    End Sub
+
     <Fact>
     Public Sub ProvisionalPayment_IsPaidOutThenSettled()
         Dim f As frm10売上登録 = NewSale(75)
