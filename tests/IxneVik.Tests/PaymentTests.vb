@@ -230,6 +230,32 @@ Public Class PaymentTests
         f.Close()
     End Sub
 
+    ' Points (frm10's payment key 8): a member holding 3,000 points pays 500 due. The keypad takes at most
+    ' the amount due, so 800 is refused there and 500 is what the payment uses.
+    <Fact>
+    Public Sub Points_UseAtMostTheAmountDue()
+        Register()
+        POINT_KAIIN = New M_PMST_REC With {.D0020 = "会員", .D0120 = 3000}
+        frm39POINT_RET = "CANCEL"
+        frm39POINT_AMOUNT = 500
+        frm39POINT_RIYOU = 0
+        Dim refused As Boolean = False
+        Answer(Of frm96テンキーボード)(Sub(k)
+                                           k.txtINDATA.Text = "800"
+                                           Raise(k, "btnENTER_Click")
+                                           refused = Not k.IsDisposed AndAlso k.Visible
+                                           k.txtINDATA.Text = "500"
+                                           Raise(k, "btnENTER_Click")
+                                       End Sub)
+        Dim f As New frm39ポイント支払
+        f.Show()
+        Fire(f.picSEL2_OFF)
+        Assert.Null(Fault)
+        Assert.True(refused)
+        Assert.Equal(500, frm39POINT_RIYOU)
+        f.Close()
+    End Sub
+
     ' pCAT: slot 75 = "1" with the certification code in PARA2 + PARA4; the connector stand-in on
     ' the address frm33pCAT names (this machine), started afresh (its journal file removed).
     Private Shared Function StartConnector() As Process
