@@ -215,6 +215,30 @@ Public Class ClosingReportTests
         Assert.DoesNotContain("DB_BACKUP", File.ReadAllText(SYS_LOG_PATH & "\LOG" & Now.ToString("dd") & ".txt"))
     End Sub
 
+    ' A prescription paid today under cost class 1, sent again by the receipt computer under class 2 (its
+    ' DM_RZPT row holds the new class and, in D1280, the class it was paid under): the closing keeps D1280.
+    <Fact>
+    Public Sub Closing_KeepsTheClassAPrescriptionWasPaidUnder()
+        SalesTests.NewSale(84)
+        SYS_EDATE = "20310611" : SYS_EDATE2 = "2031/06/11" : SYS_KAISETSU = 1
+        Open("20310611", 84)
+        Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0070, D0080, D0100, D0240, D0270, D1000, D1020, D1150) VALUES ('20310611', 84, 1, 1, 1, '調剤', 1, 1100, 1100, 1100, '8401', 8401, '1')")
+        Exec("INSERT INTO DM_RZPT (D0010, D0020, D0030, D0180, D0190, D1280) VALUES (8401, '8401', '2', 1500, '0', '1')")
+        Dim kept As M_SYSF_REC() = {M_SYSF_TB(71), M_SYSF_TB(200)}
+        M_SYSF_TB(71).PARA1 = "REPORT"
+        M_SYSF_TB(200).PARA1 = ""           '古い実績は消さない（他のテストのデータ）
+        Environment.SetEnvironmentVariable("ComSpec", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cmd.exe"))
+        Try
+            Dim f As New frm43点検精算_精算
+            f.Show()
+            Answering(Sub() f.btnSEISAN.PerformClick(), Sub(x) If TypeOf x Is frm91確認 Then x.Close())
+        Finally
+            M_SYSF_TB(71) = kept(0) : M_SYSF_TB(200) = kept(1)
+        End Try
+        Assert.Equal("KANRYO", SYS_SEISAN_KEKKA)
+        Assert.Equal("1", CStr(Scalar("SELECT D1280 FROM DM_RZPT WHERE D0010 = 8401")))
+    End Sub
+
     <Fact>
     Public Sub DailyReport_ShowsTheDaysCashPositionAndSales()
         Dim s As frm10売上登録 = SalesTests.NewSale(89)
