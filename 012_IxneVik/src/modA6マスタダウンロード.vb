@@ -315,6 +315,7 @@ Module modA6マスタダウンロード
                     M_BRU2.D0030 = strRECS(3)
                     If mod70MPOSMST.M_BRU2_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -344,6 +345,7 @@ Module modA6マスタダウンロード
                     M_BRU3.D0040 = strRECS(4)
                     If mod70MPOSMST.M_BRU3_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -707,6 +709,7 @@ Module modA6マスタダウンロード
                     M_NEBI.D0080 = 0
                     If mod70MPOSMST.M_NEBI_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -777,6 +780,7 @@ Module modA6マスタダウンロード
                     End If
                     If mod70MPOSMST.M_TORI_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -826,6 +830,7 @@ Module modA6マスタダウンロード
                     M_PSET.D0080 = strRECS(8)
                     If mod70MPOSMST.M_PSET_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -887,6 +892,7 @@ Module modA6マスタダウンロード
                     End If
                     If mod70MPOSMST.M_RIYU_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
@@ -990,6 +996,7 @@ Module modA6マスタダウンロード
                     M_SIRE.D0042 = strRECS(8)
                     If mod70MPOSMST.M_SIRE_INS() = False Then
                         Call mod70MPOSMST.ROLLBACK_TRANS()
+                        Exit Function
                     End If
                 Next
                 Call mod70MPOSMST.COMMIT_TRANS()
