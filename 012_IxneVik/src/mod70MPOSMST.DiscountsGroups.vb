@@ -337,6 +337,10 @@ Partial Module mod70MPOSMST
 
         Catch oExcept As Exception
             Call ERROR_MESSAGE("", "M_NEBI_GET", oExcept.Message)
+            If Not RS_M_NEBI Is Nothing Then
+                RS_M_NEBI.Close()
+                RS_M_NEBI = Nothing
+            End If
         End Try
     End Function
 
