@@ -304,6 +304,27 @@ Public Class ClosingReportTests
         End Using
     End Sub
 
+    ' The A4 レジ日計表's 現金在高 with the change machine on: five 1,000-yen notes counted, three of
+    ' them in the machine, make 5,000 yen (機 3, ﾄﾞﾛﾜ 2).
+    <Fact>
+    Public Sub RegisterDailyReport_CashLine_IsFaceValueTimesTheCountedNotes()
+        Register("20310612", 3)
+        Exec("INSERT INTO D_UREG (D0010, D0020, D0025, D0030, D0060, D0070, D0100, D0105, D0160, D0185) VALUES ('20310612', 3, 1, '20310612', 10000, '', 5000, '0,0,0,5,0,0,0,0,0,0', '1', '0,0,0,3,0,0,0,0,0,0')")
+        Dim kept As M_SYSF_REC = M_SYSF_TB(68), strOFFLINE As String = SYS_TSURISENKI_OFFLINE
+        M_SYSF_TB(68).PARA1 = "1" : SYS_TSURISENKI_OFFLINE = ""
+        SYS_PRINT_MODE = "レジ日計表（A4版）" : SYS_PRINT_SDATE = "20310612" : SYS_PRINT_EDATE = "20310612"
+        Try
+            Using m As New MemoryStream, w As New StreamWriter(m)
+                Dim a4 As New frm58月間実績帳票
+                a4.レジ日計表_データ作成(w)
+                w.Flush()
+                Assert.Matches("1,000 円札 +3 +2 *\\5,000", System.Text.Encoding.UTF8.GetString(m.ToArray()))
+            End Using
+        Finally
+            M_SYSF_TB(68) = kept : SYS_TSURISENKI_OFFLINE = strOFFLINE
+        End Try
+    End Sub
+
     ' frm58 as the menu opens it for a report (Load lays out its choices), then the report's 集計.
     Private Shared Function Report(ByVal mode As String) As frm58月間実績帳票
         SYS_PRINT_MODE = mode
