@@ -194,6 +194,21 @@ Public Class ReceivablesTests
         f.Dispose()
     End Sub
 
+    ' Closing a patient's statement (frm62, 閉じる) with no balance saved for the closing day yet saves
+    ' the shown balance.
+    <Fact>
+    Public Sub Statement_ClosedWithABalance_SavesItForTheClosingDay()
+        Book()
+        SelectFacility(904, "20310325")
+        KAKE_KNJA.D0010 = 94041 : KAKE_KNJA.D0030 = "西　一郎" : KAKE_KNJA.売掛金額 = 3000 : KAKE_KNJA.売掛残高 = 3000
+        D_KAKE = New D_KAKE_REC                              'as at the program's start
+        Dim f As New frm62売掛_明細
+        f.Show()
+        Assert.Equal("3,000", f.lblKIN4.Text)
+        f.btnCLOSE.PerformClick()
+        Assert.Equal(3000, CInt(Scalar("SELECT D0050 FROM D_KAKE WHERE D0010 = '20310325' AND D0020 = '2' AND D0030 = 904 AND D0040 = 94041")))
+    End Sub
+
     <Fact>
     Public Sub Recalculation_CarriesEachClosingDaysBalanceIntoTheNext()
         Book()
