@@ -59,6 +59,19 @@ Public Class ChainServerTests
         End Try
     End Sub
 
+    <Fact> Public Sub MasterUpload_KeepsAPlusSignOfAName()
+        IxneVikFixture.Init()
+        Dim svr As Process = ChainServer()
+        Try
+            MSTDB.Execute("INSERT INTO M_BUMN (D0010, D0020, D0030, D0050, D0060, D0070) VALUES (981, 1, 'ビタミンC+E', '0', '0', 10)")
+            Assert.True(M_BUMN_GETALL(""))
+            Assert.True(SVR_BUMON_UPLORD())
+            Assert.Equal("ビタミンC+E", Scalar("SELECT D0030 FROM ixnevik_chain.M_BUMN WHERE chain = 901 AND D0010 = 981"))
+        Finally
+            svr.Kill()
+        End Try
+    End Sub
+
     <Fact> Public Sub DBSwitch_CentralServerRefuses_ListsNoStore()
         IxneVikFixture.Init()
         Dim strSERVER As String = Environment.GetEnvironmentVariable("IXNEVIK_SERVER"), strDBM As String = SYS_DBM_PATH
