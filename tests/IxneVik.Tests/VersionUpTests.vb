@@ -44,4 +44,33 @@ Public Class VersionUpTests
         End Try
     End Sub
 
+    ' A downloaded update file that is no zip archive: frm06 (started with 次へ at a register) stops
+    ' with the failure message instead of reporting the version-up done.
+    <Fact>
+    Public Sub BrokenUpdateFile_Frm06StopsWithTheFailure()
+        IxneVikFixture.Init()
+        Dim strSVR As String = Path.Combine(RunFolder, "updates", "update", "IxneVik8")
+        Directory.CreateDirectory(strSVR)
+        File.WriteAllText(Path.Combine(strSVR, "IxneVik_v4.zip"), "not a zip archive")
+        Dim intPORT As Integer = FreePort()
+        Dim svr As Process = StartServer("UpdateServer.exe", """" & Path.Combine(RunFolder, "updates") & """ http://127.0.0.1:" & intPORT & "/")
+        Dim strPARA2 As String = M_SYSF_TB(286).PARA2, intKEIJO As Integer = SYS_RSVR_KEIJO
+        Try
+            SYS_FTPSVR1 = "http://127.0.0.1:" & intPORT & "/"
+            M_ONPOSUSR.UPDKBN = "8" : SYS_VARUP_FILENAME = "IxneVik_v4.zip" : SYS_SERVER_MODE = False
+            Using f As New frm06VERSIONUP
+                f.Show()
+                f.btnNEXT.PerformClick()
+                f.Timer1.Enabled = False
+                Run(f, "Timer1_Tick", f, EventArgs.Empty)
+                Assert.Equal(SYS_ProductName & "のバージョンアップに失敗しました。", f.lblMSG1.Text)
+                Assert.False(f.btnEND.Visible)
+            End Using
+        Finally
+            If Not svr.HasExited Then svr.Kill()
+            M_SYSF_TB(286).PARA2 = strPARA2 : SYS_RSVR_KEIJO = intKEIJO
+            File.Delete(SYS_BIN_PATH & "\" & SYS_SYS_NAME & "ns.end")
+        End Try
+    End Sub
+
 End Class
