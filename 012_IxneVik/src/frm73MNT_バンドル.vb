@@ -644,6 +644,9 @@ Public Class frm73MNT_バンドル
             End If
 
         Catch ex As Exception
+            Call SPKBEEP(5)
+            Me.lblERRMSG.Text = "処理に失敗しました。"
+            Call TraceOut(Me.FindForm.ToString + " " + ex.Message, 0)
         End Try
 
     End Sub
