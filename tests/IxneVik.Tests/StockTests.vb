@@ -146,6 +146,45 @@ Public Class StockTests
         f.Close()
     End Sub
 
+    ' Login labels printed (to a file) after the operator typed the last printed number: the sheet
+    ' starts after that number and the login counter moves on by the sheet; the point counter stays.
+    <Fact> Public Sub BarcodeLabels_LoginPrintCountsOnFromTheTypedNumber()
+        IxneVikFixture.Init()
+        frm83バーコードシール_KUBUN = "ログイン"
+        M_SYSF_TB(131).PARA1 = "0,15,158,2,100,1"
+        M_SYSF_TB(132).PARA1 = "0"
+        M_SYSF_TB(133).PARA1 = "500"
+        Dim f As New frm83バーコードシール
+        f.Show()
+        f.PrintDocument1.PrinterSettings.PrintToFile = True
+        f.PrintDocument1.PrinterSettings.PrintFileName = Path.Combine(RunFolder, "login.ps")
+        f.txtCOUNT.Text = "100"
+        f.btnPRINT.PerformClick()
+        Assert.Equal({"102", "500"}, {M_SYSF_TB(132).PARA1, M_SYSF_TB(133).PARA1})
+        f.Close()
+    End Sub
+
+    ' Point labels looked at in the preview and printed from the preview window: the print moves the
+    ' counter on, so the next sheet does not repeat its numbers.
+    <Fact> Public Sub BarcodeLabels_PrintFromThePreviewCountsOn()
+        IxneVikFixture.Init()
+        frm83バーコードシール_KUBUN = "ポイント"
+        M_SYSF_TB(131).PARA1 = "0,15,158,1,100,1"
+        M_SYSF_TB(133).PARA1 = "0"
+        Dim f As New frm83バーコードシール
+        f.Show()
+        f.PrintDocument1.PrinterSettings.PrintToFile = True
+        f.PrintDocument1.PrinterSettings.PrintFileName = Path.Combine(RunFolder, "point.ps")
+        Answer(Of PrintPreviewDialog)(Sub(d)
+                                          d.Document.Print()            'the preview window's print button
+                                          d.Close()
+                                      End Sub)
+        f.btnPREVIEW.PerformClick()
+        Assert.Null(Fault)
+        Assert.Equal("1", M_SYSF_TB(133).PARA1)
+        f.Close()
+    End Sub
+
     ' Ordering: an item at its order point (D0180) is listed with its order quantity (D0190) and
     ' the order is written to a file.
     <Fact> Public Sub Order_IsWrittenForItemsAtOrderPoint()
