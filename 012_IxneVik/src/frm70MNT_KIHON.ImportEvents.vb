@@ -63,7 +63,10 @@ Partial Public Class frm70MNT_KIHON
                                     M_BSTN.D0020 = arrCSV_DATA(1)
                                     M_BSTN.D0030 = arrCSV_DATA(2)
                                     M_BSTN.D0040 = arrCSV_DATA(3)
-                                    M_BSTN_INS()
+                                    If M_BSTN_INS() = False Then
+                                        lblERRMSG.Text = "支店マスタの登録に失敗しました。"
+                                        Exit Sub
+                                    End If
 
                             End Select
 
