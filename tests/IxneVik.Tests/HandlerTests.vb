@@ -203,6 +203,40 @@ Public Class HandlerTests
         f.Close()
     End Sub
 
+    ' 基本設定 with 営業切替時間 -1: the save stops at the 0～23 check and row 33 keeps its time.
+    <Fact>
+    Public Sub BasicSettings_RefuseANegativeSwitchHour()
+        IxneVikFixture.Init()
+        MSTDB.Execute("UPDATE M_SYSF SET D0040 = 'テスト薬局' WHERE D0010 = 2")
+        M_SYSF_GETALL()
+        SYS_GYOTAI = M_SYSF_TB(6).PARA1
+        Dim kept As Object = Scalar("SELECT D0040 FROM M_SYSF WHERE D0010 = 33")
+        Dim f As New frm70MNT_KIHON
+        f.Show()
+        f.txtKIRIKAE.Text = "-1"
+        Raise(f, "btnUPDATE_Click")
+        Assert.Equal("■営業切替時間は０～２３で設定してください。", f.lblERRMSG.Text)
+        Assert.Equal(kept, Scalar("SELECT D0040 FROM M_SYSF WHERE D0010 = 33"))
+        f.Close()
+    End Sub
+
+    ' 基本設定（子機）: PCの共有 set to 1 and saved is stored in row 57.
+    <Fact>
+    Public Sub ChildBasicSettings_StorePcSharing()
+        IxneVikFixture.Init()
+        Dim f As New frm70MNT_基本_子機
+        f.Show()
+        f.txtPC_KYOYU.Text = "1"
+        Try
+            Raise(f, "btnUPDATE_Click")
+            Assert.Equal("1", Scalar("SELECT D0040 FROM M_SYSF WHERE D0010 = 57"))
+        Finally
+            MSTDB.Execute("UPDATE M_SYSF SET D0040 = '' WHERE D0010 = 57")
+            M_SYSF_TB(57).PARA1 = ""
+            f.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StockHistory_ListsAProductsMovements()
         IxneVikFixture.Init()

@@ -238,6 +238,40 @@ Public Class MasterTests
         Assert.Equal(550, URIAGE_MAIN.URIA3)
         s.Close()
     End Sub
+
+    ' An item of a promotion (frm73MNT_企画商品) given a negative sale price (pasted, as the key filter
+    ' lets no minus through): the save stops with 販売価格が不正です。 and stores nothing.
+    <Fact> Public Sub PromotionItem_RefusesANegativePrice()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_KIK1 WHERE D0010 = '97301'")
+        MSTDB.Execute("DELETE FROM M_KIK2 WHERE D0010 = '97301'")
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000097301'")
+        MSTDB.Execute("INSERT INTO M_KIK1 (D0010, D0020, D0030, D0040, D0050, D0060, D0070) VALUES ('97301', '試験企画', '20200101', '20301231', '2', 0, '')")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000097301', '試験品', 300, 100, 5, '000', '20000101', '29991231')")
+        Dim f As New frm73MNT_企画商品
+        f.Show()
+        f.cmbKIKAKU.SelectedIndex = f.cmbKIKAKU.Items.Cast(Of String)().ToList().FindIndex(Function(x) x.Contains("【 97301 "))
+        f.txtKUBUN.Text = "1" : f.txtCODE.Text = "4900000097301"
+        Raise(f, "btnHYOJI_Click")
+        f.txtHANBAI.Text = "-100"
+        Raise(f, "btnUPDATE_Click")
+        Assert.Equal("販売価格が不正です。", f.lblERRMSG.Text)
+        Assert.Null(Scalar("SELECT D0050 FROM M_KIK2 WHERE D0010 = '97301'"))
+        f.Close()
+    End Sub
+
+    ' 売価変更予約 (frm74MNT_商品_売価変更) opened again on the day the booked change is due: the screen
+    ' opens with the booked prices on its first offered day, and the booking can be deleted.
+    <Fact> Public Sub PriceChange_OpensOnItsDueDay()
+        IxneVikFixture.Init()
+        M_ITEM.BAIHEN_HDATE = Now.ToString("yyyy/MM/dd")
+        M_ITEM.BAIHEN_BAIKA = 120 : M_ITEM.BAIHEN_TEIKA = 150 : M_ITEM.BAIHEN_GENKA = 80
+        Dim f As New frm74MNT_商品_売価変更
+        f.Show()
+        Assert.Equal({"120", f.dtpHDATE.MinDate.ToString("yyyy/MM/dd")}, {f.txtBAIKA.Text, f.dtpHDATE.Value.ToString("yyyy/MM/dd")})
+        Assert.True(f.btnDELETE.Visible)
+        f.Close()
+    End Sub
     ' 仕訳基本: a sales row (partner 97, department 9722) entered, changed and deleted at frm80;
     ' between the steps the daily report's journal (D_NIPO_SIWAKE_EDIT) takes its names.
     <Fact> Public Sub JournalBasics()
