@@ -242,18 +242,18 @@ Public Class frm81MNT_キー割付
 
             Case "単品値引"
                 If M_PSET.D0050 <> "" Then
-                    If M_NEBI_GET(1, CInt(M_PSET.D0050)) = True Then
+                    If IsNumeric(M_PSET.D0050) AndAlso M_NEBI_GET(1, CInt(M_PSET.D0050)) = True Then
                         lblNAME.Text = M_NEBI.D0030
                     End If
                 End If
             Case "小計値引"
                 If M_PSET.D0050 <> "" Then
-                    If M_NEBI_GET(2, CInt(M_PSET.D0050)) = True Then
+                    If IsNumeric(M_PSET.D0050) AndAlso M_NEBI_GET(2, CInt(M_PSET.D0050)) = True Then
                         lblNAME.Text = M_NEBI.D0030
                     End If
                 End If
             Case "支払方法"
-                If M_PSET.D0050 <> "" Then
+                If IsNumeric(M_PSET.D0050) Then
                     M_TORI.D0010 = CInt(M_PSET.D0050)
                     If M_TORI_GET() = True Then
                         lblNAME.Text = M_TORI.D0020
