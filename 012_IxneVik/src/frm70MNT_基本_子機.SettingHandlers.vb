@@ -226,12 +226,14 @@ Partial Public Class frm70MNT_基本_子機
         ' Row 78 is changed only by btnREGIADD_Click, so a COM port or speed set there is stored
         ' only once this button is pressed.
         W_SYSF_TB(iX) = M_SYSF_TB(78)                   '通信速度
+        iX += 1
+        W_SYSF_TB(iX) = M_SYSF_TB(254)                  '領収書印刷プリンタ(子機)
         ' KOMOKU_INFO(252) needs at least two comma-separated fields, or Split(",")(1) throws.
         If KOMOKU_INFO(252).Split(",")(1) = "1" Then    'パケット通番
             iX += 1                                 'パケットありﾃﾞｰﾀ面時のみ
             W_SYSF_TB(iX) = M_SYSF_TB(252)          'パケット通番
         End If
-        ' Count, not last index. For example, 18 fixed rows give iX = 17 and a count of 18, or 19
+        ' Count, not last index. For example, 19 fixed rows give iX = 18 and a count of 19, or 20
         ' with row 252.
         W_SYSF_CNT = iX + 1
 
