@@ -104,6 +104,8 @@ Partial Public Class frm10売上登録
                                 TraceOut("BUMON_CHECK RETRY ERROR", 0)
                                 FLG = False
                             End If
+                        Else
+                            FLG = False
                         End If
                     End If
 
