@@ -76,6 +76,21 @@ Public Class ONRUPDTests
     End Sub
 
     <Fact>
+    Public Sub Update_WithLaurelFolderButNoLaurelDownload_StillCompletes()
+        Dim strDIR As String = NewWorkFolder()
+        Dim strDOWN As String = Path.Combine(strDIR, "C:\IxneVik\UPD\Down\IxneVik")
+        Place(Path.Combine(strDOWN, "Bin"), "IxneVik.exe", "updated", DateTime.Now)
+        File.WriteAllText(Path.Combine(strDIR, "C:\IxneVik\UPD\Down\version.txt"), "2.1")
+        Directory.CreateDirectory(Path.Combine(strDIR, "C:\Laurel"))       ' a site with the Laurel changer
+
+        RunONRUPD(strDIR, "UPDATE")
+
+        Assert.Equal("updated", File.ReadAllText(Path.Combine(strDIR, "C:\IxneVik\Bin\IxneVik.exe")))
+        Assert.Equal("2.1", File.ReadAllText(Path.Combine(strDIR, "C:\IxneVik\UPD\Down\version.old")))
+        Assert.False(Directory.Exists(strDOWN))
+    End Sub
+
+    <Fact>
     Public Sub Reboot_WaitsBeforeRestart()
         Dim strDIR As String = NewWorkFolder()
 
