@@ -140,6 +140,18 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub InclusiveTax_OfADiscountedLine_TakesOnlyItsOwnRate()
+        Dim f As frm10売上登録 = NewSale(93)
+        AddLine(1080, 1, "1", 8)        '内税8%、値引なし
+        AddLine(1100, 1, "1", 10)       '内税10%、単品値引100
+        URIAGE_MEISAI(1).NEBKN = 100
+        Run(f, "KINGAKU_KEISAN")
+        Assert.Equal(80, URIAGE_MEISAI(0).INTAX)
+        Assert.Equal(100, URIAGE_MEISAI(1).INTAX)       '値引前 1,100 の内税
+        Assert.Equal(10, URIAGE_MEISAI(1).INTNB)        '値引 100 の内税
+    End Sub
+
+    <Fact>
     Public Sub Discount_OverThePrice_IsRefusedAndUndone()
         Dim f As frm10売上登録 = NewSale(63)
         AddLine(500, 1, "0", 10)
