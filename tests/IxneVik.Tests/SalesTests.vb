@@ -152,6 +152,22 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub VoucherOverpayment_GivesTheSmallerCashBackAsChange()
+        Dim f As frm10売上登録 = NewSale(94)
+        AddLine(1500, 1, "2", 0)        '非課税 1,500
+        TORIKEY_CNT = 2
+        ReDim Preserve TORIKEY(1)
+        TORIKEY(1).CODE = 4 : TORIKEY(1).NAME = "商品券" : TORIKEY(1).FLG2 = "0" : TORIKEY(1).FLG3 = "1" : TORIKEY(1).FLG4 = "1" : TORIKEY(1).FLG5 = "0"
+        Run(f, "KINGAKU_KEISAN")
+        Assert.True(CBool(Run(f, "SiharaiSyori", 0, 1S, 100, 100)))      '現金 100
+        Assert.True(CBool(Run(f, "SiharaiSyori", 1, 1S, 1700, 1700)))    '商品券 1,700（おつりの出ない券）
+        Run(f, "KINGAKU_KEISAN")
+        Assert.Equal(0, TORIKEY(0).SKIN)
+        Assert.Equal(100, TORIKEY(0).TURI)              '現金 100 はおつりで返す
+        Assert.Equal(100, URIAGE_MAIN.TSURI)
+    End Sub
+
+    <Fact>
     Public Sub Discount_OverThePrice_IsRefusedAndUndone()
         Dim f As frm10売上登録 = NewSale(63)
         AddLine(500, 1, "0", 10)
