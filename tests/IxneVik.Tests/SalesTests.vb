@@ -239,6 +239,24 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub Enter_RefusedOnASubRegister_LeavesTheKeysWorking()
+        Dim f As frm10売上登録 = NewSale(95)
+        Dept(95, "子レジ部門")
+        M_BUMN_CNT = 0
+        f.Show()
+        SVR_OYAKO_MODE = True : SYS_SUBPOS_NO = "1"     '子レジ：親レジの開設がまだ
+        Answer(Of frm91確認)(Sub(w) w.Close())
+        Key(f.txtINDATA, "95")
+        Assert.Equal(0, URIAGE_MEISAI_CNT)
+        SVR_OYAKO_MODE = False : SYS_SUBPOS_NO = ""
+        Key(f.txtINDATA, "95")                          '部門キー、続けて金額
+        Key(f.txtINDATA, "480")
+        Assert.Equal(1, URIAGE_MEISAI_CNT)
+        Assert.Equal(480, URIAGE_MEISAI(0).D0090)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Item_FoundBySearch_LandsOnTheSlip()
         Dim f As frm10売上登録 = NewSale(70)
         Dept(70, "検索部門")
