@@ -257,6 +257,22 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub MixLine_IsListedWithTheOthers()
+        Dim f As frm10売上登録 = NewSale(96)
+        f.Show()
+        For i As Integer = 1 To 5
+            AddLine(100, 1, "2", 0)
+        Next
+        AddLine(0, 1, "6", 0)                           'MIX2 の明細
+        URIAGE_MEISAI(5).D0060 = ""
+        Run(f, "KINGAKU_KEISAN")
+        Run(f, "GAMEN_HYOUJI", 0)
+        Assert.Equal(6, f.lvwUriage.Items.Count)
+        Assert.Equal(URIAGE_MAIN.URIA3.ToString("C"), f.lblGOUKEI.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Item_FoundBySearch_LandsOnTheSlip()
         Dim f As frm10売上登録 = NewSale(70)
         Dept(70, "検索部門")
