@@ -515,6 +515,22 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub UnpaidAmount_TakesOffFacilityPaymentsAndShortfallsOnAccount()
+        IxneVikFixture.Init()
+        MSTDB.Execute("INSERT INTO DM_RZPT (D0010, D0020, D0180) VALUES (9701, 'R9701', 5000)")
+        ' 施設の入金（施設ヘッダのレシート 10000 台）1,000 と、売掛で処理した不足分 1,500
+        For Each r As Integer() In {New Integer() {10971, 0, 1000}, New Integer() {9701, 97, 1500}}
+            MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0060, D0080, D0090) VALUES ('20300611', 97, " & r(0) & ", '0', '0', 0)")
+            MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0270, D1000, D1010, D1020, D1090)" &
+                          " VALUES ('20300611', 97, " & r(0) & ", 1, 61, " & r(2) & ", 'R9701', " & r(1) & ", 9701, '0')")
+        Next
+        Assert.True(MISYU_URIAGE_KOUSIN(9701, "R9701"))
+        Assert.Equal(2500, MISYU_URIAGE_URIKAKE)
+        Assert.Equal(2500, CInt(Scalar("SELECT D1100 FROM DM_RZPT WHERE D0010 = 9701")))
+        Assert.Equal(2500, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 9701")))
+    End Sub
+
+    <Fact>
     Public Sub UnpaidPrescription_IsBookedToAFacility()
         Dim f As frm10売上登録 = NewSale(77)
         UnpaidPrescription(7701, 77, 900)
