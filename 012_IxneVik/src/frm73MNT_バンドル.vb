@@ -626,7 +626,7 @@ Public Class frm73MNT_バンドル
 
                 M_MIX1.D0010 = Me.txtBDL_CODE.Text
 
-                If (M_KIK1_DEL()) Then
+                If (M_MIX1_DEL()) Then
                     KOUSIN_FLAG = 1
 
                     '一覧更新
