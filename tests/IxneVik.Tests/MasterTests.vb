@@ -237,6 +237,13 @@ Public Class MasterTests
         Run(s, "KINGAKU_KEISAN")
         Assert.Equal(550, URIAGE_MAIN.URIA3)
         s.Close()
+        b = New frm73MNT_バンドル
+        b.Show()
+        b.txtBDL_CODE.Text = "9720"
+        Raise(b, "btnHYOJI_Click")
+        DeleteYes(b)
+        b.Close()
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM M_MIX1 WHERE D0010 = '9720'")))
     End Sub
 
     ' An item of a promotion (frm73MNT_企画商品) given a negative sale price (pasted, as the key filter
