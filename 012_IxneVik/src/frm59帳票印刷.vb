@@ -474,6 +474,8 @@ Public Class frm59帳票印刷
             m_Page_To = m_Pmax
             If Not SET_PAPER_SIZE(M_SYSF_TB(71).PARA1, SYS_PRINT_PAPER_SIZE, SYS_PRINT_PAPER_MUKI) Then
                 MessageBox.Show("指定の用紙サイズが設定できませんでした。")
+                lblERRMSG.Text = ""
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             With PrintPreviewDialog1
