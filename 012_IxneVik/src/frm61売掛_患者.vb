@@ -300,16 +300,17 @@ Partial Public Class frm61売掛_患者
         idxd = 0
 
         For idx As Integer = 0 To DM_KNJA_CNT - 1
+            ' SELSEQ keeps each shown row's index in DM_KNJA_TB, filtered or not, so the
+            ' payment, detail and closing-date handlers write back to that row.
             If strKANA = "" Then
                 D2_KNJA_TB(idxd) = DM_KNJA_TB(idx)
+                D2_KNJA_TB(idxd).SELSEQ = idx
                 idxd += 1
             Else
                 ' This is a prefix match on D0020. For example, "ｶ" matches every name starting
                 ' with ｶ, and "ﾊﾞ" needs both characters.
                 If Mid(DM_KNJA_TB(idx).D0020, 1, strKANA.Length) = strKANA Then
                     D2_KNJA_TB(idxd) = DM_KNJA_TB(idx)
-                    ' SELSEQ is set here only, on filtered rows. Unfiltered rows keep whatever
-                    ' DM_KNJA_TB held.
                     D2_KNJA_TB(idxd).SELSEQ = idx
                     idxd += 1
                 End If
