@@ -96,6 +96,7 @@ Public Class frm69自賠責請求書印刷
 
       If SET_PAPER_SIZE(M_SYSF_TB(71).PARA1, SYS_PRINT_PAPER_SIZE, SYS_PRINT_PAPER_MUKI) = False Then
         MessageBox.Show("指定の用紙サイズが設定できませんでした。")
+        Me.Cursor = Cursors.Default
         Exit Sub
       End If
 
@@ -117,6 +118,7 @@ Public Class frm69自賠責請求書印刷
       Me.Close()
 
     Catch ex As Exception
+      Me.Cursor = Cursors.Default
       Call ERROR_MESSAGE("frm59帳票印刷", "btnPREVIEW_Click", ex.Message)
     End Try
 
