@@ -486,7 +486,7 @@ Public Class frm69自賠責請求先設定
             D_JBAI.D0060 = ""
             D_JBAI.KENSU = Me.lblKENSU.Text
             D_JBAI.SEIKY = D_JBSK.D0020
-            D_JBAI.TANTO = Me.cmbTANTOU.Text
+            D_JBAI.TANTO = D_JBST.D0030
 
 
             ' Any failure leaves the form open with the message, and SYS_JBAI_KEKKA is not set.
