@@ -76,6 +76,41 @@ Public Class StockTests
         M_SYSF_TB(83) = kisyu
     End Sub
 
+    ' A purchase slip of tax class 内税 whose tax box is left blank (Enter works the tax out only for
+    ' 外税) is stored with its cost and no tax.
+    <Fact> Public Sub PurchaseSlip_InclusiveTaxLeftBlank_IsStoredWithoutTax()
+        Dim kisyu As M_SYSF_REC = Item("4900000009071")
+        MSTDB.Execute("INSERT INTO M_SIRE (D0010, D0020, D0031, D0041) VALUES (902, '仕入先テスト２', 1, 1)")
+        Try
+            Dim f As New frm50仕入伝票登録
+            f.Show()
+            f.cmbDENKBN.SelectedIndex = 0
+            Key(f, "txtKUBUN_KeyPress", f.txtKUBUN)
+            f.cmbSHIIRE.SelectedIndex = Enumerable.Range(0, M_SIRE_CNT).First(Function(i) M_SIRE_TB(i).D0010 = 902)
+            f.txtDENDT.Text = Now.ToString("yyyy/MM/dd")
+            f.txtDENNO.Text = "9071"
+            Key(f, "txtDENNO_KeyPress", f.txtDENNO)
+            Fire(f.pnlHEADER.GetChildAtPoint(New Drawing.Point(534 + 15, 62 + 15), GetChildAtPointSkip.Invisible))
+            Dim jan As TextBox = Field(Of TextBox())(f, "txtJANCD")(0)
+            jan.Text = "4900000009071"
+            Key(f, "txtJANCD_KeyPress", jan)
+            Field(Of TextBox())(f, "txtSURYO")(0).Text = "2"
+            Key(f, "txtSURYO_KeyPress", Field(Of TextBox())(f, "txtSURYO")(0))
+            Key(f, "txtGENK2_KeyPress", Field(Of TextBox())(f, "txtGENK2")(0))
+            f.cmbTAXKBN.SelectedItem = "内税"
+            f.txtTAXKEI.Text = ""
+            Key(f, "txtTAX_KeyPress", f.txtTAXKEI)
+            Answering(Sub() Raise(f, "btnUPDATE_Click"))
+            f.Close()
+            Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0070, D0080 FROM D_SIRE WHERE D0050 = '9071'")
+            Assert.False(rs.EOF)
+            Assert.Equal({240, 0}, {CInt(rs.Fields("D0070").Value), CInt(rs.Fields("D0080").Value)})
+            rs.Close()
+        Finally
+            M_SYSF_TB(83) = kisyu
+        End Try
+    End Sub
+
     ' Stock in and out (frm54OTC入出庫) and a stocktake (frm54OTC棚卸, counts typed and by phone) change the stock list
     ' (frm54OTC在庫一覧) and are booked in the stock history D_ZMEI.
     <Fact> Public Sub StockInOutAndStocktake_ChangeStockListAndHistory()
@@ -226,6 +261,30 @@ Public Class StockTests
             f.Close()
             Assert.Equal(1, CInt(PARAM_EXECUTE("SELECT COUNT(*) AS N FROM D_TIDO WHERE D0040 = ?", 92).Fields("N").Value))
             Assert.Equal("6", Listed("4900000009041"))
+        Finally
+            M_SYSF_TB(83) = kisyu
+        End Try
+    End Sub
+
+    ' On the transfer slip a code scanned into the quantity box that is not in the item master is
+    ' refused: Enter on the quantity then adds no line with the previous item's cost and name.
+    <Fact> Public Sub Transfer_UnknownCodeScannedIntoTheQuantity_AddsNoLine()
+        Dim kisyu As M_SYSF_REC = Item("4900000009061")
+        If CInt(Scalar("SELECT COUNT(*) FROM M_TENP WHERE D0010 = 92")) = 0 Then
+            MSTDB.Execute("INSERT INTO M_TENP (D0010, D0020, D0040) VALUES (91, '自店テスト', '" & M_SYSF_TB(1).PARA2 & "'), (92, '移動先テスト', '')")
+        End If
+        Try
+            Dim f As New frm54OTC店間移動
+            f.Show()
+            f.cmbTENPO.SelectedIndex = f.cmbTENPO.Items.IndexOf("移動先テスト")
+            f.txtJANCD.Text = "4900000009061"
+            Key(f, "txtJANCD_KeyPress", f.txtJANCD)
+            f.txtSURYO.Text = "4900000009069"
+            Key(f, "txtSURYO_KeyPress", f.txtSURYO)
+            Key(f, "txtSURYO_KeyPress", f.txtSURYO)
+            Dim lines As Integer = f.lvwInputDataList.Items.Count
+            f.Close()
+            Assert.Equal(1, lines)
         Finally
             M_SYSF_TB(83) = kisyu
         End Try
