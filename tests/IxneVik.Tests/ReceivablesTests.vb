@@ -325,6 +325,82 @@ Public Class ReceivablesTests
         Assert.Equal(2500, Facility(903).S1020)               '入金金額
     End Sub
 
+    ' A patient's card payment answered NO at the confirmation leaves the patient's paid amount and
+    ' balance as they were, so registering again starts from the same figures.
+    <Fact>
+    Public Sub Payment_AnsweredNoAtTheConfirmation_LeavesThePatientsAmounts()
+        Book()
+        SelectFacility(903, "20310325")
+        Assert.True(DM_KNJA_GETALL_URIKAKE("20310325", 903, False, "", ""))
+        KAKE_KNJA = DM_KNJA_TB.First(Function(x) x.D0010 = 93032)
+        Dim before As Integer() = {KAKE_KNJA.入金金額, KAKE_KNJA.売掛残高}
+        Dim saved As M_SYSF_REC = M_SYSF_TB(75)
+        M_SYSF_TB(75).PARA1 = "0"          ' no card terminal: the payment is only confirmed
+        Dim f As New frm68売掛_入金
+        Try
+            f.Show()
+            f.cmbHOUHOU.SelectedItem = "クレジット"
+            f.txtNYUKIN.Text = "500"
+            Answer(Of frm92選択)(Sub(x) x.Close())
+            Raise(f, "btnUPDATE_Click")
+        Finally
+            M_SYSF_TB(75) = saved
+            f.Dispose()
+        End Try
+        Assert.Equal(before, {KAKE_KNJA.入金金額, KAKE_KNJA.売掛残高})
+    End Sub
+
+    ' 売掛患者 (frm61) in multi-patient mode: after a payment of all the selected patients, the list printed
+    ' for the facility shows each of them paid in full.
+    <Fact>
+    Public Sub MultiPatientPayment_ShowsInThePrintedList()
+        Book()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                      " VALUES (906, '中ケアホーム２', '中ケアホーム２', '', '', '', '25日', '0', '0', '1', '0', '0')")
+        Patient(96061, 906, "中　八郎")
+        Patient(96062, 906, "中　九郎")
+        Sale("20310313", 9601, 906, 96061, 1200)
+        Sale("20310314", 9602, 906, 96062, 800)
+        SelectFacility(906, "20310325")
+        Dim saved As M_SYSF_REC = M_SYSF_TB(68)
+        Dim jyotai As String = SYS_EDATE_JYOTAI
+        M_SYSF_TB(68).PARA1 = "0"          ' no cash changer
+        SYS_EDATE_JYOTAI = "910"
+        Dim f As New frm61売掛_患者
+        Try
+            f.Show()
+            Fire(f.picFUKUSU_OFF)
+            Raise(f, "btnALL_SELECT_Click")
+            Answer(Of frm68売掛_入金)(Sub(x) Raise(x, "btnUPDATE_Click"))
+            Answer(Of frm91確認)(Sub(x) x.Close())
+            Raise(f, "btnNYUKIN_Click")
+            Answer(Of frm59帳票印刷)(Sub(x) x.Close())
+            Raise(f, "btnPRINT_Click")
+        Finally
+            M_SYSF_TB(68) = saved
+            SYS_EDATE_JYOTAI = jyotai
+            f.Dispose()
+        End Try
+        ' Per patient: ID, 入金金額, 売掛残高.
+        Assert.Equal({"96061 1,200 ", "96062 800 "}, Enumerable.Range(0, 2).Select(Function(i) SYS_PRINT_GYOTB(i, 2) & " " & SYS_PRINT_GYOTB(i, 5) & " " & SYS_PRINT_GYOTB(i, 6)).ToArray())
+    End Sub
+
+    ' 請求書 of frm60 for a facility billed as one payer (個別): the invoice row carries the facility's own
+    ' billed, paid and remaining amounts, not those of a patient looked at before.
+    <Fact>
+    Public Sub IndividualFacilityInvoice_CarriesTheFacilitysAmounts()
+        Book()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                      " VALUES (907, '個別ケアホーム', '個別ケアホーム', '', '', '', '25日', '0', '1', '1', '0', '0')")
+        Sale("20310316", 9701, 907, 0, 3300)
+        Assert.True(DM_KNJA_GETALL_URIKAKE("20310325", 901, False, "", ""))
+        SelectFacility(907, "20310325")
+        KAKE_KNJA = DM_KNJA_TB.First(Function(x) x.D0010 = 91011)
+        Answer(Of frm66売掛_請求書)(Sub(x) x.Close())
+        Raise(New frm60売掛_施設, "btnSEIKYU_Click")
+        Assert.Equal({3300, 0, 3300}, {SEIKYU_KNJA_TB(0).売掛金額, SEIKYU_KNJA_TB(0).入金金額, SEIKYU_KNJA_TB(0).売掛残高})
+    End Sub
+
     ' 口座振替 of frm60 as it opens (売上計上日): the facility's debited patients go to frm59 under
     ' this list's own heading and columns, not those of the list printed before.
     <Fact>
@@ -401,6 +477,65 @@ Public Class ReceivablesTests
         Assert.Contains("%%Pages: 1", File.ReadAllText(ps))
         Assert.True(D_JBAI_GET("2031/03", 94041, 0))
         Assert.Equal(Now.ToString("yyyy/MM/dd"), D_JBAI.D0060)
+    End Sub
+
+    ' 請求先設定 of a claim, an existing company chosen and the person typed in as new (新規): the claim is
+    ' stored with that new person.
+    <Fact>
+    Public Sub MotorInsuranceClaim_WithANewPerson_IsStoredWithThatPerson()
+        Book()
+        MSTDB.Execute("INSERT INTO D_JBSK (D0010, D0020, D0030, D0040) VALUES (42, '北日本損保', '0600001', '札幌市中央区')")
+        ' The claim as frm69自賠責管理 hands it to the screen.
+        SYS_JBAI_SIMEBI = "2031/05"
+        D_JBAI = New D_JBAI_REC
+        D_JBAI.D0010 = "2031/05" : D_JBAI.D0020 = 94042 : D_JBAI.D0025 = 0 : D_JBAI.D0040 = 500 : D_JBAI.KENSU = 1 : D_JBAI.D0060 = ""
+        Dim f As New frm69自賠責請求先設定
+        Try
+            f.Show()
+            f.cmbKAISYA.SelectedIndex = f.cmbKAISYA.Items.IndexOf("北日本損保")
+            Raise(f, "btnTANTOU_MODE_Click")
+            f.txtTANTOU.Text = "保険　一子"
+            f.txtBUNSYO.Text = "3000"
+            Raise(f, "btnKOSIN_Click")
+        Finally
+            f.Dispose()
+        End Try
+        Assert.True(D_JBAI_GET("2031/05", 94042, 0))
+        Assert.True(D_JBST_GET(D_JBAI.D0030))
+        Assert.Equal("保険　一子", D_JBST.D0030)
+    End Sub
+
+    ' A claim letter only previewed (プレビュー, the preview window then closed) is not stamped with a
+    ' billing date.
+    <Fact>
+    Public Sub MotorInsuranceClaim_OnlyPreviewed_IsNotStamped()
+        Book()
+        MSTDB.Execute("INSERT INTO D_JBSK (D0010, D0020, D0030, D0040) VALUES (43, '東日本損保', '9800001', '仙台市青葉区')")
+        MSTDB.Execute("INSERT INTO D_JBST (D0010, D0020, D0030) VALUES (43, 43, '保険　花子')")
+        D_JBAI = New D_JBAI_REC
+        D_JBAI.D0010 = "2031/06" : D_JBAI.D0020 = 94043 : D_JBAI.D0025 = 0 : D_JBAI.D0030 = 43 : D_JBAI.D0040 = 7000 : D_JBAI.D0050 = 3000 : D_JBAI.D0060 = ""
+        Assert.True(D_JBAI_INS())
+        ' The ticked claim as frm69自賠責管理 hands it to the printing screen.
+        D_JBAI.SEIKY = "東日本損保" : D_JBAI.TANTO = "保険　花子" : D_JBAI.KNAME = "西　九郎" : D_JBAI.SELKB = "1"
+        D_JBAI_TB = {D_JBAI} : D_JBAI_CNT = 1
+        D_JBAI_PRINT_TB = {D_JBAI} : D_JBAI_PRINT_CNT = 1
+        Dim saved As M_SYSF_REC = M_SYSF_TB(71)
+        M_SYSF_TB(71).PARA1 = "REPORT"
+        ' The preview window is left open for two seconds, as long as it takes to draw the letter.
+        Answer(Of PrintPreviewDialog)(Sub(p)
+                                          Pump(Function() False, 2)
+                                          p.Close()
+                                      End Sub)
+        Dim f As New frm69自賠責請求書印刷
+        Try
+            f.Show()
+            Raise(f, "btnPREVIEW_Click")
+        Finally
+            M_SYSF_TB(71) = saved
+            f.Dispose()
+        End Try
+        Assert.True(D_JBAI_GET("2031/06", 94043, 0))
+        Assert.Equal("", D_JBAI.D0060)
     End Sub
 
     <Fact>
