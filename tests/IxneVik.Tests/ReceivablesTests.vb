@@ -385,6 +385,28 @@ Public Class ReceivablesTests
         Assert.Equal({"96061 1,200 ", "96062 800 "}, Enumerable.Range(0, 2).Select(Function(i) SYS_PRINT_GYOTB(i, 2) & " " & SYS_PRINT_GYOTB(i, 5) & " " & SYS_PRINT_GYOTB(i, 6)).ToArray())
     End Sub
 
+    ' 繰越 of a patient's balance in 売掛患者 (frm61), answered YES: the patient's amounts then show the
+    ' balance as received and nothing left to pay.
+    <Fact>
+    Public Sub CarryOver_LeavesThePatientNothingToPay()
+        Book()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                      " VALUES (908, '南ケアホーム２', '南ケアホーム２', '', '', '', '25日', '0', '0', '1', '0', '0')")
+        Patient(98081, 908, "南　十郎")
+        Sale("20310317", 9801, 908, 98081, 1800)
+        SelectFacility(908, "20310325")
+        Dim f As New frm61売掛_患者
+        Try
+            f.Show()
+            f.lvwICHIRAN.Items(0).Selected = True
+            Raise(f, "lvwICHIRAN_Click")
+            Answering(Sub() Raise(f, "btnKURIKOSHI_Click"))
+        Finally
+            f.Dispose()
+        End Try
+        Assert.Equal({1800, 0}, {KAKE_KNJA.入金金額, KAKE_KNJA.売掛残高})
+    End Sub
+
     ' 請求書 of frm60 for a facility billed as one payer (個別): the invoice row carries the facility's own
     ' billed, paid and remaining amounts, not those of a patient looked at before.
     <Fact>
