@@ -497,7 +497,7 @@ Partial Public Class frm23処方せん照会
             Next
 
         Catch ex As Exception
-
+            ERROR_MESSAGE(Me.Name, "btnMEMO_Click", ex.Message)
         End Try
 
     End Sub
