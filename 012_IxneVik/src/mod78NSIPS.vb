@@ -1453,6 +1453,7 @@ READ_NSIPS_FILE_EXIT:
                 Dim DATE_BIRTH As Date = Mid(DM_KNJA.D0050, 1, 4) & "/" & Mid(DM_KNJA.D0050, 5, 2) & "/" & Mid(DM_KNJA.D0050, 7, 2)
                 Dim DATE_SYOHO As Date = Mid(DM_RZPT.D0060, 1, 4) & "/" & Mid(DM_RZPT.D0060, 5, 2) & "/" & Mid(DM_RZPT.D0060, 7, 2)
                 DM_RZPT.D1030 = DateDiff(DateInterval.Year, DATE_BIRTH, DATE_SYOHO, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                If DATE_SYOHO < DATE_BIRTH.AddYears(DM_RZPT.D1030) Then DM_RZPT.D1030 -= 1
             Else
                 DM_RZPT.D1030 = -1
             End If
