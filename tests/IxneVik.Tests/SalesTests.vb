@@ -551,4 +551,18 @@ Public Class SalesTests
         Assert.Equal(900, CInt(rs.Fields("D0270").Value))
         rs.Close()
     End Sub
+
+    <Fact>
+    Public Sub BagCount_PickedAndPickedAgain_IsNotCharged()
+        Dim f As frm10売上登録 = NewSale(80)
+        Dept(80, "レジ袋")
+        M_SYSF_TB(87).PARA2 = "80" : M_SYSF_TB(88).PARA1 = "レジ袋小" : M_SYSF_TB(89).PARA1 = "5"
+        Dim w As New frm20レジ袋確認
+        w.Show()
+        w.btnMAISU11.PerformClick()                     '１枚を選び、もう一度押して外す
+        w.btnMAISU11.PerformClick()
+        w.btnKAKUTEI.PerformClick()
+        Assert.Equal(0, URIAGE_MEISAI_CNT)
+        f.Dispose()
+    End Sub
 End Class
