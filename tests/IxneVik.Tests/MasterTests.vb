@@ -365,4 +365,21 @@ Public Class MasterTests
         key(Keys.Escape)
         Assert.False(f.Visible)
     End Sub
+
+    <Fact>
+    Public Sub PointSubtraction_OfANegativeNumber_IsRefused()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_PMST WHERE D0010 = '7800001'")
+        MSTDB.Execute("INSERT INTO M_PMST (D0010, D0020, D0030, D0120, D0130) VALUES ('7800001', '会員　七八', 'ｶｲｲﾝ', 500, '')")
+        Assert.True(M_PMST_GET("7800001"))
+        POINT_KAIIN = M_PMST
+        Dim f As New frm18ポイント照会
+        f.Show()
+        Fire(f.picKUBUN4_OFF)                           '強制減算
+        f.txtPOINT.Text = "-100"
+        f.btnUPDATE.PerformClick()
+        Assert.Equal(500, CInt(Scalar("SELECT D0120 FROM M_PMST WHERE D0010 = '7800001'")))
+        Assert.Null(Scalar("SELECT D0060 FROM D_UPNT WHERE D0070 = '7800001'"))
+        f.Close()
+    End Sub
 End Class
