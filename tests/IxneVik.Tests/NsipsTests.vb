@@ -216,6 +216,33 @@ Public Class NsipsTests
     End Sub
 
     <Fact>
+    Public Sub Nsips_CoPayment_PaidOverTheChosenOne_OfTwo_IsChargedWhole()
+        Dim sale As frm10売上登録 = SalesScreen(79)
+        WriteNsips(7101, 101, "ノダ クロウ", 1500, 0)
+        WriteNsips(7102, 102, "ヒノ ジュウロウ", 700, 0)
+        Receive()
+        Answer(Of frm23処方せん照会)(Sub(f)
+                                         ClickPatient(f, 7101)
+                                         ClickPatient(f, 7102)
+                                         Run(f, "btnSENTAKU_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Answer(Of frm23処方せん選択)(Sub(f)
+                                         Pump(Function() f.lblPAGE.Text = "1 / 1", 10)
+                                         Run(f, "lblKANID_Click", f.lblKANID1, EventArgs.Empty)      ' the first row is taken off
+                                         Answer(Of frm34一部入金)(Sub(p)
+                                                                     p.txtINDATA.Text = "3000"
+                                                                     Answer(Of frm92選択)(Sub(w) w.btnYES.PerformClick())  ' 過剰入金しますか？
+                                                                     Run(p, "btnYES_Click", p, EventArgs.Empty)
+                                                                 End Sub)
+                                         Run(f, "btnICHIBU_Click", f, EventArgs.Empty)
+                                     End Sub)
+        Run(sale, "KINOU_CHOZAI_FUTANKIN")
+        Assert.Null(Fault)
+        Assert.Equal(1, URIAGE_MEISAI_CNT)
+        Assert.Equal(3000, URIAGE_MAIN.URIA3)
+    End Sub
+
+    <Fact>
     Public Sub Nsips_DispensingReceipt_IsPrintedToTheSlot252Printer()
         IxneVikFixture.Init()
         NsipsFolder()
