@@ -243,6 +243,23 @@ Public Class NsipsTests
     End Sub
 
     <Fact>
+    Public Sub Nsips_InfantAddition_CanBeChosen_BeforeTheSixthBirthday()
+        IxneVikFixture.Init()
+        NsipsFolder()
+        Dim fname As String = WriteNsips(7091, 91, "コバヤシ ハナ", 800, 0)
+        Receive()
+        ' five years old on the dispensing day (today): the sixth birthday is tomorrow
+        MSTDB.Execute("UPDATE DM_KNJA SET D0050 = '" & Now.AddYears(-6).AddDays(1).ToString("yyyyMMdd") & "' WHERE D0010 = 7091")
+        SYS_SANTEI_KANJA = "7091" : SYS_SANTEI_SYNUM = Mid(fname, 2, 15)
+        SYS_SANTEI_CHDAT = Now.ToString("yyyyMMdd") : SYS_SANTEI_UKENO = "91"
+        Using f As New frm24お薬手帳有無変更
+            f.Show()
+            Fire(f.picARI2_OFF)                         '２：乳幼児服薬指導加算 あり
+            Assert.True(f.picARI2_ON.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Nsips_DispensingReceipt_IsPrintedToTheSlot252Printer()
         IxneVikFixture.Init()
         NsipsFolder()
