@@ -272,10 +272,7 @@ Partial Public Class frm58月間実績帳票
                 ' The function returns 1.
                 Call ERROR_MESSAGE("", "ＯＴＣ値引管理表_集計", e.Message)
                 PRT_PRTDATA_CNT = 0
-                Try
-                    If RS_DM_RZPT IsNot Nothing Then RS_DM_RZPT.Close()
-                Catch
-                End Try
+                If RS_DM_RZPT IsNot Nothing AndAlso RS_DM_RZPT.State = ADODB.ObjectStateEnum.adStateOpen Then RS_DM_RZPT.Close()
                 Return 1
             End Try
         End If
@@ -560,10 +557,7 @@ Partial Public Class frm58月間実績帳票
             Catch e As Exception
                 Call ERROR_MESSAGE("", "企画実績集計表_集計", e.Message)
                 PRT_PRTDATA_CNT = 0
-                Try
-                    If RS_DM_RZPT IsNot Nothing Then RS_DM_RZPT.Close()
-                Catch
-                End Try
+                If RS_DM_RZPT IsNot Nothing AndAlso RS_DM_RZPT.State = ADODB.ObjectStateEnum.adStateOpen Then RS_DM_RZPT.Close()
                 Return 1
             End Try
         End If
