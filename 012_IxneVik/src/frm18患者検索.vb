@@ -77,23 +77,16 @@ Partial Public Class frm18患者検索
         Dim obj As String
         obj = frm18患者検索_KUBUN
         Select Case obj
-            Case "ポイント会員検索"
+            Case "ポイント会員検索", "ポイント会員設定"
 
                 btnKAKUTEI.Image = btnPOINT.Image
                 btnBARCDSET.Visible = True
 
-                lblHDMSG.Text = "ポイント加減する会員を選んでください。"
-
-
-                'ポイント会員転送
-                DM_KNJA_GETALL("", "", "", "")
-
-            Case "ポイント会員設定"
-
-                btnKAKUTEI.Image = btnPOINT.Image
-                btnBARCDSET.Visible = True
-
-                lblHDMSG.Text = "設定変更する会員を選んでください。"
+                If obj = "ポイント会員設定" Then
+                    lblHDMSG.Text = "設定変更する会員を選んでください。"
+                Else
+                    lblHDMSG.Text = "ポイント加減する会員を選んでください。"
+                End If
 
                 'ポイント会員転送
                 DM_KNJA_GETALL("", "", "", "")
