@@ -67,7 +67,7 @@ Public Class frm93ユーザーＩＤ取得
             For Ix As Integer = 0 To MAC_ADDR_CNT - 1
                 If M_ONPOSTRM_GET(MAC_ADDR(Ix)) = True Then
                     btnUPDATE.Image = btnHENKO.Image
-                    MACADDR = MAC_ADDR(0)
+                    MACADDR = MAC_ADDR(Ix)
                     UPDKBN = "UPD"
                     Exit For
                 End If
@@ -124,6 +124,8 @@ Public Class frm93ユーザーＩＤ取得
             lblERRMSG.Text = "パスワードが一致しません。"
             Exit Sub
         End If
+
+        Call M_ONREGIUSR2_GET(USERIDX)
 
         USER_JYOHOU_SET()
 
@@ -444,6 +446,7 @@ Public Class frm93ユーザーＩＤ取得
         M_ONREGIUSR2.RESECON = cmbRESECON.Text
         M_ONREGIUSR2.USERMAIL = txtUSERMAIL.Text
         M_ONREGIUSR2.TELNO = txtTELNO.Text
+        M_ONREGIUSR2.USERFAXNO = txtFAXNO.Text
         M_ONREGIUSR2.TANTO = txtTANTO.Text
         If M_ONREGIUSR2_UPD() = False Then
             lblERRMSG.Text = "ユーザー情報の変更に失敗しました"
