@@ -51,7 +51,7 @@ Partial Public Class frm94IMPORT
         End If
         If FILE_INFO.Length = 2 Then
             If FILE_INFO(1) = "1" Then
-                chkTITLE.Checked = True
+                chkTITLE.Checked = False
             Else
                 chkTITLE.Checked = True
             End If
@@ -209,8 +209,7 @@ Partial Public Class frm94IMPORT
                     csvSplit(sr.ReadLine())
 
                     ' intKOUMOKUSU is overwritten on every row, so it ends as the field count of
-                    ' the last row read. btnCLOSE_Click uses it as the number of column widths to
-                    ' save.
+                    ' the last row read.
                     Dim buf(CSV_DATA.Length) As String
                     buf = CSV_DATA
                     len = len + 1
@@ -314,7 +313,7 @@ Partial Public Class frm94IMPORT
             ' is kept.
             If lvwImportDataList.Items.Count > 0 Then
                 M_SYSF_TB(SYS_IMP_SYSFKEY).PARA2 = ""
-                For i = 0 To intKOUMOKUSU - 1
+                For i = 0 To lvwImportDataList.Columns.Count - 1
                     M_SYSF_TB(SYS_IMP_SYSFKEY).PARA2 &= lvwImportDataList.Columns(i).Width & ","
                 Next
             End If

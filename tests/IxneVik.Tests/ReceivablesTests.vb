@@ -570,6 +570,34 @@ Public Class ReceivablesTests
         SYS_IMP_KOMOKU_CNT = 3
         SYS_IMP_KOMOKU = {"", "ＪＡＮコード", "入出庫数"}
         SYS_IMP_HABA = {0, 0, 0}
+        M_SYSF_TB(215).PARA1 = fname & ",0"
+        M_SYSF_TB(215).PARA3 = "0,1,2"
+        M_SYSF_TB(215).PARA4 = ",,"
+        Dim listed As String() = Nothing
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        Answer(Of frm94IMPORT_ERROR)(Sub(x)
+                                      listed = x.lvwICHIRAN.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(1).Text & "|" & r.SubItems(2).Text).ToArray()
+                                      x.Close()
+                                  End Sub)
+        Dim f As New frm94IMPORT
+        f.Show()
+        Raise(f, "btnHOZON_Click")
+        f.Dispose()
+        Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
+    End Sub
+
+    ' The same import saved with the title box unticked (",1"), a file without a title row: its first
+    ' row is read as data, not skipped as a title.
+    <Fact>
+    Public Sub Import_SavedWithoutTitle_ReadsTheFirstRow()
+        IxneVikFixture.Init()
+        Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "nyuko.csv")
+        File.WriteAllLines(fname, {"4999999999991,5"}, Text.Encoding.Default)
+        SYS_IMP_TITLE = "入庫データインポート"
+        SYS_IMP_SYSFKEY = 215
+        SYS_IMP_KOMOKU_CNT = 3
+        SYS_IMP_KOMOKU = {"", "ＪＡＮコード", "入出庫数"}
+        SYS_IMP_HABA = {0, 0, 0}
         M_SYSF_TB(215).PARA1 = fname & ",1"
         M_SYSF_TB(215).PARA3 = "0,1,2"
         M_SYSF_TB(215).PARA4 = ",,"
