@@ -26,6 +26,9 @@ Partial Public Class frm94IMPORT
 
     lblERRMSG.Text = ""
 
+    Dim sr As StreamReader = Nothing
+    Dim sw As StreamWriter = Nothing
+
     Try
       If Trim(txtKOUMOKU(0).Text) = "" Then
         lblERRMSG.Text = "ＪＡＮ の項目位置が未定義です"
@@ -56,10 +59,10 @@ Partial Public Class frm94IMPORT
         MSTDB.Execute("DELETE FROM M_ITEM")
       End If
 
-      Dim sr As New StreamReader(FILE_INFO(0), System.Text.Encoding.Default)
+      sr = New StreamReader(FILE_INFO(0), System.Text.Encoding.Default)
       ' The input is read in the system ANSI code page; the error file is always written as
       ' Shift_JIS and overwritten each run.
-      Dim sw As New StreamWriter(strERRNAME, False, System.Text.Encoding.GetEncoding("shift_jis"))
+      sw = New StreamWriter(strERRNAME, False, System.Text.Encoding.GetEncoding("shift_jis"))
 
       Dim intRECCNT As Integer = 0
       Do While sr.Peek() >= 0
@@ -128,8 +131,8 @@ Partial Public Class frm94IMPORT
               '売価
               work = CInt(txtKOUMOKU(3).Text) - 1
               strCSVDATA(work) = Replace(strCSVDATA(work), Chr(34), "")
-              ' A non-numeric price throws here; the inner Catch drops the row without writing it
-              ' to the error file or setting intERR.
+              ' A non-numeric price throws here; the inner Catch drops the row, writes it to the
+              ' error file and sets intERR.
               M_ITEM.D0050 = CLng(strCSVDATA(work))
               'メーカー
               If Trim(txtKOUMOKU(4).Text) = "" Then
@@ -317,13 +320,17 @@ Partial Public Class frm94IMPORT
 
         Catch ex As Exception
           Dim strMSGBOX As String = ex.Message
+          If intERR = 0 Then
+            intERR = 1
+          End If
+          sw.Write(String.Join(",", strCSVDATA) & vbCrLf & strMSGBOX & vbCrLf)
         End Try
 
       Loop
       sr.Close()
       sw.Close()
 
-      ' The error file is kept only when at least one insert or update failed, so its presence
+      ' The error file is kept only when at least one row failed, so its presence
       ' means there are failures.
       If intERR = 0 Then
         File.Delete(strERRNAME)
@@ -350,6 +357,9 @@ Partial Public Class frm94IMPORT
       ' Undoes every row written so far, including the optional delete; the function then returns
       ' False.
       Call ROLLBACK_TRANS()
+    Finally
+      If sr IsNot Nothing Then sr.Close()
+      If sw IsNot Nothing Then sw.Close()
     End Try
 
   End Function
@@ -453,7 +463,7 @@ Partial Public Class frm94IMPORT
           End If
 
           'キー項目(JAN)が空白の時は読み飛ばす
-          If D_IOSU.D0030 = "" Then
+          If Trim(strCSVDATA(work)) = "" Then
             Continue Do
           End If
 
@@ -504,6 +514,7 @@ Partial Public Class frm94IMPORT
         Catch ex As Exception
           ' A failing row shows a message box and the import carries on with the next line.
           MsgBox(ex.Message)
+          IMPORT_ERROR_SET(strRECDATA, ex.Message)
         End Try
       Loop
       sr.Close()
@@ -542,6 +553,10 @@ Partial Public Class frm94IMPORT
 
       ' Rolls back every stock row written in this run, including the optional delete.
       Call ROLLBACK_TRANS()
+      frm91KAKUNIN_TITLE = "処理エラー"
+      frm91KAKUNIN_MSG1 = "インポートに失敗しました。"
+      frm91KAKUNIN_MSG2 = ex.Message
+      frm91KAKUNIN_MSG3 = ""
 
     End Try
 

@@ -614,6 +614,30 @@ Public Class ReceivablesTests
         Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
     End Sub
 
+    ' OTC item import (基本設定 → frm94): a row whose price is not a number is not imported, and the
+    ' confirmation says that some rows failed.
+    <Fact>
+    Public Sub ItemImport_RowWithBadPrice_IsReportedAsFailed()
+        IxneVikFixture.Init()
+        Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "items.csv")
+        File.WriteAllLines(fname, {"JAN,商品名,売価,部門", "4999999999992,試験品,abc,1"}, Text.Encoding.Default)
+        SYS_IMP_TITLE = "ＯＴＣ商品マスタインポート"
+        SYS_IMP_SYSFKEY = 208
+        SYS_IMP_KOMOKU_CNT = 16
+        SYS_IMP_KOMOKU = New String(16) {}
+        SYS_IMP_HABA = New Integer(16) {}
+        M_SYSF_TB(208).PARA1 = fname & ",0"
+        M_SYSF_TB(208).PARA3 = "1,2,,3,,,4" & New String(","c, 9)
+        M_SYSF_TB(208).PARA4 = New String(","c, 15)
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        Dim f As New frm94IMPORT
+        f.Show()
+        Raise(f, "btnHOZON_Click")
+        f.Dispose()
+        Assert.False(M_ITEM_GET("4999999999992"))
+        Assert.Equal("　※インポートに失敗したデータがあります。", frm91KAKUNIN_MSG2)
+    End Sub
+
     Friend Shared Function Inner(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) Inner(x).Concat({x}))
     End Function
