@@ -117,8 +117,12 @@ Partial Public Class frm94IMPORT
 
         Catch ex As Exception
             ' Any error outside the per-row handler undoes the whole import, including the delete,
-            ' without showing a message here.
+            ' and the confirmation screen shows its message.
             Call ROLLBACK_TRANS()
+            frm91KAKUNIN_TITLE = "処理エラー"
+            frm91KAKUNIN_MSG1 = "インポートに失敗しました。"
+            frm91KAKUNIN_MSG2 = ex.Message
+            frm91KAKUNIN_MSG3 = ""
         End Try
 
     End Sub
@@ -388,6 +392,7 @@ Partial Public Class frm94IMPORT
                                 Call SPKBEEP(4)
                                 DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "売掛患者のインポートに失敗しました。", True)
                                 objFSO.Close()
+                                Call ROLLBACK_TRANS()
                                 Exit Sub                 '処理終了
                             End If
                         Else
