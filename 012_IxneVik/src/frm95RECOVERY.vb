@@ -9,9 +9,9 @@ Public Class frm95RECOVERY
     Private Sub btnFKEY01_Click(sender As Object, e As EventArgs) Handles btnFKEY01.Click
 
         ' Shown modally, so this screen waits until sales entry closes.
-        Dim fm10 As New frm10売上登録
-
-        fm10.ShowDialog()
+        Using fm10 As New frm10売上登録
+            fm10.ShowDialog()
+        End Using
 
 
     End Sub
@@ -41,6 +41,7 @@ Public Class frm95RECOVERY
         Dim J As Integer
         Dim strDATA As String
         'SQLの実行
+        Try
         RS = MSTDB.Execute(txtSQL.Text)
 
         Me.lvwImportDataList.Clear()
@@ -97,6 +98,11 @@ Public Class frm95RECOVERY
             Loop
         End With
 
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            If RS IsNot Nothing AndAlso (RS.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RS.Close()
+        End Try
         RS = Nothing
     End Sub
 
@@ -120,7 +126,7 @@ Public Class frm95RECOVERY
                 If FLDTYPE(I) = 3 Then
                     strVALUE = "(" & lvwImportDataList.Items(rowVAL).SubItems(I).Text
                 Else
-                    strVALUE = "(" & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text & "'"
+                    strVALUE = "(" & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text.Replace("'", "''") & "'"
                 End If
 
             Else
@@ -128,7 +134,7 @@ Public Class frm95RECOVERY
                 If FLDTYPE(I) = 3 Then
                     strVALUE = strVALUE & "," & lvwImportDataList.Items(rowVAL).SubItems(I).Text
                 Else
-                    strVALUE = strVALUE & "," & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text & "'"
+                    strVALUE = strVALUE & "," & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text.Replace("'", "''") & "'"
                 End If
             End If
         Next
@@ -166,14 +172,14 @@ Public Class frm95RECOVERY
                 If FLDTYPE(I) = 3 Then
                     strITEM = strITEM & lvwImportDataList.Items(rowVAL).SubItems(I).Text
                 Else
-                    strITEM = strITEM & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text & "'"
+                    strITEM = strITEM & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text.Replace("'", "''") & "'"
                 End If
             Else
                 strITEM = strITEM & "," & FLDNAME(I) & " = "
                 If FLDTYPE(I) = 3 Then
                     strITEM = strITEM & lvwImportDataList.Items(rowVAL).SubItems(I).Text
                 Else
-                    strITEM = strITEM & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text & "'"
+                    strITEM = strITEM & "'" & lvwImportDataList.Items(rowVAL).SubItems(I).Text.Replace("'", "''") & "'"
                 End If
             End If
         Next
