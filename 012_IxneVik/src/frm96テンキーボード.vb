@@ -220,7 +220,7 @@ Public Class frm96テンキーボード
                     End If
 
                     'v1.5mod ---------------------------------------
-                    If txtINDATA.Text <> "" AndAlso (CInt(txtINDATA.Text) >= intMANKEN And intMANKEN > 0) Then
+                    If txtINDATA.Text <> "" AndAlso intMANKEN > 0 AndAlso CInt(txtINDATA.Text) >= intMANKEN Then
 
                         Dim val As String
 
@@ -314,7 +314,7 @@ Public Class frm96テンキーボード
                 If txtINDATA.Text = "" Then
                     SYS_TENKEY_VAL = "0"
                 ElseIf SYS_TENKEY_MAX <> 0 Then
-                    If SYS_TENKEY_MAX < CInt(txtINDATA.Text) Then
+                    If SYS_TENKEY_MAX < CDbl(txtINDATA.Text) Then
                         Select Case SYS_TENKEY_KBN
                             Case "使用ポイント"
                                 lblERRMSG.Text = "入力値が現在ポイントを超えています。"
@@ -357,9 +357,9 @@ Public Class frm96テンキーボード
                 Case "/"
                     intGOUKEI /= CDbl(txtINDATA.Text)
                     txtINDATA.Text = intGOUKEI.ToString
-                    ' Keeps the first 12 characters of long quotients, for example 10/3 →
-                    ' "3.3333333333".
-                    txtINDATA.Text = Mid(txtINDATA.Text, 1, 12)
+                    ' Keeps the first 12 characters of long quotients not shown in exponent form,
+                    ' for example 10/3 → "3.3333333333".
+                    If Not txtINDATA.Text.Contains("E") Then txtINDATA.Text = Mid(txtINDATA.Text, 1, 12)
             End Select
         End If
         strKEISAN = ""
@@ -396,6 +396,7 @@ Public Class frm96テンキーボード
                     Case "ＡＣ"
                         txtINDATA.Text = ""
                         intGOUKEI = 0
+                        strKEISAN = ""
                         btnCAL_COLOR_SET(0)
 
                     Case "Ｃ"
@@ -405,6 +406,7 @@ Public Class frm96テンキーボード
             Case Else
                 txtINDATA.Focus()
                 txtINDATA.Text = ""
+                intMANKEN = 0
         End Select
 
     End Sub
@@ -414,6 +416,7 @@ Public Class frm96テンキーボード
         '***************************************************************
 
         txtINDATA.Focus()
+        SYS_TENKEY_VAL = ""
 
         Select Case btnMANKEN.Text
 
@@ -468,6 +471,7 @@ Public Class frm96テンキーボード
         '***************************************************************
 
         txtINDATA.Focus()
+        SYS_TENKEY_VAL = ""
 
         Select Case btnSENKEN.Text
             Case "千券"
@@ -561,7 +565,7 @@ Public Class frm96テンキーボード
         strKEISAN = "+"
         btnCAL_COLOR_SET(1)
         ' The number on display becomes the left operand for the next operator.
-        intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub
@@ -578,7 +582,7 @@ Public Class frm96テンキーボード
 
         strKEISAN = "-"
         btnCAL_COLOR_SET(2)
-        intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub
@@ -593,7 +597,7 @@ Public Class frm96テンキーボード
 
         strKEISAN = "*"
         btnCAL_COLOR_SET(3)
-        intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub
@@ -608,7 +612,7 @@ Public Class frm96テンキーボード
 
         strKEISAN = "/"
         btnCAL_COLOR_SET(4)
-        intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub

@@ -256,6 +256,21 @@ Public Class PaymentTests
         f.Close()
     End Sub
 
+    ' The sales screen's calculator (電卓) on an empty display: + then 5 = shows 5.
+    <Fact>
+    Public Sub Calculator_OperatorOnEmptyDisplay_AddsToZero()
+        IxneVikFixture.Init()
+        SYS_TENKEY_KBN = "電卓"
+        SYS_TENKEY_VAL = ""
+        Using k As New frm96テンキーボード
+            k.Show()
+            Raise(k, "btnCAL1_Click")
+            Fire(k.btnTENKEY5)
+            Raise(k, "btnENTER_Click")
+            Assert.Equal("5", k.txtINDATA.Text)
+        End Using
+    End Sub
+
     ' pCAT: slot 75 = "1" with the certification code in PARA2 + PARA4; the connector stand-in on
     ' the address frm33pCAT names (this machine), started afresh (its journal file removed).
     Private Shared Function StartConnector() As Process
