@@ -10,7 +10,7 @@ Public Class frm97カナキーボード
     ''' <summary>
     ''' The doubled quote is a single character, so this table also has 50 characters.
     ''' </summary>
-    Dim ABC_TB2 As String = " PL  )OK  (IJM 'UHN &YJB %TFV $RDC #ESX ""WAZ !Q   "
+    Dim ABC_TB2 As String = " PL  )OK  (IJM 'UHN &YGB %TFV $RDC #ESX ""WAZ !Q   "
 
     Private Sub frm97カナキーボード_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
