@@ -166,6 +166,7 @@ Public Class frm98SUBDSP
                         ' Image.FromFile keeps the file open until the image is disposed. The Try
                         ' covers the case where no image was loaded.
                         PictureBox1.Image.Dispose()
+                        PictureBox1.Image = Nothing
                     Catch ex As Exception
                     End Try
                     PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
@@ -190,11 +191,12 @@ Public Class frm98SUBDSP
                 Case 0
                     '■初期表示(フォルダに入った画像を表示する）
                     pnlKINGAKU.Visible = False
-                    timBACKCHG.Enabled = True
+                    timBACKCHG.Enabled = (M_SYSF_TB(63).PARA2 = "0" AndAlso IMGFILE_NAME_CNT > 0)
                 Case 1
                     '②一部データ取得
                     If M_SYSF_TB(65).PARA4 <> "1" Then
                         timBACKCHG.Enabled = False
+                        Dim blnKAIKEI As Boolean = Not pnlKINGAKU.Visible
                         pnlKINGAKU.Visible = True
                         lblKOUNYU.Text = "\" & SYS_SUBDSP_URIA3.ToString("#,0")
                         lblAZUKARI.Text = "\" & SYS_SUBDSP_AZUKN.ToString("#,0")
@@ -208,8 +210,11 @@ Public Class frm98SUBDSP
                             SYS_SUBDSP_TSURI = SYS_SUBDSP_AZUKN - SYS_SUBDSP_URIA3
                         End If
                         lblOTSURI.Text = "\" & SYS_SUBDSP_TSURI.ToString("#,0")
-                        PictureBox1.Image.Dispose()
-                        PictureBox1.Image = Image.FromFile(KAIKEI_FILE_NAME)
+                        If blnKAIKEI Then
+                            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+                            PictureBox1.Image = Nothing
+                            PictureBox1.Image = Image.FromFile(KAIKEI_FILE_NAME)
+                        End If
                     End If
                 Case 2
                     '③ A3 + A9
@@ -258,8 +263,13 @@ Public Class frm98SUBDSP
         ' Disabled first so the step runs once.
         timAISATSU.Enabled = False
         pnlKINGAKU.Visible = False
-        PictureBox1.Image.Dispose()
-        PictureBox1.Image = Image.FromFile(KANRYO_FILE_NAME)
+        Try
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
+            PictureBox1.Image = Image.FromFile(KANRYO_FILE_NAME)
+        Catch ex As Exception
+            TraceOut("timAISATSU_Tick " & ex.Message, 0)
+        End Try
         pnlKANRYO.Visible = True
         timKANRYO.Interval = 8000
         timKANRYO.Enabled = True
@@ -277,8 +287,13 @@ Public Class frm98SUBDSP
         pnlKANRYO.Visible = False
         ' State 3 makes the next timFILEGET tick hide the panels and return to 0.
         SYS_SUBDSP_KUBUN = 3
-        PictureBox1.Image.Dispose()
-        PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
+        Try
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
+            PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
+        Catch ex As Exception
+            TraceOut("timKANRYO_Tick " & ex.Message, 0)
+        End Try
         timBACKCHG.Enabled = True
     End Sub
 

@@ -197,6 +197,18 @@ Public Class MasterTests
         Assert.DoesNotContain("m11.png", f.lstGAZOU.Items.Cast(Of String)())
         f.Close()
     End Sub
+
+    ' The customer display with no picture (as in its browser mode) at the end of a sale: its
+    ' thank-you and idle steps run through to the idle state.
+    <Fact> Public Sub DisplayWithoutPicture_EndOfSale()
+        IxneVikFixture.Init()
+        Using f As New frm98SUBDSP
+            Raise(f, "timAISATSU_Tick")
+            Raise(f, "timKANRYO_Tick")
+            Raise(f, "timFILEGET_Tick")
+        End Using
+        Assert.Equal(0, SYS_SUBDSP_KUBUN)
+    End Sub
     ' A bundle (mix & match: any 2 for 500) entered at frm73MNT_バンドル and its two items at
     ' frm73MNT_バンドル商品; the sales screen, opened afterwards, sells the two at 500 plus 10%.
     <Fact> Public Sub Bundle()
