@@ -3,7 +3,7 @@ Public Class frm99SQL実行
     Dim SQLCNT As Integer
 
     Private Sub btnSQL_SELECT_Click(sender As Object, e As EventArgs) Handles btnSQL_SELECT.Click
-        SQLTBL = txtSQL_INPORT.Text.Split(vbCrLf)
+        SQLTBL = txtSQL_INPORT.Text.Split(New String() {vbCrLf}, StringSplitOptions.None)
         SQLCNT = 0
         lvwISQLTBL.Items.Clear()
         For cnt = 0 To SQLTBL.Length - 1
