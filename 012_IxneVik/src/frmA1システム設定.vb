@@ -253,6 +253,7 @@ Public Class frmA1システム設定
                 ' The dialog edits the shared M_SYSF. Whatever it holds after the dialog closes is
                 ' what gets written.
                 frmA2システム設定変更.ShowDialog()
+                frmA2システム設定変更.Dispose()
 
                 'データベース更新
                 W_SYSF_TB(0) = M_SYSF
