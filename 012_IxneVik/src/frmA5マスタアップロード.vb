@@ -717,6 +717,8 @@ Public Class frmA5マスタアップロード
             lblSVDT0.Text = HIZUKE_HENSYU(SYS_UPLOAD_TIM)           'サーバー最終更新日時
             chkUPLD0.Text = "完了"
         End If
+        Dim w_chain As Long
+        If Not Long.TryParse(txtCHAIN.Text, w_chain) Then Exit Sub
         '
         '------------------------------------------------------------
         '担当者情報マスタのローカル⇒サーバーへのデータアップロード
@@ -991,6 +993,8 @@ Public Class frmA5マスタアップロード
                     chkUPLD7.Text = "完了"
                 Catch ex As Exception
                     ERROR_MESSAGE("mod92MYSQL", "M_RIYU_UPLORD", ex.Message)
+                    chkUPLD7.Text = "失敗"
+                    Exit Sub
                 End Try
             End If
             chkUPLD7.Text = "完了"
@@ -1078,6 +1082,8 @@ Public Class frmA5マスタアップロード
                     Next
                 Catch ex As Exception
                     ERROR_MESSAGE("mod92MYSQL", "M_RIYU_UPLORD", ex.Message)
+                    chkUPLD9.Text = "失敗"
+                    Exit Sub
                 End Try
             End If
             chkUPLD9.Text = "完了"
@@ -1120,6 +1126,8 @@ Public Class frmA5マスタアップロード
                     Next
                 Catch ex As Exception
                     ERROR_MESSAGE("mod92MYSQL", "M_RIYU_UPLORD", ex.Message)
+                    chkUPLD10.Text = "失敗"
+                    Exit Sub
                 End Try
             End If
             chkUPLD10.Text = "完了"
