@@ -337,11 +337,11 @@ Public Class frmC1CTL在高照会
     Private Sub frm41ARIDAKA_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
 
-        ' KeyPreview is on, so these keys reach the form whatever control has focus. Escape is
-        ' gated on Enabled, while F4 is gated on Visible.
+        ' KeyPreview is on, so these keys reach the form whatever control has focus. Escape and
+        ' F8 are gated on Visible and Enabled, while F4 is gated on Visible.
         Select Case e.KeyData
             Case Keys.Escape    '終了
-                If btnCANCEL.Enabled Then
+                If btnCANCEL.Visible AndAlso btnCANCEL.Enabled Then
                     btnCANCEL_Click(sender, e)
                     Exit Select
                 End If
@@ -353,7 +353,7 @@ Public Class frmC1CTL在高照会
                 End If
 
             Case Keys.F8        '補充
-                If btnHOJYU.Enabled Then
+                If btnHOJYU.Visible AndAlso btnHOJYU.Enabled Then
                     btnHOJYU_Click(sender, e)
                     Exit Select
                 End If
@@ -528,6 +528,8 @@ Public Class frmC1CTL在高照会
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btnHOJYU_Click(sender As System.Object, e As System.EventArgs) Handles btnHOJYU.Click
+
+        If lblKINSYUKEI.Text = "" Then Exit Sub
 
         CCHEN_MODE = "2"
 
