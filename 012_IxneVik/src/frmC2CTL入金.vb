@@ -122,6 +122,7 @@ Public Class frmC2CTL入金
             Dim frmBACK As New frm01BACKFORM
             frmBACK.ShowDialog()         '親COMMONフォームモーダル起動
 
+            CASH_FORM_END = 1
             Me.Close()
             Exit Sub
 
@@ -178,8 +179,8 @@ Public Class frmC2CTL入金
 
     Private Sub btnKANRYO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKANRYO.Click
 
-        ' Set on the first touch and cleared only in Load, so every later touch on this showing of
-        ' the form returns here.
+        ' Set on the first touch and cleared in Load or after a failed total, so later touches
+        ' return here until then.
         If SCN_KANRYO_JIKKOU = 1 Then
             Call TraceOut("入金完了ボタン２度タッチ回避", 0)
             Exit Sub
@@ -282,6 +283,10 @@ Public Class frmC2CTL入金
                         Dim frmBACK As New frm01BACKFORM
                         frmBACK.ShowDialog()         '親COMMONフォームモーダル起動
 
+                        btnKANRYO.Enabled = True
+                        btnCANCEL.Enabled = True
+                        SCN_KANRYO_JIKKOU = 0
+
                     Else
                         If CCHEN_MODE = "2" Then
                             SYS_CTLTRM_RET = "OK"
@@ -337,6 +342,7 @@ Public Class frmC2CTL入金
         Try
 
             TraceOut("入金中止ボタンクリック", 0)
+            Dim blnKANRYO As Boolean = btnKANRYO.Enabled
             btnKANRYO.Enabled = False
             btnCANCEL.Enabled = False
 
@@ -361,6 +367,9 @@ Public Class frmC2CTL入金
                     SYS_BLACKBACK_FORM = "frm91KAKUNIN"
                     Dim frmBACK As New frm01BACKFORM
                     frmBACK.ShowDialog()         '親COMMONフォームモーダル起動
+
+                    btnKANRYO.Enabled = blnKANRYO
+                    btnCANCEL.Enabled = True
 
                 End If
 
