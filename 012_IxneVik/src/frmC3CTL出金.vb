@@ -178,7 +178,7 @@ Public Class frmC3CTL出金
             CASH_FORM_END = 0
 
             ' Filling the boxes fires TextChanged, which recalculates lblGOUKEI. The last line of
-            ' this block then sets the total to the requested amount. Slot 2 (2,000 yen) is not
+            ' this block then recalculates the total from the counts. Slot 2 (2,000 yen) is not
             ' shown.
             If SYS_SYUKIN_KUBUN = 1 Then
                 picKINSYU_ON.Visible = True
@@ -192,7 +192,7 @@ Public Class frmC3CTL出金
                 txtMAI108.Text = SYS_SYUKIN_KINSYU(7)
                 txtMAI109.Text = SYS_SYUKIN_KINSYU(8)
                 txtMAI110.Text = SYS_SYUKIN_KINSYU(9)
-                lblGOUKEI.Text = SYS_SYUKIN_HENKIN.ToString("#,0")
+                Call KINSYU_GOUKEI()
             End If
 
             '釣銭機処理【准備】
@@ -222,7 +222,10 @@ Public Class frmC3CTL出金
             SYS_BLACKBACK_FORM = "frm91KAKUNIN"
             Dim f As New frm01BACKFORM
             f.ShowDialog()
+            SYS_CTLTRM_RET = "ERROR"                                        '終了区分(異常終了)
+            CASH_FORM_END = 1
             Me.Close()
+            Exit Sub
         End If
         '釣銭機使用中
         SYS_CASHCAENGER_OPEN = True
@@ -232,10 +235,11 @@ Public Class frmC3CTL出金
     Private Sub frmC3CTL出金_FormClosing(sender As Object, _
                 ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        ' Cancelling only keeps the form open. The device close, the RSVFILE write and the
-        ' form-name restore below still run on every attempt, cancelled or not.
+        ' Cancelling keeps the form open. The device close, the RSVFILE write and the
+        ' form-name restore below run only when the close is not cancelled.
         If CASH_FORM_END = 0 Then
             e.Cancel = True
+            Exit Sub
         End If
 
         '釣銭機状態(使用済でなく、且つ、使用中の場合)
@@ -311,7 +315,7 @@ Public Class frmC3CTL出金
                     btnHENKIN_Click(sender, e)
                     e.Handled = True
                 Case "/"c
-                    btnCANCEL_Click(sender, e)                                          ' 中止ボタン
+                    If btnCANCEL.Visible = True Then btnCANCEL_Click(sender, e) ' 中止ボタン
                     e.Handled = True
             End Select
 
@@ -445,6 +449,8 @@ Public Class frmC3CTL出金
 
         Catch ex As Exception
             JYUFUKU_CHECK = 0
+            btnHENKIN.Enabled = True
+            btnCANCEL.Enabled = True
 
             Call ERROR_MESSAGE("", "btnHENKIN_Click", ex.Message)
         End Try
@@ -489,7 +495,7 @@ Public Class frmC3CTL出金
         '枚数指定はテンキーボード対応
         If M_SYSF_TB(17).PARA1 = "1" Then
             picTENKEY.Visible = True
-            timCashChanger.Enabled = True
+            Call picTENKEY_Click(sender, e)
         Else
             picTENKEY.Visible = False
             timCashChanger.Enabled = False
@@ -709,8 +715,8 @@ Public Class frmC3CTL出金
             End If
             intGOUKEI = intGOUKEI + CInt(lblKIN1(i).Text)
         Next
-        ' The "#,#" format groups thousands, so 10500 shows as "10,500".
-        lblGOUKEI.Text = intGOUKEI.ToString("#,#")
+        ' The "#,0" format groups thousands, so 10500 shows as "10,500", and zero shows as "0".
+        lblGOUKEI.Text = intGOUKEI.ToString("#,0")
     End Sub
 
     'テンキーボード

@@ -171,6 +171,26 @@ Public Class CashChangerTests
             End Sub, answer:=True)
     End Sub
 
+    ''' <summary>An exchange of 2000 (no preset breakdown) pays out only once counts making 2000 are entered.</summary>
+    <Fact>
+    Public Sub Glory_Exchange_PaysTheCountsEntered()
+        WithChanger("0", FULL_CASH,
+            Sub()
+                SYS_CTL_SYUKIN = "両替"
+                SYS_SYUKIN_HENKIN = 2000
+                Using f As New frmC3CTL出金
+                    Opened(f)
+                    Raise(f, "btnHENKIN_Click")
+                    Assert.True(f.Visible)                                   ' refused: the counts make 0
+                    Ctl(Of TextBox)(f, "txtMAI104").Text = "2"                ' 2 × 1000
+                    Raise(f, "btnHENKIN_Click")
+                    Assert.True(Closed(f))
+                End Using
+                Assert.Equal("OK", SYS_CTLTRM_RET)
+                Assert.Equal(18, Count(1000))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub Glory_DepositWhileAnotherIsOpen_IsRefusedAsBusy()
         WithChanger("0", FULL_CASH,
