@@ -226,7 +226,7 @@ Public Class frmC4CTL入金セルフ
                 '両替処理
                 'レジから自動つり銭機を操作する（両替の場合）
 
-                Panel2.Visible = False
+                If Panel1.Visible Then Panel2.Visible = False
 
                 lblTITLE.Text = "自動つり銭機　両替処理"
 
@@ -310,6 +310,7 @@ Public Class frmC4CTL入金セルフ
             Dim objForm = New frm01BACKFORM
             objForm.ShowDialog()
 
+            CASH_FORM_END = 1
             Me.Close()
             Exit Sub
         End If
@@ -396,6 +397,7 @@ Public Class frmC4CTL入金セルフ
                         picKANRYO2.Visible = False
                         picKANRYO2_2.Visible = False
                         btnCANCEL.Enabled = True
+                        SCN_KANRYO_JIKKOU = 0
                         Exit Sub
                     End If
 
@@ -463,6 +465,9 @@ Public Class frmC4CTL入金セルフ
 
                         ' On failure the form stays open and SYS_CTLTRM_RET keeps its value from
                         ' Load.
+                        btnKANRYO.Enabled = True
+                        btnCANCEL.Enabled = True
+                        SCN_KANRYO_JIKKOU = 0
                         Exit Sub
 
                     End If
@@ -538,6 +543,7 @@ Public Class frmC4CTL入金セルフ
         Try
             btnKANRYO.Enabled = False
             picKANRYO2.Visible = False
+            picKANRYO2_2.Visible = False
             btnCANCEL.Enabled = False
 
             ' Cash goes back through DepositRepay only when the device was opened. The form closes
