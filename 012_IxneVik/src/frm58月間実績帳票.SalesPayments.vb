@@ -157,13 +157,13 @@ Partial Public Class frm58月間実績帳票
                 m_Page = 1
 
                 '2010.04.15   Chg Start =============================================================
-                PRT_PRTDATA_START = 0
+                PRT_PRTDATA_START = -1
                 '2010.04.15   Chg End   =============================================================
 
                 OLD_KIKAKU = PRT_PRTDATA(0, 0)        'UPD V1.0.1
                 ' Blank campaign cells inherit the code from the row above, so the page-break test
                 ' at 104 sees a code on every row.
-                For j = 0 To PRT_PRTDATA_CNT - 1
+                For j = 1 To PRT_PRTDATA_CNT - 1
                     If PRT_PRTDATA(j, 0) = "" Then
                         PRT_PRTDATA(j, 0) = PRT_PRTDATA(j - 1, 0)      'UPD V1.0.1
                     Else
@@ -417,9 +417,9 @@ Partial Public Class frm58月間実績帳票
                         End If
 
                         KGOKEI = KGOKEI + KINGK
-                        ' Only column indices 0 to 19 are searched, so a code stored at index 20
-                        ' or beyond receives no amount.
-                        For k = 0 To 19
+                        ' Every column index before the department total is searched for the
+                        ' department code.
+                        For k = 0 To PRT_BUMN_GOUKEI - 1
                             If (PRT_BUMN(k) = BMID) Then
                                 PRT_PRTDATA(jj, k) = KINGK.ToString("#,0")
                             End If
@@ -460,7 +460,7 @@ Partial Public Class frm58月間実績帳票
                         End If
 
                         KGOKEI2 = KGOKEI2 + KINGK
-                        For k = 0 To 19
+                        For k = 0 To PRT_TORI_GOUKEI - 1
                             If (PRT_TORI(k) = TRID) Then
                                 PRT_PRTDATA(jj, k) = KINGK.ToString("#,0")
                             End If

@@ -381,6 +381,21 @@ Public Class ClosingReportTests
         r.Close()
     End Sub
 
+    ' 売上入金管理表 with 16 departments and one transaction type on a day: the transaction's column is
+    ' the 21st (index 20) and holds the day's 1,600.
+    <Fact>
+    Public Sub SalesPaymentsReport_FillsTheTwentyFirstColumn()
+        IxneVikFixture.Init()
+        For b As Integer = 761 To 776
+            Exec("INSERT INTO M_BUMN (D0010, D0020, D0030) VALUES (" & b & ", 1, '部門" & b & "')")
+            Exec("INSERT INTO D_UMX2 (D0010, D0050, D0060, D0100) VALUES ('20320305', 1, " & b & ", 100)")
+        Next
+        Dim r As frm58月間実績帳票 = Report("売上入金管理表")
+        Assert.Equal(0, r.売上入金管理表_集計("20320301", "20320331"))
+        Assert.Equal({"1,600", "1,600"}, {PRT_PRTDATA(4, 20), PRT_PRTDATA(4, 21)})
+        r.Close()
+    End Sub
+
     ' The 月間実績管理 menu's dispensing reports on two prescriptions of July 2031 (DM_RZPT).
     <Fact>
     Public Sub DispensingReports_CountTheMonthsPrescriptions()
