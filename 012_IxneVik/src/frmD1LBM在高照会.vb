@@ -377,16 +377,16 @@ Public Class frmD1LBM在高照会
             Case Keys.F4
                 ' F4 works only while the withdrawal button is shown, which in this screen means
                 ' mode 3.
-                If btnZENKAISYU.Visible = True Then
+                If btnZENKAISYU.Visible = True AndAlso btnZENKAISYU.Enabled = True Then
                     Call btnZENKAISYU_Click(sender, e)
                 End If
             Case Keys.F8
-                If btnHOJYU.Enabled = True Then
+                If btnHOJYU.Visible = True AndAlso btnHOJYU.Enabled = True Then
                     Call btnHOJYU_Click(sender, e)
                 End If
             Case Keys.Add, Keys.F12
                 '+キーとF12キーで確定できる　2016/07/25
-                If btnHOJYU.Enabled = True Then
+                If btnOK.Visible = True AndAlso btnOK.Enabled = True Then
                     Call btnOK_Click(sender, e)
                 End If
         End Select
