@@ -121,7 +121,7 @@ Public Class frmD2LBM入金
             Exit Sub
         End If
         ' Set before any work so a second tap while the completion request is outstanding is
-        ' ignored. Only Load sets it back to 0.
+        ' ignored. Load or a failed completion reply sets it back to 0.
         SCN_KANRYO_JIKKOU = 1
 
         TraceOut("入金完了ボタンタッチ")
@@ -443,6 +443,9 @@ Public Class frmD2LBM入金
                         Call TSURISENKI_SEND_DATA("(21)" & SCN_KINGAKU)
                     Else
                         lblERRMSG.Text = Mid(str, 7)
+                        SCN_KANRYO_JIKKOU = 0
+                        btnKANRYO.Enabled = True
+                        btnCANCEL.Enabled = True
                     End If
 
                 ' Closes the form as cancel, since no changer could be reached.
