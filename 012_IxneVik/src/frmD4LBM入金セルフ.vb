@@ -266,7 +266,7 @@ Public Class frmD4LBM入金セルフ
     End Sub
 
     Private Sub btnKANRYO_Click(sender As Object, e As EventArgs) Handles btnKANRYO.Click
-        ' Guards against a double tap. The flag is cleared only in Load.
+        ' Guards against a double tap. The flag is cleared in Load and when the buttons are enabled again.
         If SCN_KANRYO_JIKKOU = 1 Then
             TraceOut("入金完了ボタン２度タッチ回避", 0)
             Exit Sub
@@ -295,6 +295,7 @@ Public Class frmD4LBM入金セルフ
                         lblERRMSG.Text = "入金額が不足しています"
                         btnKANRYO.Enabled = True
                         btnCANCEL.Enabled = True
+                        SCN_KANRYO_JIKKOU = 0
                         Exit Sub
                     Else
                         TSURISENKI_SEND_DATA("(12)完了," & CCHEN_URIAGE)
@@ -657,6 +658,9 @@ Public Class frmD4LBM入金セルフ
                     Else
 
                         lblERRMSG.Text = Mid(str, 7)
+                        btnKANRYO.Enabled = True
+                        btnCANCEL.Enabled = True
+                        SCN_KANRYO_JIKKOU = 0
                     End If
 
                 ' "(99)" means the helper could not reach the machine. After the message, the
