@@ -258,6 +258,8 @@ Public Class frmD5LBMセルフ精算入金
                 receivedBytes = udpClient.EndReceive(ar, sender)
             Catch ex As SocketException
                 Console.WriteLine("受信エラー({0}/{1})", ex.Message, ex.ErrorCode)
+                ' 次の受信を開始
+                udpClient.BeginReceive(AddressOf ReceiveCallback, udpClient)
                 Return
             Catch ex As ObjectDisposedException
                 Console.WriteLine("Socketは閉じられています。")
@@ -317,6 +319,9 @@ Public Class frmD5LBMセルフ精算入金
                             Exit Sub
                         Case Else
                             lblERRMSG.Text = Mid(str, 7) '通信エラー最後は-01がくる
+                            picKANRYO.Visible = True
+                            picCANCEL.Enabled = True
+                            SCN_KANRYO_JIKKOU = 0
                     End Select
                 Case "(99)"
                     frm91KAKUNIN_TITLE = "自動釣銭機【エラー】"
@@ -331,6 +336,7 @@ Public Class frmD5LBMセルフ精算入金
                     Me.Close()
                 Case Else
                     lblERRMSG.Text = Mid(str, 7) '通信エラー最後は-01がくる
+                    picCANCEL.Enabled = True
             End Select
         End If
 
