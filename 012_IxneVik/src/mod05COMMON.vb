@@ -693,9 +693,9 @@ Module mod05COMMON
     ''' <param name="strTEXT"></param>
     ''' <returns></returns>
     Public Function HTML_HENKAN(ByVal strTEXT As String) As String
-        ' CR is removed before the CRLF replacement runs, so a CRLF pair leaves its LF. "&" and
+        ' CRLF pairs are removed before any remaining CR, so no LF is left from a pair. "&" and
         ' "#" become their full-width forms.
-        HTML_HENKAN = strTEXT.Replace("&", "＆").Replace("#", "＃").Replace(Chr(13), "").Replace(Chr(13) & Chr(10), "")
+        HTML_HENKAN = strTEXT.Replace("&", "＆").Replace("#", "＃").Replace(Chr(13) & Chr(10), "").Replace(Chr(13), "")
     End Function
 
     ''' <summary>
@@ -864,6 +864,7 @@ Module mod05COMMON
             End If
             RENKEI_FILE_WRITE = True
         Catch ex As Exception
+            TraceOut("RENKEI_FILE_WRITE " & ex.Message, 0)
         End Try
     End Function
 
@@ -951,6 +952,7 @@ Module mod05COMMON
                 ' ReDim keeps one spare slot: after n fields the upper bound is n and CSV_DATA(n)
                 ' is empty. Example: 1,"a,b",2 gives "1", "a,b", "2" and an empty fourth slot.
                 ReDim Preserve CSV_DATA(line)
+                CSV_DATA(line) = Nothing
                 CSV_DATA(line - 1) = buf  'セル内の文字をいれる
                 buf = ""
             Else
@@ -961,6 +963,7 @@ Module mod05COMMON
         If buf <> "" Then
             line += 1
             ReDim Preserve CSV_DATA(line)
+            CSV_DATA(line) = Nothing
             CSV_DATA(line - 1) = buf  'セル内の文字をいれる
         End If
     End Sub
@@ -981,7 +984,7 @@ Module mod05COMMON
         ' exits.
         Dim strBat As String = "C:\IxneVik\FIL\TEST.bat"
         Dim objSR As New StreamWriter(strBat, False, System.Text.Encoding.GetEncoding("shift_jis"))
-        objSR.WriteLine(strExecName)
+        objSR.WriteLine("""" & strExecName & """ %*")
         objSR.Close()
         'ProcessStartInfoオブジェクトを作成する
         Dim objPSI As New System.Diagnostics.ProcessStartInfo()
@@ -1159,11 +1162,12 @@ Module mod05COMMON
                             System.Diagnostics.Process.Start(strFileName, "")
                         End If
                         ' Reached only when every step above succeeded. On an exception the catch
-                        ' below only traces, and the database stays closed.
+                        ' below traces and reopens the database.
                         OPEN_MSTDB()
 
                     Catch Ex As Exception
                         TraceOut("ＤＢバックアップエラー", 0)
+                        OPEN_MSTDB()
                     End Try
                 End If
             End If
