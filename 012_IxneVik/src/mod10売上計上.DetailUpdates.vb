@@ -148,11 +148,13 @@ Partial Module mod10売上計上
                     End If
                 End If
             Next i
-            ' This is set only when the loop completes. After an exception, W_UME2_COUNT keeps its
-            ' earlier value while W_UME2_TB may already be partly rebuilt.
+            ' This is set only when the loop completes. An exception is passed on to the caller,
+            ' since W_UME2_TB may already be partly rebuilt while W_UME2_COUNT keeps its earlier value.
             W_UME2_COUNT = j
 
         Catch ex As Exception
+            TraceOut(ex.Message, 0)
+            Throw
         End Try
 
     End Sub
@@ -238,13 +240,16 @@ Partial Module mod10売上計上
                             MSTDB.Execute(W_SQL)
 
                         End If
+                        .Close()
                     End With
                 End If
+                .Close()
             End With
             Exit Sub
 
         Catch ex As Exception
-
+            TraceOut(ex.Message, 0)
+            Throw
         End Try
 
     End Sub
@@ -291,17 +296,18 @@ Partial Module mod10売上計上
                 ' Subfolders are searched as well.
                 files = fd.GetFiles("entry*.txt", System.IO.SearchOption.AllDirectories)
                 For Each fileinfo As System.IO.FileInfo In files
+                  Try
                     Dim wW As String
                     Dim wPOSNO As Short
                     Dim wSUBNO As String
                     ' This takes the last six characters, such as "12.txt", so one POS digit and
                     ' one sub character are expected. A non-digit POS character fails the Short
-                    ' conversion and stops the whole loop.
+                    ' conversion and only that file is passed over.
                     wW = Right(fileinfo.FullName, 6)
                     wPOSNO = Mid(wW, 1, 1)
                     wSUBNO = Mid(wW, 2, 1)
                     ' The entry file that matches this terminal's own numbers is skipped.
-                    If SYS_POS_NO <> wPOSNO Or SYS_SUBPOS_NO <> wSUBNO Then
+                    If SYS_POS_NO <> wPOSNO Or If(SYS_SUBPOS_NO = "", "0", SYS_SUBPOS_NO) <> wSUBNO Then
                         TraceOut("wPOSNO=" & wPOSNO & " wSUBNO=" & wSUBNO, 0)
                         Dim wPATH As String
                         wPATH = SVR_DBM_PATH & "\sipsup"
@@ -320,6 +326,9 @@ Partial Module mod10売上計上
                             TraceOut(wPATH, 0)
                         End If
                     End If
+                  Catch exf As Exception
+                    TraceOut(fileinfo.FullName & " " & exf.Message, 0)
+                  End Try
                 Next
             End If
         Catch ex As Exception

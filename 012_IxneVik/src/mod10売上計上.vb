@@ -1175,10 +1175,10 @@ EXIT_ROUTINE:
 
                 ' Slips numbered 88888 get no split rows.
                 If D_URIF.D0030 <> 88888 Then
-                    D_UMEX_YOUKIDAI_SAKUSEI()
                     ' Any exception during the split is swallowed, leaving the split rows inserted
                     ' up to that point.
                     Try
+                        D_UMEX_YOUKIDAI_SAKUSEI()
                         ' With a single payment bucket the whole line goes to that method with no
                         ' proportion. Methods 3 and 9 are flagged "1" in D0080 and all others "0".
                         If D_UTRI_CNT = 1 Then
