@@ -179,9 +179,9 @@ Partial Module mod10売上計上
                             D_UMEI.D1060 = NYUKIN_GAKU * SYS_FUGOU
                         End If
 
-                        ' The remaining amount drops by the signed line amount, so the next row
+                        ' The remaining amount drops by the unsigned line amount, so the next row
                         ' sees what is left.
-                        NYUKIN_GAKU = NYUKIN_GAKU - D_UMEI.D1060
+                        NYUKIN_GAKU = NYUKIN_GAKU - D_UMEI.D1060 * SYS_FUGOU
 
                         D_UMEI.D1070 = 0
                         D_UMEI.D1080 = 0

@@ -325,6 +325,25 @@ Public Class ReceivablesTests
         Assert.Equal(2500, Facility(903).S1020)               '入金金額
     End Sub
 
+    ' A receivable payment booked as a correction spreads the paid amount over the balances in turn,
+    ' no more than that amount in all.
+    <Fact>
+    Public Sub CorrectionPayment_SpreadsNoMoreThanThePaidAmount()
+        IxneVikFixture.Init()
+        SYS_EDATE = "20310410" : SYS_POS_NO = 59
+        RECEIPT_BUFF_CLEAR()
+        URIAGE_MAIN.FLAG1 = "3" : URIAGE_MAIN.DELNO = 1 : URIAGE_MAIN.RESNO = 9551
+        URIAGE_MAIN.HARAI = 10000 : URIAGE_MAIN.SSETU = 955 : URIAGE_MAIN.SEIYM = "20310325"
+        URIAGE_MAIN_TRI_CNT = 0
+        PRT_NYUSYUKIN_RIYU = 8 : PRT_NYUSYUKIN_FDATE = ""
+        ReDim NYUKIN_KNJA_TB(1)
+        NYUKIN_KNJA_TB(0).D0010 = 95501 : NYUKIN_KNJA_TB(0).売掛残高 = 6000
+        NYUKIN_KNJA_TB(1).D0010 = 95502 : NYUKIN_KNJA_TB(1).売掛残高 = 7000
+        NYUKIN_KNJA_CNT = 2
+        Assert.True(NYUSYUKKIN_DATA_TOUROKU())
+        Assert.Equal(-10000, CInt(Scalar("SELECT SUM(D1060) FROM D_UMEI WHERE D0020 = 59 AND D0030 = 9551")))
+    End Sub
+
     ' A patient's card payment answered NO at the confirmation leaves the patient's paid amount and
     ' balance as they were, so registering again starts from the same figures.
     <Fact>
