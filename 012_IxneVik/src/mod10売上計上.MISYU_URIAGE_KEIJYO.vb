@@ -472,6 +472,7 @@ Partial Module mod10売上計上
                     strCHOZAI = D_UMEI.D1200
 
                 End With
+                RS_D_UMEI.Close()
 
                 '請求先がセットされていない場合
                 If D_UMEI.D1150 = "" Then
@@ -526,7 +527,7 @@ Partial Module mod10売上計上
                     MSTDB.Execute(SQLSTR)
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
                 'URIF,URIF追加
@@ -577,7 +578,6 @@ Partial Module mod10売上計上
                     End If
                 End If
 
-                D_UMEI.D1280 = D_UMEI.D1280 * -1
                 ' These fields are negated along with the amounts above.
                 D_UMEI.D1230 = D_UMEI.D1230 * -1
                 D_UMEI.D1240 = D_UMEI.D1240 * -1
@@ -602,6 +602,7 @@ Partial Module mod10売上計上
                 End If
 
             Else
+                RS_D_UMEI.Close()
 
                 '・請求額がゼロの場合は終了
                 If intKINGAKU = 0 Then
@@ -848,6 +849,8 @@ Partial Module mod10売上計上
             ' Statements already executed before the exception stay in the database, because
             ' nothing here rolls them back.
             ERROR_MESSAGE("", "MISYU_URIAGE_KEIJYO", ex.Message)
+        Finally
+            If RS_D_UMEI IsNot Nothing AndAlso RS_D_UMEI.State <> ADODB.ObjectStateEnum.adStateClosed Then RS_D_UMEI.Close()
         End Try
     ' Reached directly when the intSISETSU2 header cannot be made, with RTN still False.
     CONTINUE1:
