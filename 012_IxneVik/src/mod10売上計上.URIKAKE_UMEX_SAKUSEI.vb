@@ -164,6 +164,8 @@ Partial Module mod10売上計上
 
             Next WPCNT
 
+            URIKAKE_UMEX_SAKUSEI = True
+
         Catch ex As Exception
             '以下にエラー処理を記述する
             Call ERROR_MESSAGE("", "URIKAKE_UMEX_SAKUSEI", ex.Message)
