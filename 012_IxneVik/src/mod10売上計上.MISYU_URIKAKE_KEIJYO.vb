@@ -12,6 +12,7 @@ Partial Module mod10売上計上
     Public Function MISYU_URIKAKE_KEIJYO(ByVal intKANJYA As Integer, ByVal strRECEPT As String) As Boolean
 		
 		Dim W_SQL As String
+		Dim strFLAG_SQL As String
 		
 		' The result stays False unless the end of the Try block is reached. Every early Exit
 		' Function and every caught exception therefore reports failure.
@@ -325,8 +326,8 @@ Partial Module mod10売上計上
                 'SQLの実行
                 MSTDB.Execute(W_SQL)
 
-				' No transaction is opened here. This update and the one above stay in the
-				' database even if a later step returns False.
+				' No transaction is opened here. The update above stays in the database even if
+				' a later step returns False. This flag update runs only once the reversal line is stored.
 				W_SQL = ""
 				W_SQL = W_SQL & "UPDATE D_UMEI"
                 W_SQL = W_SQL & "   SET D1090 = '1'"
@@ -337,8 +338,8 @@ Partial Module mod10売上計上
                 W_SQL = W_SQL & "   AND D0030 =  " & D_UMEI.D0030
                 W_SQL = W_SQL & "   AND D0040 =  " & D_UMEI.D0040
 
-                'SQLの実行
-                MSTDB.Execute(W_SQL)
+                'SQLの実行（赤売上の作成後）
+                strFLAG_SQL = W_SQL
 				
 				'売上データ作成処理
                 If AUTO_URIF_SAKUSEI(0) = True Then
@@ -373,6 +374,7 @@ Partial Module mod10売上計上
 					
                     ' The slip totals are only recalculated after the line insert succeeds.
                     If D_UMEI_INS() = True Then
+                        MSTDB.Execute(strFLAG_SQL)
                         ' D0420 absorbs the negative line amount. For example, 5000 + (-1200) =
                         ' 3800, and that result is copied into D0300, D0350 and D0400.
                         D_URIF.D0420 = D_URIF.D0420 + D_UMEI.D0270
