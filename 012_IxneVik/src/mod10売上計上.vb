@@ -360,10 +360,11 @@ Partial Module mod10売上計上
                         If URIAGE_MAIN.FLAG3 = "0" And URIAGE_MAIN.DELNO = 0 Then
                             Try
                                 TraceOut("読込み専用SQL実行開始", 0)
-                                ' Both values start at zero so that a missing row below leaves
+                                ' These values start at zero so that a missing row below leaves
                                 ' them zero.
                                 D_UMEI.D1180 = 0
                                 D_UMEI.D1190 = 0
+                                D_UMEI.D1270 = "" '**** 1.1.3.8
                                 If D_UMEI.D1000 <> "" Then
 
                                     '******** 2013/10/31 START
@@ -381,7 +382,11 @@ Partial Module mod10売上計上
                                                 D_UMEI.D1150 = RS_DM_RZPT.Fields("D0030").Value     '保険種別   
                                                 URIAGE_MEISAI(PALA).D1150 = D_UMEI.D1150
                                             End If
-                                            D_UMEI.D1270 = RS_DM_RZPT.Fields("D1270").Value '**** 1.1.3.6
+                                            If (IsDBNull(RS_DM_RZPT.Fields("D1270").Value) = True) Then
+                                                D_UMEI.D1270 = "" '**** 1.1.3.8
+                                            Else
+                                                D_UMEI.D1270 = RS_DM_RZPT.Fields("D1270").Value '**** 1.1.3.6
+                                            End If
                                         End If
 
                                     Else
@@ -394,13 +399,14 @@ Partial Module mod10売上計上
                                                 URIAGE_MEISAI(PALA).D1150 = D_UMEI.D1150
                                             End If
                                             If (IsDBNull(RS_DM_RZPT.Fields("D1270").Value) = True) Then
-                                                D_UMEI.D1270 = 0 '**** 1.1.3.8
+                                                D_UMEI.D1270 = "" '**** 1.1.3.8
                                             Else
                                                 D_UMEI.D1270 = RS_DM_RZPT.Fields("D1270").Value '**** 1.1.3.6
                                             End If
                                         End If
                                     End If
                                     '******** 2013/10/31 END
+                                    RS_DM_RZPT.Close()
 
                                     Dim RS_UMEI As ADODB.Recordset
 
@@ -449,6 +455,7 @@ Partial Module mod10売上計上
                                             D_UMEI.D1190 = D_UMEI.D1190 - CInt(RS_UMEI.Fields("S1190").Value)
                                         End If
                                     End If
+                                    RS_UMEI.Close()
                                 End If
 
                                 TraceOut("読込み専用SQL実行完了", 0)
@@ -695,7 +702,12 @@ EXIT_ROUTINE:
             D_URIF.D1010 = URIAGE_MAIN.SSETU                '施設コード
             D_URIF.D1020 = URIAGE_MAIN.KANJA                '患者コード
             If D_URIF.D1020 = 0 Then
-                D_URIF.D1020 = URIAGE_MEISAI(PALA).D1020
+                For PALA = 0 To URIAGE_MEISAI_CNT - 1
+                    If URIAGE_MEISAI(PALA).D1020 <> 0 Then
+                        D_URIF.D1020 = URIAGE_MEISAI(PALA).D1020
+                        Exit For
+                    End If
+                Next PALA
             End If
 
             D_URIF.D1030 = URIAGE_MAIN.KEIYM                '計上年月

@@ -530,6 +530,34 @@ Public Class SalesTests
         Assert.Equal(2500, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 9701")))
     End Sub
 
+    ' A prescription line of a patient whose prescription has no shipment date yet takes the
+    ' adjustment of the prescription's unpaid row.
+    <Fact>
+    Public Sub PrescriptionLine_TakesTheAdjustmentOfItsUnpaidRow()
+        Dim f As frm10売上登録 = NewSale(79)
+        MSTDB.Execute("INSERT INTO DM_RZPT (D0010, D0020, D0030, D0190) VALUES (7901, 'R7901', '1', '0')")
+        MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0270, D1000, D1020, D1090, D1180, D1190)" &
+                      " VALUES ('20300609', 79, 88888, 1, 1, 1200, 'R7901', 7901, '0', 3, 0)")
+        AddLine(1200, 1, "2", 0)
+        URIAGE_MEISAI(0).D1000 = "R7901" : URIAGE_MEISAI(0).D1020 = 7901
+        Run(f, "KINGAKU_KEISAN")
+        Pay(f, 1200)
+        Assert.Equal(3, CInt(Scalar("SELECT D1180 FROM D_UMEI WHERE D0020 = 79 AND D0030 <> 88888")))
+    End Sub
+
+    ' A facility's sale with no patient in its header records the patient of its prescription line.
+    <Fact>
+    Public Sub FacilitySale_RecordsThePatientOfItsPrescriptionLine()
+        Dim f As frm10売上登録 = NewSale(81)
+        AddLine(500, 1, "0", 10)
+        AddLine(1200, 1, "2", 0)
+        URIAGE_MEISAI(1).D1000 = "R8101" : URIAGE_MEISAI(1).D1010 = 81 : URIAGE_MEISAI(1).D1020 = 8101
+        Run(f, "KINGAKU_KEISAN")
+        URIAGE_MAIN.SSETU = 81
+        Pay(f, URIAGE_MAIN.URIA3)
+        Assert.Equal(8101, CInt(Scalar("SELECT D1020 FROM D_URIF WHERE D0020 = 81")))
+    End Sub
+
     <Fact>
     Public Sub UnpaidPrescription_IsBookedToAFacility()
         Dim f As frm10売上登録 = NewSale(77)
