@@ -158,7 +158,7 @@ Partial Module mod10売上計上
                             YOKU_SHIMEBI_SANTEI = strMONTH & "05"
                         End If
                     Case "10日 25日"     '検収計上日設定　10日指定 25日指定
-                        If Mid(SYS_KAKE_SIME_SELECT, 7, 2) = "10" Then
+                        If Mid(SYS_KAKE_SIMEBI, 7, 2) = "10" Then
                             YOKU_SHIMEBI_SANTEI = strBEF_MONTH & "25"
                         Else
                             YOKU_SHIMEBI_SANTEI = strMONTH & "10"
@@ -287,6 +287,7 @@ Partial Module mod10売上計上
                     If D_UMEI_INS() = True Then
                         ' The extension record is built only after the insert reports success.
                         Call URIKAKE_UMEX_SAKUSEI()
+                        blnRET = True
                     End If
                 Catch ex As Exception
 
@@ -326,6 +327,7 @@ Partial Module mod10売上計上
                     'UPD成功?
                     If D_UMEI_INS() = True Then
                         Call URIKAKE_UMEX_SAKUSEI()
+                        blnRET = True
                     End If
                 Catch ex As Exception
 
@@ -349,6 +351,7 @@ Partial Module mod10売上計上
                     'ADD成功?
                     If D_UMEI_INS() = True Then
                         Call URIKAKE_UMEX_SAKUSEI()
+                        blnRET = True
                     End If
                 Catch ex As Exception
 
@@ -382,6 +385,7 @@ Partial Module mod10売上計上
                     'ADD成功?
                     If D_UMEI_INS() = True Then
                         Call URIKAKE_UMEX_SAKUSEI()
+                        blnRET = True
                     End If
                 Catch ex As Exception
 
@@ -401,12 +405,14 @@ Partial Module mod10売上計上
                     'ADD成功?
                     If D_UMEI_INS() = True Then
                         Call URIKAKE_UMEX_SAKUSEI()
+                        blnRET = True
                     End If
                 Catch ex As Exception
 
                 End Try
         End Select
 
+        URIKAKE_IDOU_SYORI = blnRET
     End Function
 
 End Module

@@ -166,6 +166,15 @@ Public Class ReceivablesTests
         Assert.Equal("203103", SHIMEBI_SANTEI("20310315", ""))
     End Sub
 
+    ' The closing day before the selected one, as the statement (frm62) takes it for a line moved back.
+    <Fact>
+    Public Sub PreviousClosingDay_IsOneCycleBeforeTheSelectedDay()
+        IxneVikFixture.Init()
+        KAKE_SSET.D0090 = "10日 25日"
+        SYS_KAKE_SIMEBI = "20310310" : SYS_KAKE_SIME_SELECT = "2031/03/10"
+        Assert.Equal("20310225", YOKU_SHIMEBI_SANTEI("前月"))
+    End Sub
+
     <Fact>
     Public Sub ClosingDays_OfAFacility_AreListedWithTheirTotals()
         Book()
