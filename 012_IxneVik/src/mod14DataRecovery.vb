@@ -87,6 +87,7 @@ Module mod14DataRecovery
                 TraceOut("RECOVERY 01 (" & D_URIF.D0010 & "," & D_URIF.D0020 & "," & D_URIF.D0030 & "," & D_URIF.D0420 & "," & T0270 & ")", 0)
                 .MoveNext()
             Loop
+            .Close()
         End With
 
 
@@ -98,24 +99,28 @@ Module mod14DataRecovery
             TraceOut("DELETE FROM D_URIF WHERE D0030 = 0", 0)
             MSTDB.Execute("DELETE FROM D_URIF WHERE D0030 = 0")
         End If
+        RS_D_URIF.Close()
 
         RS_D_UMEI = MSTDB.Execute("SELECT COUNT(*) AS KENSU FROM D_UMEI WHERE D0030 = 0")
         If RS_D_UMEI.Fields!KENSU.Value > 0 Then
             TraceOut("DELETE FROM D_UMEI WHERE D0030 = 0", 0)
             MSTDB.Execute("DELETE FROM D_UMEI WHERE D0030 = 0")
         End If
+        RS_D_UMEI.Close()
 
         RS_D_UTRI = MSTDB.Execute("SELECT COUNT(*) AS KENSU FROM D_UTRI WHERE D0030 = 0")
         If RS_D_UTRI.Fields!KENSU.Value > 0 Then
             TraceOut("DELETE FROM D_UTRI WHERE D0030 = 0", 0)
             MSTDB.Execute("DELETE FROM D_UTRI WHERE D0030 = 0")
         End If
+        RS_D_UTRI.Close()
 
         RS_D_UNEB = MSTDB.Execute("SELECT COUNT(*) AS KENSU FROM D_UNEB WHERE D0030 = 0")
         If RS_D_UNEB.Fields!KENSU.Value > 0 Then
             TraceOut("DELETE FROM D_UNEB WHERE D0030 = 0", 0)
             MSTDB.Execute("DELETE FROM D_UNEB WHERE D0030 = 0")
         End If
+        RS_D_UNEB.Close()
 
         ' D_UMX2 が作成されなかった不具合のリカバリ
         '
