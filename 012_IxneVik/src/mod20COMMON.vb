@@ -179,17 +179,17 @@ Module mod20COMMON
 		IPADDR_CHECK = False
 		Dim wstrIPADDR() As String
 		wstrIPADDR = Split(strIPADDR, ".")
-		' AndAlso stops at the first failing test, so CInt only runs on parts that IsNumeric
+		' AndAlso stops at the first failing test, so CDbl only runs on parts that IsNumeric
 		' accepted.
 		If (wstrIPADDR.Length = 4) _
 			AndAlso (IsNumeric(wstrIPADDR(0))) _
 			AndAlso (IsNumeric(wstrIPADDR(1))) _
 			AndAlso (IsNumeric(wstrIPADDR(2))) _
 			AndAlso (IsNumeric(wstrIPADDR(3))) _
-			AndAlso ((CInt(wstrIPADDR(0)) <= 255) And (CInt(wstrIPADDR(0)) >= 0)) _
-			AndAlso ((CInt(wstrIPADDR(1)) <= 255) And (CInt(wstrIPADDR(1)) >= 0)) _
-			AndAlso ((CInt(wstrIPADDR(2)) <= 255) And (CInt(wstrIPADDR(2)) >= 0)) _
-			AndAlso ((CInt(wstrIPADDR(3)) <= 255) And (CInt(wstrIPADDR(3)) >= 0)) Then
+			AndAlso ((CDbl(wstrIPADDR(0)) <= 255) And (CDbl(wstrIPADDR(0)) >= 0)) _
+			AndAlso ((CDbl(wstrIPADDR(1)) <= 255) And (CDbl(wstrIPADDR(1)) >= 0)) _
+			AndAlso ((CDbl(wstrIPADDR(2)) <= 255) And (CDbl(wstrIPADDR(2)) >= 0)) _
+			AndAlso ((CDbl(wstrIPADDR(3)) <= 255) And (CDbl(wstrIPADDR(3)) >= 0)) Then
 			IPADDR_CHECK = True
 		End If
 	End Function
@@ -664,9 +664,9 @@ Module mod20COMMON
 		If (Not m Is Nothing) Then
 			If blHasHandle = True Then
 				m.ReleaseMutex()
-				m.Close()
-				m = Nothing
 			End If
+			m.Close()
+			m = Nothing
 		End If
 		
 		' Kind 9 shows its message box after the lock is released, so an open dialog does not hold
@@ -806,6 +806,7 @@ Module mod20COMMON
 			g.InterpolationMode = Quality
 			
 			g.DrawImage(Source, NewSize)
+			g.Dispose()
 			
 			Magnify = NewImage
 		Catch ex As Exception
