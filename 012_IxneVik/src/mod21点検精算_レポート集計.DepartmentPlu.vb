@@ -53,6 +53,7 @@ Partial Module mod21点検精算_レポート集計
             ' count. A row with D0030 exactly 10000 never counts.
             W_SQL = W_SQL & "   AND (( D0030 < 10000 AND D0090 = '0' ) OR D0030 > 10000)"
             W_SQL = W_SQL & " GROUP BY " & W_REGIG
+            W_SQL = W_SQL & " ORDER BY " & W_REGIG
 
             Dim UmeRS1 As ADODB.Recordset
             UmeRS1 = MSTDB.Execute(W_SQL)
@@ -123,6 +124,7 @@ Partial Module mod21点検精算_レポート集計
 
             PRTBumonMeisaiCount = BMi
 
+            UmeRS1.Close()
             UmeRS1 = Nothing
 
             'レシート保険を集計するためのSQL文
@@ -284,7 +286,7 @@ Partial Module mod21点検精算_レポート集計
                 ' that was not counted, a new department 1 row is inserted at the front.
                 ' PRTTermData.Tensuu keeps the point total summed in the first loop and is not
                 ' adjusted here.
-                If PRTBumonData(0).BumonCode = 1 Then
+                If PRTBumonMeisaiCount > 0 AndAlso PRTBumonData(0).BumonCode = 1 Then
                     PRTBumonData(0).Tensuu = HOK_KEN
                 Else
 
