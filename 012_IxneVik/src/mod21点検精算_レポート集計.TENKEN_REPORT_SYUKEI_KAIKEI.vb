@@ -28,10 +28,9 @@ Partial Module mod21点検精算_レポート集計
             Dim WORK_ROW As Integer
             Dim WORK_COL As Integer
 
-            ' The receivable reset runs only when both dates are equal. An empty iEDay with a
-            ' filled iSDay skips it, even though the queries below treat an empty iEDay as a
-            ' single-day report.
-            If iSDay = iEDay Then       'その日のみ？
+            ' The receivable reset runs when both dates are equal or when iEDay is empty, which
+            ' the queries below also treat as a single-day report.
+            If iSDay = iEDay OrElse iEDay.Length = 0 Then       'その日のみ？
 
                 If SVR_SQLSVNAM = "" Then   '←給与データ更新権(23/12/16)
                     '売上ファイルの給与担当者ID=0更新 
@@ -594,6 +593,8 @@ Partial Module mod21点検精算_レポート集計
                     PRTTermData.MisyuTodayKingaku = oRS.Fields("GOKEI").Value
                 End If
             End If
+            oRS.Close()
+            oRS = Nothing
 
             ' Called only after PRTTermData and D_KAIM_TB are filled for this report.
             Call TENKEN_REPORT_SYUKEI_KAIKEI_REPO1(iSDay, iEDay, iPosNo, iKKai)
