@@ -593,6 +593,16 @@ Partial Module mod21点検精算_レポート集計
                     Else
                         D_KAIM.D0050 = RS2TEN.Fields("D0050").Value
                     End If
+                    If IsDBNull(RS2TEN.Fields("D0020").Value) = True Then
+                        D_KAIM.D0020 = ""
+                    Else
+                        D_KAIM.D0020 = RS2TEN.Fields("D0020").Value
+                    End If
+                    If IsDBNull(RS2TEN.Fields("D0060").Value) = True Then
+                        D_KAIM.D0060 = ""
+                    Else
+                        D_KAIM.D0060 = RS2TEN.Fields("D0060").Value
+                    End If
                     If IsDBNull(RS2TEN.Fields("D0070").Value) = True Then
                         D_KAIM.D0070 = 0
                     Else
@@ -609,10 +619,10 @@ Partial Module mod21点検精算_レポート集計
                         D_KAIM.D0110 = RS2TEN.Fields("D0110").Value
                     End If
 
-                    ' A row already marked settled still uses up its full D0070 of the payment and
+                    ' A row already marked settled uses up only its remaining D0110 of the payment and
                     ' is not changed. The walk stops only when the remainder is exactly 0.
                     If D_KAIM.D0100 <> "" Then
-                        D_UMEI.D0270 = D_UMEI.D0270 - D_KAIM.D0070
+                        D_UMEI.D0270 = D_UMEI.D0270 - D_KAIM.D0110
                         If D_UMEI.D0270 = 0 Then
                             Exit Do
                         End If
@@ -622,26 +632,28 @@ Partial Module mod21点検精算_レポート集計
                         ' date. A larger payment settles it and carries the rest to the next row.
                         ' Example: 7000 against rows of 3000 then 5000 settles the first, leaves
                         ' 4000, and leaves 1000 open on the second.
-                        If D_UMEI.D0270 < D_KAIM.D0070 Then
-                            D_KAIM.D0110 = D_KAIM.D0070 - D_UMEI.D0270
+                        If D_UMEI.D0270 < D_KAIM.D0110 Then
+                            D_KAIM.D0110 = D_KAIM.D0110 - D_UMEI.D0270
                             D_KAIM.D0100 = ""
                             D_UMEI.D0270 = 0
-                        ElseIf D_UMEI.D0270 = D_KAIM.D0070 Then
+                        ElseIf D_UMEI.D0270 = D_KAIM.D0110 Then
                             D_KAIM.D0110 = 0
                             D_KAIM.D0100 = iSDay
                             D_UMEI.D0270 = 0
                         Else
+                            D_UMEI.D0270 = D_UMEI.D0270 - D_KAIM.D0110
                             D_KAIM.D0110 = 0
                             D_KAIM.D0100 = iSDay
-                            D_UMEI.D0270 = D_UMEI.D0270 - D_KAIM.D0070
                         End If
                         SQL = ""
                         SQL = SQL + "UPDATE D_KAIM"
                         SQL = SQL & "   SET D0100 = '" & D_KAIM.D0100 & "'"
                         SQL = SQL & "     , D0110 =  " & D_KAIM.D0110 & ""
-                        ' The key is date, office and route only. Every D_KAIM row sharing those
-                        ' three takes these values, whatever its kind or member name.
+                        ' The key is date, kind, office, route and member name. Every D_KAIM row
+                        ' sharing those takes these values.
                         SQL = SQL & " WHERE D0010 = '" & D_KAIM.D0010 & "'"
+                        SQL = SQL & "   AND D0020 = '" & D_KAIM.D0020 & "'"
+                        SQL = SQL & "   AND D0060 = '" & Replace(D_KAIM.D0060, "'", "''") & "'"
                         SQL = SQL & "   AND D0030 =  " & D_KAIM.D0030 & ""
                         SQL = SQL & "   AND D0050 = '" & Replace(D_KAIM.D0050, "'", "''") & "'"
                         MSTDB.Execute(SQL)
@@ -652,6 +664,7 @@ Partial Module mod21点検精算_レポート集計
                     End If
                     RS2TEN.MoveNext()
                 Loop
+                RS2TEN.Close()
                 RS2.MoveNext()
             Loop
             RS2.Close()
