@@ -326,6 +326,7 @@ Partial Module mod21点検精算_レポート集計
                     If Not RS.EOF Then
                         xxox1 = If(IsDBNull(RS.Fields("D0270").Value), 0, RS.Fields("D0270").Value)
                     End If
+                    RS.Close()
                     SQL = ""
                     SQL = SQL & "SELECT"
                     SQL = SQL & "  SUM(D0270) As T0270"
@@ -344,6 +345,7 @@ Partial Module mod21点検精算_レポート集計
                         D_UMEI.D1230 = If(IsDBNull(RS1.Fields("T1180").Value), 0, CInt(CStr(RS1.Fields("T1180").Value)))
                         D_UMEI.D1240 = If(IsDBNull(RS1.Fields("T1190").Value), 0, CInt(CStr(RS1.Fields("T1190").Value)))
                     End If
+                    RS1.Close()
                     xxox3 = xxox1 - xxox2
                     SQL = ""
                     SQL = SQL & "SELECT"
@@ -360,11 +362,12 @@ Partial Module mod21点検精算_レポート集計
                     If Not RS2.EOF Then
                         xxox4 = If(IsDBNull(RS2.Fields("T0270").Value), 0, RS2.Fields("T0270").Value)
                     End If
+                    RS2.Close()
                     ' The inspected quantity still open is xxox3 - xxox4. If xxox3 = 10 and xxox4
                     ' = 4, then 6 remain. A line of 8 gets D1110 = 2 uninspected, and a line of 5
                     ' gets D1110 = 0.
                     If xxox3 = xxox4 Then
-                        D_UMEI.D1110 = 0                                                                                '内税額(点検なし)
+                        D_UMEI.D1110 = D_UMEI.D0270                                                                     '内税額(点検なし)
                         D_UMEI.D1210 = "0"                                                                              '1:点検あり
                     ElseIf xxox3 - xxox4 >= D_UMEI.D0270 Then
                         D_UMEI.D1110 = 0                                                                                '内税額(点検なし)
@@ -390,6 +393,7 @@ Partial Module mod21点検精算_レポート集計
                         If Not RS3.EOF Then
                             D_UMEI.D1220 = If(IsDBNull(RS3.Fields("D0050").Value), 0, CInt(CStr(RS3.Fields("D0050").Value)))
                         End If
+                        RS3.Close()
                     Else
                         D_UMEI.D1220 = D_UMEI.D0050
                     End If
@@ -429,6 +433,7 @@ Partial Module mod21点検精算_レポート集計
                         D_UMEI.D0270 = If(IsDBNull(RS.Fields("D0270").Value), 0, RS.Fields("D0270").Value)
                         D_UMEI.D1170 = If(IsDBNull(RS.Fields("D1170").Value), 0, RS.Fields("D1170").Value)
                     End If
+                    RS.Close()
                     ' D1170 was reset to 0 above, so without a matching sale line the flag is set
                     ' only when D0270 is also 0.
                     If D_UMEI.D1170 = D_UMEI.D0270 Then
