@@ -110,9 +110,11 @@ Partial Module mod21点検精算_レポート集計
                 ' Code "9" rows with MisyuKubun 1 or 2 stay out of the Torihiki list. Their amount
                 ' is stored with the sign flipped, so -3,000 becomes 3,000.
                 If PRTTorihiki.Code = "9" And PRTTorihiki.MisyuKubun = "1" Then
-                    PRTTermData.MisyuSeikyu1 = PRTTorihiki.KINGAKU * -1
+                    PRTTermData.MisyuSeikyu1 = PRTTermData.MisyuSeikyu1 + PRTTorihiki.KINGAKU * -1
                 ElseIf PRTTorihiki.Code = "9" And PRTTorihiki.MisyuKubun = "2" Then
-                    PRTTermData.MisyuSeikyu2 = PRTTorihiki.KINGAKU * -1
+                    PRTTermData.MisyuSeikyu2 = PRTTermData.MisyuSeikyu2 + PRTTorihiki.KINGAKU * -1
+                ElseIf PRTTorihiki.Code = "9" And tMNY = 1 Then
+                    ' The receivable line has already been listed for an earlier code "9" row.
                 Else
                     ReDim Preserve PRTTermData.Torihiki(Inx)
                     PRTTermData.Torihiki(Inx).Code = PRTTorihiki.Code
@@ -528,7 +530,11 @@ Partial Module mod21点検精算_レポート集計
             IRET = True
 
         Catch ex As Exception
-
+            If RsT IsNot Nothing AndAlso RsT.State = ADODB.ObjectStateEnum.adStateOpen Then RsT.Close()
+            If RsN IsNot Nothing AndAlso RsN.State = ADODB.ObjectStateEnum.adStateOpen Then RsN.Close()
+            If RsS IsNot Nothing AndAlso RsS.State = ADODB.ObjectStateEnum.adStateOpen Then RsS.Close()
+            If RsK IsNot Nothing AndAlso RsK.State = ADODB.ObjectStateEnum.adStateOpen Then RsK.Close()
+            If RsG IsNot Nothing AndAlso RsG.State = ADODB.ObjectStateEnum.adStateOpen Then RsG.Close()
         End Try
 
         ' The result is True only when every step finished. Any exception returns False, and
