@@ -97,7 +97,7 @@ Partial Module mod21点検精算_レポート集計
                         sMsgID = sMsgID & ", D_UMEX.D0090"
                     End If
                     sMsgID = sMsgID & ", M_BUMN.D0030"
-                    sMsgID = sMsgID & " ORDER BY D_UMEX.D0080, D_UMEX.D0060"
+                    sMsgID = sMsgID & " ORDER BY D_UMEX.D0080, D_UMEX." & sBmn
                 Else
                     'Ｗテーブル読込み SQL文の作成
                     sMsgID = ""
