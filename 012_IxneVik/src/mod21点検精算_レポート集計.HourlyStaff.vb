@@ -536,6 +536,7 @@ Partial Module mod21点検精算_レポート集計
                 rs.MoveNext()
             End While
             PRTTantouMeisaiCount = idx
+            rs.Close()
             rs = Nothing
 
             Return True
