@@ -4,9 +4,9 @@ Partial Module mod21点検精算_レポート集計
     ''' day or range.
     ''' </summary>
     Public Function TENKEN_REPORT_SYUKEI_BUNRUI(ByRef oStrErr As String, ByRef iSDay As String, ByRef iEDay As String, ByRef iMODE As String) As Boolean
+        Dim wRs As ADODB.Recordset = Nothing
         Try
             Dim wSQL As String
-            Dim wRs As ADODB.Recordset
             Dim wInt As Integer
 
             '共有のレポート作成データテーブルをクリア
@@ -97,11 +97,17 @@ Partial Module mod21点検精算_レポート集計
             PRTBumonMeisaiCount = wInt
 
             'レコードセット破棄
+            wRs.Close()
             wRs = Nothing
 
             TENKEN_REPORT_SYUKEI_BUNRUI = True
         Catch ex As Exception
             ERROR_MESSAGE("mod21SOKET_SEISAN", "TENKEN_REPORT_SYUKEI_BUNRUI", ex.Message)
+        Finally
+            If wRs IsNot Nothing Then
+                If (wRs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then wRs.Close()
+                wRs = Nothing
+            End If
         End Try
     End Function
     ''' <summary>
@@ -109,9 +115,9 @@ Partial Module mod21点検精算_レポート集計
     ''' to one major category.
     ''' </summary>
     Public Function TENKEN_REPORT_SYUKEI_CHUBUN(ByRef oStrErr As String, ByRef iSDay As String, ByRef iEDay As String, ByRef iMODE As String, Optional iBUMON As Integer = Nothing, Optional iNEBKBN As Integer = Nothing) As Boolean
+        Dim wRs As ADODB.Recordset = Nothing
         Try
             Dim wSQL As String
-            Dim wRs As ADODB.Recordset
             Dim wInt As Integer
 
             '共有のレポート作成データテーブルをクリア
@@ -199,11 +205,17 @@ Partial Module mod21点検精算_レポート集計
             PRTBumonMeisaiCount = wInt
 
             'レコードセット破棄
+            wRs.Close()
             wRs = Nothing
 
             TENKEN_REPORT_SYUKEI_CHUBUN = True
         Catch ex As Exception
             ERROR_MESSAGE("mod21SOKET_SEISAN", "TENKEN_REPORT_SYUKEI_CHUBUN", ex.Message)
+        Finally
+            If wRs IsNot Nothing Then
+                If (wRs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then wRs.Close()
+                wRs = Nothing
+            End If
         End Try
     End Function
     Structure tREGSTS
