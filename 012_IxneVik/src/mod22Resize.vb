@@ -106,7 +106,7 @@ Module mod22Resize
             '画面表示設定値
             Select Case Trim(iLocationMode)
                 Case "CENTER", "LEFT", "SET" '指定値であれば通常
-                    pLocationMode = iLocationMode
+                    pLocationMode = Trim(iLocationMode)
                 Case Else
                     pLocationMode = "LEFT"  'それ以外の時上詰め
             End Select
