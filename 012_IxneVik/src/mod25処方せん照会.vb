@@ -366,7 +366,7 @@ SS_SKIP:
                         D_MISYU_TB(No_WORK).SEXKB = .Fields("K0040").Value
                     End If
                     ' The era part comes first. A null D0061 then clears the whole birthday.
-                    D_MISYU_TB(No_WORK).BADAY = GENGOU_NAME(CType(.Fields("K0060").Value, String), "")
+                    D_MISYU_TB(No_WORK).BADAY = GENGOU_NAME(CType(If(IsDBNull(.Fields("K0060").Value), "", .Fields("K0060").Value), String), "")
                     If IsDBNull(.Fields("K0061").Value) Then
                         D_MISYU_TB(No_WORK).BADAY = ""
                     Else
@@ -554,6 +554,8 @@ SS_SKIP:
 
         Catch ex As Exception
             ERROR_MESSAGE("mod25処方せん照会", "MISYU_KANJYA_GETALL", ex.Message)
+            If RS IsNot Nothing AndAlso RS.State <> ADODB.ObjectStateEnum.adStateClosed Then RS.Close()
+            RS = Nothing
             intMISYU_GETALL_KBN = 0
         End Try
 
@@ -1011,7 +1013,7 @@ SS_SKIP:
 
                     ' Goes through BIRTHDAY with no separator, so the era text and D0061 are
                     ' joined directly.
-                    D_MISYU.BADAY = CType(BIRTHDAY(.Fields("K0060").Value, .Fields("K0061").Value, ""), String)
+                    D_MISYU.BADAY = CType(BIRTHDAY(If(IsDBNull(.Fields("K0060").Value), "", .Fields("K0060").Value), If(IsDBNull(.Fields("K0061").Value), "", .Fields("K0061").Value), ""), String)
                     ''追記
                     If IsDBNull(.Fields("K0120").Value) Then
                         D_MISYU.SSETU = 0
