@@ -40,6 +40,7 @@ Partial Module mod30OTCレシート印刷
 			End If
 		End With 
 		
+		DT1.Close()
 		' SYS_EDATE is read as yyyymmdd, so "12345678" becomes "1234/56/78".
 		PRT_HADAT = Mid(SYS_EDATE, 1, 4) & "/" & Mid(SYS_EDATE, 5, 2) & "/" & Mid(SYS_EDATE, 7, 2)
 		PRT_CHDAT = Mid(DM_RZPT_PRT.D0060, 1, 4) & "/" & Mid(DM_RZPT_PRT.D0060, 5, 2) & "/" & Mid(DM_RZPT_PRT.D0060, 7, 2)
