@@ -82,19 +82,6 @@ Partial Module mod30OTCレシート印刷
             End If
             Call REPORT_WRITE(strPRINT_DATA, 1, "", 0)
 
-            ' This split counts characters, not LenB. Up to 12 characters fit on one line, and the
-            ' rest starts at character 13. The five full-width spaces line up under the
-            ' five-character label.
-            If PRT_NYUSYUKIN_RMSG2.Length < 13 Then
-                strPRINT_DATA = "摘　　要：" & PRT_NYUSYUKIN_RMSG2
-                Call REPORT_WRITE(strPRINT_DATA, 1, "", 0)
-            Else
-                strPRINT_DATA = "摘　　要：" & Mid(PRT_NYUSYUKIN_RMSG2, 1, 12)
-                Call REPORT_WRITE(strPRINT_DATA, 1, "", 0)
-                strPRINT_DATA = "　　　　　" & Mid(PRT_NYUSYUKIN_RMSG2, 13)
-                Call REPORT_WRITE(strPRINT_DATA, 1, "", 0)
-            End If
-
             strPRINT_DATA = "摘　　要："
 
             ' Same three-way split as for the subject: over 44 gives three lines, over 22 gives
