@@ -155,7 +155,7 @@ Partial Module mod30OTCレシート印刷
         Try
 
             '印刷ファイル件数拡張処理
-            If PRT_DATA_COUNT > PRT_DATA.Length() Then
+            If PRT_DATA_COUNT >= PRT_DATA.Length() Then
                 ReDim Preserve PRT_DATA(PRT_DATA_COUNT)
             End If
 
@@ -209,7 +209,7 @@ Partial Module mod30OTCレシート印刷
                 CYUSHI_MOJI = "※※※※ 中　止 ※※※※"
                 RENSYU_MOJI = "■■ 練習レシート ■■"
                 DELETE_MOJI = "■■ レシート取消 ■■"
-                HENPIN_MOJI = "■■ レシート一括 ■■"
+                HENPIN_MOJI = "■■ レシート返品 ■■"
                 IKKATU_MOJI = "■■ ﾚｼｰﾄ一括返品 ■■"
 
             Case 80     'プリンタサイズを設定しなおし
@@ -284,14 +284,14 @@ Partial Module mod30OTCレシート印刷
             REPORT_TENMEI()                                                                         '店名
             ' The "釣銭" heading line is written even when empty, so the header keeps the same
             ' number of lines in both modes.
-            If M_SYSF_TB(68).PARA1 = "1" Then   '自動釣銭機接続
+            If M_SYSF_TB(68).PARA1 = "1" And SYS_TSURISENKI_OFFLINE = "" Then   '自動釣銭機接続
                 strMSG = Space(13) & SP21 & "釣銭"
             Else
                 strMSG = ""
             End If
             REPORT_WRITE(strMSG, 1)
 
-            If M_SYSF_TB(68).PARA1 = "1" Then   '自動釣銭機接続
+            If M_SYSF_TB(68).PARA1 = "1" And SYS_TSURISENKI_OFFLINE = "" Then   '自動釣銭機接続
                 strMSG = Space(6) & "金　種" & Space(2) & SP21 & " 機" & Space(1) & "ﾄﾞﾛﾜ" & Space(4) & SP22 & "金　額"
             Else
                 strMSG = Space(6) & "金　種" & Space(3) & SP21 & "枚 数" & Space(6) & SP22 & "金　額"
