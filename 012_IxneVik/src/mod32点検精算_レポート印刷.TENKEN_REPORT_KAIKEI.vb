@@ -312,16 +312,17 @@ Partial Module mod32点検精算_レポート印刷
             Query = Query & "   AND D0090 = '1'"
             Query = Query & "   AND D0150 =  0"
             ' With GROUP BY, no match returns no row at all instead of a NULL row, so EOF
-            ' skips the line. For a multi-day period only the first day's group is read.
+            ' skips the line. For a multi-day period every day's group is added up.
             Query = Query & " GROUP BY D0010"
             rs = MSTDB.Execute(Query)
             If rs.EOF <> True Then
                 lngKako = 0
-                If IsDBNull(rs.Fields("T0100").Value) = True Then
-                    lngKako = 0
-                Else
-                    lngKako = rs.Fields("T0100").Value
-                End If
+                Do Until rs.EOF
+                    If IsDBNull(rs.Fields("T0100").Value) <> True Then
+                        lngKako = lngKako + rs.Fields("T0100").Value
+                    End If
+                    rs.MoveNext()
+                Loop
                 If lngKako <> 0 Then
                     SInji = " (過去未収変更  " & SP00
                     SYS_TENKEN_KOMOKU = SInji
@@ -451,7 +452,7 @@ Partial Module mod32点検精算_レポート印刷
                         SInji = SInji & SUJI_HENSYU(lngKin, 9)
                         Call REPORT_WRT_CHG(SInji, "")
                         ' Each department row is recorded under code 1410.
-                        Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 1410, rsBmn.Fields("S0060").Value, 0, PRTTermData.MisyuNyukinKako, SYS_TENKEN_KOMOKU)
+                        Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 1410, rsBmn.Fields("S0060").Value, CInt(sKaisu), lngKin, SYS_TENKEN_KOMOKU)
                         Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, sKaisu, "", lngKin, "")
                     End If
                     rsBmn.MoveNext()
@@ -639,6 +640,7 @@ Partial Module mod32点検精算_レポート印刷
                                     Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", Kaisu(KamokuCnt), Kingk(KamokuCnt), "")
                                 End If
                             Next
+                            rsUrif.Close()
                             rsUrif = Nothing
                         End If
                     End If
@@ -1130,6 +1132,7 @@ Partial Module mod32点検精算_レポート印刷
                                                 Byoui(PRTBukeData(i).Bmn - 1, 0) += lngNyukin
                                             End If
                                         End If
+                                        rsNyukin.Close()
                                         rsNyukin = Nothing
                                         QueryBmn = QueryBase + "   And D0050 = " + CStr(PRTBukeData(i).Tori) + " And D0060 = " + CStr(PRTBukeData(i).Bmn) + " And D0090 = '1' And D0130 = '0'"
                                         rsNyukin = MSTDB.Execute(QueryBmn)
@@ -1151,6 +1154,7 @@ Partial Module mod32点検精算_レポート印刷
                                                     Byoui(PRTBukeData(i).Bmn - 1, 1) += lngNyukin
                                                 End If
                                             End If
+                                            .Close()
                                         End With
                                         QueryBmn = QueryBase + "   And D0050 = " + CStr(PRTBukeData(i).Tori) + " And D0060 = " + CStr(PRTBukeData(i).Bmn) + " And D0130 = '1'"
                                         rsNyukin = MSTDB.Execute(QueryBmn)
@@ -1172,6 +1176,7 @@ Partial Module mod32点検精算_レポート印刷
                                                     Byoui(PRTBukeData(i).Bmn - 1, 2) += lngNyukin
                                                 End If
                                             End If
+                                            .Close()
                                         End With
                                 End Select
                         End Select
@@ -1179,6 +1184,17 @@ Partial Module mod32点検精算_レポート印刷
                 Next
                 ' This closes the last transaction's group, which the loop never reaches
                 ' through a change of Tori.
+                For lngTori = 0 To PRTTermData.ToriCount - 1
+                    If PRTTermData.Torihiki(lngTori).Code = Kami Then
+                        If PRTTermData.Torihiki(lngTori).CHOSEI <> 0 Then
+                            SYS_TENKEN_KOMOKU = "    ※調整"
+                            SInji = SYS_TENKEN_KOMOKU & Space(15)
+                            SInji = SInji & SUJI_HENSYU(PRTTermData.Torihiki(lngTori).CHOSEI, 7)
+                            Call REPORT_WRT_CHG(SInji, "")
+                            Buickeng = Buickeng + PRTTermData.Torihiki(lngTori).CHOSEI
+                        End If
+                    End If
+                Next
                 SYS_TENKEN_KOMOKU = " ** 小計"
                 SInji = SYS_TENKEN_KOMOKU & Space(15)
                 SInji = SInji & SUJI_HENSYU(Buickeng, 9)
