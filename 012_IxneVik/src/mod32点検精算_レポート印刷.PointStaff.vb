@@ -260,10 +260,9 @@ Partial Module mod32点検精算_レポート印刷
                     If I_PRTtmp = PRTBumonMeisaiCount - 1 Then
                         I_PRT = 100 - KOMSER
                     ElseIf PRTTermData.Uriage <> 0 Then
-                        ' The share is sales minus discount (Waribiki) over PRTTermData.Uriage,
-                        ' but the amount column below prints the gross Uriage. The shares
-                        ' therefore need not match the printed amounts.
-                        I_PRT = Math.Round(CSng((PRTBumonData(I_PRTtmp).Uriage - PRTBumonData(I_PRTtmp).Waribiki) / PRTTermData.Uriage) * 100, 1, MidpointRounding.AwayFromZero)
+                        ' The share is the gross Uriage over PRTTermData.Uriage, the same
+                        ' amount that the amount column below prints.
+                        I_PRT = Math.Round(CSng(PRTBumonData(I_PRTtmp).Uriage / PRTTermData.Uriage) * 100, 1, MidpointRounding.AwayFromZero)
                         KOMSER = KOMSER + I_PRT
                     Else
                         I_PRT = 0
