@@ -80,10 +80,11 @@ Partial Module mod32点検精算_レポート印刷
                     ' The name column widens by half of SP00's length, which keeps it under the
                     ' heading built with SP00.
                     strLINE = strLINE & Space(1) & KAN_FORMAT(PRTBumonData(i).BumonMeisyou, 7 + (SP00.Length \ 2))
-                    ' Space with a negative count throws. A count wider than 5, or an amount wider
-                    ' than 8 (such as "1,234,567"), ends the report in the error handler.
+                    ' NUM_FORMAT returns exactly as many characters as its format, so each Space
+                    ' here is 1. The amount is formatted in full instead, since NUM_FORMAT would cut
+                    ' one wider than 7 (1,234,567 to 234,567); one space always parts it from the count.
                     strLINE = strLINE & Space(5 - Len(NUM_FORMAT(PRTBumonData(i).Tensuu, "###0", ""))) & NUM_FORMAT(PRTBumonData(i).Tensuu, "###0", "")
-                    strLINE = strLINE & Space(8 - Len(NUM_FORMAT(iKINGAKU, "###,##0", ""))) & NUM_FORMAT(iKINGAKU, "###,##0", "")
+                    strLINE = strLINE & Space(Math.Max(1, 8 - Len(Format(iKINGAKU, "###,##0")))) & Format(iKINGAKU, "###,##0")
 
                     REPORT_WRT_CHG(strLINE)
 
