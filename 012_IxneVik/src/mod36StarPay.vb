@@ -183,6 +183,7 @@ Module mod36StarPay
             Dim c As Char = passwordChars(idx)
             password.Append(c)
         Next i
+        rnd.Dispose()
 
         Return password.ToString()
     End Function
@@ -415,7 +416,7 @@ Module mod36StarPay
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "Nonce" & """" & ":" & """" & STARPAY_PAYQUERY_REQUEST.Nonce & """" & ","
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "Sign" & """" & ":" & """" & STARPAY_PAYQUERY_REQUEST.Sign & """" & ","
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "DeviceId" & """" & ":" & """" & STARPAY_PAYQUERY_REQUEST.DeviceId & """" & ","
-        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "TradeNo" & """" & ":" & """" & STARPAY_PAYQUERY_REQUEST.TradeNo & """" & ","
+        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "TradeNo" & """" & ":" & """" & STARPAY_PAYQUERY_REQUEST.TradeNo & """"
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & "}"
 
         STARPAY_PAYQUERY_REQUEST_PARA_SET = strTOROKU_PARA_SET
@@ -499,7 +500,7 @@ Module mod36StarPay
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "Sign" & """" & ":" & """" & STARPAY_REVOKE_REQUEST.Sign & """" & ","
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "DeviceId" & """" & ":" & """" & STARPAY_REVOKE_REQUEST.DeviceId & """" & ","
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "TradeNo" & """" & ":" & """" & STARPAY_REVOKE_REQUEST.TradeNo & """" & ","
-        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "OrderAmount" & """" & ":" & """" & STARPAY_REVOKE_REQUEST.OrderAmount & """" & ","
+        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "OrderAmount" & """" & ":" & """" & STARPAY_REVOKE_REQUEST.OrderAmount & """"
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & "}"
 
         STARPAY_REVOKE_REQUEST_PARA_SET = strTOROKU_PARA_SET
@@ -567,7 +568,7 @@ Module mod36StarPay
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "TradeNo" & """" & ":" & """" & STARPAY_REFUND_REQUEST.TradeNo & """" & ","
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "OutTradeNo" & """" & ":" & """" & STARPAY_REFUND_REQUEST.OutTradeNo & """" & ","
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "RefundNo" & """" & ":" & """" & STARPAY_REFUND_REQUEST.RefundNo & """" & ","
-        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "RefundFee" & """" & ":" & """" & STARPAY_REFUND_REQUEST.RefundFee & """" & ","
+        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "RefundFee" & """" & ":" & """" & STARPAY_REFUND_REQUEST.RefundFee & """"
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & "}"
 
         STARPAY_REFUND_REQUEST_PARA_SET = strTOROKU_PARA_SET
@@ -642,7 +643,7 @@ Module mod36StarPay
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & "{"
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "Nonce" & """" & ":" & """" & STARPAY_SERVICEDETECT_REQUEST.Nonce & """" & ","
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "Sign" & """" & ":" & """" & STARPAY_SERVICEDETECT_REQUEST.Sign & """" & ","
-        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "DeviceId" & """" & ":" & """" & STARPAY_SERVICEDETECT_REQUEST.DeviceId & """" & ","
+        strTOROKU_PARA_SET = strTOROKU_PARA_SET & """" & "DeviceId" & """" & ":" & """" & STARPAY_SERVICEDETECT_REQUEST.DeviceId & """"
         strTOROKU_PARA_SET = strTOROKU_PARA_SET & "}"
 
         STARPAY_SERVICEDETECT_REQUEST_PARA_SET = strTOROKU_PARA_SET
