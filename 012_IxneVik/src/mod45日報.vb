@@ -75,6 +75,7 @@ Module mod45日報
 
                         ' Kinds 3 and 4 leave here with False, before the KUBUN check below.
                         Case 3, 4
+                            .Close()
                             Exit Function
 
                         ' Kind 9 covers the fixed cash items keyed by D0020 1 to 9. D0160 is "1"
@@ -410,7 +411,7 @@ Module mod45日報
     ''' Rebuilds the whole journal mapping table and writes it to M_SWAK. The rows are built in this
     ''' order: sales rows for every partner and department pair, cash-in reasons as kind 3, one
     ''' fixed kind 141 row, cash-out reasons as kind 4, nine fixed cash rows as kind 9, and purchase
-    ''' rows as kind 10. Any exception ends the build silently. The table is replaced only if
+    ''' rows as kind 10. Any exception ends the build and is reported. The table is replaced only if
     ''' M_SWAK_ALLUPD is reached.
     ''' </summary>
     Function M_SWAK_TB_SAKUSEI() As Boolean
@@ -597,8 +598,15 @@ Module mod45日報
             Next II
 
             ' These are the nine fixed kind 9 rows, T-CODE 1 to 9, in the same order as the names
-            ' in M_SWAK_GET. They reuse M_SWAK, so fields not set here (D0095, D0105, D0115,
-            ' D0125, D0140, D0150) keep whatever M_SWAK held before.
+            ' in M_SWAK_GET. They reuse M_SWAK, so fields not set per row (D0095, D0105, D0115,
+            ' D0125, D0140, D0150, D0160) are cleared once here first.
+            M_SWAK.D0095 = ""
+            M_SWAK.D0105 = ""
+            M_SWAK.D0115 = ""
+            M_SWAK.D0125 = ""
+            M_SWAK.D0140 = ""
+            M_SWAK.D0150 = ""
+            M_SWAK.D0160 = ""
             M_SWAK.D0010 = 9        '種類
             M_SWAK.KNAME = "現金在高"     'K-NAME
             M_SWAK.D0020 = 1        'T-CODE
@@ -818,9 +826,10 @@ Module mod45日報
 
             ' M_SWAK_ALLUPD loops by M_SWAK_CNT, so the count must be stored before the call.
             M_SWAK_CNT = STATIC_CNT
-            Call M_SWAK_ALLUPD()
+            M_SWAK_TB_SAKUSEI = M_SWAK_ALLUPD()
 
         Catch ex As Exception
+            ERROR_MESSAGE("", "M_SWAK_TB_SAKUSEI", ex.Message)
         End Try
 
     End Function
@@ -867,6 +876,7 @@ Module mod45日報
                 End If
             Next
             Call COMMIT_TRANS()
+            M_SWAK_ALLUPD = True
 
         Catch ex As Exception
             ERROR_MESSAGE("", "M_SWAK_ALLUPD", ex.Message)
@@ -1678,6 +1688,8 @@ Module mod45日報
             SQL = SQL & "   AND D0060 =  " & D_NIPO.D0060
             RS_D_NIPO = MSTDB.Execute(SQL)
 
+            D_NIPO_UPD = True
+
         Catch ex As Exception
             ERROR_MESSAGE("", "D_NIPO_UPD", ex.Message)
         End Try
@@ -1703,6 +1715,8 @@ Module mod45日報
             SQL = SQL & "   AND D0050 =  " & D_NIPO.D0050              '0050 取引先コード
             SQL = SQL & "   AND D0060 =  " & D_NIPO.D0060              '0060 納品書番号
             MSTDB.Execute(SQL)
+
+            D_NIPO_DEL = True
 
         Catch ex As Exception
             ERROR_MESSAGE("", "D_NIPO_DEL", ex.Message)
