@@ -417,9 +417,8 @@ Module mod46売掛集計
                         strSQL = ""
                         strSQL = strSQL & "SELECT SUM(D0080) As S0080, SUM(D0090) As S0090"
                         strSQL = strSQL & "  FROM D_KAIG"
-                        ' Care amounts are looked up by the earliest payment date Z0010, not by
-                        ' the period S1000.
-                        strSQL = strSQL & " WHERE D0010  = '" & SQL_STR(Z0010) & "'"
+                        ' Care amounts are looked up by the period S1000.
+                        strSQL = strSQL & " WHERE D0010  = '" & SQL_STR(M_SSET_TB2(i).S1000) & "'"
                         If intSISETSU = 0 Then
                             strSQL = strSQL & "   AND D0020 =  1"
                         Else
@@ -452,6 +451,7 @@ Module mod46売掛集計
                         RS_D_KAIG = Nothing
 
                     End If
+                    RS_D_URIF.Close()
 
                     i = i + 1
                     .MoveNext()
@@ -724,7 +724,7 @@ Module mod46売掛集計
                         End If
 
                         ' Care-insurance amounts for the period are added to sales and payments.
-                        ' Errors are swallowed, and the patient keeps the plain totals.
+                        ' An error closes the recordset and ends the load with False.
                         Try
 
 
@@ -746,10 +746,12 @@ Module mod46売掛集計
                                 If IsDBNull(RS_D_KAIG.Fields("S0080").Value) = False Then
 
                                     Dim intK_KAKE_KIN As Integer
-                                    Dim intK_KAKE_NYUU As Integer
+                                    Dim intK_KAKE_NYUU As Integer = 0
 
                                     intK_KAKE_KIN = RS_D_KAIG.Fields("S0080").Value
-                                    intK_KAKE_NYUU = RS_D_KAIG.Fields("S0090").Value
+                                    If IsDBNull(RS_D_KAIG.Fields("S0090").Value) = False Then
+                                        intK_KAKE_NYUU = RS_D_KAIG.Fields("S0090").Value
+                                    End If
 
                                     DM_KNJA_TB(DM_KNJA_CNT).売掛金額 = DM_KNJA_TB(DM_KNJA_CNT).売掛金額 + intK_KAKE_KIN
                                     DM_KNJA_TB(DM_KNJA_CNT).入金金額 = DM_KNJA_TB(DM_KNJA_CNT).入金金額 + intK_KAKE_NYUU
@@ -761,7 +763,8 @@ Module mod46売掛集計
                             RS_D_KAIG = Nothing
 
                         Catch ex As Exception
-
+                            If RS_D_KAIG IsNot Nothing AndAlso RS_D_KAIG.State <> ObjectStateEnum.adStateClosed Then RS_D_KAIG.Close()
+                            Throw
                         End Try
 
                         ' The balance leaves out the past balance. For example, sales 3000 and
@@ -810,18 +813,20 @@ Module mod46売掛集計
                     '                2件以上ある場合で旧倶会でない場合
                 ElseIf DM_KNJA_CNT > 1 Then
                     ' Codes strictly between 999000 and 999999 are renamed the same way and
-                    ' swapped one place down. The next pass finds the same record again, so it is
-                    ' carried to the last slot. The record swapped back into intI is not checked
-                    ' again. The last slot is never checked on its own.
-                    For intI = 0 To DM_KNJA_CNT - 2
+                    ' moved to the end, keeping their order among themselves.
+                    For intI = DM_KNJA_CNT - 1 To 0 Step -1
                         If DM_KNJA_TB(intI).D0010 > 999000 And DM_KNJA_TB(intI).D0010 < 999999 Then
                             If DM_KNJA_TB(intI).D0030 = "施設購入" Then
                                 DM_KNJA_TB(intI).D0030 = KAKE_SSET.D0020
                             End If
                             Dim WK_DM_KNJA_TB As KANJA_TBL_REC
-                            WK_DM_KNJA_TB = DM_KNJA_TB(intI)
-                            DM_KNJA_TB(intI) = DM_KNJA_TB(intI + 1)
-                            DM_KNJA_TB(intI + 1) = WK_DM_KNJA_TB
+                            Dim intJ As Integer = intI
+                            Do While intJ < DM_KNJA_CNT - 1 AndAlso Not (DM_KNJA_TB(intJ + 1).D0010 > 999000 And DM_KNJA_TB(intJ + 1).D0010 < 999999)
+                                WK_DM_KNJA_TB = DM_KNJA_TB(intJ)
+                                DM_KNJA_TB(intJ) = DM_KNJA_TB(intJ + 1)
+                                DM_KNJA_TB(intJ + 1) = WK_DM_KNJA_TB
+                                intJ = intJ + 1
+                            Loop
                         End If
 
                     Next
@@ -928,8 +933,8 @@ Module mod46売掛集計
             strSQL = strSQL & "   AND D_URIF.D0095 =  ''"
             strSQL = strSQL & "   AND D_UMEI.D1050 <> '9'"
             strSQL = strSQL & "   AND (D_UMEI.D0050 = 999 OR (D_UMEI.D0050 <> 999 AND D_UMEI.D0270 <> 0))"
-            ' The inner query groups by department, period and prescription number. COUNT over it
-            ' counts these groups, payment groups included, because their S1030 is 0 and not NULL.
+            ' The inner query groups by department, period and prescription number. The outer
+            ' query counts these groups, leaving out payment groups, whose S1030 is 0.
             strSQL = strSQL & " GROUP BY D_UMEI.D0050, D_UMEI.D1040, D_UMEI.D1000"
 
             strSQL1 = ""
@@ -937,7 +942,7 @@ Module mod46売掛集計
             strSQL1 = strSQL1 & "  C_KAKE.D1040         AS L0010"  '締日
             strSQL1 = strSQL1 & ", SUM(C_KAKE.S1010)    AS L1010"  '売上
             strSQL1 = strSQL1 & ", SUM(C_KAKE.S1020)    AS L1020"  '入金
-            strSQL1 = strSQL1 & ", COUNT(C_KAKE.S1030)  AS L1030"  '売掛件数
+            strSQL1 = strSQL1 & ", SUM(IIF(C_KAKE.S1030 > 0 , 1 , 0))  AS L1030"  '売掛件数
             strSQL1 = strSQL1 & " FROM (" & strSQL & ")  As C_KAKE"
             strSQL1 = strSQL1 & " GROUP BY C_KAKE.D1040"
             strSQL1 = strSQL1 & " ORDER BY C_KAKE.D1040 DESC"
@@ -1026,7 +1031,7 @@ Module mod46売掛集計
             Dim i As Integer
 
             ' An exception here, such as a 締日 that CDate cannot parse, ends the write-back
-            ' silently; the function still returns True.
+            ' and the function returns False.
             Try
 
                 For i = 0 To D3_KNJA_CNT - 1
@@ -1060,7 +1065,7 @@ Module mod46売掛集計
                 Next
 
             Catch ex As Exception
-
+                Throw
             End Try
 
             DM_KNJA_GETALL_SIME = True
@@ -1224,10 +1229,10 @@ Module mod46売掛集計
                                 WK_計上年月 = .Fields("D1030").Value
                             End If
                         Else
-                            If IsDBNull(.Fields("D1040").Value) = True Then
+                            If IsDBNull(.Fields("D1030").Value) = True Then
                                 WK_計上年月 = ""
                             Else
-                                WK_計上年月 = .Fields("D1040").Value
+                                WK_計上年月 = .Fields("D1030").Value
                             End If
                         End If
                         If WK_処方せん番号 <> "" Then
@@ -1531,9 +1536,11 @@ Module mod46売掛集計
                 strSQL = strSQL & "SELECT * FROM D_KAIG"
                 strSQL = strSQL & " WHERE D0010 = '" & SQL_STR(strSIMEYM) & "'"
                 strSQL = strSQL & "   AND D0020 =  " & intSISETSU
-                ' Care-insurance lines for the period. Unlike the main query, intKANJYA = 0 is not
+                ' Care-insurance lines for the period. As in the main query, intKANJYA = 0 is
                 ' taken as every patient here.
-                strSQL = strSQL & "   AND D0030 =  " & intKANJYA
+                If intKANJYA <> 0 Then
+                    strSQL = strSQL & "   AND D0030 =  " & intKANJYA
+                End If
 
                 RS_D_KAIG = MSTDB.Execute(strSQL)
 
@@ -1683,7 +1690,7 @@ Module mod46売掛集計
                                     D_KMEI_WK(D_KMEI_CNT).入金金額 = CStr(.Fields("D0440").Value)
                                 End If
 
-                                SEIKYU_MEISAI_SORTKEY(D_KMEI_CNT) = D_KMEI_WK(D_KMEI_CNT).計上日付 & D_KMEI_WK(D_KMEI_CNT).計上日付 & Right(D_KMEI_WK(D_KMEI_CNT).レジ番号.ToString, 1) & D_KMEI_WK(D_KMEI_CNT).レシート番号.ToString("D4") & "-" & D_KMEI_CNT.ToString("D3")
+                                SEIKYU_MEISAI_SORTKEY(D_KMEI_CNT) = D_KMEI_WK(D_KMEI_CNT).計上日付 & Right(D_KMEI_WK(D_KMEI_CNT).レジ番号.ToString, 1) & D_KMEI_WK(D_KMEI_CNT).レシート番号.ToString("D4") & "-" & D_KMEI_CNT.ToString("D3")
                                 D_KMEI_WK(D_KMEI_CNT).調剤日付 = D_KMEI_WK(D_KMEI_CNT).計上日付
                                 TraceOut(SEIKYU_MEISAI_SORTKEY(D_KMEI_CNT), 0)
 
@@ -1714,11 +1721,9 @@ Module mod46売掛集計
                     Array.Sort(SEIKYU_MEISAI_SORTKEY)
                     Dim intNo As Integer
                     For i = 0 To D_KMEI_CNT - 1
-                        ' The last three characters of each key are the index of its D_KMEI_WK
-                        ' entry, so this maps every sorted key back to its entry. This holds only
-                        ' while the entry index stays below 1000: D3 pads to at least three
-                        ' digits, and Right reads only the last three.
-                        intNo = CInt(Right(SEIKYU_MEISAI_SORTKEY(i), 3))
+                        ' The characters after the last "-" of each key are the index of its
+                        ' D_KMEI_WK entry, so this maps every sorted key back to its entry.
+                        intNo = CInt(SEIKYU_MEISAI_SORTKEY(i).Substring(SEIKYU_MEISAI_SORTKEY(i).LastIndexOf("-") + 1))
                         D_KMEI_TB(i) = D_KMEI_WK(intNo)
                     Next
 
