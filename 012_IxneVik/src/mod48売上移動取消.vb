@@ -139,6 +139,8 @@ Module mod48売上移動取消
                 D_UTRI.D0090 = ""
                 If mod72MPOSDAT.D_UTRI_INS Then
                 Else
+                    RS_D_UTRI.Close()
+                    Return False
                 End If
 
             Else
@@ -153,6 +155,7 @@ Module mod48売上移動取消
 
                 MSTDB.Execute(sql)
             End If
+            RS_D_UTRI.Close()
 
 
             ' The reversing entry mirrors the kind 3 entry with opposite signs. A sale of 2 lines
@@ -179,6 +182,8 @@ Module mod48売上移動取消
                     D_UTRI.D0090 = ""
                     If mod72MPOSDAT.D_UTRI_INS Then
                     Else
+                        RS_D_UTRI.Close()
+                        Return False
                     End If
 
                 Else
@@ -193,6 +198,7 @@ Module mod48売上移動取消
 
                     MSTDB.Execute(sql)
                 End If
+                RS_D_UTRI.Close()
             End If
 
             Return True
