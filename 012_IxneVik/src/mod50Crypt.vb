@@ -114,10 +114,10 @@ Module mod50Crypt
                     SYS_JNL_PATH, "*.ejf", SearchOption.AllDirectories)
                 For Each ejfFile In files
                     strFILENAME = Mid(IO.Path.GetFileName(ejfFile), 1, 12) & ".jnl"
-                    Dim sw As New System.IO.StreamWriter(
+                    Using sw As New System.IO.StreamWriter(
                         SYS_JNL_PATH & "\" & strFILENAME, True, System.Text.Encoding.GetEncoding("shift_jis"))
                     '
-                    Dim sr As New System.IO.StreamReader(
+                    Using sr As New System.IO.StreamReader(
                         ejfFile, System.Text.Encoding.GetEncoding("Shift-JIS"))
                     While sr.Peek() >= 0
                         sline = DecryptString(sr.ReadLine())
@@ -142,11 +142,13 @@ Module mod50Crypt
                         sw.WriteLine(D_EJRNL_W.D0030 & Mid(D_EJRNL_W.D0020, 2, 1) & sval)
                     End While
                     '
-                    sr.Close()
+                    End Using
                     '
-                    sw.Close()
+                    End Using
                 Next
             Catch ex As Exception
+                Call TraceOut("** EJOURNAL_MERGE ERROR")
+                Call TraceOut("** " & ex.Message)
 
             End Try
 
