@@ -342,7 +342,7 @@ Module mod50PRINTReport
         JP_CULTURE.DateTimeFormat.Calendar = New System.Globalization.JapaneseCalendar
         e.Graphics.DrawString("■保険調剤明細書", F(12, "P"), Brushes.Black, intLEFT, Xp)
         e.Graphics.DrawString("発行：" & Now.ToString("gg yy-MM-dd", JP_CULTURE), F(7), Brushes.Black, Yp + 450, Xp, sf)
-        e.Graphics.DrawString("調剤：" & Now.ToString("gg yy-MM-dd", JP_CULTURE), F(7), Brushes.Black, Yp + 450, Xp + 10, sf)
+        e.Graphics.DrawString("調剤：" & P_CDATE, F(7), Brushes.Black, Yp + 450, Xp + 10, sf)
         e.Graphics.DrawLine(P1B, Yp + 150, Xp + 1, Yp + 150, Xp + 15)
         e.Graphics.DrawLine(P1B, Yp + 200, Xp + 1, Yp + 200, Xp + 15)
         e.Graphics.DrawLine(P1B, Yp + 350, Xp + 1, Yp + 350, Xp + 15)
@@ -471,6 +471,7 @@ Module mod50PRINTReport
                                 ' The logo is drawn at y = 2, not at Xp, so it belongs at the top
                                 ' of the receipt.
                                 e.Graphics.DrawImage(M_IMAGE, Yp, 2, PRTWID - Yp, M_W)
+                                M_IMAGE.Dispose()
                                 ' Together with the common 12 below, the next line starts M_W - 8
                                 ' units lower.
                                 Xp += M_W - 20
@@ -517,6 +518,7 @@ Module mod50PRINTReport
                         Case "C"
                             Dim MyPen As New System.Drawing.Pen(System.Drawing.Color.Black, 1)
                             e.Graphics.DrawRectangle(MyPen, Yp + 5, Xp + 10, 180, 45)
+                            MyPen.Dispose()
                         Case "B"
                             JAN_BARCODE_SAKUSEI(e, PRT_DATA(w_Count).PRTTXT, Yp + 10, Xp, 20, 1)
                             Xp += 10
@@ -539,6 +541,7 @@ Module mod50PRINTReport
                                 If IsNumeric(M_SYSF_TB(80).PARA3) Then M_M = CInt(M_SYSF_TB(80).PARA3)
                                 If IsNumeric(M_SYSF_TB(80).PARA4) Then M_M2 = CInt(M_SYSF_TB(80).PARA4)
                                 e.Graphics.DrawImage(M_IMAGE, Yp, Xp, M_M, M_M2)
+                                M_IMAGE.Dispose()
                                 Xp += M_M2
                             End If
                         Case "M"
@@ -550,6 +553,7 @@ Module mod50PRINTReport
                                 Dim M_LEN As Integer
                                 M_LEN = ((PRTWID - Yp) / 2)
                                 e.Graphics.DrawImage(M_IMAGE, (Yp + 100), Xp, M_LEN, M_LEN)
+                                M_IMAGE.Dispose()
                                 Xp += M_LEN - 15
                             End If
                         Case "RZ"
@@ -558,6 +562,7 @@ Module mod50PRINTReport
                                 M_IMAGE = System.Drawing.Image.FromFile(SYS_LGO_PATH & "\" & "調剤領収書W.gif")
                                 e.Graphics.DrawImage(M_IMAGE, Yp, Xp, CInt(M_IMAGE.Width), CInt(M_IMAGE.Height))
                                 Xp += M_IMAGE.Height + 50
+                                M_IMAGE.Dispose()
                                 ' The image is deleted after drawing, so it prints once. A reprint
                                 ' or a later page finds no file and prints nothing for this line.
                                 IO.File.Delete(SYS_LGO_PATH & "\" & "調剤領収書W.gif")
