@@ -100,8 +100,8 @@ Module mod51PRINTJANCODE
     ''' the symbol is 95 units wide.
     ''' </summary>
     Public Sub JAN13_BARCODE_SAKUSEI(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal strJANCODE As String, ByVal X As Integer, ByVal Y As Integer, ByVal H As Integer, Optional ByVal W As Integer = 1)
-        ' Any exception, such as a non-digit character, ends drawing without notice. Lines already
-        ' drawn stay on the page.
+        ' Any exception, such as a non-digit character, ends drawing and is passed to the caller.
+        ' Lines already drawn stay on the page.
         Try
             Dim Spen As System.Drawing.Pen            'スペース＝白色
             Dim Bpen As System.Drawing.Pen            'バ－　  ＝黒色
@@ -200,7 +200,11 @@ Module mod51PRINTJANCODE
             e.Graphics.DrawString(Mid(strJANCODE, 1, 1), F(6), Brushes.Black, X + 3, Y + H)
             e.Graphics.DrawString(Mid(strJANCODE, 2, 6), F(6), Brushes.Black, X + 12, Y + H)
             e.Graphics.DrawString(Mid(strJANCODE, 8), F(6), Brushes.Black, X + 53, Y + H)
+            Bpen.Dispose()
+            Spen.Dispose()
+            fo.Dispose()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -223,7 +227,7 @@ Module mod51PRINTJANCODE
 
             Parity = Mid(strJANCODE, 1, 1)          '１桁目／パリティ
             Xp = X
-            P3 = PREFIX(Parity)           '２桁目／パリティ
+            P3 = PREFIX(0)           '２桁目／パリティ
             P1 = ""
             Ht = H + 6
             Dim fo As System.Drawing.Font = New System.Drawing.Font("ＭＳゴシック", 6, System.Drawing.FontStyle.Bold)
@@ -289,7 +293,11 @@ Module mod51PRINTJANCODE
 
             'ついか 2021/06/04
             e.Graphics.DrawString(strJANCODE, F(6), Brushes.Black, X + 14, Y + H)
+            Bpen.Dispose()
+            Spen.Dispose()
+            fo.Dispose()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -376,8 +384,12 @@ Module mod51PRINTJANCODE
             ' The first two characters are not printed. "(01)" is shown in their place, followed
             ' by the code from the third character on.
             e.Graphics.DrawString("(01)" & Mid(strJANCODE, 3), F(6), Brushes.Black, X + 3, Y + H)
+            Bpen.Dispose()
+            Spen.Dispose()
+            fo.Dispose()
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
