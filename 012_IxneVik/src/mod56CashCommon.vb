@@ -314,7 +314,7 @@ Module mod56CashCommon
 
                 ' Encoding.Default is the system ANSI code page, so the hand-off file must be
                 ' written in it.
-                Dim fw As New System.IO.StreamReader(SCNOUTPUT2, System.Text.Encoding.Default)
+                Using fw As New System.IO.StreamReader(SCNOUTPUT2, System.Text.Encoding.Default)
 
                 'ILOG出力
                 TraceOut("RECEIVE  |" & SCNOUTPUT2, 0)
@@ -354,6 +354,7 @@ Module mod56CashCommon
                 End While
 
                 fw.Close()
+                End Using
 
                 System.IO.File.Delete(SCNOUTPUT2)
 
