@@ -31,8 +31,8 @@ Module mod57CashCommon
                 ' DirectIO 18 call is skipped.
                 If AxOPOSCashChanger1.Claimed = False Then
 
-                    ' The claim waits up to 10000 ms. On failure Open is left as it is, and the
-                    ' function returns False.
+                    ' The claim waits up to 10000 ms. On failure the control is closed again, and
+                    ' the function returns False.
                     lngResult = AxOPOSCashChanger1.ClaimDevice(10000) ' Claimed
                     If lngResult = OPOS_SUCCESS Then
                         GRY_EMSG = ""
@@ -60,6 +60,7 @@ Module mod57CashCommon
                         TraceOut("ClaimDevice (排他アクセス権獲得)", 0)
                         TraceOut("ClaimDevice RET=" & lngResult, 0)
                         GRY_EMSG = "開局処理に失敗しました。接続状態を確認して下さい。"
+                        AxOPOSCashChanger1.Close()
                         Exit Function
                     End If
                 Else
@@ -487,14 +488,22 @@ Module mod57CashCommon
                 TraceOut("■■CashChanger:EndDeposit RET=" & Result, 0)
                 Select Case AxOPOSCashChanger1.ResultCode
                     Case OPOS_SUCCESS
-                    Case Else
+                    Case 114
                         GRY_EMSG = OPOSCash_ResultCodeExtended(AxOPOSCashChanger1.ResultCodeExtended)
+                        TraceOut("■■CashChanger:MSG=" & GRY_EMSG, 0)
+                        Exit Function
+                    Case Else
+                        GRY_EMSG = OPOSCash_ResultCode(AxOPOSCashChanger1.ResultCode)
                         TraceOut("■■CashChanger:MSG=" & GRY_EMSG, 0)
                         Exit Function
                 End Select
 
-                ' A short deposit, where lngOTURI is below 0, ends with action 3 and still falls
-                ' through to return True.
+                ' A short deposit, where lngOTURI is below 0, ends with action 3 and returns False.
+                If lngOTURI < 0 Then
+                    GRY_EMSG = "入金額が不足しています"
+                    TraceOut("■■CashChanger:MSG=" & GRY_EMSG, 0)
+                    Exit Function
+                End If
                 If HARAIDASHI = 0 Then
                     If lngOTURI > 0 Then
                         TraceOut("■■CashChanger:つり銭有り", 0)
@@ -508,8 +517,12 @@ Module mod57CashCommon
 
                         Select Case AxOPOSCashChanger1.ResultCode
                             Case OPOS_SUCCESS
-                            Case Else
+                            Case 114
                                 GRY_EMSG = OPOSCash_ResultCodeExtended(AxOPOSCashChanger1.ResultCodeExtended)
+                                TraceOut("■■CashChanger:MSG=" & GRY_EMSG, 0)
+                                Exit Function
+                            Case Else
+                                GRY_EMSG = OPOSCash_ResultCode(AxOPOSCashChanger1.ResultCode)
                                 TraceOut("■■CashChanger:MSG=" & GRY_EMSG, 0)
                                 Exit Function
                         End Select
