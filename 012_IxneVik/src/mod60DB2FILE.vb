@@ -172,6 +172,13 @@ Module mod60DB2FILE
             ERROR_MESSAGE("", "S_TableToFile_Tenpo", ex.Message)
             ERROR_MESSAGE("", "S_TableToFile_Tenpo", strSelect)
             errNo = Err.Number
+        Finally
+            If Not objWriter Is Nothing Then
+                objWriter.Close()
+            End If
+            If Not clsRecord Is Nothing AndAlso clsRecord.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                clsRecord.Close()
+            End If
         End Try
 
         Return errNo
@@ -208,6 +215,8 @@ Module mod60DB2FILE
         Dim arrFieldStr() As String
         Dim udtFieldTable() As FieldData
 
+        Dim blnTrans As Boolean = False
+
         Try
 
             '//ファイル存在チェック
@@ -219,7 +228,7 @@ Module mod60DB2FILE
 
             UpdateTable = objReader.ReadLine()
 
-            arrFieldStr = objReader.ReadLine().Split("<")
+            arrFieldStr = Split(objReader.ReadLine(), "<>")
 
             '// テーブルの情報を読込む
             clsRecord = InDb.OpenSchema(ADODB.SchemaEnum.adSchemaColumns)
@@ -244,7 +253,26 @@ Module mod60DB2FILE
 
             intMaxCnt = intIni
 
+            '// テーブルのプライマリキー情報を読込む
+            clsRecord = InDb.OpenSchema(ADODB.SchemaEnum.adSchemaPrimaryKeys)
+
+            Do Until clsRecord.EOF
+                If UpdateTable = clsRecord.Fields(2).Value.ToString Then
+                    For ii = 0 To intMaxCnt - 1
+                        If udtTable(ii).FieldName = clsRecord.Fields(3).Value.ToString Then
+                            udtTable(ii).PrimaryKey = 1
+                            Exit For
+                        End If
+                    Next
+                End If
+                clsRecord.MoveNext()
+            Loop
+
+            clsRecord.Close()
+            clsRecord = Nothing
+
             InDb.BeginTrans()
+            blnTrans = True
 
             Dim line As String = objReader.ReadLine()
             Dim reccount As Integer
@@ -260,7 +288,7 @@ Module mod60DB2FILE
 
                 Dim arrValue As String()
 
-                arrValue = line.Split("<")
+                arrValue = Split(line, "<>")
 
                 intIni = 0
 
@@ -275,6 +303,7 @@ Module mod60DB2FILE
                             udtFieldTable(intIni).FieldName = udtTable(jj).FieldName
                             udtFieldTable(intIni).DataType = udtTable(jj).DataType
                             udtFieldTable(intIni).Index = ii
+                            udtFieldTable(intIni).PrimaryKey = udtTable(jj).PrimaryKey
                             intIni = intIni + 1
                             Exit For
                         End If
@@ -296,12 +325,22 @@ Module mod60DB2FILE
                 strSql = ""
                 strSql = strSql & "UPDATE " & UpdateTable & " SET "
 
+                Dim strWhere As String = ""
                 For ii = 0 To udtFieldTable.Length - 1
-                    strSql = strSql & " " & udtFieldTable(ii).FieldName & " = " & arrValue(ii).ToString
+                    If ii > 0 Then
+                        strSql = strSql & ","
+                    End If
+                    strSql = strSql & " " & udtFieldTable(ii).FieldName & " = " & arrValue(udtFieldTable(ii).Index).ToString
+                    If udtFieldTable(ii).PrimaryKey = 1 Then
+                        strWhere = strWhere & If(strWhere.Length = 0, " WHERE ", " AND ") & udtFieldTable(ii).FieldName & " = " & arrValue(udtFieldTable(ii).Index).ToString
+                    End If
                 Next
+                strSql = strSql & strWhere
 
                 'update
-                InDb.Execute(strSql, reccount)
+                If strWhere.Length > 0 Then
+                    InDb.Execute(strSql, reccount)
+                End If
 
                 If reccount = 0 Then
 
@@ -319,9 +358,9 @@ Module mod60DB2FILE
 
                     For ii = 0 To udtFieldTable.Length - 1
                         If ii = 0 Then
-                            strSql = strSql & arrValue(ii).ToString
+                            strSql = strSql & arrValue(udtFieldTable(ii).Index).ToString
                         Else
-                            strSql = strSql & "," & arrValue(ii).ToString
+                            strSql = strSql & "," & arrValue(udtFieldTable(ii).Index).ToString
                         End If
                     Next
                     strSql = strSql & ") "
@@ -337,11 +376,12 @@ Module mod60DB2FILE
             Loop
 
             InDb.CommitTrans()
+            blnTrans = False
 
             objReader.Close()
 
         Catch ex As Exception
-            If Not InDb Is Nothing Then
+            If blnTrans Then
                 InDb.RollbackTrans()
             End If
             ERROR_MESSAGE("", "S_FileToTable_Tenpo", ex.Message)
@@ -349,6 +389,9 @@ Module mod60DB2FILE
             errNo = Err.Number
 
         Finally
+            If Not objReader Is Nothing Then
+                objReader.Close()
+            End If
             clsRecord = Nothing
         End Try
 
@@ -484,7 +527,7 @@ Module mod60DB2FILE
 
                 strSql = strSql & InTenpoCode
                 For ii = 0 To udtFieldTable.Length - 1
-                    strSql = strSql & "," & arrValue(ii).ToString
+                    strSql = strSql & "," & arrValue(udtFieldTable(ii).Index).ToString
                 Next
                 strSql = strSql & ") "
 
@@ -511,6 +554,9 @@ Module mod60DB2FILE
             errNo = Err.Number
 
         Finally
+            If Not objReader Is Nothing Then
+                objReader.Close()
+            End If
             clsRecord = Nothing
         End Try
 
