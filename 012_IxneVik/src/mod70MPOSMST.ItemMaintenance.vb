@@ -273,6 +273,10 @@ Partial Module mod70MPOSMST
             RS_M_ITEM = Nothing
             M_ITEM_GET_JYOKEN = True
         Catch ex As Exception
+            If Not RS_M_ITEM Is Nothing Then
+                If RS_M_ITEM.State <> 0 Then RS_M_ITEM.Close()
+                RS_M_ITEM = Nothing
+            End If
             Call ERROR_MESSAGE("", "M_ITEM_GET_JYOKEN", ex.Message)
         End Try
     End Function
