@@ -422,6 +422,11 @@ Partial Module mod70MPOSMST
                 Else
                     M_KIK2.D0010 = RS_M_KIK2.Fields("D0010").Value
                 End If
+                If IsDBNull(RS_M_KIK2.Fields("D0015").Value) Then
+                    M_KIK2.D0015 = ""
+                Else
+                    M_KIK2.D0015 = RS_M_KIK2.Fields("D0015").Value
+                End If
                 If IsDBNull(RS_M_KIK2.Fields("D0020").Value) Then
                     M_KIK2.D0020 = ""
                 Else
