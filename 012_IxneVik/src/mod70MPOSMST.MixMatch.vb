@@ -44,8 +44,8 @@ Partial Module mod70MPOSMST
         Try
             Dim strSQL As String
 
-            ' Matches on D0010 and D0020 only, so rows that differ only in D0015 are all removed.
-            strSQL = "DELETE FROM M_KIK2 WHERE D0010 = '" & Replace(M_KIK2.D0010, "'", "''") & "' AND D0020 = '" & Replace(M_KIK2.D0020, "'", "''") & "'"
+            ' Matches on D0010, D0015 and D0020, the same key as the update.
+            strSQL = "DELETE FROM M_KIK2 WHERE D0010 = '" & Replace(M_KIK2.D0010, "'", "''") & "' AND D0015 = '" & Replace(M_KIK2.D0015, "'", "''") & "' AND D0020 = '" & Replace(M_KIK2.D0020, "'", "''") & "'"
 
             MSTDB.Execute(strSQL)
 
