@@ -142,14 +142,14 @@ Partial Module mod70MPOSMST
 						M_KIK2.D0040 = .Fields("D0040").Value
 					End If
 					
-					'優先順位
+					'売価
 					If IsDBNull(.Fields("D0050").Value) Then
 						M_KIK2.D0050 = 0
 					Else
 						M_KIK2.D0050 = CLng(.Fields("D0050").Value)
 					End If
 					
-					'売価
+					'定価
 					If IsDBNull(.Fields("D0060").Value) Then
 						M_KIK2.D0060 = 0
 					Else
@@ -165,7 +165,7 @@ Partial Module mod70MPOSMST
 					
 					'売価
 					SYOHIN.BAIKA = M_KIK2.D0050
-					SYOHIN.GENKA = M_KIK2.D0060
+					SYOHIN.GENKA = M_ITEM.D0060
 					SYOHIN.TANKB = "1"
 					SYOHIN.KIKCD = M_KIK2.D0010
 				End If
@@ -214,6 +214,7 @@ Partial Module mod70MPOSMST
 					
 					SYOHIN.MIXNO = M_MIX2.D0010
 				End If
+				.Close()
 				
 			End With
 			

@@ -279,6 +279,35 @@ Public Class MasterTests
         f.Close()
     End Sub
 
+    ' An item of a promotion (frm73MNT_企画商品) at 250 instead of its 300: the sales screen sells it
+    ' at 250, at the item's own cost of 100.
+    <Fact> Public Sub PromotionItem_SellsAtItsPromotionPrice()
+        IxneVikFixture.Init()
+        SYS_EDATE = Now.ToString("yyyyMMdd")
+        MSTDB.Execute("DELETE FROM M_KIK1 WHERE D0010 = '97302'")
+        MSTDB.Execute("DELETE FROM M_KIK2 WHERE D0010 = '97302'")
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000097302'")
+        MSTDB.Execute("INSERT INTO M_KIK1 (D0010, D0020, D0030, D0040, D0050, D0060, D0070) VALUES ('97302', '試験企画', '20200101', '20991231', '2', 0, '')")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000097302', '試験品', 300, 100, 5, '000', '20000101', '29991231')")
+        Dim f As New frm73MNT_企画商品
+        f.Show()
+        f.cmbKIKAKU.SelectedIndex = f.cmbKIKAKU.Items.Cast(Of String)().ToList().FindIndex(Function(x) x.Contains("【 97302 "))
+        f.txtKUBUN.Text = "1" : f.txtCODE.Text = "4900000097302"
+        Raise(f, "btnHYOJI_Click")
+        f.txtHANBAI.Text = "250"
+        Raise(f, "btnUPDATE_Click")
+        f.Close()
+        M_MIX1_CNT = 0
+        URIAGE_MEISAI_CNT = 0
+        SNEBKEY_CNT = 0
+        TORIKEY_CNT = 0
+        Dim s As New frm10売上登録
+        s.Show()
+        Assert.True(s.PLU_CHECK("4900000097302"))
+        Assert.Equal({"250", "100"}, {CStr(URIAGE_MEISAI(0).D0090), CStr(URIAGE_MEISAI(0).D0100)})
+        s.Close()
+    End Sub
+
     ' 売価変更予約 (frm74MNT_商品_売価変更) opened again on the day the booked change is due: the screen
     ' opens with the booked prices on its first offered day, and the booking can be deleted.
     <Fact> Public Sub PriceChange_OpensOnItsDueDay()
