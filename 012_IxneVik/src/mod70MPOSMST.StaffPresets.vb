@@ -58,7 +58,7 @@ Partial Module mod70MPOSMST
                     ' A D0040 code of 1 to 8 in M_TANT is swapped for a parameter: 1-4 come from
                     ' PARA1-PARA4 of entry 125 and 5-8 from entry 126. Any other value leaves
                     ' B_TANT.D0040 as read from the row.
-                    Select Case M_TANT.D0040
+                    Select Case B_TANT.D0040
                         Case 1 : B_TANT.D0040 = M_SYSF_TB(125).PARA1
                         Case 2 : B_TANT.D0040 = M_SYSF_TB(125).PARA2
                         Case 3 : B_TANT.D0040 = M_SYSF_TB(125).PARA3
