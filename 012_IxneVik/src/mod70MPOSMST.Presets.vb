@@ -85,6 +85,10 @@ Partial Module mod70MPOSMST
 
         Catch myException As Exception
             ERROR_MESSAGE("", "M_PSET_GETALL2", myException.Message)
+            If RS_M_PSET IsNot Nothing Then
+                RS_M_PSET.Close()
+                RS_M_PSET = Nothing
+            End If
         End Try
 
     End Function
@@ -366,6 +370,10 @@ Partial Module mod70MPOSMST
 
         Catch myException As Exception
             ERROR_MESSAGE("", "M_CMSG_GETALL", myException.Message)
+            If RS_M_CMSG IsNot Nothing Then
+                RS_M_CMSG.Close()
+                RS_M_CMSG = Nothing
+            End If
         End Try
 
     End Function
