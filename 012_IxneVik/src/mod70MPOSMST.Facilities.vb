@@ -61,12 +61,17 @@ Partial Module mod70MPOSMST
             ' value also written to the facility's DM_KNJA record.
             If strKENSAKU <> "" And RS_M_SSET.EOF = True Then
 
+                RS_M_SSET.Close()
+
                 strSQL = ""
                 strSQL = strSQL & "SELECT M_SSET.*, A.KENSU"
                 ' This retry uses INNER JOIN, so it returns only facilities that have at least one
                 ' counted customer.
                 strSQL = strSQL & "  FROM M_SSET INNER JOIN (" + strDM_KNJA + ") A ON M_SSET.D0010 = A.T0120"
                 strSQL = strSQL & " WHERE M_SSET.D0100 LIKE '%" + Replace(strKENSAKU, "'", "''") + "%'"
+                If strKOJIN = "0" Then
+                    strSQL = strSQL & " AND (M_SSET.D0120 = '0' OR M_SSET.D0120 IS NULL)"
+                End If
 
                 strSQL = strSQL & " Order By M_SSET.D0010"
 
