@@ -357,6 +357,11 @@ Partial Module mod70MPOSMST
 
         Catch ex As Exception
 
+            If RS_M_TORI IsNot Nothing AndAlso (RS_M_TORI.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                RS_M_TORI.Close()
+            End If
+            RS_M_TORI = Nothing
+
             Call ERROR_MESSAGE("", "M_TORI_GETALL", ex.Message)
 
             Return False
