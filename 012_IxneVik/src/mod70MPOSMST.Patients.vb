@@ -239,6 +239,10 @@ Partial Module mod70MPOSMST
             RS_DM_KNJA = Nothing
         Catch ex As Exception
             ERROR_MESSAGE("", "DM_KNJA_GET", ex.Message)
+            If RS_DM_KNJA IsNot Nothing AndAlso RS_DM_KNJA.State = ObjectStateEnum.adStateOpen Then
+                RS_DM_KNJA.Close()
+            End If
+            RS_DM_KNJA = Nothing
         End Try
     End Function
     ''' <summary>
@@ -269,9 +273,9 @@ Partial Module mod70MPOSMST
                         DM_KNJA.D0020 = .Fields("D0020").Value
                     End If
                     If IsDBNull(.Fields("D0021").Value) Then
-                        DM_KNJA.D0021 &= ""
+                        DM_KNJA.D0021 = ""
                     Else
-                        DM_KNJA.D0021 &= "   " & .Fields("D0021").Value
+                        DM_KNJA.D0021 = .Fields("D0021").Value
                     End If
                     If IsDBNull(.Fields("D0030").Value) Then
                         DM_KNJA.D0030 = ""
