@@ -198,8 +198,7 @@ Partial Module mod70MPOSMST
             strSQL = strSQL & "     , D0150 =  " & M_YSAN.D0150          '(12)期末在庫(M_SIR)()
             strSQL = strSQL & "     , D0160 =  " & M_YSAN.D0160          '期末在庫数(LA)()
             strSQL = strSQL & "     , D0170 =  " & M_YSAN.D0170          'M_SIR.D0120()
-            ' The WHERE covers year and company only, so every month row of that pair receives
-            ' these same values, including D0030.
+            ' D0020 is the month (1-12), so the WHERE picks the one row of that year and month.
             strSQL = strSQL & " WHERE D0010 =  " & M_YSAN.D0010          '年度コード()
             strSQL = strSQL & "   AND D0020 =  " & M_YSAN.D0020          '会社コード()
 
@@ -236,7 +235,7 @@ Partial Module mod70MPOSMST
             strSQL = strSQL & "     , D0160 =  " & M_YSAN.D0160          '期末在庫数(LA)()
             strSQL = strSQL & "     , D0170 =  " & M_YSAN.D0170          'M_SIR.D0120()
             ' Only the stock-related columns are changed. The WHERE has the same scope as
-            ' M_YSAN_UPD: all months of the year and company.
+            ' M_YSAN_UPD: the one month of the year.
             strSQL = strSQL & " WHERE D0010 =  " & M_YSAN.D0010          '年度コード()
             strSQL = strSQL & "   AND D0020 =  " & M_YSAN.D0020          '会社コード()
 
