@@ -550,7 +550,10 @@ Partial Module mod70MPOSMST
 			
 			MSTDB.Execute(SQL)
 			
+			URIKAKE_NOHINSYO_UPDATE = True
+			
 		Catch ex As Exception
+			ERROR_MESSAGE("", "URIKAKE_NOHINSYO_UPDATE", ex.Message)
 		End Try
 		
 	End Function
