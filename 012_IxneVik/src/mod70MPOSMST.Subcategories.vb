@@ -552,16 +552,15 @@ Partial Module mod70MPOSMST
                     End If
 
                     i = i + 1
-                    ' The check runs after i is incremented, so rows fill slots 0 to
-                    ' UBound(M_ITEM_TB)-1 and the last slot is never written. For example, with
-                    ' UBound 100 at most 100 rows load. The stop and trace also happen when the
-                    ' category has exactly that many rows.
-                    If (i >= UBound(M_ITEM_TB)) Then
+                    .MoveNext()
+
+                    ' The check runs after i is incremented and the cursor advanced, so rows fill
+                    ' slots 0 to UBound(M_ITEM_TB). For example, with UBound 100 at most 101 rows
+                    ' load. The stop and trace happen only when rows remain beyond the last slot.
+                    If (i > UBound(M_ITEM_TB)) AndAlso Not .EOF Then
                         Call TraceOut("M_ITEM_GET_BRUI:" & "商品マスタ（M_ITEM）のレコード件数制限により取り込みを中断。", 0)
                         Exit While
                     End If
-
-                    .MoveNext()
 
                 End While
 
