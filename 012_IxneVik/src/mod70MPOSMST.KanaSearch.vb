@@ -221,6 +221,14 @@ Partial Module mod70MPOSMST
 
             Call ERROR_MESSAGE("", "M_ITEM_GET_KANA", ex.Message)
 
+            If Not RS_M_ITEM Is Nothing Then
+                Try
+                    RS_M_ITEM.Close()
+                Catch
+                End Try
+                RS_M_ITEM = Nothing
+            End If
+
         End Try
 
     End Function
