@@ -378,6 +378,9 @@ Partial Module mod70MPOSMST
                 If M_BUMN_GET(M_ITEM.D0070) = True Then
                     M_ITEM.D0080 = M_BUMN.D0050
                     M_ITEM.TAXRT = M_BUMN.D0070
+                Else
+                    M_ITEM.D0080 = ""
+                    M_ITEM.TAXRT = 0
                 End If
                 ' A non-empty D0200 is the changed price, and it replaces the standard price in
                 ' D0050. For example, D0200 "198" makes D0050 198. This must run after D0050 is
