@@ -199,16 +199,16 @@ Partial Module mod70MPOSMST
 
                 'TAKE/EAT 税込価格
                 If (IsDBNull(.Fields("D0250").Value)) Then
-                    M_ITEM.D0250 = 0
+                    W_ITEM.D0250 = 0
                 Else
-                    M_ITEM.D0250 = .Fields("D0250").Value
+                    W_ITEM.D0250 = .Fields("D0250").Value
                 End If
 
                 'TAKE/EATキー
                 If (IsDBNull(.Fields("D0260").Value)) Then
-                    M_ITEM.D0260 = ""
+                    W_ITEM.D0260 = ""
                 Else
-                    M_ITEM.D0260 = .Fields("D0260").Value
+                    W_ITEM.D0260 = .Fields("D0260").Value
                 End If
 
                 ' The recordset is closed on the success path before the reference is dropped, so
@@ -225,6 +225,10 @@ Partial Module mod70MPOSMST
             ' The error is logged and False is returned, but any W_ITEM fields assigned before the
             ' failure keep their new values from this row.
             Call ERROR_MESSAGE("", "M_ITEM_GET2", ex.Message)
+            If Not RS_M_ITEM Is Nothing Then
+                If RS_M_ITEM.State <> 0 Then RS_M_ITEM.Close()
+                RS_M_ITEM = Nothing
+            End If
         End Try
     End Function
 

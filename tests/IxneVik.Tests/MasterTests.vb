@@ -407,6 +407,21 @@ Public Class MasterTests
         Assert.False(f.Visible)
     End Sub
 
+    ' An item shown at 商品 (frm74) whose stock-management code (D0210) names another item: the shown
+    ' item's own 除外 (D0250) is on the screen, not the linked item's.
+    <Fact> Public Sub Item_ShowsItsOwnFlagsBesideALinkedItem()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4900000097401', '4900000097402')")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110, D0210, D0250) VALUES ('4900000097401', '試験箱', 1000, 500, 5, '000', '20000101', '29991231', '4900000097402', 0), ('4900000097402', '試験品', 300, 100, 5, '000', '20000101', '29991231', '', 1)")
+        Dim f As New frm74MNT_商品
+        f.Show()
+        f.txtCODE.Text = "4900000097401"
+        Fire(f.txtCODE, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal("試験品", f.lblBARAMEI.Text)
+        Assert.False(f.chkJYOGAI.Checked)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub PointSubtraction_OfANegativeNumber_IsRefused()
         IxneVikFixture.Init()
