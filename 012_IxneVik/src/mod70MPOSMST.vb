@@ -89,8 +89,7 @@ UPDATE_END:
             ' terminal except number 99 does.
             If SVR_OYAKO_MODE = True AndAlso (SYS_DBM_TYPE <> SYS_DBM_SQLServer And SYS_POS_OYA = 0 _
                 Or SYS_DBM_TYPE = SYS_DBM_SQLServer And SYS_POS_NO <> 99) Then
-                LCLDB_USEKBN = True
-                OPEN_LCLRDB()
+                LCLDB_USEKBN = OPEN_LCLRDB()
             End If
 
             OPEN_MSTDB = True
@@ -136,11 +135,15 @@ UPDATE_END:
     Public Function CLOSE_MSTDB() As Boolean
         CLOSE_MSTDB = False
         Dim iCount As Integer = 0
+        Dim bMSTDB_CLOSED As Boolean = False
 RETRY:
         Try
             TraceOut("CLOSE DATABASE")
             'クローズ
-            MSTDB.Close()
+            If bMSTDB_CLOSED = False Then
+                MSTDB.Close()
+                bMSTDB_CLOSED = True
+            End If
             MSTDB2.Close()
 
             If LCLDB_USEKBN = True Then
@@ -290,7 +293,7 @@ RETRY:
             SYS_DBM_TYPE = SYS_DBM_SQLServer
             TraceOut("SQLServer(" & SVR_SQLSVNAM & ") に接続")
         Else
-            If System.IO.File.Exists(SYS_DBM_PATH & "\" & SYS_SYS_NAME & ".mdb") Then
+            If System.IO.File.Exists(SVR_DBM_PATH & "\" & SYS_SYS_NAME & ".mdb") Then
                 MSTDB_FILE = SVR_DBM_PATH & "\" & SYS_SYS_NAME & ".mdb"
                 MSTDB_CONNECT = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & MSTDB_FILE & ";" & _
                                 "User ID=Admin;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
@@ -396,8 +399,8 @@ RETRY:
                         Else
                             M_SYSF_TB(ll).PARA4 = .Fields("D0070").Value
                         End If
-                        .MoveNext()
                     End If
+                    .MoveNext()
                 Loop
                 .Close()
             End With
@@ -465,8 +468,8 @@ RETRY:
                                         TraceOut(M_SYSF_TB(ll).KINOU & " " & KOMOKU(2) & ":" & M_SYSF_TB(ll).PARA1 & "," & M_SYSF_TB(ll).PARA2 & "," & M_SYSF_TB(ll).PARA3 & "," & M_SYSF_TB(ll).PARA4)
                                     End If
                                 End If
-                                .MoveNext()
                             End If
+                            .MoveNext()
                         Loop
                         .Close()
                     Catch ex As Exception
