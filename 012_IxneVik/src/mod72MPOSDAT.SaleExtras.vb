@@ -25,8 +25,9 @@ Partial Module mod72MPOSDAT
                 ' Reload the entry again because the refund call above has already changed D_UMEI.
                 D_UMEI = D_UMEI_KAKE(i)
                 URIKAKE_IDOU_SYORI(2, intIDOUSAKI) '売掛移動(売掛移動処理)
-                ' Any failure while reading or updating DM_RZPT is swallowed, and the loop moves
-                ' on to the next entry without reporting it.
+                ' Any failure while reading or updating DM_RZPT is logged, and the loop moves
+                ' on to the next entry.
+                Dim rst As ADODB.Recordset = Nothing
                 Try
                     '2016/02/04 #5244 数量分割版の対応
                     'M1493と同じ処理を追加
@@ -35,7 +36,7 @@ Partial Module mod72MPOSDAT
                     strSQL = strSQL & "SELECT * FROM DM_RZPT"
                     strSQL = strSQL & " WHERE D0010 =  " & D_UMEI.D1020
                     strSQL = strSQL & "   AND D0020 = '" & Replace(D_UMEI.D1000, "'", "''") & "'"
-                    Dim rst As ADODB.Recordset = MSTDB.Execute(strSQL)
+                    rst = MSTDB.Execute(strSQL)
                     ' When no DM_RZPT row matches the entry, nothing is updated and the loop
                     ' continues to the next entry.
                     If Not rst.EOF Then
@@ -77,7 +78,11 @@ Partial Module mod72MPOSDAT
                     rst.Close()   'Add 2014/12/10
                     rst = Nothing 'Add 2014/12/10
                 Catch exp As Exception
-                    'エラーは無視
+                    'エラーを記録
+                    Call ERROR_MESSAGE("", "URIKAKE_KAIJYO", exp.Message)
+                    If rst IsNot Nothing AndAlso rst.State = ADODB.ObjectStateEnum.adStateOpen Then
+                        rst.Close()
+                    End If
                 End Try
             End If
 
@@ -516,6 +521,11 @@ Partial Module mod72MPOSDAT
                     TNEBKEY(i).SIYO = 0
                     TNEBKEY(i).IDAT = 0
                     TNEBKEY(i).NKIN = 0
+                Next
+                For i = 0 To SNEBKEY_CNT - 1
+                    SNEBKEY(i).SIYO = 0
+                    SNEBKEY(i).IDAT = 0
+                    SNEBKEY(i).NKIN = 0
                 Next
 
                 Do Until .EOF
