@@ -191,6 +191,7 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             ERROR_MESSAGE("", "D_DRANONOR_GET", ex.Message)
+            If RS_D_DRANONOR IsNot Nothing AndAlso RS_D_DRANONOR.State = ObjectStateEnum.adStateOpen Then RS_D_DRANONOR.Close()
         End Try
 
     End Function
@@ -288,6 +289,7 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             ERROR_MESSAGE("", "D_QRPY_GET", ex.Message)
+            If RS_D_QRPY IsNot Nothing AndAlso RS_D_QRPY.State = ObjectStateEnum.adStateOpen Then RS_D_QRPY.Close()
         End Try
 
     End Function
