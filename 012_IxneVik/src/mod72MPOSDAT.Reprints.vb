@@ -393,14 +393,14 @@ Partial Module mod72MPOSDAT
                     lngRESULT = Err.Number
                     ERROR_MESSAGE("", "D_UTRI_GET_RIRONZAI", ex.Message)
                 Finally
-                    oRecord.Close()
+                    If oRecord IsNot Nothing AndAlso oRecord.State = ObjectStateEnum.adStateOpen Then oRecord.Close()
                 End Try
             End If
 
             ' The balance is computed even after a failure, from whichever parts were filled in.
             PRTTermData.RonriAridaka = PRTTermData.RonriTurisen + PRTTermData.RonriNyukin
 
-            Return CBool(lngRESULT)
+            Return (lngRESULT = 0)
 
         Catch ex As Exception
             ' An error outside the inner blocks falls through with the default return value False.
