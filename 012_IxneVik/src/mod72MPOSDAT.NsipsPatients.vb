@@ -400,6 +400,9 @@ Partial Module mod72MPOSDAT
             ' On failure, False is returned, but DM_KNJA_TB and DM_KNJA_CNT may already hold the
             ' rows read before the error. DM_KNJA_CNT counts only those rows.
             ERROR_MESSAGE("", "DM_KNJA_GETALL", ex.Message)
+            If Not RS_DM_KNJA Is Nothing AndAlso (RS_DM_KNJA.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                RS_DM_KNJA.Close()
+            End If
         End Try
     End Function
 #End Region
