@@ -493,6 +493,7 @@ Partial Module mod72MPOSDAT
                                 D_UREG.D0100 = W_KARI_KIN + W_KASI_KIN
                                 D_UREG.D0120 = D_UREG.D0100 - D_UREG.D0110
                             End If
+                            .Close()
                         End With
                         ' This runs even if the detail query finds no rows, so in range mode the
                         ' over/short line always shows W_KASI_KIN.
@@ -535,6 +536,7 @@ Partial Module mod72MPOSDAT
                     Call NIPPOU_TBL_SET()
 
                     D_NIPO.D0030 = 6
+                    D_NIPO.D0080 = "現金在高"
                     D_NIPO.D0090 = D_UREG.D0100
                     Call NIPPOU_TBL_SET()
 
@@ -563,6 +565,7 @@ Partial Module mod72MPOSDAT
                     Call NIPPOU_TBL_SET()
 
                 End If
+                .Close()
             End With
 
             '仕入・返品データセット
@@ -742,6 +745,7 @@ Partial Module mod72MPOSDAT
                     Call NIPPOU_TBL_SET()
                     .MoveNext()
                 Loop
+                .Close()
             End With
 
             '-------------------
@@ -753,6 +757,7 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             ERROR_MESSAGE("", PROC_NAME, ex.Message)
+            If RS_D_URIF IsNot Nothing AndAlso RS_D_URIF.State <> ObjectStateEnum.adStateClosed Then RS_D_URIF.Close()
         End Try
     End Function
 End Module
