@@ -143,9 +143,9 @@ Partial Module mod72MPOSDAT
                             D_UTRI.D0060 = CStr(RS_D_UTRI.Fields("D0060").Value)
                         End If
 
-                        ' A code-9 row is not a payer of its own. Its amount is added to the entry
-                        ' stored just before it, and D_UTRI_FUTAN is left as it was.
-                        If D_UTRI.D0040 = 9 Then
+                        ' A code-9 row that follows a stored entry is not a payer of its own. Its amount
+                        ' is added to the entry stored just before it, and D_UTRI_FUTAN is left as it was.
+                        If D_UTRI.D0040 = 9 AndAlso D_UTRI_IX > 0 Then
                             D_UTRI_TB(D_UTRI_IX - 1).D0060 += D_UTRI.D0060
                         Else
                             ' Rows whose payer code is not in the payer master are dropped and add
@@ -281,6 +281,7 @@ Partial Module mod72MPOSDAT
                     Next ix1
                     RS_D_UMEI.MoveNext()
                 Loop
+                RS_D_UMEI.Close()
 
                 RS_D_URIF.MoveNext()
             Loop
@@ -346,6 +347,10 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             Call ERROR_MESSAGE("", "TORI_URI_SYUKEI", ex.Message)
+        Finally
+            If RS_D_UMEI IsNot Nothing AndAlso RS_D_UMEI.State = ObjectStateEnum.adStateOpen Then RS_D_UMEI.Close()
+            If RS_D_UTRI IsNot Nothing AndAlso RS_D_UTRI.State = ObjectStateEnum.adStateOpen Then RS_D_UTRI.Close()
+            If RS_D_URIF IsNot Nothing AndAlso RS_D_URIF.State = ObjectStateEnum.adStateOpen Then RS_D_URIF.Close()
         End Try
 
     End Function
