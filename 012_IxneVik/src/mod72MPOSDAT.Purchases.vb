@@ -443,6 +443,7 @@ Partial Module mod72MPOSDAT
             ' the insert is taken as the new row's number and stored in D_SIRE.D0010, which
             ' D_SIRE_UPD and D_SIRE_DEL use as the key.
             D_SIRE.D0010 = RS_D_SIRE.Fields("MAXVAL").Value
+            RS_D_SIRE.Close()
 
             D_SIRE_INS = True
 
