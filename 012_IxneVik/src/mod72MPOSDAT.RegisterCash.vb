@@ -183,8 +183,8 @@ Partial Module mod72MPOSDAT
 
     ''' <summary>
     ''' Sets D0130 of today's D_URE2 row, updating it if it exists and inserting it otherwise. Any
-    ''' failure lands in the empty Catch, including a non-numeric strKUBUN rejected by CInt. The
-    ''' function then returns False with no message.
+    ''' failure lands in the Catch, including a non-numeric strKUBUN rejected by CInt. The
+    ''' function then reports the error and returns False.
     ''' </summary>
     Function D_URE2_SIIRE_UPD(ByVal strKUBUN As String) As Boolean
 
@@ -229,6 +229,7 @@ Partial Module mod72MPOSDAT
             D_URE2_SIIRE_UPD = True
 
         Catch ex As Exception
+            ERROR_MESSAGE("", "D_URE2_SIIRE_UPD", ex.Message)
         End Try
 
     End Function
@@ -565,7 +566,7 @@ Partial Module mod72MPOSDAT
 
             strSQL = ""
             strSQL = strSQL & "UPDATE D_KSYU"
-            strSQL = strSQL & "   SET D0030 = " & D_KSYU.D0030
+            strSQL = strSQL & "   SET D0030 = '" & Replace(D_KSYU.D0030, "'", "''") & "'"
             strSQL = strSQL & "     , D0100 = " & D_KSYU.D0100
             strSQL = strSQL & "     , D0110 = " & D_KSYU.D0110
             strSQL = strSQL & "     , D0120 = " & D_KSYU.D0120
