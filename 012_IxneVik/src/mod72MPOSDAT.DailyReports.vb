@@ -200,6 +200,9 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             Call ERROR_MESSAGE("", "D_NIPO_GETALL", ex.Message)
+            If Not RS_D_NIPO Is Nothing AndAlso RS_D_NIPO.State <> ObjectStateEnum.adStateClosed Then
+                RS_D_NIPO.Close()
+            End If
         End Try
     End Function
 
@@ -420,6 +423,9 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             Call ERROR_MESSAGE("", "D_NIPO_SIWAKE_GETALL", ex.Message)
+            If Not RS_D_NIPO Is Nothing AndAlso RS_D_NIPO.State <> ObjectStateEnum.adStateClosed Then
+                RS_D_NIPO.Close()
+            End If
         End Try
     End Function
 End Module
