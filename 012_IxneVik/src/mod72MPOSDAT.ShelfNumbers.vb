@@ -149,6 +149,7 @@ Partial Module mod72MPOSDAT
         Catch ex As Exception
             ' The exception is not passed on. The caller sees only the False result, after the
             ' message has been shown.
+            If Not RS_D_TBAN Is Nothing AndAlso RS_D_TBAN.State <> 0 Then RS_D_TBAN.Close()
             ERROR_MESSAGE("", "D_TBAN_PAGE_GETALL", ex.Message)
         End Try
     End Function
