@@ -158,6 +158,7 @@ Partial Module mod72MPOSDAT
             D_TANA_SYUKEI = True
 
         Catch ex As Exception
+            If Not RS_D_TANA Is Nothing AndAlso RS_D_TANA.State <> ObjectStateEnum.adStateClosed Then RS_D_TANA.Close()
             Call ERROR_MESSAGE("", "D_TANA_SYUKEI", ex.Message)
         End Try
 
