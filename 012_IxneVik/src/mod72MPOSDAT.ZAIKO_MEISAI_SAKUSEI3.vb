@@ -54,12 +54,13 @@ Partial Module mod72MPOSDAT
                     MSTDB.Execute(w_SQL, w_RecordsAffected)
                 End If
             Else
-                ' With a product code, the delete ignores the date range and clears every row of
-                ' that code whose category is not '0'. Rows stored under a base code at the bundle
-                ' step are matched only when that base code is passed.
+                ' With a product code, the delete clears the rows of that code whose category is
+                ' not '0', limited to the same date the mode deletes by above. Rows stored under a
+                ' base code at the bundle step are matched only when that base code is passed.
                 w_SQL = "DELETE FROM D_ZMEI" &
                         " WHERE D0020 = '" & Replace(strJANCD, "'", "''") & "'" &
-                        " AND D0040 <> '0'"
+                        " AND D0040 <> '0'" &
+                        If(strMODE = "0", " AND D0010 = '" & Replace(strSTART, "'", "''") & "'", " AND D0080 = '" & Replace(strEND, "'", "''") & "'")
                 MSTDB.Execute(w_SQL, w_RecordsAffected)
             End If
 
