@@ -388,6 +388,10 @@ RS_NEXT:
 
         Catch SLQEX As Exception
             Call ERROR_MESSAGE("", "D_IOSU_GETALL", SLQEX.Message)
+            If Not RS_Renamed Is Nothing AndAlso RS_Renamed.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                RS_Renamed.Close()
+            End If
+            RS_Renamed = Nothing
         End Try
 
     End Function
