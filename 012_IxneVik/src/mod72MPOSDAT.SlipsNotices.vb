@@ -81,7 +81,7 @@ Partial Module mod72MPOSDAT
                         strKUBUN = .Fields("KUBUN").Value
                     End If
                     ' KUBUN maps to (D0040, D0050) as 1→(3,1), 2→(3,2), 4→(2,1) and 5→(2,2). Any
-                    ' other value sets only D0050, so D0040 keeps the value from the previous row.
+                    ' other value fails on the numeric D0050, and the copy ends with False.
                     Select Case strKUBUN
                         Case "1"
                             D_ZMEI.D0040 = 3
