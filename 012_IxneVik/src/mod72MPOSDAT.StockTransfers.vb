@@ -282,6 +282,11 @@ Partial Module mod72MPOSDAT
 
             With RS_D_VCAT
 
+                If .EOF = True Then
+                    .Close()
+                    Exit Try
+                End If
+
                 '除外データの場合
                 If IsDBNull(.Fields("D0010").Value) = True Then
                     mod76DBデータ定義.D_VCAT.D0010 = ""
@@ -315,6 +320,13 @@ Partial Module mod72MPOSDAT
                     mod76DBデータ定義.D_VCAT.D0050 = ""
                 Else
                     mod76DBデータ定義.D_VCAT.D0050 = .Fields("D0050").Value
+                End If
+
+                '除外データの場合
+                If IsDBNull(.Fields("D0055").Value) = True Then
+                    mod76DBデータ定義.D_VCAT.D0055 = ""
+                Else
+                    mod76DBデータ定義.D_VCAT.D0055 = .Fields("D0055").Value
                 End If
 
                 '除外データの場合
@@ -402,7 +414,7 @@ Partial Module mod72MPOSDAT
                     mod76DBデータ定義.D_VCAT.D0170 = .Fields("D0170").Value
                 End If
 
-                ' The recordset is closed only on the success path.
+                ' The recordset is closed here on the success path and in the Catch on failure.
                 .Close()
 
                 BLRet = True
@@ -410,6 +422,7 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             Call ERROR_MESSAGE("", "D_VCAT_GET", ex.Message)
+            If Not RS_D_VCAT Is Nothing AndAlso RS_D_VCAT.State <> 0 Then RS_D_VCAT.Close()
         End Try
 
         D_VCAT_GET = BLRet
@@ -647,6 +660,7 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             Call ERROR_MESSAGE("", "D_TIDO_GETALL", ex.Message)
+            If Not RS_D_TIDO Is Nothing AndAlso RS_D_TIDO.State <> 0 Then RS_D_TIDO.Close()
         End Try
 
         D_TIDO_GETALL = BLRet
