@@ -2,7 +2,7 @@ Partial Module mod72MPOSDAT
     ''' <summary>
     ''' Reverses each sale that is flagged for follow-up and not yet handled (D0420 &gt; 0, D0440 =
     ''' 0) when its first D_UTRI line is a return. Returns True only if the whole pass finishes
-    ''' without an exception, including when nothing is flagged.
+    ''' without an exception and every reversal line is written, including when nothing is flagged.
     ''' </summary>
     Public Function D_URIF_RCV1() As Boolean
         Dim bolRet As Boolean
@@ -12,6 +12,7 @@ Partial Module mod72MPOSDAT
 
         Dim RS_D_UTRI As ADODB.Recordset
         Dim udtD_UTRI As D_UTRI_REC
+        Dim bolINS_NG As Boolean = False
 
         bolRet = False
 
@@ -121,13 +122,12 @@ Partial Module mod72MPOSDAT
                         strSQL = ""
                         ' Copying D0420 into D0440 makes D0440 nonzero, because only rows with
                         ' D0420 > 0 are selected. The sale then drops out of the selection, so it
-                        ' is reversed at most once. The mark is written before the insert and is
-                        ' not undone if a later step fails.
+                        ' is reversed at most once. The mark is written only after the insert
+                        ' succeeds and is not undone if a later step fails.
                         strSQL = strSQL & "UPDATE D_URIF SET D0440 = " & udtD_URIF.D0420
                         strSQL = strSQL & " WHERE D0010 = '" & Replace(udtD_URIF.D0010, "'", "''") & "'"
                         strSQL = strSQL & "   AND D0020 =  " & udtD_URIF.D0020
                         strSQL = strSQL & "   AND D0030 =  " & udtD_URIF.D0030
-                        MSTDB.Execute(strSQL)
 
                         '　初期設定
                         D_UTRI = udtD_UTRI
@@ -140,9 +140,14 @@ Partial Module mod72MPOSDAT
                         D_UTRI.D0060 = udtD_UTRI.D0060 * -1
                         ' The new line's D0070 is always "1", whatever the original held.
                         D_UTRI.D0070 = "1"
-                        ' The new line is written from the module-level D_UTRI. Its Boolean result
-                        ' is not checked, so the loop continues either way.
-                        D_UTRI_INS()
+                        ' The new line is written from the module-level D_UTRI. If that fails, the
+                        ' sale stays unmarked for the next call, the pass goes on with the next sale
+                        ' and ends with False.
+                        If D_UTRI_INS() = False Then
+                            bolINS_NG = True
+                            Exit Do
+                        End If
+                        MSTDB.Execute(strSQL)
 
                         '　売上取引外税集計ファイルの更新
                         strSQL = ""
@@ -167,7 +172,7 @@ Partial Module mod72MPOSDAT
 
             ' An exception anywhere stops the pass with False. Rows updated before the exception
             ' stay updated, because no transaction is used.
-            bolRet = True
+            bolRet = Not bolINS_NG
 
         Catch ex As Exception
             '   エラーメッセージを通知する
