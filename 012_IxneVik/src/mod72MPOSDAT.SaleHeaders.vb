@@ -248,6 +248,7 @@ Partial Module mod72MPOSDAT
             End With
             D_URIF_GET = True
         Catch ex As Exception
+            If Not RS_D_URIF Is Nothing AndAlso RS_D_URIF.State <> 0 Then RS_D_URIF.Close()
             Call ERROR_MESSAGE("", "D_URIF_GET", ex.Message)
         End Try
 OUT:
@@ -351,6 +352,7 @@ OUT:
             End With
             D_URIF_GETALL = True
         Catch ex As Exception
+            If Not RS_D_URIF Is Nothing AndAlso RS_D_URIF.State <> 0 Then RS_D_URIF.Close()
             Call ERROR_MESSAGE("", "D_URIF_GETALL", ex.Message)
         End Try
     End Function
