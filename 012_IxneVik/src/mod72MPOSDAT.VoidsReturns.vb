@@ -208,7 +208,7 @@ Partial Module mod72MPOSDAT
                             End If
                         Else
                             If strTRKBN = "未収金" Then
-                                D_URIF_TB(i).TRKBN = ""
+                                D_URIF_TB(i).TRKBN = "【未収計上】"
                             Else
                                 D_URIF_TB(i).TRKBN = strTRKBN
                             End If
@@ -377,6 +377,8 @@ Partial Module mod72MPOSDAT
                     If i = 0 Then   '初めての場合はワークに入れる
                         If strTRKBN <> "未収金" Then
                             D_URIF_TB(i).TRKBN = strTRKBN
+                        Else
+                            D_URIF_TB(i).TRKBN = ""
                         End If
 
                         i = i + 1
@@ -394,6 +396,8 @@ Partial Module mod72MPOSDAT
                         Else
                             If strTRKBN <> "未収金" Then
                                 D_URIF_TB(i).TRKBN = strTRKBN
+                            Else
+                                D_URIF_TB(i).TRKBN = ""
                             End If
                             i = i + 1
                         End If
