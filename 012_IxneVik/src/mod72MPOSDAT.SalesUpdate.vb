@@ -447,8 +447,7 @@ Partial Module mod72MPOSDAT
                         SQL = SQL & "   AND D0030 =  " & D_UMEI.D0030
 
                         ' This update runs inside the Catch, so if it throws, the outer Catch
-                        ' takes it silently and the function returns False with no further
-                        ' message.
+                        ' reports it and the function returns False.
                         MSTDB.Execute(SQL)
 
                         Continue Do
@@ -460,6 +459,9 @@ Partial Module mod72MPOSDAT
             Loop
 
         Catch ex As Exception
+
+            Call ERROR_MESSAGE("", "D_UMEI_INS", ex.Message)
+            MSTDB_EX_MSG = "[売上メインデータ(D_URIF)更新]" & ex.Message
 
         End Try
 
