@@ -181,6 +181,9 @@ Partial Module mod72MPOSDAT
 
         Catch ex As Exception
             ERROR_MESSAGE("", "D_UMEI_GET", ex.Message)
+            If Not RS_DM_RZPT Is Nothing AndAlso (RS_DM_RZPT.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RS_DM_RZPT.Close()
+            RS_DM_RZPT = Nothing
+            If Not RS_D_UMEI Is Nothing AndAlso (RS_D_UMEI.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RS_D_UMEI.Close()
         End Try
 
     End Function
