@@ -369,6 +369,7 @@ Partial Module mod72MPOSDAT
             SQLSTR = SQLSTR & "  FROM D_URIF INNER Join D_UMEI On (D_URIF.D0030 = D_UMEI.D0030) And (D_URIF.D0020 = D_UMEI.D0020) And (D_URIF.D0010 = D_UMEI.D0010)"
             ' The patient number goes in unquoted as a number.
             SQLSTR = SQLSTR & " WHERE D_UMEI.D1020 =  " & intKANJYA
+            SQLSTR = SQLSTR & "   AND D_UMEI.D1010 =  " & intSISETSU
             ' Keeps only lines whose D1090 holds the text '0'.
             SQLSTR = SQLSTR & "   AND D_UMEI.D1090 = '0'"
             ' A slip number takes priority. When both filters are given, strSHIME is ignored. When
