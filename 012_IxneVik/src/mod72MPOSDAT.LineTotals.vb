@@ -268,6 +268,7 @@ Partial Module mod72MPOSDAT
             If RS_D_UMEI.EOF = False Then
                 URIAGE_KAKO_MISYU = RS_D_UMEI.Fields("S0270").Value
             End If
+            RS_D_UMEI.Close()
 
 
             '該当日の値引き額（返品除く当日分以外）取得
@@ -286,6 +287,7 @@ Partial Module mod72MPOSDAT
                 ' outside the Integer range, and that ends in the Catch with False.
                 URIAGE_KAKO_MISYU = URIAGE_KAKO_MISYU - CInt(RS_D_UMEI.Fields("S0270").Value)
             End If
+            RS_D_UMEI.Close()
 
             '該当日の値引き額（返品だけ当日分）取得
             strSQL = ""
@@ -299,6 +301,7 @@ Partial Module mod72MPOSDAT
             If RS_D_UMEI.EOF = False Then
                 URIAGE_TOUJITSU_MISYU = RS_D_UMEI.Fields("S0270").Value
             End If
+            RS_D_UMEI.Close()
             '該当日の値引き額（返品のぞく当日分）取得
             strSQL = ""
             strSQL = strSQL & "SELECT SUM(D0270) AS S0270 FROM D_UMEI"
@@ -377,6 +380,7 @@ Partial Module mod72MPOSDAT
         Else
             D_UMEI_ZERO_CHECK = False
         End If
+        RS.Close()
 
     End Function
 
