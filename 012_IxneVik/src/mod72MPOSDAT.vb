@@ -586,6 +586,7 @@ Partial Module mod72MPOSDAT
                         D_UREG.D0140 = .Fields("D0140").Value
                     End If
 
+                    D_UREG_KAISESTU_GET = D_UREG.D0025
                 End If
                 .Close()
 
