@@ -84,7 +84,7 @@ Module mod72MPOSJNL
                 If System.IO.File.Exists(d_janoFile) Then
                     ' Each line is read as Shift-JIS text and decrypted on its own, so the fixed
                     ' positions below apply to the decrypted line.
-                    Dim Stream As New System.IO.StreamReader(d_janoFile, System.Text.Encoding.GetEncoding("Shift-JIS"))
+                    Using Stream As New System.IO.StreamReader(d_janoFile, System.Text.Encoding.GetEncoding("Shift-JIS"))
 
                     ' This is reset per file, so the first line of each day is always accepted.
                     wkRECNO = "00000000000000"
@@ -152,6 +152,7 @@ Module mod72MPOSJNL
                     ' type 4 lines that were not inserted.
                     SYS_JRNL_KENSU = JNLRECNO
                     Stream.Close()
+                    End Using
                 End If
             Next
 
