@@ -1009,10 +1009,22 @@ Module mod73DBRecovery
         End Try
 
         ' Runs every time and inserts only DM_KNJA rows with D0120 <> 0 that have no DM_KNJS row
-        ' yet, matched on D0010 = D0410. strBUF is empty here and is not reloaded from M_SYSF, so
-        ' a blank D0100 becomes "//".
+        ' yet, matched on D0010 = D0410. strBUF is reloaded from M_SYSF as the fallback for a
+        ' blank D0100.
         Try
             strBUF = ""
+            strSQL = "SELECT * FROM M_SYSF WHERE D0010 = 282"
+            RS_M_SYSF = MSTDB.Execute(strSQL)
+            With RS_M_SYSF
+                If Not (.EOF) Then
+                    If IsDBNull(.Fields("D0060").Value) Then
+                        strBUF = ""
+                    Else
+                        strBUF = CStr(.Fields("D0060").Value)
+                    End If
+                End If
+                .Close()
+            End With
             strSQL = ""
             strSQL = strSQL & "SELECT DM_KNJA.D0010, DM_KNJA.D0100, DM_KNJA.D0120, DM_KNJA.D0270"
             strSQL = strSQL & "  FROM DM_KNJA LEFT Join DM_KNJS On DM_KNJA.D0010 = DM_KNJS.D0410"
@@ -1272,7 +1284,7 @@ Module mod73DBRecovery
             strSQL = strSQL & " WHERE D0010 = '" & strEDATE & "'"
             strSQL = strSQL & "   AND D0020 =  " & strPOSNO
             strSQL = strSQL & "   AND D0030 =  " & strRESNO
-            strSQL = strSQL & "   AND D0040 =  4"
+            strSQL = strSQL & "   AND D0040 =  9"
             strSQL = strSQL & "   AND D0045 =  0"
             RS_D_UTRI = MSTDB.Execute(strSQL)
             ' For the D0045 = 0 row, a missing row is inserted only when intGINGAKU is non-zero.
@@ -1314,7 +1326,7 @@ Module mod73DBRecovery
                     strSQL = strSQL & " WHERE D0010 = '" & strEDATE & "'"
                     strSQL = strSQL & "   AND D0020 =  " & strPOSNO
                     strSQL = strSQL & "   AND D0030 =  " & strRESNO
-                    strSQL = strSQL & "   AND D0040 =  4"
+                    strSQL = strSQL & "   AND D0040 =  9"
                     strSQL = strSQL & "   AND D0045 =  0"
                     MSTDB.Execute(strSQL)
                 Else
@@ -1325,7 +1337,7 @@ Module mod73DBRecovery
                     strSQL = strSQL & " WHERE D0010 = '" & strEDATE & "'"
                     strSQL = strSQL & "   AND D0020 =  " & strPOSNO
                     strSQL = strSQL & "   AND D0030 =  " & strRESNO
-                    strSQL = strSQL & "   AND D0040 =  4"
+                    strSQL = strSQL & "   AND D0040 =  9"
                     strSQL = strSQL & "   AND D0045 =  0"
                     MSTDB.Execute(strSQL)
                 End If
@@ -1337,7 +1349,7 @@ Module mod73DBRecovery
             strSQL = strSQL & " WHERE D0010 = '" & strEDATE & "'"
             strSQL = strSQL & "   AND D0020 =  " & strPOSNO
             strSQL = strSQL & "   AND D0030 =  " & strRESNO
-            strSQL = strSQL & "   AND D0040 =  4"
+            strSQL = strSQL & "   AND D0040 =  9"
             strSQL = strSQL & "   AND D0045 =  1"
             RS_D_UTRI = MSTDB.Execute(strSQL)
             If RS_D_UTRI.EOF Then
@@ -1362,21 +1374,21 @@ Module mod73DBRecovery
                     strSQL = strSQL & ", 9"
                     strSQL = strSQL & ", 1"
                     strSQL = strSQL & ",'01'"
-                    strSQL = strSQL & ", " & intGNFUGO
                     strSQL = strSQL & ", 0"
+                    strSQL = strSQL & ", " & intGNFUGO
                     strSQL = strSQL & ",'0'"
                     strSQL = strSQL & ",'0'"
                     strSQL = strSQL & ")"
                     MSTDB.Execute(strSQL)
                 End If
             Else
-                If intGINGAKU = 0 Then
+                If intGNFUGO = 0 Then
                     strSQL = ""
                     strSQL = strSQL & "DELETE FROM D_UTRI"
                     strSQL = strSQL & " WHERE D0010 = '" & strEDATE & "'"
                     strSQL = strSQL & "   AND D0020 =  " & strPOSNO
                     strSQL = strSQL & "   AND D0030 =  " & strRESNO
-                    strSQL = strSQL & "   AND D0040 =  4"
+                    strSQL = strSQL & "   AND D0040 =  9"
                     strSQL = strSQL & "   AND D0045 =  1"
                     MSTDB.Execute(strSQL)
                 Else
@@ -1387,7 +1399,7 @@ Module mod73DBRecovery
                     strSQL = strSQL & " WHERE D0010 = '" & strEDATE & "'"
                     strSQL = strSQL & "   AND D0020 =  " & strPOSNO
                     strSQL = strSQL & "   AND D0030 =  " & strRESNO
-                    strSQL = strSQL & "   AND D0040 =  4"
+                    strSQL = strSQL & "   AND D0040 =  9"
                     strSQL = strSQL & "   AND D0045 =  1"
                     MSTDB.Execute(strSQL)
                 End If

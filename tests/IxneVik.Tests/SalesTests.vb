@@ -559,6 +559,24 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub UnpaidRecovery_RunTwice_KeepsOneRowOfEachUnpaidAmount()
+        IxneVikFixture.Init()
+        ' 処方せん R9801: 過去日の未収 200、当日の未収 1,000、当日のレシート 5 の請求 300
+        MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0080, D0090) VALUES ('" & SYS_EDATE & "', 98, 5, '0', 0)")
+        For Each r As Object() In {New Object() {SYS_EDATE, 5, 999, 300}, New Object() {SYS_EDATE, 88888, 61, 1000}, New Object() {"20200101", 88888, 61, 200}}
+            MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0270, D1000, D1090)" &
+                          " VALUES ('" & r(0) & "', 98, " & r(1) & ", 1, " & r(2) & ", " & r(3) & ", 'R9801', '0')")
+        Next
+        Assert.True(UREAGE_RECOVERY_RECEIPT(SYS_EDATE, 98, 5))
+        Assert.True(UREAGE_RECOVERY_RECEIPT(SYS_EDATE, 98, 5))
+        Dim strWHERE As String = " FROM D_UTRI WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = 98 AND D0030 = 5 AND D0040 = 9"
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*)" & strWHERE & " AND D0045 = 0")))
+        Assert.Equal(100, CInt(Scalar("SELECT D0060" & strWHERE & " AND D0045 = 0")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*)" & strWHERE & " AND D0045 = 1")))
+        Assert.Equal(200, CInt(Scalar("SELECT D0060" & strWHERE & " AND D0045 = 1")))
+    End Sub
+
+    <Fact>
     Public Sub UnpaidPrescription_IsBookedToAFacility()
         Dim f As frm10売上登録 = NewSale(77)
         UnpaidPrescription(7701, 77, 900)
