@@ -887,7 +887,7 @@ Module mod74DBマスタ定義
         Dim D0030 As String             ' D0030:名称1
         Dim D0040 As String             ' D0040:名称2
     End Structure
-    Public M_BSTN_TB() As M_TERM_REC
+    Public M_BSTN_TB() As M_BSTN_REC
     Public M_BSTN_CNT As Integer
     Public M_BSTN As M_BSTN_REC
     '================================================================================
