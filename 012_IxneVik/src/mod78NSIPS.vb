@@ -594,7 +594,9 @@ Module mod78NSIPS
                                 Catch ex As Exception
                                     Call TraceOut("ERROR " & ex.Message, 0)
                                 Finally
-                                    RS_DM_RZPT.Close()
+                                    If Not RS_DM_RZPT Is Nothing Then
+                                        RS_DM_RZPT.Close()
+                                    End If
                                 End Try
                             End If
                             If EDIT_NSIPS_DATA() Then
@@ -786,6 +788,11 @@ Module mod78NSIPS
                     D_SIPS.D1090 = ""
                 Else
                     D_SIPS.D1090 = .Fields("D1090").Value
+                End If
+                If IsDBNull(.Fields("D1120").Value) Then
+                    D_SIPS.D1120 = ""
+                Else
+                    D_SIPS.D1120 = .Fields("D1120").Value
                 End If
                 If IsDBNull(.Fields("D1130").Value) Then
                     D_SIPS.D1130 = 0
@@ -1234,6 +1241,7 @@ Module mod78NSIPS
                             If RS_D_SIPS.EOF Then
                                 D_SIPS.D0120 = "NODATA"
                             End If
+                            RS_D_SIPS.Close()
                         Case Else
                             Dim SQL1 As String
                             SQL1 = ""
@@ -1243,6 +1251,7 @@ Module mod78NSIPS
                             If RS_D_SIPS.EOF Then
                                 D_SIPS.D0120 = "NODATA"
                             End If
+                            RS_D_SIPS.Close()
                     End Select
                 End If
 
@@ -1298,6 +1307,7 @@ READ_NSIPS_FILE_EXIT:
                         Call D_SIPS_INS()
                     End If
                 End If
+                RS_D_SIPS.Close()
             End If
             RTN = True
 
@@ -1522,12 +1532,13 @@ READ_NSIPS_FILE_EXIT:
             DM_RZPT.D1224 = 0
             DM_RZPT.D1226 = 0
 
+            Dim RS_DM_RZPT As ADODB.Recordset = Nothing
             Try
                 SQL = ""
                 SQL = SQL & "SELECT * FROM DM_RZPT"
                 SQL = SQL & " WHERE D0010 =  " & DM_RZPT.D0010
                 SQL = SQL & "   AND D0020 = '" & Replace(DM_RZPT.D0020, "'", "''") & "'"
-                Dim RS_DM_RZPT As ADODB.Recordset = MSTDB.Execute(SQL)
+                RS_DM_RZPT = MSTDB.Execute(SQL)
                 If Not RS_DM_RZPT.EOF Then
                     If IsDBNull(RS_DM_RZPT.Fields("D1220").Value) Then
                         DM_RZPT.D1220 = 0
@@ -1558,7 +1569,11 @@ READ_NSIPS_FILE_EXIT:
                 RS_DM_RZPT.Close()
                 RS_DM_RZPT = Nothing
             Catch ex As Exception
-                ERROR_MESSAGE("", "DM_RZPT_LOCK_CHECK", ex.Message)
+                ERROR_MESSAGE("", "EDIT_NSIPS_DATA", ex.Message)
+                If Not RS_DM_RZPT Is Nothing Then
+                    RS_DM_RZPT.Close()
+                End If
+                Exit Function
             End Try
             '減免金・自己負担金を計算
             Call TENSU_HENKOU_KEISAN(DM_RZPT)
@@ -1799,7 +1814,9 @@ READ_NSIPS_FILE_EXIT:
             Call TraceOut("CHECK_KAIKEI_LOCK:★ＳＱＬ (" & SQL & ")", 0)
 
         Finally
-            RS.Close()
+            If Not RS Is Nothing Then
+                RS.Close()
+            End If
 
         End Try
 
@@ -2206,7 +2223,9 @@ READ_NSIPS_FILE_EXIT:
             Call TraceOut("GET_SYOHOU_TABLE_VALID:★ＳＱＬ (" & SQL & ")", 0)
 
         Finally
-            RS.Close()
+            If Not RS Is Nothing AndAlso RS.State <> ObjectStateEnum.adStateClosed Then
+                RS.Close()
+            End If
 
         End Try
 
@@ -2326,6 +2345,7 @@ READ_NSIPS_FILE_EXIT:
                         SQL = SQL & "   AND D0020 = '" & Replace(DM_RZPT_VALID.D0020, "'", "''") & "'"
                         MSTDB.Execute(SQL)
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
             End If

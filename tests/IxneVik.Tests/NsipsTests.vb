@@ -70,6 +70,24 @@ Public Class NsipsTests
     End Sub
 
     <Fact>
+    Public Sub Nsips_TwoPatients_EachKeepsItsOwnDepartment()
+        IxneVikFixture.Init()
+        NsipsFolder()
+        For Each p As Object() In {New Object() {7093, 93, "内科"}, New Object() {7094, 94, "外科"}}
+            Dim file As String = WriteNsips(CInt(p(0)), CInt(p(1)), "コバヤシ サブロウ", 500, 0)
+            For Each folder As String In {NSIPS_DATA_PATH, NSIPS_INDEX_PATH}
+                Dim text As String = IO.File.ReadAllText(Path.Combine(folder, file), SJIS).Replace("19700101,,,,,,,1,3", "19700101,,,,,," & CStr(p(2)) & ",1,3")
+                IO.File.WriteAllText(Path.Combine(folder, file), text, SJIS)
+            Next
+        Next
+
+        Receive()
+
+        Assert.Equal("内科", CStr(Scalar("SELECT D0240 FROM DM_KNJA WHERE D0010 = 7093")))
+        Assert.Equal("外科", CStr(Scalar("SELECT D0240 FROM DM_KNJA WHERE D0010 = 7094")))
+    End Sub
+
+    <Fact>
     Public Sub Nsips_MalformedFile_IsRejectedKeptEncryptedAndRemoved()
         IxneVikFixture.Init()
         NsipsFolder()
