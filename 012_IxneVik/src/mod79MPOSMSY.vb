@@ -414,7 +414,7 @@ EXIT_PROC:
 			If Not RecSet.EOF Then
 
 				If IsDBNull(RecSet("D0010").Value) Then
-					DEL_KEY = ""
+					DEL_KEY = 0
 				Else
 					DEL_KEY = CStr(RecSet("D0010").Value)
 				End If
