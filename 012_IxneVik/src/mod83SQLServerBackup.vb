@@ -30,6 +30,8 @@ Module mod83SQLServerBackup
             LCLDB.Mode = ADODB.ConnectModeEnum.adModeShareDenyNone
             LCLDB.Open(LCLDB_CONNECT)
         Catch ex As Exception
+            Call ERROR_MESSAGE("mod83SQLServerBackup", "ONREGIDB_EXPORT", ex.Message)
+            Exit Function
         End Try
 
         ' An empty server setting falls back to the default server name.
