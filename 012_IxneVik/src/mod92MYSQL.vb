@@ -1389,7 +1389,7 @@ Module mod92MYSQL
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "UPDATE m_order "
             MySQL_SQL = MySQL_SQL & "   SET odrkubun  = '3'"
-            MySQL_SQL = MySQL_SQL & "   ,   odrkubun  = '" & Now.ToString("yyyy/MM/dd") & "'"
+            MySQL_SQL = MySQL_SQL & "   ,   odrnouhin = '" & Now.ToString("yyyy/MM/dd") & "'"
             MySQL_SQL = MySQL_SQL & " WHERE odrdenno = " & intDENNO
             'SQL文送信
             frm08MySQLServer.ShowDialog()
@@ -1412,6 +1412,9 @@ Module mod92MYSQL
             MySQL_SQL = MySQL_SQL & "select * from m_order where odruserid = " & M_SYSF_TB(1).PARA2 & " order by odrdenno desc"
             'SQL文送信
             frm08MySQLServer.ShowDialog()
+            If MySQL_CNT <= 1 Then
+                Exit Function
+            End If
             Dim IDX As Integer = 1
             FLDTB = Split(MySQL_REC(IDX), "<>")
             M_ORDER.ODRDENNO = CInt(FLDTB(0))
@@ -1426,7 +1429,9 @@ Module mod92MYSQL
             M_ORDER.ODRGOUKEI = CInt(FLDTB(9))
             M_ORDER.ODRKUBUN = FLDTB(10)
             M_ORDER.ODRSHIHARAI = FLDTB(11)
-            M_ORDER.ODRHACCYU = FLDTB(12)
+            M_ORDER.ODRNYUKIN = FLDTB(12)
+            M_ORDER.ODRHACCYU = FLDTB(13)
+            M_ORDER.ODRNOUHIN = FLDTB(14)
             M_ORDER_GETALL = True
         Catch ex As Exception
             ERROR_MESSAGE("mod92MYSQL", "M_ORDER_GETALL", ex.Message)
@@ -1611,7 +1616,7 @@ Module mod92MYSQL
 
             intERR = FreeFile()
             Dim NOW As DateTime = DateTime.Now
-            FILFROM = "DAT" & NOW.ToString("dd") & ".txt"
+            FILFROM = "DAT" & Mid(D_JISSEKI.EGDATE, 7, 2) & ".txt"
 
             FILFROM = SYS_LOG_PATH & "\" & FILFROM
             If System.IO.File.Exists(FILFROM) = True Then
@@ -1793,6 +1798,10 @@ Module mod92MYSQL
                 TraceOut("部門売上データのアップロードに失敗しました。")
                 Exit Function
             End If
+            If PRTBumonMeisaiCount + PRTHokenMeisaiCount = 0 Then
+                SVR_BUMON_UPLOAD = True
+                Exit Try
+            End If
             MySQL_MODE = "insert"
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "INSERT INTO d_bumon"
@@ -1815,7 +1824,7 @@ Module mod92MYSQL
                 End If
             Next IDX
             For IDX As Integer = 0 To PRTHokenMeisaiCount - 1
-                If IDX = 0 Then
+                If IDX = 0 And PRTBumonMeisaiCount > 0 Then
                     MySQL_SQL = MySQL_SQL & ","
                 End If
                 MySQL_SQL = MySQL_SQL & "( " & SYS_UPLOAD_CHAIN
@@ -2013,13 +2022,13 @@ TEND:
 
         TraceOut("処方せんデータ　アップロード")
         D_REZEPT_INS = False
+        Dim wRS As ADODB.Recordset = Nothing
         Try
             Dim wSQL As String = ""
             MySQL_MODE = "mline"
             wSQL = wSQL & "SELECT DM_RZPT.*, DM_KNJA.D0040 AS SEIKBN"
             wSQL = wSQL & "  FROM DM_RZPT INNER JOIN DM_KNJA ON DM_RZPT.D0010 = DM_KNJA.D0010"
             wSQL = wSQL & " WHERE DM_RZPT.D0230 = '" & iSDay & "'"
-            Dim wRS As ADODB.Recordset
             wRS = MSTDB.Execute(wSQL)
 
             Do While wRS.EOF = False
@@ -2091,6 +2100,10 @@ TEND:
             D_REZEPT_INS = True
         Catch ex As Exception
             ERROR_MESSAGE("mod92MYSQL", "D_REZEPT_INS", ex.Message)
+        Finally
+            If wRS IsNot Nothing AndAlso wRS.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                wRS.Close()
+            End If
         End Try
     End Function
 
@@ -2374,7 +2387,7 @@ TEND:
             MySQL_SQL = MySQL_SQL & "INSERT INTO s_errmsg ( msgtime, msguser, msgtext ) VALUES ( "
             MySQL_SQL = MySQL_SQL & " '" & Now.ToString("yyyy/MM/dd HH:mm:ss") & "'"
             MySQL_SQL = MySQL_SQL & ", " & M_SYSF_TB(1).PARA2
-            MySQL_SQL = MySQL_SQL & ",'" & ERRMSG & "'"
+            MySQL_SQL = MySQL_SQL & ",'" & SQL_ESC(ERRMSG) & "'"
             MySQL_SQL = MySQL_SQL & " )"
             'SQL文送信
             frm08MySQLServer.ShowDialog()
@@ -2385,6 +2398,9 @@ TEND:
             ERROR_MESSAGE("mod92MYSQL", "S_ERRMSG_INS", ex.Message)
         End Try
     End Sub
+    Private Function SQL_ESC(ByVal strTEXT As String) As String
+        Return Replace(Replace(strTEXT & "", "\", "\\"), "'", "''")
+    End Function
     Public Function S_UMEX_DEL(ByVal strEDATE As String) As Boolean
         S_UMEX_DEL = False
         Try
@@ -2522,14 +2538,14 @@ TEND:
             MySQL_MODE = "update"
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "UPDATE m_onlkan"
-            MySQL_SQL = MySQL_SQL & "   SET kanna  = '" & M_ONLKAN.kanna & "'"
-            MySQL_SQL = MySQL_SQL & "     , kann2  = '" & M_ONLKAN.kann2 & "'"
-            MySQL_SQL = MySQL_SQL & "     , yubin  = '" & M_ONLKAN.yubin & "'"
-            MySQL_SQL = MySQL_SQL & "     , addr1  = '" & M_ONLKAN.addr1 & "'"
-            MySQL_SQL = MySQL_SQL & "     , addr2  = '" & M_ONLKAN.addr2 & "'"
-            MySQL_SQL = MySQL_SQL & "     , email  = '" & M_ONLKAN.email & "'"
-            MySQL_SQL = MySQL_SQL & "     , telno  = '" & M_ONLKAN.telno & "'"
-            MySQL_SQL = MySQL_SQL & "     , okkbn  = '" & M_ONLKAN.okkbn & "'"
+            MySQL_SQL = MySQL_SQL & "   SET kanna  = '" & SQL_ESC(M_ONLKAN.kanna) & "'"
+            MySQL_SQL = MySQL_SQL & "     , kann2  = '" & SQL_ESC(M_ONLKAN.kann2) & "'"
+            MySQL_SQL = MySQL_SQL & "     , yubin  = '" & SQL_ESC(M_ONLKAN.yubin) & "'"
+            MySQL_SQL = MySQL_SQL & "     , addr1  = '" & SQL_ESC(M_ONLKAN.addr1) & "'"
+            MySQL_SQL = MySQL_SQL & "     , addr2  = '" & SQL_ESC(M_ONLKAN.addr2) & "'"
+            MySQL_SQL = MySQL_SQL & "     , email  = '" & SQL_ESC(M_ONLKAN.email) & "'"
+            MySQL_SQL = MySQL_SQL & "     , telno  = '" & SQL_ESC(M_ONLKAN.telno) & "'"
+            MySQL_SQL = MySQL_SQL & "     , okkbn  = '" & SQL_ESC(M_ONLKAN.okkbn) & "'"
             MySQL_SQL = MySQL_SQL & " WHERE userid =  " & M_ONLKAN.userid
             MySQL_SQL = MySQL_SQL & "   %a% kanid  =  " & M_ONLKAN.kanid
             '
