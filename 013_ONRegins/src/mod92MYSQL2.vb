@@ -780,16 +780,16 @@ Partial Module mod92MYSQL2
             MySQL_MODE = "update"
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "UPDATE m_onregiusr2"
-            MySQL_SQL = MySQL_SQL & "   SET useraddr   = '" & M_ONREGIUSR2.USERADDR & "'"
-            MySQL_SQL = MySQL_SQL & "     , resecon    = '" & M_ONREGIUSR2.RESECON & "'"
-            MySQL_SQL = MySQL_SQL & "     , usermail   = '" & M_ONREGIUSR2.USERMAIL & "'"
-            MySQL_SQL = MySQL_SQL & "     , usertelno  = '" & M_ONREGIUSR2.TELNO & "'"
-            MySQL_SQL = MySQL_SQL & "     , usertanto  = '" & M_ONREGIUSR2.TANTO & "'"
-            MySQL_SQL = MySQL_SQL & "     , useradr1   = '" & M_ONREGIUSR2.USERADR1 & "'"
-            MySQL_SQL = MySQL_SQL & "     , useradr2   = '" & M_ONREGIUSR2.USERADR2 & "'"
-            MySQL_SQL = MySQL_SQL & "     , userfaxno  = '" & M_ONREGIUSR2.USERFAXNO & "'"
-            MySQL_SQL = MySQL_SQL & "     , yubin      = '" & M_ONREGIUSR2.YUBIN & "'"
-            MySQL_SQL = MySQL_SQL & "     , SONOTA     = '" & M_ONREGIUSR2.SONOTA & "'"
+            MySQL_SQL = MySQL_SQL & "   SET useraddr   = '" & SQL_ESC(M_ONREGIUSR2.USERADDR) & "'"
+            MySQL_SQL = MySQL_SQL & "     , resecon    = '" & SQL_ESC(M_ONREGIUSR2.RESECON) & "'"
+            MySQL_SQL = MySQL_SQL & "     , usermail   = '" & SQL_ESC(M_ONREGIUSR2.USERMAIL) & "'"
+            MySQL_SQL = MySQL_SQL & "     , usertelno  = '" & SQL_ESC(M_ONREGIUSR2.TELNO) & "'"
+            MySQL_SQL = MySQL_SQL & "     , usertanto  = '" & SQL_ESC(M_ONREGIUSR2.TANTO) & "'"
+            MySQL_SQL = MySQL_SQL & "     , useradr1   = '" & SQL_ESC(M_ONREGIUSR2.USERADR1) & "'"
+            MySQL_SQL = MySQL_SQL & "     , useradr2   = '" & SQL_ESC(M_ONREGIUSR2.USERADR2) & "'"
+            MySQL_SQL = MySQL_SQL & "     , userfaxno  = '" & SQL_ESC(M_ONREGIUSR2.USERFAXNO) & "'"
+            MySQL_SQL = MySQL_SQL & "     , yubin      = '" & SQL_ESC(M_ONREGIUSR2.YUBIN) & "'"
+            MySQL_SQL = MySQL_SQL & "     , SONOTA     = '" & SQL_ESC(M_ONREGIUSR2.SONOTA) & "'"
 
             MySQL_SQL = MySQL_SQL & " WHERE userid     =  " & M_ONREGIUSR2.USERID
             frm08MySQLServer.ShowDialog()
@@ -1408,7 +1408,7 @@ Partial Module mod92MYSQL2
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "UPDATE m_order "
             MySQL_SQL = MySQL_SQL & "   SET odrkubun  = '3'"
-            MySQL_SQL = MySQL_SQL & "   ,   odrkubun  = '" & Now.ToString("yyyy/MM/dd") & "'"
+            MySQL_SQL = MySQL_SQL & "   ,   odrnouhin = '" & Now.ToString("yyyy/MM/dd") & "'"
             MySQL_SQL = MySQL_SQL & " WHERE odrdenno = " & intDENNO
             frm08MySQLServer.ShowDialog()
             If MySQL_REC(0) = MySQL_OK Then
@@ -1523,12 +1523,12 @@ Partial Module mod92MYSQL2
             MySQL_SQL = MySQL_SQL & ",  " & M_TOIAWASE.TOIUSRID
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.TOIKUBUN & "'"
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.TOIKINKB & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.TOIGAIYO & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_TOIAWASE.TOIGAIYO) & "'"
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.KAIHOUHO & "'"
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.KAITELNO & "'"
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.KAIJOTAI & "'"
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.KAIHIZKE & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.KAINAIYO & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_TOIAWASE.KAINAIYO) & "'"
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.KAKKUBUN & "'"
             MySQL_SQL = MySQL_SQL & ", '" & M_TOIAWASE.KAKHIZKE & "'"
             MySQL_SQL = MySQL_SQL & ")"
@@ -1721,7 +1721,7 @@ Partial Module mod92MYSQL2
             MySQL_SQL = MySQL_SQL & "INSERT INTO s_errmsg ( msgtime, msguser, msgtext ) VALUES ( "
             MySQL_SQL = MySQL_SQL & " '" & Now.ToString("yyyy/MM/dd HH:mm:ss") & "'"
             MySQL_SQL = MySQL_SQL & ", " & M_SYSF_TB(1).PARA2
-            MySQL_SQL = MySQL_SQL & ",'" & ERRMSG & "'"
+            MySQL_SQL = MySQL_SQL & ",'" & SQL_ESC(ERRMSG) & "'"
             MySQL_SQL = MySQL_SQL & " )"
             frm08MySQLServer.ShowDialog()
             If MySQL_REC(0) <> MySQL_OK Then
@@ -1781,6 +1781,11 @@ Partial Module mod92MYSQL2
         Catch ex As Exception
             ERROR_MESSAGE("mod92MYSQL", "S_UMEX_DEL", ex.Message)
         End Try
+    End Function
+
+    '文字列リテラル用の変換
+    Private Function SQL_ESC(s As String) As String
+        Return Replace(Replace(s, "\", "\\"), "'", "''")
     End Function
 
 End Module
