@@ -233,14 +233,14 @@ Partial Module mod70MPOSMST
                 End If
 
                 I = I + 1                               'READレコード制限　※20090413
-                ' At most UBound(M_NEBI_TB) rows are stored, at indices 0 to UBound-1. With UBound
-                ' 100, rows 0 to 99 are kept, the count becomes 100 and later rows are skipped
-                ' with only a trace line to show it.
-                If I >= UBound(M_NEBI_TB) Then          'READレコード制限　※20090413
+                RS.MoveNext()
+                ' At most UBound(M_NEBI_TB) + 1 rows are stored, at indices 0 to UBound. With UBound
+                ' 100, rows 0 to 100 are kept and later rows are skipped with only a trace line to
+                ' show it.
+                If I > UBound(M_NEBI_TB) AndAlso Not RS.EOF Then          'READレコード制限　※20090413
                     Call TraceOut("M_NEBI_GETALL:値引（M_NEBI）マスタのレコード件数制限により取り込みを中断。", 0)
                     Exit Do
                 End If
-                RS.MoveNext()
             Loop
 
             ' M_NEBI_CNT is the number of filled rows in M_NEBI_TB, not the last index.
@@ -546,14 +546,13 @@ Partial Module mod70MPOSMST
                 End If
 
                 I = I + 1                               'READレコード制限　※20090413
-                ' As with discounts, at most UBound(M_BGRP_TB) rows are stored and M_BGRP_CNT is
+                RS.MoveNext()
+                ' As with discounts, at most UBound(M_BGRP_TB) + 1 rows are stored and M_BGRP_CNT is
                 ' the number filled.
-                If I >= UBound(M_BGRP_TB) Then          'READレコード制限　※20090413
+                If I > UBound(M_BGRP_TB) AndAlso Not RS.EOF Then          'READレコード制限　※20090413
                     Call TraceOut("M_BGRP_GETALL:部門グループ（M_BGRP）マスタのレコード件数制限により取り込みを中断。", 0)
                     Exit Do
                 End If
-
-                RS.MoveNext()
             Loop
 
             M_BGRP_CNT = I
