@@ -119,6 +119,7 @@ Partial Public Class frm94IMPORT
                                 SPKBEEP(4)
                                 DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "患者情報のインポートに失敗しました。", True)
                                 ObjReader.Close()
+                                ROLLBACK_TRANS()
                                 Exit Sub
                             End If
                         Else
@@ -190,6 +191,7 @@ Partial Public Class frm94IMPORT
                                 SPKBEEP(4)
                                 DSP_ERROR_MSG(StatusStrip1, lblERRMSG, "患者情報のインポートに失敗しました。", True)
                                 ObjReader.Close()
+                                ROLLBACK_TRANS()
                                 Exit Sub
                             End If
                         End If
@@ -214,6 +216,10 @@ Partial Public Class frm94IMPORT
             ' Reached only for errors outside the per-line Try, such as the file failing to open.
             ' The transaction is rolled back.
             ROLLBACK_TRANS()
+            frm91KAKUNIN_TITLE = "処理エラー"
+            frm91KAKUNIN_MSG1 = "インポートに失敗しました。"
+            frm91KAKUNIN_MSG2 = ex.Message
+            frm91KAKUNIN_MSG3 = ""
         End Try
     End Sub
 
@@ -427,6 +433,10 @@ Partial Public Class frm94IMPORT
 
         Catch ex As Exception
             ROLLBACK_TRANS()
+            frm91KAKUNIN_TITLE = "処理エラー"
+            frm91KAKUNIN_MSG1 = "インポートに失敗しました。"
+            frm91KAKUNIN_MSG2 = ex.Message
+            frm91KAKUNIN_MSG3 = ""
         End Try
 
     End Sub

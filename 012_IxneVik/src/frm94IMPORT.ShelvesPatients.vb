@@ -253,6 +253,10 @@ Partial Public Class frm94IMPORT
 
         Catch ex As Exception
             Call ROLLBACK_TRANS()
+            frm91KAKUNIN_TITLE = "処理エラー"
+            frm91KAKUNIN_MSG1 = "インポートに失敗しました。"
+            frm91KAKUNIN_MSG2 = ex.Message
+            frm91KAKUNIN_MSG3 = ""
         End Try
     End Sub
 
@@ -439,6 +443,10 @@ Partial Public Class frm94IMPORT
 
         Catch ex As Exception
             Call ROLLBACK_TRANS()
+            frm91KAKUNIN_TITLE = "処理エラー"
+            frm91KAKUNIN_MSG1 = "インポートに失敗しました。"
+            frm91KAKUNIN_MSG2 = ex.Message
+            frm91KAKUNIN_MSG3 = ""
         End Try
 
     End Sub
