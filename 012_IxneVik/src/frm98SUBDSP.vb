@@ -233,8 +233,13 @@ Public Class frm98SUBDSP
                         pnlKINGAKU.Visible = False
                         pnlKANRYO.Visible = False
                         SYS_SUBDSP_KUBUN = 0
-                        PictureBox1.Image.Dispose()
-                        PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
+                        Try
+                            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+                            PictureBox1.Image = Nothing
+                            PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
+                        Catch ex As Exception
+                            TraceOut("timFILEGET_Tick " & ex.Message, 0)
+                        End Try
                     End If
                 Case 9
                     ' The state value outlives this form, so it is reset before closing; otherwise
