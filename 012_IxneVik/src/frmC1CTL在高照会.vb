@@ -161,7 +161,7 @@ Public Class frmC1CTL在高照会
 
             'ボタン一時無効（ボタンを押下可能になるとオープンクローズが頻発してバグる）
             btnHOJYU.Enabled = False
-            ' The F8, Add and F12 keys all test btnHOJYU.Enabled, so disabling it also blocks
+            ' The F8, Add and F12 keys test these buttons' Enabled, so disabling them also blocks
             ' those keys while the device is being read.
             btnOK.Enabled = False
 
@@ -337,8 +337,8 @@ Public Class frmC1CTL在高照会
     Private Sub frm41ARIDAKA_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
 
-        ' KeyPreview is on, so these keys reach the form whatever control has focus. Escape and
-        ' F8 are gated on Visible and Enabled, while F4 is gated on Visible.
+        ' KeyPreview is on, so these keys reach the form whatever control has focus. Each key acts
+        ' only while its button is visible and enabled.
         Select Case e.KeyData
             Case Keys.Escape    '終了
                 If btnCANCEL.Visible AndAlso btnCANCEL.Enabled Then
@@ -347,7 +347,7 @@ Public Class frmC1CTL在高照会
                 End If
 
             Case Keys.F4        '全回収
-                If btnZENKAISYU.Visible Then
+                If btnZENKAISYU.Visible AndAlso btnZENKAISYU.Enabled Then
                     btnZENKAISYU_Click(sender, e)
                     Exit Select
                 End If
@@ -359,7 +359,7 @@ Public Class frmC1CTL在高照会
                 End If
 
             Case Keys.Add, Keys.F12  'OK
-                If btnHOJYU.Enabled Then
+                If btnOK.Visible AndAlso btnOK.Enabled Then
                     btnOK_Click(sender, e)
                     Exit Select
                 End If
