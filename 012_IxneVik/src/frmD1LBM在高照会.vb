@@ -371,7 +371,7 @@ Public Class frmD1LBM在高照会
     Private Sub frm41ARIDAKA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyData
             Case Keys.Escape
-                If btnCANCEL.Enabled = True Then
+                If btnCANCEL.Visible = True AndAlso btnCANCEL.Enabled = True Then
                     Call btnCANCEL_Click(sender, e)
                 End If
             Case Keys.F4
