@@ -460,6 +460,7 @@ Public Class frmD1LBM在高照会
     Private Sub btnHOJYU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHOJYU.Click
         '自販機 在高照会
         '入金・入金取消
+        If lblKINSYUKEI.Text = "" Then Exit Sub
         If udpClient IsNot Nothing Then
             ' Closing stops replies from reaching this form while the deposit screen is open. If
             ' the result is not "OK", no new request is sent and the socket stays closed.
