@@ -189,7 +189,7 @@ Public Class frmD3LBM出金
             txtMAI109.Text = SYS_SYUKIN_KINSYU(8)
             txtMAI110.Text = SYS_SYUKIN_KINSYU(9)
 
-            lblGOUKEI.Text = SYS_SYUKIN_HENKIN.ToString("#,0")
+            KINSYU_GOUKEI()
         End If
 
         LAUREL_EXE_START_CHECK()
@@ -603,8 +603,8 @@ Public Class frmD3LBM出金
                 End If
                 GOUKEI = GOUKEI + CInt(lblKIN1(i).Text)
             Next
-            ' With "#,#" a zero total shows as an empty string rather than "0".
-            lblGOUKEI.Text = GOUKEI.ToString("#,#")
+            ' With "#,0" a zero total shows as "0".
+            lblGOUKEI.Text = GOUKEI.ToString("#,0")
         End If
     End Sub
 

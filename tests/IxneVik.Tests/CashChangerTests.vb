@@ -290,4 +290,23 @@ Public Class CashChangerTests
                 Assert.Equal("114 釣銭が不足しています", frm91KAKUNIN_MSG1)
             End Sub, answer:=True)
     End Sub
+
+    <Fact>
+    Public Sub Laurel_Exchange_PaysTheCountsEntered()
+        WithChanger("1", FULL_CASH,
+            Sub()
+                SYS_CTL_SYUKIN = "両替"
+                SYS_SYUKIN_HENKIN = 2000
+                Using f As New frmD3LBM出金
+                    f.Show()
+                    Raise(f, "btnHENKIN_Click")
+                    Assert.False(Pump(Function() Not f.Visible, 3))          ' refused: the counts make 0
+                    Ctl(Of TextBox)(f, "txtMAI104").Text = "2"
+                    Raise(f, "btnHENKIN_Click")
+                    Assert.True(Closed(f))
+                End Using
+                Assert.Equal("OK", SYS_CTLTRM_RET)
+                Assert.True(Pump(Function() Count(1000) = 18))
+            End Sub)
+    End Sub
 End Class
