@@ -284,7 +284,7 @@ Public Class frmD3LBM出金
 
                     e.Handled = True
                 Case "/"c
-                    btnCANCEL_Click(sender, e)          '取消
+                    If btnCANCEL.Visible = True Then btnCANCEL_Click(sender, e) '取消
 
                     e.Handled = True
             End Select
