@@ -364,6 +364,8 @@ Public Class frmD3LBM出金
 
         Catch ex As Exception
             JYUFUKU_CHECK = 0
+            btnHENKIN.Enabled = True
+            btnCANCEL.Enabled = True
             ERROR_MESSAGE("", "btnHENKIN_Click", ex.Message)
 
         End Try
