@@ -206,6 +206,7 @@ Public Class frmD3LBM出金
             ' Closing is refused while CASH_FORM_END is 0. Every path that really ends the screen
             ' (cancel, or a reply from the controller) sets it to 1 before calling Close.
             e.Cancel = True
+            Exit Sub
         End If
 
         If udpClient IsNot Nothing Then
