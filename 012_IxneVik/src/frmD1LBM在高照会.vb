@@ -196,6 +196,9 @@ Public Class frmD1LBM在高照会
             Catch ex As SocketException
                 Console.WriteLine("受信エラー({0}/{1})",
                 ex.Message, ex.ErrorCode)
+                udp.BeginReceive(
+                    New System.AsyncCallback(AddressOf ReceiveCallback),
+                    udp)
                 Return
             Catch ex As ObjectDisposedException
                 '既に閉じられている場合は終了

@@ -343,8 +343,7 @@ Public Class frmD2LBM入金
 
     ''' <summary>
     ''' Runs on a worker thread, so the text is handed to the UI thread with BeginInvoke. Listening
-    ''' is re-armed only after a successful receive; after an early return nothing more is heard
-    ''' until the next send.
+    ''' is re-armed after a receive and after a receive error; only a closed socket stops it.
     ''' </summary>
     Private Sub ReceiveCallback(ByVal ar As IAsyncResult)
         Try
@@ -359,6 +358,7 @@ Public Class frmD2LBM入金
                 receiveBytes = udpClient.[EndReceive](ar, remoteEndPoint)
             Catch e As SocketException
                 Console.WriteLine("受信エラー({0}/{1})", e.Message, e.ErrorCode)
+                udpClient.BeginReceive(AddressOf ReceiveCallback, udpClient)
                 Return
             Catch e As ObjectDisposedException
                 ' すでに Close メソッドが呼ばれていた場合

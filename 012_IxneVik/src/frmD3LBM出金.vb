@@ -699,6 +699,7 @@ Public Class frmD3LBM出金
                 receiveBytes = udpSockClient.EndReceive(ar, senderEP)
             Catch ex As System.Net.Sockets.SocketException
                 Console.WriteLine("受信エラー({0}/{1})", ex.Message, ex.ErrorCode)
+                udpSockClient.BeginReceive(New AsyncCallback(AddressOf ReceiveCallback), udpSockClient)
                 Exit Sub
             Catch ex As ObjectDisposedException
                 'すでに閉じている時は終了

@@ -568,6 +568,7 @@ Public Class frmD4LBM入金セルフ
                 rcvBytes = udpClient.EndReceive(ar, remoteEP)
             Catch ex As System.Net.Sockets.SocketException
                 Console.WriteLine("受信エラー({0}/{1})", ex.Message, ex.ErrorCode)
+                udpClient.BeginReceive(AddressOf ReceiveCallback, udpClient)
                 Return
             Catch ex As System.ObjectDisposedException
                 Console.WriteLine("Socketは閉じられています。")
