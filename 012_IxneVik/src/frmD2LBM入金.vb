@@ -462,6 +462,7 @@ Public Class frmD2LBM入金
                     Me.Close()
                 Case Else
                     lblERRMSG.Text = Mid(str, 7)
+                    btnCANCEL.Enabled = True
             End Select
 
 

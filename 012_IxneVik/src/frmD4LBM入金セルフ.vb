@@ -685,6 +685,7 @@ Public Class frmD4LBM入金セルフ
                     Exit Sub
                 Case Else
                     lblERRMSG.Text = Mid(str, 7)
+                    btnCANCEL.Enabled = True
             End Select
         End If
 
