@@ -541,13 +541,14 @@ Public Class frmC4CTL入金セルフ
 
     Private Sub btnCANCEL_Click(sender As Object, e As EventArgs) Handles btnCANCEL.Click
         Try
+            Dim blnKANRYO As Boolean = btnKANRYO.Enabled
             btnKANRYO.Enabled = False
             picKANRYO2.Visible = False
             picKANRYO2_2.Visible = False
             btnCANCEL.Enabled = False
 
             ' Cash goes back through DepositRepay only when the device was opened. The form closes
-            ' only if the repay succeeds; otherwise it stays open with both buttons disabled.
+            ' only if the repay succeeds; otherwise it stays open and both buttons work again.
             If SYS_CASHCAENGER_OPEN Then
                 TraceOut("入金処理　中止　DepositRepay", 0)
                 If CashChanger_DepositRepay(AxOPOSCashChanger1) Then
@@ -565,6 +566,8 @@ Public Class frmC4CTL入金セルフ
                     SYS_BLACKBACK_FORM = "frm91KAKUNIN"
                     Dim objForm = New frm01BACKFORM
                     objForm.ShowDialog()
+                    btnKANRYO.Enabled = blnKANRYO
+                    btnCANCEL.Enabled = True
                     Exit Sub
                 End If
 
