@@ -30,7 +30,7 @@ Partial Public Class frm58月間実績帳票
                     Case "ＯＴＣ仕入先別集計表"
                         ' ページ番号の設定 '
                         m_Page = 1
-                        PRT_PRTDATA_START = 0
+                        PRT_PRTDATA_START = -1
                         OLD_SHISETSU = PRT_PRTDATA(0, 8)
                         For li_cnt = 0 To PRT_PRTDATA_CNT - 1
                             If PRT_PRTDATA(li_cnt, 0) = "※仕入先設定無し" Then
