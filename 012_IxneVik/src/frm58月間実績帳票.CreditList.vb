@@ -324,7 +324,7 @@ Partial Public Class frm58月間実績帳票
                 WLINE = WLINE + 4
                 WCNT = LEFT_ + 10
 
-                For GRYOU = 2 To PRT_RETSU_CNT - 1
+                For GRYOU = 0 To PRT_RETSU_CNT - 1
 
                     If GRYOU = 3 Then
                         ' The amount is drawn only on the first row of a page or on a "U" row. The
