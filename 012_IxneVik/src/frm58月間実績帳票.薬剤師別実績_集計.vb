@@ -103,6 +103,7 @@ Partial Public Class frm58月間実績帳票
                                     HOUSYU_SYUKEI(I4).M0030 = CStr(RS.Fields("D0020").Value)
                                 End If
                             End If
+                            RS.Close()
                         End If
 
                         If IsDBNull(.Fields("G0030").Value) Then
