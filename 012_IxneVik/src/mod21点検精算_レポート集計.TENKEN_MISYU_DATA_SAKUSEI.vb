@@ -282,13 +282,13 @@ Partial Module mod21点検精算_レポート集計
             SQL = SQL & "     , DM_RZPT.D1120     AS R1120"
             SQL = SQL & "     , DM_RZPT.D1130     AS R1130"
             SQL = SQL & "  FROM(D_UMEI LEFT JOIN DM_KNJA On D_UMEI.D1020 = DM_KNJA.D0010) LEFT JOIN DM_RZPT On (D_UMEI.D1000 = DM_RZPT.D0020) And (D_UMEI.D1020 = DM_RZPT.D0010)"
+            SQL = SQL & " WHERE D_UMEI.D0030 =  88888"
             SQL = SQL & " GROUP BY D_UMEI.D1000, D_UMEI.D1020, D_UMEI.D1150, D_UMEI.D1200, DM_KNJA.D0030, DM_RZPT.D1120, DM_RZPT.D1130, DM_KNJA.D0120, D_UMEI.D0010, D_UMEI.D0030, DM_KNJA.D0270"
             SQL = SQL & "        , D_UMEI.D0050, D_UMEI.D1210, D_UMEI.D1220"
             ' HAVING tests only grouped columns, so it narrows rows the same way a WHERE would,
             ' including dropping rows with no DM_KNJA match.
             SQL = SQL & " HAVING D_UMEI.D0010 = '" & iSDay & "'"
             SQL = SQL & "    AND D_UMEI.D1200 < '" & iSDay & "'"
-            SQL = SQL & "    AND D_UMEI.D0030 =  88888"
             SQL = SQL & "    AND (DM_KNJA.D0120 = 0 OR (DM_KNJA.D0120 > 0 AND DM_KNJA.D0270 <> '2999/12/31'))"
 
             RS = MSTDB.Execute(SQL)
