@@ -106,7 +106,7 @@ Partial Public Class frm23処方せん照会
                 Else
                     D_SYOHO_TB(iLoop8).SEXKB = REC8.Fields("K0040").Value    '性別
                 End If
-                D_SYOHO_TB(iLoop8).BADAY = GENGOU_NAME(REC8.Fields("K0060").Value, "")
+                D_SYOHO_TB(iLoop8).BADAY = GENGOU_NAME(If(IsDBNull(REC8.Fields("K0060").Value), "", REC8.Fields("K0060").Value), "")
                 ' A null K0061 clears BADAY, including the era name just set from K0060.
                 If IsDBNull(REC8.Fields("K0061").Value) = True Then
                     D_SYOHO_TB(iLoop8).BADAY = ""

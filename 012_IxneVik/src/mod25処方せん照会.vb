@@ -674,7 +674,7 @@ SS_SKIP:
                         D_KANJYA_RIREKI_TB(No_WORK).SEXKB = .Fields("K0040").Value
                     End If
 
-                    D_KANJYA_RIREKI_TB(No_WORK).BADAY = GENGOU_NAME(CType(.Fields("K0060").Value, String), "")
+                    D_KANJYA_RIREKI_TB(No_WORK).BADAY = GENGOU_NAME(CType(If(IsDBNull(.Fields("K0060").Value), "", .Fields("K0060").Value), String), "")
                     If IsDBNull(.Fields("K0061").Value) Then
                         D_KANJYA_RIREKI_TB(No_WORK).BADAY = ""
                     Else

@@ -2683,7 +2683,7 @@ READ_NSIPS_FILE_EXIT:
                     Else
                         D_SYOHO_TB(KENSU).SEXKB = .Fields("K0040").Value
                     End If
-                    D_SYOHO_TB(KENSU).BADAY = GENGOU_NAME(.Fields("K0060").Value, "")
+                    D_SYOHO_TB(KENSU).BADAY = GENGOU_NAME(If(IsDBNull(.Fields("K0060").Value), "", .Fields("K0060").Value), "")
                     If IsDBNull(.Fields("K0061").Value) = True Then
                         D_SYOHO_TB(KENSU).BADAY = ""
                     Else
