@@ -28,7 +28,7 @@ Partial Module mod30OTCレシート印刷
                 REPORT_WRITE(WK_TEXT, 1, "", 0)
             End If
             '//================================================================================
-            If (M_SYSF_TB(68).PARA1 = "1") Then '//****** add 2015/01/09
+            If (M_SYSF_TB(68).PARA1 = "1") And SYS_TSURISENKI_OFFLINE = "" Then '//****** add 2015/01/09
                 WK_TEXT = Space(13) & SP21 & "釣銭"
             Else '//****** add 2015/01/09
                 WK_TEXT = ""
@@ -37,7 +37,7 @@ Partial Module mod30OTCレシート印刷
             REPORT_WRITE(WK_TEXT, 0, "", 0)
             '//================================================================================
             '// 現金在高（千円, 五千円, 壱万円）
-            If (M_SYSF_TB(68).PARA1 = "1") Then '//****** add 2015/01/09
+            If (M_SYSF_TB(68).PARA1 = "1") And SYS_TSURISENKI_OFFLINE = "" Then '//****** add 2015/01/09
                 WK_TEXT = Space(6) & "金　種" & Space(2) & SP21 & " 機" & Space(1) & "ﾄﾞﾛﾜ" & Space(4) & SP22 & "金　額" '//****** add 2015/01/09
             Else '//****** add 2015/01/09
                 WK_TEXT = Space(6) & "金　種" & Space(3) & SP21 & "枚 数" & Space(6) & SP22 & "金　額" '//****** add 2015/01/09
@@ -57,8 +57,8 @@ Partial Module mod30OTCレシート印刷
                 '//****** mod end   2015/01/20
                 WK_TEXT = WK_TEXT & SP21 & Space(1) '//****** mod 2015/01/09
                 ' Two columns are printed only when option 68 is on and the change machine is not
-                ' offline. Otherwise this falls back to one count column with a unit, while the
-                ' header above still depends only on option 68.
+                ' offline, as the header above. Otherwise this falls back to one count column with a
+                ' unit.
                 If (M_SYSF_TB(68).PARA1 = "1") And SYS_TSURISENKI_OFFLINE = "" Then '//****** add 2018/02/26
                     '// 現金在高（千円, 五千円, 壱万円）
                     '//****** mod start 2015/01/20
