@@ -239,6 +239,19 @@ Public Class ClosingReportTests
         Assert.Equal("1", CStr(Scalar("SELECT D1280 FROM DM_RZPT WHERE D0010 = 8401")))
     End Sub
 
+    ' The closing's settling of an older debt: 500 paid today on a debt of 3,000 of which 1,000 was paid
+    ' before, past a later debt already settled, leaves 1,500 open.
+    <Fact>
+    Public Sub Closing_TakesAPaymentOffTheOpenRestOfAnOlderDebt()
+        Register("20310710", 87)
+        Exec("INSERT INTO D_KAIM (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0090, D0100, D0110) VALUES ('20310705', '1', 8701, '', 'R8701', '患者８７０１', 1000, '', '', '20310706', 0)")
+        Exec("INSERT INTO D_KAIM (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0090, D0100, D0110) VALUES ('20310702', '1', 8701, '', 'R8701', '患者８７０１', 3000, '', '', '', 2000)")
+        Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0070, D0080, D0270, D1000, D1020, D1200) VALUES ('20310710', 87, 1, 1, 1, '調剤', 1, 500, 'R8701', 8701, '20310702')")
+        TENKEN_MISYU_DATA_SAKUSEI("20310710")
+        Assert.Equal(1500, CInt(Scalar("SELECT D0110 FROM D_KAIM WHERE D0010 = '20310702' AND D0030 = 8701")))
+        Assert.Equal("", CStr(Scalar("SELECT D0100 FROM D_KAIM WHERE D0010 = '20310702' AND D0030 = 8701")))
+    End Sub
+
     <Fact>
     Public Sub DailyReport_ShowsTheDaysCashPositionAndSales()
         Dim s As frm10売上登録 = SalesTests.NewSale(89)
