@@ -317,6 +317,25 @@ Public Class ClosingReportTests
         End Using
     End Sub
 
+    ' The department report with prescriptions counted per insurance (M_SYSF 142 PARA4): a day whose
+    ' department 1 sale was returned still shows department 1 with the day's prescription.
+    <Fact>
+    Public Sub DepartmentReport_ShowsThePrescriptionsOfADepartmentWithoutSales()
+        Register("20310715", 88)
+        Exec("INSERT INTO D_UMX2 (D0010, D0020, D0025, D0030, D0060, D0070, D0090, D0100, D0110, D0120) VALUES ('20310715', 88, 1, 1, 1, '1', '0', 1100, 1, 100), ('20310715', 88, 1, 2, 1, '1', '0', -1100, -1, -100)")
+        Exec("INSERT INTO DM_RZPT (D0010, D0020, D0030, D0060) VALUES (8801, 'R8801', '1', '20310715')")
+        Dim kept As M_SYSF_REC = M_SYSF_TB(142)
+        M_SYSF_TB(142).PARA3 = "" : M_SYSF_TB(142).PARA4 = "1"
+        Try
+            Assert.True(TENKEN_REPORT_SYUKEI_BUMON("", "20310715", "", "含む"))
+        Finally
+            M_SYSF_TB(142) = kept
+        End Try
+        Assert.Equal(1, CInt(PRTBumonMeisaiCount))
+        Assert.Equal(1, PRTBumonData(0).BumonCode)
+        Assert.Equal(1, PRTBumonData(0).Tensuu)
+    End Sub
+
     ' The A4 レジ日計表's 現金在高 with the change machine on: five 1,000-yen notes counted, three of
     ' them in the machine, make 5,000 yen (機 3, ﾄﾞﾛﾜ 2).
     <Fact>
