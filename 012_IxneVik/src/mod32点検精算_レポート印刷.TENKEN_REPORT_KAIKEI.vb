@@ -349,11 +349,12 @@ Partial Module mod32点検精算_レポート印刷
             rs = MSTDB.Execute(Query)
             If rs.EOF <> True Then
                 lngKakoTori = 0
-                If IsDBNull(rs.Fields("T0100").Value) = True Then
-                    lngKakoTori = 0
-                Else
-                    lngKakoTori = rs.Fields("T0100").Value
-                End If
+                Do Until rs.EOF
+                    If IsDBNull(rs.Fields("T0100").Value) <> True Then
+                        lngKakoTori = lngKakoTori + rs.Fields("T0100").Value
+                    End If
+                    rs.MoveNext()
+                Loop
                 If lngKakoTori <> 0 Then
                     SInji = " (過去未収変更[売掛]" & SP00
                     SYS_TENKEN_KOMOKU = SInji
