@@ -432,6 +432,8 @@ Module mod60DB2FILE
 
         Dim reccount As Integer
 
+        Dim blnTrans As Boolean = False
+
         Try
 
             '//ファイル存在チェック
@@ -469,6 +471,7 @@ Module mod60DB2FILE
             intMaxCnt = intIni
 
             InDb.BeginTrans()
+            blnTrans = True
 
             Dim line As String = objReader.ReadLine()
 
@@ -542,11 +545,12 @@ Module mod60DB2FILE
             Loop
 
             InDb.CommitTrans()
+            blnTrans = False
 
             objReader.Close()
 
         Catch ex As Exception
-            If Not InDb Is Nothing Then
+            If blnTrans Then
                 InDb.RollbackTrans()
             End If
             ERROR_MESSAGE("", "S_FileToTable_Honbu", ex.Message)
