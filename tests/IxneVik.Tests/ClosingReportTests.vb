@@ -357,6 +357,54 @@ Public Class ClosingReportTests
         End Try
     End Sub
 
+    ' The A4 レジ日計表 over two days: the past receivables changed on each day (D_UMX2 88888, without and
+    ' with an account) add up, and with slot 139 PARA2 each department's collection is recorded with its
+    ' own count and amount.
+    <Fact>
+    Public Sub RegisterDailyReport_AddsUpEveryDaysPastReceivablesAndCollections()
+        Register("20310614", 5)
+        MAKE_RECEIPT_KIRIKAE()          'the receipt layout, as frm00MAIN_Load sets it
+        SYS_TENKEN_KUBUN = 1 : SYS_TENKEN_PRINT = 1
+        Exec("INSERT INTO M_BUMN (D0010, D0020, D0030, D0050, D0060, D0070) VALUES (614, 1, '回収部門', '0', '0', 10)")
+        Exec("INSERT INTO D_UMX2 (D0010, D0020, D0030, D0060, D0090, D0100, D0150) VALUES ('20310614', 5, 88888, 0, '1', 300, 0), ('20310615', 5, 88888, 0, '1', 500, 0), " &
+             "('20310614', 5, 88888, 0, '1', 70, 9), ('20310615', 5, 88888, 0, '1', 90, 9), ('20310614', 5, 1, 614, '1', 400, 0), ('20310615', 5, 2, 614, '1', 300, 0)")
+        Dim kept As M_SYSF_REC = M_SYSF_TB(139)
+        M_SYSF_TB(139).PARA2 = "1"
+        SYS_PRINT_MODE = "レジ日計表（A4版）" : SYS_PRINT_SDATE = "20310614" : SYS_PRINT_EDATE = "20310615"
+        TENKEN_KIKAN_FROM = SYS_PRINT_SDATE : TENKEN_KIKAN_TO = SYS_PRINT_EDATE        'as its PrintDataSyukei sets them
+        MySQL_SQLGYO_CNT = 0
+        Try
+            Using m As New MemoryStream, w As New StreamWriter(m)
+                Dim a4 As New frm58月間実績帳票
+                a4.レジ日計表_データ作成(w)
+                w.Flush()
+                Dim text As String = System.Text.Encoding.UTF8.GetString(m.ToArray())
+                Assert.Matches("過去未収変更 +800\)", text)
+                Assert.Matches("過去未収変更\[売掛\] +160\)", text)
+            End Using
+        Finally
+            M_SYSF_TB(139) = kept
+        End Try
+        Assert.Contains(MySQL_SQLGYO_TB.Take(MySQL_SQLGYO_CNT), Function(x) x.EndsWith(", 1410, 614, 2, 700)"))
+    End Sub
+
+    ' The 中分類 report of a middle category sold for 1,200,000: its line and the total print.
+    <Fact>
+    Public Sub MiddleCategoryReport_PrintsAnAmountOfSevenDigits()
+        Register("20310616", 6)
+        Exec("INSERT INTO M_ITEM (D0010, D0020, D0050, D0075, D0076, D0090) VALUES ('4900000616001', '高額品', 1200000, 616, 1, '000')")
+        Exec("INSERT INTO M_BRU2 (D0010, D0020, D0030) VALUES (616, 1, '中分類６１６')")
+        Sale("20310616", 6, 1, 1200000, 0, "4900000616001")
+        Exec("UPDATE D_UMEI SET D0270 = D0240 WHERE D0010 = '20310616' AND D0020 = 6")
+        MAKE_RECEIPT_KIRIKAE()          'the receipt layout, as frm00MAIN_Load sets it
+        SYS_TENKEN_KUBUN = 1 : SYS_TENKEN_PRINT = 1
+        Assert.True(TENKEN_REPORT_SYUKEI_CHUBUN("", "20310616", "", "含まない", 0, 0))
+        TENKEN_REPORT_CHUBUN("0", 0)
+        Dim lines As String = String.Join("|", PRT_DATA.Take(PRT_DATA_COUNT).Select(Function(x) x.PRTTXT))
+        Assert.Matches("1 中分類６１６ +1 1,200,000\|", lines)
+        Assert.Matches("合計 +1 +1,200,000", lines)
+    End Sub
+
     ' frm58 as the menu opens it for a report (Load lays out its choices), then the report's 集計.
     Private Shared Function Report(ByVal mode As String) As frm58月間実績帳票
         SYS_PRINT_MODE = mode
