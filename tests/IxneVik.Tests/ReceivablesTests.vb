@@ -186,6 +186,24 @@ Public Class ReceivablesTests
         f.Dispose()
     End Sub
 
+    ' A facility's closing day with a care-insurance claim of that day (D_KAIG): its amount and payment
+    ' are in the day's sales and payments.
+    <Fact>
+    Public Sub ClosingDays_OfAFacility_TakeInItsCareInsuranceClaim()
+        Book()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                      " VALUES (918, '介護ホーム', '介護ホーム', '', '', '', '25日', '0', '0', '1', '0', '0')")
+        Patient(91818, 918, "介護　一郎")
+        Sale("20310315", 9181, 918, 91818, 1000)
+        MSTDB.Execute("INSERT INTO D_KAIG (D0010, D0020, D0030, D0040, D0050, D0060, D0070, D0080, D0090) VALUES ('20310325', 918, 91818, 1, '20310320', '1', '介護', 500, 200)")
+        SelectFacility(918, "20310325")
+        Dim f As New frm65売掛_締日
+        f.Show()
+        Dim row As ListViewItem = f.lvwICHIRAN.Items(0)
+        Assert.Equal({"2031/03/25", "1,500", "200", "1,300"}, {row.Text, row.SubItems(1).Text, row.SubItems(2).Text, row.SubItems(3).Text})
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ClosingDays_OfAPatient_GiveItsBalanceBeforeTheSelectedDay()
         Book()
