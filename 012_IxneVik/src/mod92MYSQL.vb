@@ -675,7 +675,7 @@ Module mod92MYSQL
             MySQL_MODE = "update"
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "UPDATE m_onregiusr1"
-            MySQL_SQL = MySQL_SQL & "   SET username  = '" & M_ONPOSUSR.USERNAME & "'"
+            MySQL_SQL = MySQL_SQL & "   SET username  = '" & SQL_ESC(M_ONPOSUSR.USERNAME) & "'"
             MySQL_SQL = MySQL_SQL & "     , upddate   = '" & M_ONPOSUSR.UPDDATE & "'"
             MySQL_SQL = MySQL_SQL & " WHERE userid    =  " & M_ONPOSUSR.USERID
 
@@ -750,16 +750,16 @@ Module mod92MYSQL
             MySQL_MODE = "update"
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "UPDATE m_onregiusr2"
-            MySQL_SQL = MySQL_SQL & "   SET useraddr   = '" & M_ONREGIUSR2.USERADDR & "'"
-            MySQL_SQL = MySQL_SQL & "     , resecon    = '" & M_ONREGIUSR2.RESECON & "'"
-            MySQL_SQL = MySQL_SQL & "     , usermail   = '" & M_ONREGIUSR2.USERMAIL & "'"
-            MySQL_SQL = MySQL_SQL & "     , usertelno  = '" & M_ONREGIUSR2.TELNO & "'"
-            MySQL_SQL = MySQL_SQL & "     , usertanto  = '" & M_ONREGIUSR2.TANTO & "'"
-            MySQL_SQL = MySQL_SQL & "     , useradr1   = '" & M_ONREGIUSR2.USERADR1 & "'"
-            MySQL_SQL = MySQL_SQL & "     , useradr2   = '" & M_ONREGIUSR2.USERADR2 & "'"
-            MySQL_SQL = MySQL_SQL & "     , userfaxno  = '" & M_ONREGIUSR2.USERFAXNO & "'"
-            MySQL_SQL = MySQL_SQL & "     , yubin      = '" & M_ONREGIUSR2.YUBIN & "'"
-            MySQL_SQL = MySQL_SQL & "     , SONOTA     = '" & M_ONREGIUSR2.SONOTA & "'"
+            MySQL_SQL = MySQL_SQL & "   SET useraddr   = '" & SQL_ESC(M_ONREGIUSR2.USERADDR) & "'"
+            MySQL_SQL = MySQL_SQL & "     , resecon    = '" & SQL_ESC(M_ONREGIUSR2.RESECON) & "'"
+            MySQL_SQL = MySQL_SQL & "     , usermail   = '" & SQL_ESC(M_ONREGIUSR2.USERMAIL) & "'"
+            MySQL_SQL = MySQL_SQL & "     , usertelno  = '" & SQL_ESC(M_ONREGIUSR2.TELNO) & "'"
+            MySQL_SQL = MySQL_SQL & "     , usertanto  = '" & SQL_ESC(M_ONREGIUSR2.TANTO) & "'"
+            MySQL_SQL = MySQL_SQL & "     , useradr1   = '" & SQL_ESC(M_ONREGIUSR2.USERADR1) & "'"
+            MySQL_SQL = MySQL_SQL & "     , useradr2   = '" & SQL_ESC(M_ONREGIUSR2.USERADR2) & "'"
+            MySQL_SQL = MySQL_SQL & "     , userfaxno  = '" & SQL_ESC(M_ONREGIUSR2.USERFAXNO) & "'"
+            MySQL_SQL = MySQL_SQL & "     , yubin      = '" & SQL_ESC(M_ONREGIUSR2.YUBIN) & "'"
+            MySQL_SQL = MySQL_SQL & "     , SONOTA     = '" & SQL_ESC(M_ONREGIUSR2.SONOTA) & "'"
             MySQL_SQL = MySQL_SQL & " WHERE userid     =  " & M_ONREGIUSR2.USERID
             '
             frm08MySQLServer.ShowDialog()
@@ -2506,13 +2506,13 @@ TEND:
 
             MySQL_SQL = MySQL_SQL & "(  " & M_ONLKAN.userid
             MySQL_SQL = MySQL_SQL & ",  " & M_ONLKAN.kanid
-            MySQL_SQL = MySQL_SQL & ", '" & M_ONLKAN.kanna & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_ONLKAN.kann2 & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_ONLKAN.yubin & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_ONLKAN.addr1 & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_ONLKAN.addr2 & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_ONLKAN.email & "'"
-            MySQL_SQL = MySQL_SQL & ", '" & M_ONLKAN.telno & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_ONLKAN.kanna) & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_ONLKAN.kann2) & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_ONLKAN.yubin) & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_ONLKAN.addr1) & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_ONLKAN.addr2) & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_ONLKAN.email) & "'"
+            MySQL_SQL = MySQL_SQL & ", '" & SQL_ESC(M_ONLKAN.telno) & "'"
             MySQL_SQL = MySQL_SQL & ", '0'"
             MySQL_SQL = MySQL_SQL & ", ''"
             MySQL_SQL = MySQL_SQL & ", ''"

@@ -699,7 +699,7 @@ Partial Module mod92MYSQL2
             MySQL_MODE = "update"
             MySQL_SQL = ""
             MySQL_SQL = MySQL_SQL & "UPDATE m_onregiusr1"
-            MySQL_SQL = MySQL_SQL & "   SET username  = '" & M_ONPOSUSR.USERNAME & "'"
+            MySQL_SQL = MySQL_SQL & "   SET username  = '" & SQL_ESC(M_ONPOSUSR.USERNAME) & "'"
             MySQL_SQL = MySQL_SQL & "     , upddate   = '" & M_ONPOSUSR.UPDDATE & "'"
 
             MySQL_SQL = MySQL_SQL & " WHERE userid    =  " & M_ONPOSUSR.USERID
