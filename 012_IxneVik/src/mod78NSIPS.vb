@@ -1910,7 +1910,9 @@ READ_NSIPS_FILE_EXIT:
             Call TraceOut("UPDATE_KANJA_TABLE:★ＳＱＬ (" & SQL & ")", 0)
 
         Finally
-            RS.Close()
+            If Not RS Is Nothing Then
+                RS.Close()
+            End If
 
         End Try
 
