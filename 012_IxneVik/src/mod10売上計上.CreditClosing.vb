@@ -145,8 +145,8 @@ Partial Module mod10売上計上
                     Case ""
                         YOKU_SHIMEBI_SANTEI = strBEF_MONTH
                     Case "5日", "10日", "15日", "20日", "25日"     '検収計上日設定　5日指定
-                        ' The day digits here come from SYS_KAKE_SIME_SELECT, not SYS_KAKE_SIMEBI.
-                        YOKU_SHIMEBI_SANTEI = strBEF_MONTH & Mid(SYS_KAKE_SIME_SELECT, 7, 2)
+                        ' Same day number in the previous month, e.g. 20110310 gives 20110210.
+                        YOKU_SHIMEBI_SANTEI = strBEF_MONTH & Mid(SYS_KAKE_SIMEBI, 7, 2)
                     Case "月末"     '検収計上日設定　月末
                         YOKU_SHIMEBI_SANTEI = Kiji_DATE.ToString("yyyyMMdd")
                     Case "5日 20日"     '検収計上日設定　5日指定 20日指定

@@ -173,6 +173,9 @@ Public Class ReceivablesTests
         KAKE_SSET.D0090 = "10日 25日"
         SYS_KAKE_SIMEBI = "20310310" : SYS_KAKE_SIME_SELECT = "2031/03/10"
         Assert.Equal("20310225", YOKU_SHIMEBI_SANTEI("前月"))
+        KAKE_SSET.D0090 = "25日"
+        SYS_KAKE_SIMEBI = "20310325" : SYS_KAKE_SIME_SELECT = "2031/03/25"
+        Assert.Equal("20310225", YOKU_SHIMEBI_SANTEI("前月"))
     End Sub
 
     <Fact>
