@@ -377,7 +377,7 @@ Partial Module mod10売上計上
                                                 D_UMEI.D1020 = CStr(RS_DM_RZPT.Fields("D0010").Value)
                                                 URIAGE_MEISAI(PALA).D1020 = D_UMEI.D1020
                                             End If
-                                            If D_UMEI.D1150 = "" Then
+                                            If D_UMEI.D1150 = "" AndAlso IsDBNull(RS_DM_RZPT.Fields("D0030").Value) = False Then
                                                 TraceOut("保険種別設定　" & URIAGE_MAIN.EDATE & "," & URIAGE_MAIN.TRMNO & "," & URIAGE_MAIN.RESNO & "," & D_UMEI.D1000, 0)
                                                 D_UMEI.D1150 = RS_DM_RZPT.Fields("D0030").Value     '保険種別   
                                                 URIAGE_MEISAI(PALA).D1150 = D_UMEI.D1150
@@ -393,7 +393,7 @@ Partial Module mod10売上計上
                                         '現金売りの場合には実在する患者コードかどうかをチェックする
                                         RS_DM_RZPT = MSTDB2.Execute("SELECT * FROM DM_RZPT WHERE D0020 = '" & Replace(D_UMEI.D1000, "'", "''") & "' AND D0010 = " & D_UMEI.D1020 & " AND D0190 = '0'")
                                         If (RS_DM_RZPT.EOF = False) Then
-                                            If D_UMEI.D1150 = "" Then
+                                            If D_UMEI.D1150 = "" AndAlso IsDBNull(RS_DM_RZPT.Fields("D0030").Value) = False Then
                                                 TraceOut("保険種別設定　" & URIAGE_MAIN.EDATE & "," & URIAGE_MAIN.TRMNO & "," & URIAGE_MAIN.RESNO & "," & D_UMEI.D1000, 0)
                                                 D_UMEI.D1150 = RS_DM_RZPT.Fields("D0030").Value     '保険種別   
                                                 URIAGE_MEISAI(PALA).D1150 = D_UMEI.D1150

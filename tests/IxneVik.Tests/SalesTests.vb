@@ -530,12 +530,12 @@ Public Class SalesTests
         Assert.Equal(2500, CInt(Scalar("SELECT D1080 FROM DM_RZPT WHERE D0010 = 9701")))
     End Sub
 
-    ' A prescription line of a patient whose prescription has no shipment date yet takes the
-    ' adjustment of the prescription's unpaid row.
+    ' A prescription line of a patient whose prescription has no insurance type and no shipment date
+    ' yet takes the adjustment of the prescription's unpaid row.
     <Fact>
     Public Sub PrescriptionLine_TakesTheAdjustmentOfItsUnpaidRow()
         Dim f As frm10売上登録 = NewSale(79)
-        MSTDB.Execute("INSERT INTO DM_RZPT (D0010, D0020, D0030, D0190) VALUES (7901, 'R7901', '1', '0')")
+        MSTDB.Execute("INSERT INTO DM_RZPT (D0010, D0020, D0190) VALUES (7901, 'R7901', '0')")
         MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0050, D0270, D1000, D1020, D1090, D1180, D1190)" &
                       " VALUES ('20300609', 79, 88888, 1, 1, 1200, 'R7901', 7901, '0', 3, 0)")
         AddLine(1200, 1, "2", 0)
