@@ -20,6 +20,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.Login
         private Timer _timerTimeout;
         private Timer _timerConnect;
         private Boolean _isBluetoothConnected;
+        // The Bluetooth selection completes on a worker thread while the timers' handlers run on
+        // timer threads, and a Timer's Enabled is not safe to change from two threads at once.
+        private readonly Object _timerLock = new Object();
 
         public AuthTerminalConnect()
         {
@@ -62,11 +65,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.Login
             {
                 if (!_timerTimeout.Enabled)
                 {
-                    _timerTimeout.Enabled = true;
+                    lock (_timerLock) _timerTimeout.Enabled = true;
                 }
                 if (!_timerConnect.Enabled)
                 {
-                    _timerConnect.Enabled = true;
+                    lock (_timerLock) _timerConnect.Enabled = true;
                 }
             }
             else
@@ -122,7 +125,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Login
             {
                 TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.Unsolicited;
                 State = FlowStateResult.RequestState.WaitResponse;
-                _timerTimeout.Enabled = true;
+                lock (_timerLock) _timerTimeout.Enabled = true;
             }
 
             CallBack.ShowIndicator(CoreMessage.GetMessage("MsgShowDeviceConnect"), CancelProcessingDevice);
@@ -131,7 +134,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Login
             // MPI_CONNECT_INTERVAL.
             if (!TorvovanManager.OpenSession())
             {
-                _timerConnect.Enabled = true;
+                lock (_timerLock) _timerConnect.Enabled = true;
             }
         }
 
@@ -166,7 +169,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Login
                 return;
             }
 
-            ((Timer)source).Enabled = false;
+            lock (_timerLock) ((Timer)source).Enabled = false;
             // When the timeout is no longer armed, the wait has ended or been cancelled, so no
             // retry is made.
             if (!_timerTimeout.Enabled)
@@ -219,14 +222,14 @@ namespace EMVCore.TorvovanTerminal.FlowState.Login
             }
 
             CancelStatus = FlowStateCancelStatus.NONE;
-            _timerTimeout.Enabled = true;
-            _timerConnect.Enabled = true;
+            lock (_timerLock) _timerTimeout.Enabled = true;
+            lock (_timerLock) _timerConnect.Enabled = true;
         }
 
         void InvalidateTimerElapsed()
         {
-            _timerConnect.Enabled = false;
-            _timerTimeout.Enabled = false;
+            lock (_timerLock) _timerConnect.Enabled = false;
+            lock (_timerLock) _timerTimeout.Enabled = false;
         }
 
         private void OnTimedEventTimeoutAlert()
