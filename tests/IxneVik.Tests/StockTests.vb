@@ -208,9 +208,12 @@ Public Class StockTests
         M_SYSF_TB(133).PARA1 = "0"
         Dim f As New frm83バーコードシール
         f.Show()
-        f.PrintDocument1.PrinterSettings.PrintToFile = True
-        f.PrintDocument1.PrinterSettings.PrintFileName = Path.Combine(RunFolder, "point.ps")
+        ' Under Mono the preview keeps its own controller on the document and asks for a file name while
+        ' printing to file; the print button prints with the document's own controller.
         Answer(Of PrintPreviewDialog)(Sub(d)
+                                          d.Document.PrintController = New Drawing.Printing.StandardPrintController
+                                          d.Document.PrinterSettings.PrintToFile = True
+                                          d.Document.PrinterSettings.PrintFileName = Path.Combine(RunFolder, "point.ps")
                                           d.Document.Print()            'the preview window's print button
                                           d.Close()
                                       End Sub)
