@@ -1050,17 +1050,7 @@ Partial Module mod32点検精算_レポート印刷
                             ' Before a new transaction starts, the previous one gets its
                             ' CHOSEI adjustment added to the subtotal. The ※調整 line prints
                             ' only when that adjustment is nonzero.
-                            For lngTori = 0 To PRTTermData.ToriCount - 1
-                                If PRTTermData.Torihiki(lngTori).Code = Kami Then
-                                    If PRTTermData.Torihiki(lngTori).CHOSEI <> 0 Then
-                                        SYS_TENKEN_KOMOKU = "    ※調整"
-                                        SInji = SYS_TENKEN_KOMOKU & Space(15)
-                                        SInji = SInji & SUJI_HENSYU(PRTTermData.Torihiki(lngTori).CHOSEI, 7)
-                                        Call REPORT_WRT_CHG(SInji, "")
-                                        Buickeng = Buickeng + PRTTermData.Torihiki(lngTori).CHOSEI
-                                    End If
-                                End If
-                            Next
+                            Buickeng = Buickeng + KAIKEI_CHOSEI_PRINT(Kami)
                             SYS_TENKEN_KOMOKU = " ** 小計"
                             SInji = SYS_TENKEN_KOMOKU & Space(17)
                             SInji = SInji & SUJI_HENSYU(Buickeng, 7)
@@ -1185,17 +1175,7 @@ Partial Module mod32点検精算_レポート印刷
                 Next
                 ' This closes the last transaction's group, which the loop never reaches
                 ' through a change of Tori.
-                For lngTori = 0 To PRTTermData.ToriCount - 1
-                    If PRTTermData.Torihiki(lngTori).Code = Kami Then
-                        If PRTTermData.Torihiki(lngTori).CHOSEI <> 0 Then
-                            SYS_TENKEN_KOMOKU = "    ※調整"
-                            SInji = SYS_TENKEN_KOMOKU & Space(15)
-                            SInji = SInji & SUJI_HENSYU(PRTTermData.Torihiki(lngTori).CHOSEI, 7)
-                            Call REPORT_WRT_CHG(SInji, "")
-                            Buickeng = Buickeng + PRTTermData.Torihiki(lngTori).CHOSEI
-                        End If
-                    End If
-                Next
+                Buickeng = Buickeng + KAIKEI_CHOSEI_PRINT(Kami)
                 SYS_TENKEN_KOMOKU = " ** 小計"
                 SInji = SYS_TENKEN_KOMOKU & Space(15)
                 SInji = SInji & SUJI_HENSYU(Buickeng, 9)
@@ -1419,4 +1399,21 @@ Partial Module mod32点検精算_レポート印刷
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Prints the ※調整 line of a transaction whose CHOSEI adjustment is nonzero and returns that
+    ''' adjustment (0 when there is none), which goes into the transaction's subtotal.
+    ''' </summary>
+    Private Function KAIKEI_CHOSEI_PRINT(ByVal Kami As Integer) As Integer
+        KAIKEI_CHOSEI_PRINT = 0
+        For lngTori As Integer = 0 To PRTTermData.ToriCount - 1
+            If PRTTermData.Torihiki(lngTori).Code = Kami Then
+                If PRTTermData.Torihiki(lngTori).CHOSEI <> 0 Then
+                    SYS_TENKEN_KOMOKU = "    ※調整"
+                    Call REPORT_WRT_CHG(SYS_TENKEN_KOMOKU & Space(15) & SUJI_HENSYU(PRTTermData.Torihiki(lngTori).CHOSEI, 7), "")
+                    KAIKEI_CHOSEI_PRINT += PRTTermData.Torihiki(lngTori).CHOSEI
+                End If
+            End If
+        Next
+    End Function
 End Module
