@@ -29,6 +29,26 @@ Module mod60DB2FILE
         Return "'" & Replace(InValue, "'", "''") & "'"
     End Function
 
+    '// テーブルのプライマリキーの項目に PrimaryKey = 1 を立てる（udtTable の先頭 intMaxCnt 項目）
+    Private Sub S_PrimaryKeySet(ByVal InDb As ADODB.Connection, ByVal InTable As String, ByVal udtTable() As FieldData, ByVal intMaxCnt As Integer)
+        Dim clsRecord As ADODB.Recordset = InDb.OpenSchema(ADODB.SchemaEnum.adSchemaPrimaryKeys)
+
+        Do Until clsRecord.EOF
+            '// 今回のテーブル名とレコードセットのテーブル名が同じ場合
+            If InTable = clsRecord.Fields(2).Value.ToString Then
+                For ii As Integer = 0 To intMaxCnt - 1
+                    If udtTable(ii).FieldName = clsRecord.Fields(3).Value.ToString Then
+                        udtTable(ii).PrimaryKey = 1
+                        Exit For
+                    End If
+                Next
+            End If
+            clsRecord.MoveNext()
+        Loop
+
+        clsRecord.Close()
+    End Sub
+
     '/////////////////////////////////////////////////////////
     '// 関数名   :   S_TableToFile_Tenpo
     '// 機能     :   テーブルの内容をファイルへ出力
@@ -93,23 +113,7 @@ Module mod60DB2FILE
             intMaxCnt = intIni
 
             '// テーブルのプライマリキー情報を読込む
-            clsRecord = InDb.OpenSchema(ADODB.SchemaEnum.adSchemaPrimaryKeys)
-
-            Do Until clsRecord.EOF
-                '// 今回のテーブル名とレコードセットのテーブル名が同じ場合
-                If InSelectTable = clsRecord.Fields(2).Value.ToString Then
-                    For ii = 0 To intMaxCnt - 1
-                        If udtTable(ii).FieldName = clsRecord.Fields(3).Value.ToString Then
-                            udtTable(ii).PrimaryKey = 1
-                            Exit For
-                        End If
-                    Next
-                End If
-                clsRecord.MoveNext()
-            Loop
-
-            clsRecord.Close()
-            clsRecord = Nothing
+            S_PrimaryKeySet(InDb, InSelectTable, udtTable, intMaxCnt)
 
             strSelect = ""
             For ii = 0 To intMaxCnt - 1
@@ -254,22 +258,7 @@ Module mod60DB2FILE
             intMaxCnt = intIni
 
             '// テーブルのプライマリキー情報を読込む
-            clsRecord = InDb.OpenSchema(ADODB.SchemaEnum.adSchemaPrimaryKeys)
-
-            Do Until clsRecord.EOF
-                If UpdateTable = clsRecord.Fields(2).Value.ToString Then
-                    For ii = 0 To intMaxCnt - 1
-                        If udtTable(ii).FieldName = clsRecord.Fields(3).Value.ToString Then
-                            udtTable(ii).PrimaryKey = 1
-                            Exit For
-                        End If
-                    Next
-                End If
-                clsRecord.MoveNext()
-            Loop
-
-            clsRecord.Close()
-            clsRecord = Nothing
+            S_PrimaryKeySet(InDb, UpdateTable, udtTable, intMaxCnt)
 
             InDb.BeginTrans()
             blnTrans = True
