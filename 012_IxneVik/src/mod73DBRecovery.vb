@@ -942,18 +942,7 @@ Module mod73DBRecovery
             MSTDB.Execute(strSQL)
             ' strBUF becomes the fallback for an empty DM_KNJA.D0100. Without an M_SYSF row 282 it
             ' stays empty.
-            strSQL = "SELECT * FROM M_SYSF WHERE D0010 = 282"
-            RS_M_SYSF = MSTDB.Execute(strSQL)
-            With RS_M_SYSF
-                If Not (.EOF) Then
-                    If IsDBNull(.Fields("D0060").Value) Then
-                        strBUF = ""
-                    Else
-                        strBUF = CStr(.Fields("D0060").Value)
-                    End If
-                End If
-                .Close()
-            End With
+            strBUF = M_SYSF282_D0060()
             strSQL = "SELECT D0010, D0100, D0270, D0120 FROM DM_KNJA WHERE D0120 <> 0"
             RS_DM_KNJA = MSTDB.Execute(strSQL)
             With RS_DM_KNJA
@@ -1012,19 +1001,7 @@ Module mod73DBRecovery
         ' yet, matched on D0010 = D0410. strBUF is reloaded from M_SYSF as the fallback for a
         ' blank D0100.
         Try
-            strBUF = ""
-            strSQL = "SELECT * FROM M_SYSF WHERE D0010 = 282"
-            RS_M_SYSF = MSTDB.Execute(strSQL)
-            With RS_M_SYSF
-                If Not (.EOF) Then
-                    If IsDBNull(.Fields("D0060").Value) Then
-                        strBUF = ""
-                    Else
-                        strBUF = CStr(.Fields("D0060").Value)
-                    End If
-                End If
-                .Close()
-            End With
+            strBUF = M_SYSF282_D0060()
             strSQL = ""
             strSQL = strSQL & "SELECT DM_KNJA.D0010, DM_KNJA.D0100, DM_KNJA.D0120, DM_KNJA.D0270"
             strSQL = strSQL & "  FROM DM_KNJA LEFT Join DM_KNJS On DM_KNJA.D0010 = DM_KNJS.D0410"
@@ -1086,6 +1063,16 @@ Module mod73DBRecovery
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>M_SYSF row 282's D0060 (empty without the row): the fallback for a blank DM_KNJA.D0100.</summary>
+    Private Function M_SYSF282_D0060() As String
+        M_SYSF282_D0060 = ""
+        Dim RS As ADODB.Recordset = MSTDB.Execute("SELECT * FROM M_SYSF WHERE D0010 = 282")
+        If Not RS.EOF AndAlso Not IsDBNull(RS.Fields("D0060").Value) Then
+            M_SYSF282_D0060 = CStr(RS.Fields("D0060").Value)
+        End If
+        RS.Close()
+    End Function
 
     ''' <summary>
     ''' Recomputes the stored totals of every D_URIF receipt for business day strEDATE with D0080 =
