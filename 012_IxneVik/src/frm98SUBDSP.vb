@@ -162,14 +162,7 @@ Public Class frm98SUBDSP
                     If IMGFILE_NAME_NO = IMGFILE_NAME_CNT Then
                         IMGFILE_NAME_NO = 0
                     End If
-                    Try
-                        ' Image.FromFile keeps the file open until the image is disposed. The Try
-                        ' covers the case where no image was loaded.
-                        PictureBox1.Image.Dispose()
-                        PictureBox1.Image = Nothing
-                    Catch ex As Exception
-                    End Try
-                    PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
+                    PICTURE_SET(IMGFILE_NAME(IMGFILE_NAME_NO))
             End Select
         Catch ex As Exception
         End Try
@@ -211,9 +204,7 @@ Public Class frm98SUBDSP
                         End If
                         lblOTSURI.Text = "\" & SYS_SUBDSP_TSURI.ToString("#,0")
                         If blnKAIKEI Then
-                            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
-                            PictureBox1.Image = Nothing
-                            PictureBox1.Image = Image.FromFile(KAIKEI_FILE_NAME)
+                            PICTURE_SET(KAIKEI_FILE_NAME)
                         End If
                     End If
                 Case 2
@@ -234,9 +225,7 @@ Public Class frm98SUBDSP
                         pnlKANRYO.Visible = False
                         SYS_SUBDSP_KUBUN = 0
                         Try
-                            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
-                            PictureBox1.Image = Nothing
-                            PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
+                            PICTURE_SET(IMGFILE_NAME(IMGFILE_NAME_NO))
                         Catch ex As Exception
                             TraceOut("timFILEGET_Tick " & ex.Message, 0)
                         End Try
@@ -269,9 +258,7 @@ Public Class frm98SUBDSP
         timAISATSU.Enabled = False
         pnlKINGAKU.Visible = False
         Try
-            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
-            PictureBox1.Image = Nothing
-            PictureBox1.Image = Image.FromFile(KANRYO_FILE_NAME)
+            PICTURE_SET(KANRYO_FILE_NAME)
         Catch ex As Exception
             TraceOut("timAISATSU_Tick " & ex.Message, 0)
         End Try
@@ -293,13 +280,21 @@ Public Class frm98SUBDSP
         ' State 3 makes the next timFILEGET tick hide the panels and return to 0.
         SYS_SUBDSP_KUBUN = 3
         Try
-            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
-            PictureBox1.Image = Nothing
-            PictureBox1.Image = Image.FromFile(IMGFILE_NAME(IMGFILE_NAME_NO))
+            PICTURE_SET(IMGFILE_NAME(IMGFILE_NAME_NO))
         Catch ex As Exception
             TraceOut("timKANRYO_Tick " & ex.Message, 0)
         End Try
         timBACKCHG.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Shows an image file in PictureBox1. Image.FromFile keeps the file open until the image is
+    ''' disposed, so the old image is released first; a failed load leaves no image.
+    ''' </summary>
+    Private Sub PICTURE_SET(ByVal strFILE As String)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+        PictureBox1.Image = Nothing
+        PictureBox1.Image = Image.FromFile(strFILE)
     End Sub
 
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblGAMENSET.Click
