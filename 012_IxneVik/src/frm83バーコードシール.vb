@@ -76,13 +76,7 @@ Public Class frm83バーコードシール
 
             TraceOut("印刷クリック", 0)
 
-            Select Case frm83バーコードシール_KUBUN
-                Case "ログイン"
-                    M_SYSF_TB(132).PARA1 = txtCOUNT.Text
-                Case "ポイント"
-                    'ＡＳＫ印刷済カウンタの最後のナンバーをセット
-                    M_SYSF_TB(133).PARA1 = txtCOUNT.Text
-            End Select
+            PRINTED_COUNTER_SET()
 
             'PrintDialog設定
             With PrintDialog1
@@ -156,13 +150,7 @@ Public Class frm83バーコードシール
                 Exit Sub
             End If
 
-            Select Case frm83バーコードシール_KUBUN
-                Case "ログイン"
-                    M_SYSF_TB(132).PARA1 = txtCOUNT.Text
-                Case "ポイント"
-                    'ＡＳＫ印刷済カウンタの最後のナンバーをセット
-                    M_SYSF_TB(133).PARA1 = txtCOUNT.Text
-            End Select
+            PRINTED_COUNTER_SET()
 
             Dim workingRectangle As Rectangle = Screen.PrimaryScreen.WorkingArea
 
@@ -190,6 +178,17 @@ Public Class frm83バーコードシール
 
     End Sub
 
+
+    ''' <summary>Sets the typed printed counter (txtCOUNT) as the last number of the label kind.</summary>
+    Private Sub PRINTED_COUNTER_SET()
+        Select Case frm83バーコードシール_KUBUN
+            Case "ログイン"
+                M_SYSF_TB(132).PARA1 = txtCOUNT.Text
+            Case "ポイント"
+                'ＡＳＫ印刷済カウンタの最後のナンバーをセット
+                M_SYSF_TB(133).PARA1 = txtCOUNT.Text
+        End Select
+    End Sub
 
     Private Sub btnCANCEL_Click(sender As Object, e As EventArgs) Handles btnCANCEL.Click
         Me.Close()
