@@ -447,45 +447,45 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             // Clears data from any earlier attempt, such as a fallback retry, before the command
             // is built.
             _transactionState.ClearTransaction();
-            byte[] v = null;
-            byte[] l = null;
-            string yy = EMVCore.TorvovanTerminal.Others.Utility.StringUtility.GetDateStringFrom(_transactionState.DateDiff, MPIConstant.yyMMddHHmmssFormat);
+            byte[] body = null;
+            byte[] item = null;
+            string dateTime = EMVCore.TorvovanTerminal.Others.Utility.StringUtility.GetDateStringFrom(_transactionState.DateDiff, MPIConstant.yyMMddHHmmssFormat);
             // A zero amount is sent as 1, so the command always carries a non-zero amount.
             if (_transactionState.Amount == 0)
                 _transactionState.Amount = 1;
             // The decimal digits of the amount are read as hex, giving BCD: an amount of 1500
             // becomes bytes 0x15 0x00.
-            l = BinaryUtil.SerializeWithTag(0x9F02u,
+            item = BinaryUtil.SerializeWithTag(0x9F02u,
                                             BinaryUtil.BytesWithHexString(_transactionState.Amount.ToString(CultureCode.InvariantCulture)));
-            v = l;
+            body = item;
             // From a yyMMddHHmmss string such as "250314093015", characters 2 to 7 give the date
             // "250314" and 8 to 13 the time "093015", both in BCD.
-            l = BinaryUtil.SerializeWithTag(0x9Au,
-                                            BinaryUtil.BytesWithHexString(yy.Substring(2, 6)));
+            item = BinaryUtil.SerializeWithTag(0x9Au,
+                                            BinaryUtil.BytesWithHexString(dateTime.Substring(2, 6)));
             // Each item is appended to the end of the buffer, so the tags go out in the order they
             // are built.
-            Array.Resize(ref v, v.Length + l.Length);
-            l.CopyTo(v, v.Length - l.Length);
-            l = BinaryUtil.SerializeWithTag(0x9F21u, BinaryUtil.BytesWithHexString(yy.Substring(8, 6)));
-            Array.Resize(ref v, v.Length + l.Length);
-            l.CopyTo(v, v.Length - l.Length);
-            l = BinaryUtil.SerializeWithTag(0x9Cu, BinaryUtil.BytesWithHexString(MPIConstant.online_mode));
-            Array.Resize(ref v, v.Length + l.Length);
-            l.CopyTo(v, v.Length - l.Length);
-            l = BinaryUtil.SerializeWithTag(0xDFA203u, BinaryUtil.BytesWithHexString(MPIConstant.no_tip_amount));
-            Array.Resize(ref v, v.Length + l.Length);
-            l.CopyTo(v, v.Length - l.Length);
-            l = BinaryUtil.SerializeWithTag(0x5F36u, BinaryUtil.BytesWithHexString(MPIConstant.online_mode));
-            Array.Resize(ref v, v.Length + l.Length);
-            l.CopyTo(v, v.Length - l.Length);
-            l = BinaryUtil.SerializeWithTag(0xDFA204u, BinaryUtil.BytesWithHexString(MPIConstant.no_tip_amount));
-            Array.Resize(ref v, v.Length + l.Length);
-            l.CopyTo(v, v.Length - l.Length);
+            Array.Resize(ref body, body.Length + item.Length);
+            item.CopyTo(body, body.Length - item.Length);
+            item = BinaryUtil.SerializeWithTag(0x9F21u, BinaryUtil.BytesWithHexString(dateTime.Substring(8, 6)));
+            Array.Resize(ref body, body.Length + item.Length);
+            item.CopyTo(body, body.Length - item.Length);
+            item = BinaryUtil.SerializeWithTag(0x9Cu, BinaryUtil.BytesWithHexString(MPIConstant.online_mode));
+            Array.Resize(ref body, body.Length + item.Length);
+            item.CopyTo(body, body.Length - item.Length);
+            item = BinaryUtil.SerializeWithTag(0xDFA203u, BinaryUtil.BytesWithHexString(MPIConstant.no_tip_amount));
+            Array.Resize(ref body, body.Length + item.Length);
+            item.CopyTo(body, body.Length - item.Length);
+            item = BinaryUtil.SerializeWithTag(0x5F36u, BinaryUtil.BytesWithHexString(MPIConstant.online_mode));
+            Array.Resize(ref body, body.Length + item.Length);
+            item.CopyTo(body, body.Length - item.Length);
+            item = BinaryUtil.SerializeWithTag(0xDFA204u, BinaryUtil.BytesWithHexString(MPIConstant.no_tip_amount));
+            Array.Resize(ref body, body.Length + item.Length);
+            item.CopyTo(body, body.Length - item.Length);
             // All the items are wrapped in a single 0xE0 template as the command body.
-            v = BinaryUtil.SerializeWithTag(0xE0u, v);
+            body = BinaryUtil.SerializeWithTag(0xE0u, body);
             TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
             State = RequestState.WaitResponse;
-            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.StartTransaction, null, null, v));
+            TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.StartTransaction, null, null, body));
             // The timeout is set after the write so it only counts time spent waiting for the
             // reply.
             SetTimeout(MPIConstant.MPI_TIMEOUT_START_TRANSACTION);
