@@ -334,11 +334,11 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                 var _transactionState = StateArgs().TransactionState;
 
                 var _sred = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_Data);
-                var _kns = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_KSN);
+                var _sredKsn = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_KSN);
                 // A missing tag becomes a null value, which is still written as an empty tagged
                 // item so the layout stays fixed.
                 var _trackCiptherData = (_sred == null ? null : _sred.RawData);
-                var _ksn = (_kns == null ? null : _kns.RawData);
+                var _ksn = (_sredKsn == null ? null : _sredKsn.RawData);
                 _trackCiptherData = BinaryUtil.SerializeWithTag(0xDFAE02u, _trackCiptherData);
                 _ksn = BinaryUtil.SerializeWithTag(0xDFAE03u, _ksn);
                 var _tlvTrackCipther = _trackCiptherData;
