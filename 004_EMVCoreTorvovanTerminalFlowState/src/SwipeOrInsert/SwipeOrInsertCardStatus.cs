@@ -185,20 +185,20 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                             {
                                 var dataObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_Data);
                                 var ksnObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_KSN);
-                                var d = dataObj == null ? null : dataObj.RawData;
-                                var p = ksnObj == null ? null : ksnObj.RawData;
+                                var data = dataObj == null ? null : dataObj.RawData;
+                                var ksn = ksnObj == null ? null : ksnObj.RawData;
                                 // Each value is wrapped in its own tag and the two are joined. If
                                 // the data is 10 bytes and the KSN 12, and each tag adds 3 plus
                                 // its length bytes, the result is the data block followed by the
                                 // KSN block.
-                                d = BinaryUtil.SerializeWithTag(0xDFAE02, d);
-                                p = BinaryUtil.SerializeWithTag(0xDFAE03, p);
+                                data = BinaryUtil.SerializeWithTag(0xDFAE02, data);
+                                ksn = BinaryUtil.SerializeWithTag(0xDFAE03, ksn);
 
-                                var track2 = d;
-                                // Array.Resize copies into a new array, so track2 and d are no
+                                var track2 = data;
+                                // Array.Resize copies into a new array, so track2 and data are no
                                 // longer the same array after this line.
-                                Array.Resize<byte>(ref track2, track2.Length + p.Length);
-                                p.CopyTo(track2, track2.Length - p.Length);
+                                Array.Resize<byte>(ref track2, track2.Length + ksn.Length);
+                                ksn.CopyTo(track2, track2.Length - ksn.Length);
                                 ownArgs.TransactionState.eTrack2 = track2;
 
                                 // 20160322 new expiry date for recurring
@@ -243,14 +243,14 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                         {
                             var dataObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_Data);
                             var ksnObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_KSN);
-                            var d = dataObj == null ? null : dataObj.RawData;
-                            var p = ksnObj == null ? null : ksnObj.RawData;
-                            d = BinaryUtil.SerializeWithTag(0xDFAE02, d);
-                            p = BinaryUtil.SerializeWithTag(0xDFAE03, p);
+                            var data = dataObj == null ? null : dataObj.RawData;
+                            var ksn = ksnObj == null ? null : ksnObj.RawData;
+                            data = BinaryUtil.SerializeWithTag(0xDFAE02, data);
+                            ksn = BinaryUtil.SerializeWithTag(0xDFAE03, ksn);
 
-                            var track2 = d;
-                            Array.Resize<byte>(ref track2, track2.Length + p.Length);
-                            p.CopyTo(track2, track2.Length - p.Length);
+                            var track2 = data;
+                            Array.Resize<byte>(ref track2, track2.Length + ksn.Length);
+                            ksn.CopyTo(track2, track2.Length - ksn.Length);
                             ownArgs.TransactionState.eTrack2 = track2;
                             SetTimeout(MPIConstant.MPI_TIMEOUT_CHANGE_CARD_STATUS);
 

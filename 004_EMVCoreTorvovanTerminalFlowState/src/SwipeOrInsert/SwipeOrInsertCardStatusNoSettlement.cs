@@ -249,16 +249,16 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                         {
                             var dataObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_Data);
                             var ksnObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_KSN);
-                            var d = dataObj == null ? null : dataObj.RawData;
-                            var p = ksnObj == null ? null : ksnObj.RawData;
+                            var data = dataObj == null ? null : dataObj.RawData;
+                            var ksn = ksnObj == null ? null : ksnObj.RawData;
                             // Joins the tagged SRED data with the tagged KSN into one buffer, data
                             // first.
-                            d = BinaryUtil.SerializeWithTag(0xDFAE02, d);
-                            p = BinaryUtil.SerializeWithTag(0xDFAE03, p);
+                            data = BinaryUtil.SerializeWithTag(0xDFAE02, data);
+                            ksn = BinaryUtil.SerializeWithTag(0xDFAE03, ksn);
 
-                            var track2 = d;
-                            Array.Resize<byte>(ref track2, track2.Length + p.Length);
-                            p.CopyTo(track2, track2.Length - p.Length);
+                            var track2 = data;
+                            Array.Resize<byte>(ref track2, track2.Length + ksn.Length);
+                            ksn.CopyTo(track2, track2.Length - ksn.Length);
                             OwnArgs.TransactionState.eTrack2 = track2;
                             SetIsRetryServerCall(true);
                         }
