@@ -191,8 +191,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                                 // the data is 10 bytes and the KSN 12, and each tag adds 3 plus
                                 // its length bytes, the result is the data block followed by the
                                 // KSN block.
-                                data = BinaryUtil.SerializeWithTag(0xDFAE02, data);
-                                ksn = BinaryUtil.SerializeWithTag(0xDFAE03, ksn);
+                                data = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_Data, data);
+                                ksn = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_KSN, ksn);
 
                                 var track2 = data;
                                 // Array.Resize copies into a new array, so track2 and data are no
@@ -245,8 +245,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                             var ksnObj = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.SRED_KSN);
                             var data = dataObj == null ? null : dataObj.RawData;
                             var ksn = ksnObj == null ? null : ksnObj.RawData;
-                            data = BinaryUtil.SerializeWithTag(0xDFAE02, data);
-                            ksn = BinaryUtil.SerializeWithTag(0xDFAE03, ksn);
+                            data = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_Data, data);
+                            ksn = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_KSN, ksn);
 
                             var track2 = data;
                             Array.Resize<byte>(ref track2, track2.Length + ksn.Length);

@@ -253,8 +253,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                             var ksn = ksnObj == null ? null : ksnObj.RawData;
                             // Joins the tagged SRED data with the tagged KSN into one buffer, data
                             // first.
-                            data = BinaryUtil.SerializeWithTag(0xDFAE02, data);
-                            ksn = BinaryUtil.SerializeWithTag(0xDFAE03, ksn);
+                            data = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_Data, data);
+                            ksn = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_KSN, ksn);
 
                             var track2 = data;
                             Array.Resize<byte>(ref track2, track2.Length + ksn.Length);

@@ -339,8 +339,8 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                 // item so the layout stays fixed.
                 var _trackCiptherData = (_sred == null ? null : _sred.RawData);
                 var _ksn = (_sredKsn == null ? null : _sredKsn.RawData);
-                _trackCiptherData = BinaryUtil.SerializeWithTag(0xDFAE02u, _trackCiptherData);
-                _ksn = BinaryUtil.SerializeWithTag(0xDFAE03u, _ksn);
+                _trackCiptherData = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_Data, _trackCiptherData);
+                _ksn = BinaryUtil.SerializeWithTag((uint)TLVTag.SRED_KSN, _ksn);
                 var _tlvTrackCipther = _trackCiptherData;
                 // eTrack2 holds two tagged items back to back: the encrypted track data, then its
                 // key serial number.
