@@ -334,7 +334,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.InputPIN
                 if (forwardTag64.Length > 0)
                     tlvList.AddRange(BinaryUtil.SerializeWithTag(0x9F01, BinaryUtil.BytesWithHexString(forwardTag64)).ToArray());
 
-                forward = BinaryUtil.SerializeWithTag(0xE0, tlvList.ToArray());
+                forward = BinaryUtil.SerializeWithTag((uint)TLVTag.Command_Data, tlvList.ToArray());
             }
             TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
             // The state becomes WaitResponse before the write, so a reply that arrives quickly is

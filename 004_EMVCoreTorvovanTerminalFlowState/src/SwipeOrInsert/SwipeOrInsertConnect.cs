@@ -482,7 +482,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
             Array.Resize(ref body, body.Length + item.Length);
             item.CopyTo(body, body.Length - item.Length);
             // All the items are wrapped in a single 0xE0 template as the command body.
-            body = BinaryUtil.SerializeWithTag(0xE0u, body);
+            body = BinaryUtil.SerializeWithTag((uint)TLVTag.Command_Data, body);
             TorvovanManager.receiveResponseType = EAManager.ReceiveResponseType.NoneOrError;
             State = RequestState.WaitResponse;
             TorvovanManager.WriteData(MPICommandCreater.CommandWithType(MPICommandType.StartTransaction, null, null, body));
