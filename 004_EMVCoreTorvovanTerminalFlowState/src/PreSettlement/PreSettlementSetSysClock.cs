@@ -57,9 +57,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 			new EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater();
 			byte[] body, timeTlv;
 			byte[] date = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(0, 6));
-			body = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(154, date);
+			body = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag((uint)EMVCore.TorvovanTerminal.TLVParser.Parser.TLVTag.UNKNOWN_F, date);
 			byte[] time = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(6, 6));
-			timeTlv = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag(40737, time);
+			timeTlv = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag((uint)EMVCore.TorvovanTerminal.TLVParser.Parser.TLVTag.UNKNOWN_G, time);
 			// Appends the second TLV after the first, so the inner body is both TLVs in order.
 			System.Array.Resize<byte>(ref body, body.Length + timeTlv.Length);
 			timeTlv.CopyTo(body, body.Length - timeTlv.Length);

@@ -167,7 +167,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			byte[] issuerAuthenticationData = (issuerAuthenticationDataTlv != null) ? issuerAuthenticationDataTlv.RawData : null;
 			if (issuerAuthenticationData != null && issuerAuthenticationData.Length != 0)
 			{
-				commandData.AddRange(BinaryUtil.SerializeWithTag(145u, issuerAuthenticationData).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag((uint)TLVTag.UNKNOWN_Q, issuerAuthenticationData).ToArray());
 			}
 			// When neither the 138 nor the 145 tag was supplied, a default 138 value from MPI_3F
 			// is sent in its place, so the reader always gets a tag 138 or a tag 145.
@@ -182,13 +182,13 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 			byte[] issuerScriptTemplate1 = (issuerScriptTemplate1Tlv != null) ? issuerScriptTemplate1Tlv.RawData : null;
 			if (issuerScriptTemplate1 != null && issuerScriptTemplate1.Length != 0)
 			{
-				commandData.AddRange(BinaryUtil.SerializeWithTag(113u, issuerScriptTemplate1).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag((uint)TLVTag.UNKNOWN_O, issuerScriptTemplate1).ToArray());
 			}
 			TLVObject issuerScriptTemplate2Tlv = MPIUtil.TlvObjectForDictionary(authTlv, TLVTag.UNKNOWN_P);
 			byte[] issuerScriptTemplate2 = (issuerScriptTemplate2Tlv != null) ? issuerScriptTemplate2Tlv.RawData : null;
 			if (issuerScriptTemplate2 != null && issuerScriptTemplate2.Length != 0)
 			{
-				commandData.AddRange(BinaryUtil.SerializeWithTag(114u, issuerScriptTemplate2).ToArray());
+				commandData.AddRange(BinaryUtil.SerializeWithTag((uint)TLVTag.UNKNOWN_P, issuerScriptTemplate2).ToArray());
 			}
 			// Every collected tag is wrapped in a single 224 (0xE0) container, which goes out even
 			// if only the fallback tag is inside.
