@@ -54,7 +54,6 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 		/// </summary>
 		private byte[] sysclockData(string input)
 		{
-			new EMVCore.TorvovanTerminal.TorvovanManager.MPICommandCreater();
 			byte[] body, timeTlv;
 			byte[] date = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.BytesWithHexString(input.Substring(0, 6));
 			body = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.SerializeWithTag((uint)EMVCore.TorvovanTerminal.TLVParser.Parser.TLVTag.UNKNOWN_F, date);
