@@ -43,17 +43,17 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
         /// <summary>
         /// コマンドタイプ
         /// </summary>
-        private static readonly byte cmdType01 = 0x01;
+        private static readonly byte cmdType = 0x01;
 
         /// <summary>
         /// サービスID
         /// </summary>
-        private static readonly byte cmdType02 = 0x00;
+        private static readonly byte cmdServiceID = 0x00;
 
         /// <summary>
         /// データフィールド以降のデータバイト数(初期値は必須データ項目数)
         /// </summary>
-        private static readonly byte cmdType03 = 0x04;
+        private static readonly byte cmdDataByteCount = 0x04;
 
         /// <summary>
         /// コマンド作成クラス
@@ -65,7 +65,7 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
         /// <summary>
         /// MPIコマンドの固定ヘッダー
         /// </summary>
-        private static byte[] cmdHeader = new byte[] { cmdType01, cmdType02, cmdType03 };
+        private static byte[] cmdHeader = new byte[] { cmdType, cmdServiceID, cmdDataByteCount };
 
         /// <summary>
         /// 送信コマンドのディヴァイスコマンドコードタイプ部分のフォーマット
@@ -214,7 +214,7 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             bool useInputData = false;
                    
             //コマンド固定字
-            commandHeaderWithDataBefore = new byte[] { cmdType01, 0x00, cmdType03 };
+            commandHeaderWithDataBefore = new byte[] { cmdType, 0x00, cmdDataByteCount };
 
             // コマンドコード
             cdField = MPICommandCreater.CommandWithType(type, ref useInputData);
