@@ -214,7 +214,7 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             bool useInputData = false;
                    
             //コマンド固定字
-            commandHeaderWithDataBefore = new byte[] { cmdType, 0x00, cmdDataByteCount };
+            commandHeaderWithDataBefore = new byte[] { cmdType, cmdServiceID, cmdDataByteCount };
 
             // コマンドコード
             cdField = MPICommandCreater.CommandWithType(type, ref useInputData);
