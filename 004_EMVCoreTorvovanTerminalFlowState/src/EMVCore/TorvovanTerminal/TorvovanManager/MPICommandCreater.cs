@@ -209,7 +209,7 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             byte[] commandHeaderWithDataBefore;
             byte[] commandWithoutChecksum;
             byte[] cdField;
-            byte dfField;
+            byte paramByte;
 
             bool useInputData = false;
                    
@@ -222,16 +222,16 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
             // パラメータ1
             if (string.IsNullOrEmpty(p1) == false)
             {
-                dfField = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.ByteWithHexString(p1);
+                paramByte = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.ByteWithHexString(p1);
                 // P1 and P2 are single hex bytes written at code positions 2 and 3.
-                cdField[2] = dfField;
+                cdField[2] = paramByte;
             }
             
             // パラメータ2
             if (string.IsNullOrEmpty(p2) == false)
             {
-                dfField = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.ByteWithHexString(p2);
-                cdField[3] = dfField;
+                paramByte = EMVCore.TorvovanTerminal.TLVParser.Parser.BinaryUtil.ByteWithHexString(p2);
+                cdField[3] = paramByte;
             }
             
             dataChField = null;
