@@ -387,8 +387,7 @@ namespace EMVCore.TorvovanTerminal.TorvovanManager
         /// <returns>送信コマンド初期化クラスのインスタンス</returns>
         private MPICommandCreater ForWriteCommand()
         {
-            MPICommandCreater creater = null;
-            return creater;
+            return null;
         }
     }
 }
