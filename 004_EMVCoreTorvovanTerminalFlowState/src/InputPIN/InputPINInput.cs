@@ -182,9 +182,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.InputPIN
                     {
                         WaitsInputPIN = false;
                         TorvovanManager.CloseSession();
-                        var abortResult2 = Result;
-                        abortResult2.NextArgs = Args;
-                        abortResult2.Treated = true;
+                        var timeoutResult = Result;
+                        timeoutResult.NextArgs = Args;
+                        timeoutResult.Treated = true;
                         RaiseResultWithLastState(FlowStateResult.RequestState.Error);
                         return;
                     }

@@ -647,25 +647,25 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
                 case HandleForResponse.Forward_Fallback:
                 case HandleForResponse.Forward_Invalid_Card:
                     StateArgs().AfterType = SwipeOrInsertStateArgs.SwipeOrInsertAfterTypes.TopMenu;
-                    var result1 = Result;
+                    var abortResult = Result;
                     // These errors abort the transaction and ask for logs to be sent; the result
                     // is marked as handled with an Error state.
                     StateArgs().SendLog = true;
                     if (StateArgs().FlowType == SwipeOrInsertStateArgs.SwipeOrInsertFlowTypes.Settlement)
-                        result1.NextFlow = new SwipeOrInsertAbortTransaction();
+                        abortResult.NextFlow = new SwipeOrInsertAbortTransaction();
                     else
-                        result1.NextFlow = new SwipeOrInsertAbortTransactionNoSettlement();
-                    result1.NextArgs = Args;
-                    result1.Treated = true;
-                    result1.Continuation = true;
+                        abortResult.NextFlow = new SwipeOrInsertAbortTransactionNoSettlement();
+                    abortResult.NextArgs = Args;
+                    abortResult.Treated = true;
+                    abortResult.Continuation = true;
                     RaiseResultWithLastState(RequestState.Error);
                     break;
                 case HandleForResponse.Fallback:
                     this.TorvovanManager.CloseSession();
-                    var result2 = Result;
-                    result2.NextFlow = new SwipeOrInsertConnect();
-                    result2.NextArgs = Args;
-                    result2.Continuation = true;
+                    var fallbackResult = Result;
+                    fallbackResult.NextFlow = new SwipeOrInsertConnect();
+                    fallbackResult.NextArgs = Args;
+                    fallbackResult.Continuation = true;
                     RaiseResultWithLastState(RequestState.ReceivedResponse);
                     break;
                 default:
