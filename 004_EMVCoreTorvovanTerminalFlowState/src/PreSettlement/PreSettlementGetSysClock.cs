@@ -31,15 +31,15 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
         public override void SolicitedResponseDidReceive(ResponseData response)
         {
             TLVObject responseData = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.UNKNOWN_F);
-            byte[] responseDataF = (responseData == null) ? null : responseData.RawData;
-            if (responseDataF == null || responseDataF.Length == 0)
+            byte[] dateBytes = (responseData == null) ? null : responseData.RawData;
+            if (dateBytes == null || dateBytes.Length == 0)
             {
                 return;
             }
 
             responseData = MPIUtil.TlvObjectForDictionary(response.Tlv, TLVTag.UNKNOWN_G);
-            byte[] responseDataG = (responseData == null) ? null : responseData.RawData;
-            if (responseDataG == null || responseDataG.Length == 0)
+            byte[] timeBytes = (responseData == null) ? null : responseData.RawData;
+            if (timeBytes == null || timeBytes.Length == 0)
             {
                 return;
             }
@@ -58,7 +58,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 
             // Both tags are joined as hex digits; the compare step expects a 12-digit
             // yyMMddHHmmss-style string, first 6 as date, last 6 as time.
-            Args.SystemClock = BinaryUtil.HexStringWithBytes(responseDataF) + BinaryUtil.HexStringWithBytes(responseDataG);
+            Args.SystemClock = BinaryUtil.HexStringWithBytes(dateBytes) + BinaryUtil.HexStringWithBytes(timeBytes);
 
             // The "20" prefix turns the two-digit year into a four-digit one before parsing with
             // the clock format.
