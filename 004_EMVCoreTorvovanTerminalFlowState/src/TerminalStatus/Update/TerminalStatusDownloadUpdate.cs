@@ -14,7 +14,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
     public class TerminalStatusDownloadUpdate : HttpFlowState
     {
         private TerminalStatusStateArgs LocalArgs { get; set; }
-        private string DialogText { get; set; }
+        private string DownloadFolder { get; set; }
 
         
         public override void Execute()
@@ -43,17 +43,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
             switch (type)
             {
                 case UpdateStateArgs.UpdateStateDownloadFileType.OS:
-                    DialogText = MPIConstant.DOWNLOAD_FILE_TYPE_OS_PATH;
+                    DownloadFolder = MPIConstant.DOWNLOAD_FILE_TYPE_OS_PATH;
                     DownloadTypeFilePath = MPIConstant.DOWNLOAD_FILE_TYPE_OS;
                     break;
 
                 case UpdateStateArgs.UpdateStateDownloadFileType.MPI:
-                    DialogText = MPIConstant.DOWNLOAD_FILE_TYPE_MPI_PATH;
+                    DownloadFolder = MPIConstant.DOWNLOAD_FILE_TYPE_MPI_PATH;
                     DownloadTypeFilePath = MPIConstant.DOWNLOAD_FILE_TYPE_MPI;
                     break;
 
                 case UpdateStateArgs.UpdateStateDownloadFileType.Config:
-                    DialogText = MPIConstant.DOWNLOAD_FILE_TYPE_CONFIG_PATH;
+                    DownloadFolder = MPIConstant.DOWNLOAD_FILE_TYPE_CONFIG_PATH;
                     DownloadTypeFilePath = MPIConstant.DOWNLOAD_FILE_TYPE_CONFIG;
                     break;
             }
@@ -103,7 +103,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
             }
             if (IsSuccess)
             {
-                string filePath = Directory.GetCurrentDirectory() + @"\" + MPIConstant.DOWNLOAD_FILE_TEMP_PATH + @"\" + DialogText;
+                string filePath = Directory.GetCurrentDirectory() + @"\" + MPIConstant.DOWNLOAD_FILE_TEMP_PATH + @"\" + DownloadFolder;
                 if (!Directory.Exists(filePath))
                 {
                     DirectoryInfo DirctPath = Directory.CreateDirectory(filePath);
@@ -172,7 +172,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
             if (!update.IsAllDownloaded())
             {
                 string tempPath = string.Empty;
-                tempPath = Directory.GetCurrentDirectory() + @"\" + MPIConstant.DOWNLOAD_FILE_TEMP_PATH + @"\" + DialogText;
+                tempPath = Directory.GetCurrentDirectory() + @"\" + MPIConstant.DOWNLOAD_FILE_TEMP_PATH + @"\" + DownloadFolder;
                 LocalArgs.UpdateState.SetUpdateInfoWithDownloadFileType(update.DownloadFileType, tempPath);
 
                 bool hasDownLoadFile = update.SeekValidDownloadFileType();
