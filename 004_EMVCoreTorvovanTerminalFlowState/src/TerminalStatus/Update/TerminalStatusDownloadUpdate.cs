@@ -38,27 +38,27 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
         {
             AppDelegate.ByteDownLoadFile = null;
             bool IsSuccess = true;
-            string DownloadTypeFilePath = null;
+            string fileType = null;
 
             switch (type)
             {
                 case UpdateStateArgs.UpdateStateDownloadFileType.OS:
                     DownloadFolder = MPIConstant.DOWNLOAD_FILE_TYPE_OS_PATH;
-                    DownloadTypeFilePath = MPIConstant.DOWNLOAD_FILE_TYPE_OS;
+                    fileType = MPIConstant.DOWNLOAD_FILE_TYPE_OS;
                     break;
 
                 case UpdateStateArgs.UpdateStateDownloadFileType.MPI:
                     DownloadFolder = MPIConstant.DOWNLOAD_FILE_TYPE_MPI_PATH;
-                    DownloadTypeFilePath = MPIConstant.DOWNLOAD_FILE_TYPE_MPI;
+                    fileType = MPIConstant.DOWNLOAD_FILE_TYPE_MPI;
                     break;
 
                 case UpdateStateArgs.UpdateStateDownloadFileType.Config:
                     DownloadFolder = MPIConstant.DOWNLOAD_FILE_TYPE_CONFIG_PATH;
-                    DownloadTypeFilePath = MPIConstant.DOWNLOAD_FILE_TYPE_CONFIG;
+                    fileType = MPIConstant.DOWNLOAD_FILE_TYPE_CONFIG;
                     break;
             }
             CallBack.ShowIndicator(CoreMessage.GetMessage("dialog_migrating_home"), CancelDownload);
-            var httpRequest = HttpCommunicationAPIUtil.httpCommunicationWithTMSDownloadFile(DownloadTypeFilePath, id
+            var httpRequest = HttpCommunicationAPIUtil.httpCommunicationWithTMSDownloadFile(fileType, id
 );
             var structResponseData= httpRequest.ExecutePost();
             if (!structResponseData.Result)
