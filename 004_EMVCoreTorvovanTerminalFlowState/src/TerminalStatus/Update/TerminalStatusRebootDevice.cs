@@ -67,7 +67,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
                 return;
             }
             FlowStateResult continueState = Result;
-            var UpdateState = LocalArgs.UpdateState as UpdateStateArgs;
+            var UpdateState = LocalArgs.UpdateState;
             TripleDes tripleDES = new TripleDes();
             var Setting = Settings.Default.VersionConfirmDate;
             if (Setting == null)
