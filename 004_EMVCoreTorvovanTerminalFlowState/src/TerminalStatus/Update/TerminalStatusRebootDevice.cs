@@ -69,17 +69,17 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
             FlowStateResult continueState = Result;
             var UpdateState = LocalArgs.UpdateState;
             TripleDes tripleDES = new TripleDes();
-            var Setting = Settings.Default.VersionConfirmDate;
-            if (Setting == null)
+            var versionConfirmCollection = Settings.Default.VersionConfirmDate;
+            if (versionConfirmCollection == null)
             {
-                Setting = new StringCollection();
+                versionConfirmCollection = new StringCollection();
             }
             Dictionary<string, Dictionary<string, string>> _dictReadFileValues = new Dictionary<string, Dictionary<string, string>>();
             Dictionary<string, string> _dictReadFileValue = new Dictionary<string, string>();
 
             Dictionary<string, string> _dictTerminalFileValue = new Dictionary<string, string>();
 
-            foreach (string str in Setting)
+            foreach (string str in versionConfirmCollection)
             {
                 string _strReadFileValue = tripleDES.Decryptor(Convert.FromBase64String(str));
                 if (!_strReadFileValue.Equals(string.Empty))
@@ -136,12 +136,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
                     UpdateState.ReconfirmConfig = true;
                     break;
             }
-            Setting.Clear();
+            versionConfirmCollection.Clear();
             if (_dictReadFileValues.Count == 0)
             {
-                Setting.Add(Convert.ToBase64String(tripleDES.Encryptor(LocalArgs.TerminalSerial + "," + MPIConstant.DEFAULT_VERSION_CONFIRM_DATE_OS
+                versionConfirmCollection.Add(Convert.ToBase64String(tripleDES.Encryptor(LocalArgs.TerminalSerial + "," + MPIConstant.DEFAULT_VERSION_CONFIRM_DATE_OS
  + "," + LocalArgs.VersionConfirmDate)));
-                Setting.Add(Convert.ToBase64String(tripleDES.Encryptor(LocalArgs.TerminalSerial + "," + MPIConstant.DEFAULT_VERSION_CONFIRM_DATE_MPI
+                versionConfirmCollection.Add(Convert.ToBase64String(tripleDES.Encryptor(LocalArgs.TerminalSerial + "," + MPIConstant.DEFAULT_VERSION_CONFIRM_DATE_MPI
  + "," + LocalArgs.VersionConfirmDate)));
             }
             else
@@ -160,12 +160,12 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
 
                     foreach (var strFileType in _dictTerminalFileValue.Keys)
                     {
-                        Setting.Add(Convert.ToBase64String(tripleDES.Encryptor(strTermId + "," + strFileType + "," + _dictTerminalFileValue[strFileType])));
+                        versionConfirmCollection.Add(Convert.ToBase64String(tripleDES.Encryptor(strTermId + "," + strFileType + "," + _dictTerminalFileValue[strFileType])));
                     }
                 }
             }
 
-            Settings.Default.VersionConfirmDate = Setting;
+            Settings.Default.VersionConfirmDate = versionConfirmCollection;
             Settings.Default.Save();
 
             UpdateState.SeekValidUpdateFileType();
