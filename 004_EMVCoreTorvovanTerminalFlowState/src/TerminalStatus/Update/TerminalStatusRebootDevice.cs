@@ -123,9 +123,9 @@ namespace EMVCore.TorvovanTerminal.FlowState.TerminalStatus.Update
                     if (UpdateState.ExistsConfigUpdate())
                     {
                         StringCollection _strCollConfigVersion = new StringCollection();
-                        foreach (var strDriName in LocalArgs.LatestConfigVersions.Keys)
+                        foreach (var strConfigName in LocalArgs.LatestConfigVersions.Keys)
                         {
-                            string _strConfigVersion = Convert.ToBase64String(tripleDES.Encryptor(strDriName + "," + LocalArgs.LatestConfigVersions[strDriName]));
+                            string _strConfigVersion = Convert.ToBase64String(tripleDES.Encryptor(strConfigName + "," + LocalArgs.LatestConfigVersions[strConfigName]));
                             _strCollConfigVersion.Add(_strConfigVersion);
                         }
                         MPISettingsXML.Value.TermInfo.Last_Config_Version = Convert.ToBase64String(tripleDES.Encryptor(AppDelegate.Latest_Config_Version));
