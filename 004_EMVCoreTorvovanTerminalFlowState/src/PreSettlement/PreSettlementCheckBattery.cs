@@ -16,7 +16,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
     public class PreSettlementCheckBattery : MPIFlowState
     {
         private PreSettlementStateArgs _args;
-        private UInt32 _batterStatus;
+        private UInt32 _batteryLevel;
 
         public PreSettlementCheckBattery()
         {}
@@ -31,14 +31,14 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
             _args = value;
         }
 
-        private UInt32 batterStatus()
+        private UInt32 batteryLevel()
         {
-            return _batterStatus;
+            return _batteryLevel;
         }
 
-        private void batterStatus(UInt32 value)
+        private void batteryLevel(UInt32 value)
         {
-            _batterStatus = value;
+            _batteryLevel = value;
         }
 
         private void ResultWithCancelAlert(MessageBoxResult resultValue)
@@ -50,7 +50,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
 
             // The level is checked again here to tell the blocking case apart: Treated ends the
             // flow, while the warning case continues to get device.
-            if (batterStatus() >= 0 && batterStatus() <= (Double)MPIConstant.TERMINAL_BATTERY_ERROR_BORDER)
+            if (batteryLevel() >= 0 && batteryLevel() <= (Double)MPIConstant.TERMINAL_BATTERY_ERROR_BORDER)
             {
                 Result.Treated = true;
             }
@@ -84,16 +84,16 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
             // State leaves WaitResponse here, so a second reply is dropped by the base class.
             State = FlowStateResult.RequestState.ReceivedResponse;
 
-            batterStatus((UInt32)BinaryUtil.ByteWithBytes(batteryBytes));
-            if (batterStatus() >= 0 && batterStatus() <= (Double)MPIConstant.TERMINAL_BATTERY_ERROR_BORDER)
+            batteryLevel((UInt32)BinaryUtil.ByteWithBytes(batteryBytes));
+            if (batteryLevel() >= 0 && batteryLevel() <= (Double)MPIConstant.TERMINAL_BATTERY_ERROR_BORDER)
             {
                 CallBack.CloseIndicator();
                 ResultWithCancelAlert(ShowMessages.ShowMessage(
                     CoreMessage.GetMessage("MsgHintNoBattery"),
                     CoreMessage.GetMessage("MsgTitleNoBattery")));
             }
-            else if (batterStatus() >= ((Double)MPIConstant.TERMINAL_BATTERY_ERROR_BORDER + 1) 
-                 && batterStatus() <= (Double)MPIConstant.TERMINAL_BATTERY_WARNING_BORDER)
+            else if (batteryLevel() >= ((Double)MPIConstant.TERMINAL_BATTERY_ERROR_BORDER + 1) 
+                 && batteryLevel() <= (Double)MPIConstant.TERMINAL_BATTERY_WARNING_BORDER)
             {
                 CallBack.CloseIndicator();
                 ResultWithCancelAlert(ShowMessages.ShowMessage(
