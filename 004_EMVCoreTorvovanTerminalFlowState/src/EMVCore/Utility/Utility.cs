@@ -35,17 +35,17 @@ namespace EMVCore.Utility
 
 		public byte[] Encryptor(string strSource)
 		{
-			Encrypter encFact = new Encrypter(EncryptionAlgorithm.TripleDes);
-			encFact.SetIV(Encoding.Unicode.GetBytes(this.IV));  //setting the IV property from string to byteArray.
-			var enc = encFact.Encrypt(Encoding.Unicode.GetBytes(strSource), Encoding.Unicode.GetBytes(this.Key));  //Encoding the strSource and Key{strings} to byte Array.
+			Encrypter encrypter = new Encrypter(EncryptionAlgorithm.TripleDes);
+			encrypter.SetIV(Encoding.Unicode.GetBytes(this.IV));  //setting the IV property from string to byteArray.
+			var enc = encrypter.Encrypt(Encoding.Unicode.GetBytes(strSource), Encoding.Unicode.GetBytes(this.Key));  //Encoding the strSource and Key{strings} to byte Array.
 			return enc;
 		}
 
 		public string Decryptor(byte[] byteSource)
 		{
-			Decrypter encFact = new Decrypter(EncryptionAlgorithm.TripleDes);
-			encFact.SetIV(Encoding.Unicode.GetBytes(this.IV));  //setting the IV property from string to byteArray.
-			var dec = encFact.Decrypt(byteSource, Encoding.Unicode.GetBytes(this.Key));
+			Decrypter decrypter = new Decrypter(EncryptionAlgorithm.TripleDes);
+			decrypter.SetIV(Encoding.Unicode.GetBytes(this.IV));  //setting the IV property from string to byteArray.
+			var dec = decrypter.Decrypt(byteSource, Encoding.Unicode.GetBytes(this.Key));
 			return Encoding.Unicode.GetString(dec);
 		}
 	}
