@@ -37,8 +37,7 @@ namespace EMVCore.Utility
 		{
 			Encrypter encrypter = new Encrypter(EncryptionAlgorithm.TripleDes);
 			encrypter.SetIV(Encoding.Unicode.GetBytes(this.IV));  //setting the IV property from string to byteArray.
-			var enc = encrypter.Encrypt(Encoding.Unicode.GetBytes(strSource), Encoding.Unicode.GetBytes(this.Key));  //Encoding the strSource and Key{strings} to byte Array.
-			return enc;
+			return encrypter.Encrypt(Encoding.Unicode.GetBytes(strSource), Encoding.Unicode.GetBytes(this.Key));  //Encoding the strSource and Key{strings} to byte Array.
 		}
 
 		public string Decryptor(byte[] byteSource)
