@@ -101,7 +101,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.PreSettlement
         /// <param name="downloadFileType"></param>
         private void DownloadProcess(UpdateStateArgs.UpdateStateDownloadFileType downloadFileType, string downloadFileID)
         {
-            // bug NO.682 DLファイルの更新処理追加
+            // DLファイルの更新処理: 前回のダウンロードデータをクリアする
             AppDelegate.ByteDownLoadFile = null;
 
             string downloadFileTypeStr = null;
