@@ -110,22 +110,22 @@ namespace EMVCore.TorvovanTerminal.FlowState.Common.SendLog
         }
         
                 
-        void CheckConnectionMethod(Object obj, System.Timers.ElapsedEventArgs e)
+        void CheckConnectionMethod(Object sender, System.Timers.ElapsedEventArgs e)
         {
             // While the Bluetooth worker is busy the handler returns without re-arming, so that
             // tick produces no retry.
             if (EAManager.WokerBluetooth.IsBusy) {
                 return;
             }
-            ((System.Timers.Timer)obj).Enabled = false;
+            ((System.Timers.Timer)sender).Enabled = false;
             // Retries stop once the overall timeout has fired or been cancelled.
             if (!this.reconnectTimer.Enabled) return;
             Execute();
         }
-        void IntervalTimerMethod(Object obj, System.Timers.ElapsedEventArgs e)
+        void IntervalTimerMethod(Object sender, System.Timers.ElapsedEventArgs e)
         {
             if (EAManager.WokerBluetooth.IsBusy) {
-                ((System.Timers.Timer)obj).Enabled = true;
+                ((System.Timers.Timer)sender).Enabled = true;
                 return;
             }
             IntervalTimerDisable();
