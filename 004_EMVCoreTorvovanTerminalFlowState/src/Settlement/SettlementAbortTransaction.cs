@@ -61,7 +61,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.Settlement
 				CancelTimeout();
 				FlowStateResult result = Result;
 				// The next step is resolved by reflection from this flow's name.
-				EMVCore.AssemblyClass.AssemblyParameters parameters = h.bz((FlowState)this, i.cj(-1296120153));
+				EMVCore.AssemblyClass.AssemblyParameters parameters = h.bz(this, i.cj(-1296120153));
 				result.NextFlow = EMVCore.AssemblyClass.AssemblyInfo.CreateInstance(parameters);
 				result.NextArgs = Args;
 				result.Continuation = true;
