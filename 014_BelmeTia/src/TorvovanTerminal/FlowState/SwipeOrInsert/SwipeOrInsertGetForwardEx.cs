@@ -238,7 +238,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             // timeout comes back. Every exit path below closes it before showing a dialog.
             TypeResponseData response = api.ExecutePost();
             XMLParserEx xmlParser = new XMLParserEx();
-            TypeResultData TRD = xmlParser.GetResponseData(response.Contents);
+            TypeResultData resultData = xmlParser.GetResponseData(response.Contents);
 
             // 失敗時
             if (response.Result == false)
@@ -262,7 +262,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
             }
 
             // メッセージが正常の場合 OK
-            if (this.ResultCodeCheck(TRD))
+            if (this.ResultCodeCheck(resultData))
             {
                 // A successful Transaction goes straight to DoSplit without setting NextFlow,
                 // unlike gotoNextFlow, which may choose abort or log steps.
@@ -289,30 +289,30 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
         /// <summary>
         /// ResultCode処理
         /// </summary>
-        /// <param name="TRD"></param>
-        private bool ResultCodeCheck(TypeResultData TRD)
+        /// <param name="resultData"></param>
+        private bool ResultCodeCheck(TypeResultData resultData)
         {
             // The indicator is closed first, because every branch may open a modal dialog.
             CallBack.CloseIndicator();
-            String resultCode = TRD.ResultCd;
+            String resultCode = resultData.ResultCd;
             // 「メッセージコード：00000-00-00」に分割する
             String[] codeArray = resultCode.Split('-');
             // 「00000-00-00」の場合
             if (String.Equals(codeArray[1], (HttpPawConstant.DEFAULT_00) ))
             {
                 // 関連データをStateに保持する
-                this.GetSwipeOrInsertState().TransactionState.Forward = TRD.ResultData;
+                this.GetSwipeOrInsertState().TransactionState.Forward = resultData.ResultData;
                 // Forwardの方式を保持する
-                this.GetSwipeOrInsertState().PayMethod = TRD.ResultData[AppConstant.KEY_PAY_METHOD].ToString();
+                this.GetSwipeOrInsertState().PayMethod = resultData.ResultData[AppConstant.KEY_PAY_METHOD].ToString();
                 // PayMethod and PayTimes are read with ToString, so both keys must be present in
                 // ResultData on success.
-                this.GetSwipeOrInsertState().PayTimes = TRD.ResultData[AppConstant.KEY_PAY_TIMES].ToString();
+                this.GetSwipeOrInsertState().PayTimes = resultData.ResultData[AppConstant.KEY_PAY_TIMES].ToString();
                 return true;
             }
             else if (String.Equals(codeArray[1], (HttpPawConstant.DEFAULT_02)))
             {
                 // 特定エラーコードの判定
-                this.MessageBoxResult(TRD.ErrorMessage, false);
+                this.MessageBoxResult(resultData.ErrorMessage, false);
             }
             // それ以外のコードの場合
             else
@@ -329,7 +329,7 @@ namespace BelmeTia.TorvovanTerminal.FlowState.SwipeOrInsert
                 // 未定義エラー
                 else
                 {
-                    errorMessage = TRD.ErrorMessage;
+                    errorMessage = resultData.ErrorMessage;
                 }
                 // forward側のエラー 
                 this.MessageBoxlResultCheck(EMVCore.Common.ShowMessages.ShowMessage(errorMessage,
