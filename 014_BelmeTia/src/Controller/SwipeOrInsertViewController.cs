@@ -461,13 +461,13 @@ namespace BelmeTia.Controller
             }
 
             XMLParserEx xmlParser = new XMLParserEx();
-            TypeResultData rst = xmlParser.GetResponseData(response.Contents);
+            TypeResultData resultData = xmlParser.GetResponseData(response.Contents);
 
-            if (ReceivedResultData(rst))
+            if (ReceivedResultData(resultData))
             {
                 //- Sales completion
                 Dictionary<string, string> resultMap = new Dictionary<string, string>();
-                foreach (System.Collections.DictionaryEntry entry in rst.ResultData)
+                foreach (System.Collections.DictionaryEntry entry in resultData.ResultData)
                 {
                     // Add throws if the reply repeats a key.
                     resultMap.Add(entry.Key.ToString(), entry.Value.ToString());
@@ -488,15 +488,15 @@ namespace BelmeTia.Controller
         /// <summary>
         /// Gets a response and processing is done
         /// </summary>
-        /// <param name="RDat">Response information</param>
+        /// <param name="resultData">Response information</param>
         /// <returns>Processing Result(true:Normal/false:Abnormal)</returns>
-        private bool ReceivedResultData(TypeResultData RDat)
+        private bool ReceivedResultData(TypeResultData resultData)
         {
             // Branch by response type (Normal: 00 or not)
-            string[] retcds = RDat.ResultCd.Split('-');
+            string[] retcds = resultData.ResultCd.Split('-');
 
             Dictionary<string, string> resultMap = new Dictionary<string, string>();
-            foreach (System.Collections.DictionaryEntry entry in RDat.ResultData)
+            foreach (System.Collections.DictionaryEntry entry in resultData.ResultData)
             {
                 // Add throws if the reply repeats a key.
                 resultMap.Add(entry.Key.ToString(), entry.Value.ToString());
@@ -514,7 +514,7 @@ namespace BelmeTia.Controller
             {
                 //- E.g 01 (Login error), 02 (Transaction error), etc.
                 SetErrorFlow(ErrorFlow.ErrLogout);
-                ResultOfMessageBox(ShowMessages.ShowMessage(RDat.ErrorMessage, CoreMessage.GetMessage(EMVCore.Common.Resources.CommunicationErr)));
+                ResultOfMessageBox(ShowMessages.ShowMessage(resultData.ErrorMessage, CoreMessage.GetMessage(EMVCore.Common.Resources.CommunicationErr)));
                 return false;
             }
         }
