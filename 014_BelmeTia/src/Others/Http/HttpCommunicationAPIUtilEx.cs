@@ -811,28 +811,28 @@ namespace BelmeTia.Others.Http
                 reqParam[HttpPawConstant.IC_FLG] = icFlg;
             }
 
-            PawAPINames names;
+            PawAPINames pawApiName;
             // A tranClass that matches neither constant, including null, falls through to the card
             // endpoint.
             switch (tranClass) {
                 //カード
                 case HttpPawConstant.TRAN_CLASS_CARD:
-                    names = PawAPINames.URL_GET_PAYCARD_DATA_CPT;
+                    pawApiName = PawAPINames.URL_GET_PAYCARD_DATA_CPT;
                     break;
                 //デジタルマネー
                 case HttpPawConstant.TRAN_CLASS_DIGITAL:
-                    names = PawAPINames.URL_GET_PAY_DIGITAL_MONEY_DATA_DMPT;
+                    pawApiName = PawAPINames.URL_GET_PAY_DIGITAL_MONEY_DATA_DMPT;
                     break;
                 // Any unrecognised transaction class is queried as card data.
                 default:
-                    names = PawAPINames.URL_GET_PAYCARD_DATA_CPT;
+                    pawApiName = PawAPINames.URL_GET_PAYCARD_DATA_CPT;
                     break;
             }
 
             return HttpCommunicationEx.httpCommunicationExWithURL(
                                                     PawAppDelegate.FrameworkURL,
                                                     reqParam,
-                                                    names);
+                                                    pawApiName);
         }
 
         /// <summary>
@@ -973,27 +973,27 @@ namespace BelmeTia.Others.Http
             reqParam[HttpPawConstant.START_DATE] = startDate;
             reqParam[HttpPawConstant.END_DATE] = endDate;
 
-            PawAPINames names;
+            PawAPINames pawApiName;
             // The same rule applies here: an unknown or null tranClass selects the daily card
             // sales endpoint.
             switch (tranClass) {
                 //カード
                 case HttpPawConstant.TRAN_CLASS_CARD:
-                    names = PawAPINames.URL_GET_DAILY_CARD_SALES_CPT;
+                    pawApiName = PawAPINames.URL_GET_DAILY_CARD_SALES_CPT;
                     break;
                 //デジタルマネー
                 case HttpPawConstant.TRAN_CLASS_DIGITAL:
-                    names = PawAPINames.URL_GET_DAILY_DIGITAL_MONEY_SALES_CPT;
+                    pawApiName = PawAPINames.URL_GET_DAILY_DIGITAL_MONEY_SALES_CPT;
                     break;
                 default:
-                    names = PawAPINames.URL_GET_DAILY_CARD_SALES_CPT;
+                    pawApiName = PawAPINames.URL_GET_DAILY_CARD_SALES_CPT;
                     break;
             }
 
             return HttpCommunicationEx.httpCommunicationExWithURL(
                                                     PawAppDelegate.FrameworkURL,
                                                     reqParam,
-                                                    names);
+                                                    pawApiName);
         }
 
         /// <summary>
