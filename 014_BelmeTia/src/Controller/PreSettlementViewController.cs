@@ -76,7 +76,7 @@ namespace BelmeTia.Controller
             this.RecurringDataState.IsRecurring = recurringData.IsRecurring;
         }
 
-        public PreSettlementViewController(TransactionStateArgs recurringData) : this(new Common.RecurringData(recurringData))
+        public PreSettlementViewController(TransactionStateArgs transactionArgs) : this(new Common.RecurringData(transactionArgs))
         {
         }
 
