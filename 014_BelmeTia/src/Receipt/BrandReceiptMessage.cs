@@ -56,11 +56,11 @@ namespace BelmeTia.Receipt
                 {
                     if (dr["TYPE"].ToString() == "0")
                     {
-                        Common.PawAppDelegate.MessageImageData = Utility.DataFormatUtility.NullOrEmptyToEmpty(dr["BASE64_DATA"]).ToString();
+                        Common.PawAppDelegate.MessageImageData = Utility.DataFormatUtility.NullOrEmptyToEmpty(dr["BASE64_DATA"]);
                     }
                     else
                     {
-                        Common.PawAppDelegate.MessageImageDataAc = Utility.DataFormatUtility.NullOrEmptyToEmpty(dr["BASE64_DATA"]).ToString();
+                        Common.PawAppDelegate.MessageImageDataAc = Utility.DataFormatUtility.NullOrEmptyToEmpty(dr["BASE64_DATA"]);
                     }
                 }
             }
