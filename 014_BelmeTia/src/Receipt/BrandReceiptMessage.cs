@@ -32,27 +32,27 @@ namespace BelmeTia.Receipt
         /// </summary>
         private void BackgroundWorker_DoWork(Object sender, DoWorkEventArgs e)
         {
-            Others.Http.TypeResultDataNest mResultData = null;
-            EMVCore.TorvovanTerminal.Others.Http.TypeResponseData mResponse;
+            Others.Http.TypeResultDataNest resultData = null;
+            EMVCore.TorvovanTerminal.Others.Http.TypeResponseData response;
             Utility.TripleDesEx tripleDes = new Utility.TripleDesEx();
             tripleDes.Decryptor(Convert.FromBase64String(Common.SettingsXML.Value.TermInfo.TermSerialCd));
 
             Others.Http.HttpCommunicationEx httpCommunication =
                 Others.Http.HttpCommunicationAPIUtilEx.HttpCommunicationWithGetBrandReceiptMsgCPT(string.Empty, string.Empty);
 
-            mResponse = httpCommunication.ExecutePost();
+            response = httpCommunication.ExecutePost();
 
-            if (!mResponse.Result || mResponse.StatusCode == System.Net.HttpStatusCode.RequestTimeout)
+            if (!response.Result || response.StatusCode == System.Net.HttpStatusCode.RequestTimeout)
             {
                 return;
             }
 
             Utility.XMLParserEx xmlParserEx = new Utility.XMLParserEx();
-            mResultData = xmlParserEx.GetResponseDataNest(mResponse.Contents);
+            resultData = xmlParserEx.GetResponseDataNest(response.Contents);
 
-            if (mResultData.ListData.Tables["LIST_DATA"] != null)
+            if (resultData.ListData.Tables["LIST_DATA"] != null)
             {
-                foreach (System.Data.DataRow dr in mResultData.ListData.Tables["LIST_DATA"].Rows)
+                foreach (System.Data.DataRow dr in resultData.ListData.Tables["LIST_DATA"].Rows)
                 {
                     if (dr["TYPE"].ToString() == "0")
                     {
