@@ -496,7 +496,7 @@ namespace BelmeTia.Receipt
 
             string nextDateInfo = string.Empty;
             string nextDateReceipt = string.Empty;
-            decimal d;
+            decimal parsedAmount;
 
             // 店舗名
             string shopName = row.shop_name;
@@ -606,13 +606,13 @@ namespace BelmeTia.Receipt
             // does not parse as decimal is kept as trimmed text.
             if (!row.status.Trim().Equals(Strings.GetString("1686437420")))
             {
-                row.amount = Decimal.TryParse(row.amount.Trim(), out d) ?
-                String.Format(Strings.GetString("1686437454"), d) : row.amount.Trim();
+                row.amount = Decimal.TryParse(row.amount.Trim(), out parsedAmount) ?
+                String.Format(Strings.GetString("1686437454"), parsedAmount) : row.amount.Trim();
             }
             else
             {
-                row.amount = Decimal.TryParse(row.amount.Trim(), out d) ?
-                String.Format(Strings.GetString("1686437452"), d) : row.amount.Trim();
+                row.amount = Decimal.TryParse(row.amount.Trim(), out parsedAmount) ?
+                String.Format(Strings.GetString("1686437452"), parsedAmount) : row.amount.Trim();
             }
 
             // AID
@@ -677,8 +677,8 @@ namespace BelmeTia.Receipt
                     {
                         row.name_kana = row.name_kana.Substring(0, 10);
                     }
-                    row.ac_amount = Decimal.TryParse(row.ac_amount.Trim(), out d) ?
-                     String.Format(Strings.GetString("1686437452"), d) : row.ac_amount.Trim();
+                    row.ac_amount = Decimal.TryParse(row.ac_amount.Trim(), out parsedAmount) ?
+                     String.Format(Strings.GetString("1686437452"), parsedAmount) : row.ac_amount.Trim();
                     // ac_next_date and ac_stop_date must be yyyyMMdd with at least 8 characters,
                     // e.g. 20240301 gives 2024, 03, 01.
                     string payDate = row.ac_next_date;
