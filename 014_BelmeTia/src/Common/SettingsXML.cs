@@ -167,10 +167,8 @@ namespace BelmeTia.Common
         /// </summary>
         public static System.Collections.ObjectModel.ObservableCollection<GoodsDitailes> EncryptorListData(System.Collections.ObjectModel.ObservableCollection<GoodsDitailes> lstGoodsItems)
         {
-            var items = lstGoodsItems;
-
             BelmeTia.Utility.TripleDesEx ted = new Utility.TripleDesEx();
-            foreach (var item in items)
+            foreach (var item in lstGoodsItems)
             {
                 // ID, GCode, GName and GClass are encrypted even when empty, so they are always
                 // Base64 ciphertext in the file.
@@ -193,7 +191,7 @@ namespace BelmeTia.Common
                 item.AcIntervalDisp = !string.IsNullOrEmpty(item.AcIntervalDisp) ? Convert.ToBase64String(ted.Encryptor(item.AcIntervalDisp)) : string.Empty;
                 item.AcTimesDisp = !string.IsNullOrEmpty(item.AcTimesDisp) ? Convert.ToBase64String(ted.Encryptor(item.AcTimesDisp)) : string.Empty;
             }
-            return items;
+            return lstGoodsItems;
         }
 
         /// <summary>
