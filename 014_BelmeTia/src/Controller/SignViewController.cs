@@ -116,7 +116,7 @@ namespace BelmeTia.Controller
             }
             return data;
         }
-        private void EndCommunication(TypeResponseData responseData, PawAPINames pawApiName, string AuthMode)
+        private void EndCommunication(TypeResponseData responseData, PawAPINames pawApiName, string authMode)
         {
             CallBack.CloseIndicator();
             // A failed transport is reported by which API was called. Any other API name fails
@@ -126,7 +126,7 @@ namespace BelmeTia.Controller
                 switch (pawApiName)
                 {
                     case PawAPINames.URL_PAYCARD_EMV:
-                        this.OnCommunicationUnavailable(AuthMode);
+                        this.OnCommunicationUnavailable(authMode);
                         break;
                     case PawAPINames.URL_COMMIT_BY_SIGN_EMV:
                         this.OnCommitCommunicationUnavailable();
