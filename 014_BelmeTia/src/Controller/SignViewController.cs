@@ -140,8 +140,8 @@ namespace BelmeTia.Controller
                 OnDictionaryResult(ShowMessages.ShowMessage((CoreMessage.GetMessage("Information_2303")), (CoreMessage.GetMessage("Exception_2304")), MessageBoxButton.OK, MessageBoxImage.Warning));
                 return;
             }
-            XMLParserEx responseXML = new XMLParserEx();
-            TypeResultData resultData = responseXML.GetResponseData(responseData.Contents);
+            XMLParserEx xmlParser = new XMLParserEx();
+            TypeResultData resultData = xmlParser.GetResponseData(responseData.Contents);
             switch (pawApiName)
             {
                 case PawAPINames.URL_PAYCARD_EMV:
