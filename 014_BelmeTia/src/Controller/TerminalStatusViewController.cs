@@ -351,10 +351,10 @@ namespace BelmeTia.Controller
                             // early.
                             if (flowState.GetType() == typeof(TerminalStatusCheckRequiredVersion))
                             {
-                                var aUpdateState = getTMLStatusArgs().UpdateState;
+                                var updateState = getTMLStatusArgs().UpdateState;
                                 // An update is needed if any application update exists or a key
                                 // injection (RKI) is required.
-                                if (aUpdateState.ExistsUpdate() || getTMLStatusArgs().NeedsRKI)
+                                if (updateState.ExistsUpdate() || getTMLStatusArgs().NeedsRKI)
                                 {
                                     //更新するアプリが必要な場合
                                     TerminalStatusInfo.ExistsUpdate = true;
@@ -362,11 +362,11 @@ namespace BelmeTia.Controller
                                 else
                                 {
                                     //  SCR-012（別＊２）
-                                    var today = aUpdateState.VersionConfirmDateWithToday();
+                                    var today = updateState.VersionConfirmDateWithToday();
                                     //「利用するアプリケーションのバージョン情報」の「前回確認日時」をシステム日時で更新する。
-                                    aUpdateState.SetLastOSConfirmDateWithTerminalSerial(getTMLStatusArgs().TerminalSerial, today);
+                                    updateState.SetLastOSConfirmDateWithTerminalSerial(getTMLStatusArgs().TerminalSerial, today);
                                     //「利用するアプリケーションのバージョン情報」の「前回確認日時」をシステム日時で更新する。
-                                    aUpdateState.SetLastMPIConfirmDateWithTerminalSerial(getTMLStatusArgs().TerminalSerial, today);
+                                    updateState.SetLastMPIConfirmDateWithTerminalSerial(getTMLStatusArgs().TerminalSerial, today);
                                     //「カードリーダー設定情報」の「前回更新日時」を更新する。
                                     AppDelegate.Config_Updated = true;
 
