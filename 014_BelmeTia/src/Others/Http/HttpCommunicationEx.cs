@@ -105,10 +105,10 @@ namespace BelmeTia.Others.Http
             try
             {
                 stopwatch.Start();
-                string pData = BuildPostData(base.DicParams, PawApiName);
+                string postData = BuildPostData(base.DicParams, PawApiName);
 
-                byte[] bytes = Encoding.UTF8.GetBytes(pData);
-                typeResponseData.PostData = pData;
+                byte[] bytes = Encoding.UTF8.GetBytes(postData);
+                typeResponseData.PostData = postData;
                 System.Reflection.Assembly execAssembly = System.Reflection.Assembly.GetEntryAssembly();
                 System.Diagnostics.FileVersionInfo fileVersionInfo = FileVersionInfo.GetVersionInfo(execAssembly.Location);
                 HttpWebRequest httpWebRequest = (HttpWebRequest)WebRequest.Create(uri);
