@@ -1,5 +1,5 @@
-' The two upload calls of frm00MAIN (fFtpUploadFile, HTTP_UPLOAD), missing from the first commit and
-' written from their callers, and the two variables of mod00MAIN.vb that 012's mod00MAIN lacks
+' The two upload calls of frm00MAIN (fFtpUploadFile, HTTP_UPLOAD), shaped by their callers,
+' and the two variables of mod00MAIN.vb that 012's mod00MAIN lacks
 ' (mod00MAIN.vb stays out of the build: 012's mod00MAIN, which TraceOut and OPEN_MSTDB read, holds the rest).
 ' Each file goes into a folder of its store (SVR_TEN) on the server.
 ' Setting: the environment variables PRILELIN_HTTP (base URL) and PRILELIN_FTP (host[:port]) take the place
