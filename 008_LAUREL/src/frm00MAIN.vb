@@ -794,25 +794,25 @@ HANDLE_ERROR:
     Private Function ZEN_KAISYU() As Boolean
         Dim retBOOL As Boolean = False
         Dim result As Integer = 0
-        Dim strSCODE As Integer = 0
+        Dim intSCODE As Integer = 0
         Dim strCAPTION As String = ""
         Try
             Opos.AsyncMode = False
             '全回収
             Select Case SYS_LBM_KAISYU
                 Case 0 '全回収（紙幣、硬貨を出金口へ搬送）
-                    strSCODE = 901
+                    intSCODE = 901
                     strCAPTION = "全回収（紙幣、硬貨を出金口へ搬送）"
                 Case 1 '全回収（硬貨を出金口へ搬送）
-                    strSCODE = 1043
+                    intSCODE = 1043
                     strCAPTION = "全回収（硬貨を出金口へ搬送）"
                 Case 2 '全回収（硬貨を金庫へ搬送）
-                    strSCODE = 902
+                    intSCODE = 902
                     strCAPTION = "全回収（硬貨を金庫へ搬送）"
             End Select
-            result = Opos.DirectIO(strSCODE, 3, "")
+            result = Opos.DirectIO(intSCODE, 3, "")
             If result <> 0 Then
-                ErrorDisp("全回収", "DirectIO(" & strSCODE.ToString & ",3)", result, Opos.ResultCodeExtended)
+                ErrorDisp("全回収", "DirectIO(" & intSCODE.ToString & ",3)", result, Opos.ResultCodeExtended)
 
                 If result = 107 Or result = 108 Or result = 111 Or result = 114 Then
                     MsgBox("装置を確認してください")
