@@ -134,29 +134,29 @@ Public Class frm00MAIN
             If SYS_DBM_TYPE = SYS_DBM_SQLServer Then SYS_DBM_TYPE = "mdb"
 
             'データベースファイル有無
-            Dim STP_SW As String = ""
+            Dim DBM_FILE As String = ""
             ' A zipped export takes priority over the raw database file. Only one of the two is
             ' sent per pass.
             If IO.File.Exists(SYS_UPL_PATH & "\" & SYS_DBM_NAME & ".zip") = True Then
 
-                STP_SW = SYS_DBM_NAME & ".zip"
+                DBM_FILE = SYS_DBM_NAME & ".zip"
 
             ElseIf IO.File.Exists(SYS_UPL_PATH & "\" & SYS_DBM_NAME & "." & SYS_DBM_TYPE) = True Then
 
-                STP_SW = SYS_DBM_NAME & "." & SYS_DBM_TYPE
+                DBM_FILE = SYS_DBM_NAME & "." & SYS_DBM_TYPE
 
             End If
 
-            If STP_SW <> "" Then
+            If DBM_FILE <> "" Then
                 Select Case UPDKBN
                     Case "ftp"
-                        Call TraceOut("ＤＢアップロード　開始(ftp)　" & STP_SW, 0)
+                        Call TraceOut("ＤＢアップロード　開始(ftp)　" & DBM_FILE, 0)
                         ' The remote file keeps the local file name.
-                        If fFtpUploadFile(SYS_UPL_PATH & "\", STP_SW, SVR_TEN, STP_SW) = True Then
+                        If fFtpUploadFile(SYS_UPL_PATH & "\", DBM_FILE, SVR_TEN, DBM_FILE) = True Then
                             Call TraceOut("ＤＢアップロード　完了(ftp)", 0)
                             Try
                                 'アップロードdbの削除
-                                IO.File.Delete(SYS_UPL_PATH & "\" & STP_SW)
+                                IO.File.Delete(SYS_UPL_PATH & "\" & DBM_FILE)
                                 Call TraceOut("アップロードＤＢ削除　成功", 0)
                             Catch ex As Exception
                                 Call TraceOut("アップロードＤＢ削除　失敗", 0)
@@ -168,15 +168,15 @@ Public Class frm00MAIN
                             Return
                         End If
                     Case "http"
-                        Call TraceOut("ＤＢアップロード　開始(http)　" & STP_SW, 0)
+                        Call TraceOut("ＤＢアップロード　開始(http)　" & DBM_FILE, 0)
                         Call TraceOut("店舗：" & SVR_TEN, 0)
                         Call TraceOut("パス：" & SYS_UPL_PATH, 0)
-                        Call TraceOut("名称：" & STP_SW, 0)
-                        If HTTP_UPLOAD(SVR_TEN, SYS_UPL_PATH & "\" & STP_SW) = True Then
+                        Call TraceOut("名称：" & DBM_FILE, 0)
+                        If HTTP_UPLOAD(SVR_TEN, SYS_UPL_PATH & "\" & DBM_FILE) = True Then
                             Call TraceOut("ＤＢアップロード　完了(http)", 0)
                             Try
                                 'アップロードdbの削除
-                                IO.File.Delete(SYS_UPL_PATH & "\" & STP_SW)
+                                IO.File.Delete(SYS_UPL_PATH & "\" & DBM_FILE)
                                 Call TraceOut("アップロードＤＢ削除　成功", 0)
                             Catch ex As Exception
                                 Call TraceOut("アップロードＤＢ削除　失敗", 0)
