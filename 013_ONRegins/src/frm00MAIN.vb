@@ -459,11 +459,10 @@ Public Class frm00MAIN
 
                     Try
 
-                        Dim p As System.Diagnostics.Process
                         ' SVR_UPL_KBN = 1 stops the uploader from being launched again on every
                         ' tick while the file exists. If Start throws, the flag stays 0 and the
                         ' launch is retried on the next tick.
-                        p = System.Diagnostics.Process.Start(UPLUPDPath, "")
+                        System.Diagnostics.Process.Start(UPLUPDPath, "")
                         SVR_UPL_KBN = 1
                         SVR_UPL_TIM = DateAndTime.Now
 
