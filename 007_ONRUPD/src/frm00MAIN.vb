@@ -65,13 +65,13 @@ Public Class frm00MAIN
 
                 Dim objFILE As New StreamReader(SYS_SYS_PATH & "\" & "DBM" & "\" & SYS_SYS_NAME & ".txt", Encoding.GetEncoding("shift_jis"))
 
-                Dim srtALL As String = objFILE.ReadToEnd
+                Dim strALL As String = objFILE.ReadToEnd
                 objFILE.Close()   'ファイルを閉じる
 
                 ' The settings file is one comma-separated line and field 2 holds the server path.
                 ' With fewer than six fields, start stops with a red label and the form stays
                 ' open.
-                Dim sBUFF() As String = srtALL.Split(","c)
+                Dim sBUFF() As String = strALL.Split(","c)
 
                 If sBUFF.Length < 6 Then
                     lblSAIKIDOU.Text = "起動失敗2"
