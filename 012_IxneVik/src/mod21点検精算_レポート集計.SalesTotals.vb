@@ -283,10 +283,10 @@ Partial Module mod21点検精算_レポート集計
         Dim RS As ADODB.Recordset
         Dim RS1 As ADODB.Recordset
         Dim RS2 As ADODB.Recordset
-        Dim xxox1 As Integer
-        Dim xxox2 As Integer
-        Dim xxox3 As Integer
-        Dim xxox4 As Integer
+        Dim wMEISAI_SU As Integer
+        Dim wSYUKEIBI_TENKEN_SU As Integer
+        Dim wGAITOU_SU As Integer
+        Dim wKAKO_URIAGE_SU As Integer
 
         Try
 
@@ -309,10 +309,10 @@ Partial Module mod21点検精算_レポート集計
                     D_UMEI.D1220 = D_UMEI.D0050   '点検交換無 1:点検交換無にする
                     D_URIF.D0410 = D_URIF.D0410 + D_UMEI.D1110
                 Else
-                    xxox1 = 0 '明細
-                    xxox2 = 0 '該当前日点検
-                    xxox3 = 0 '該当
-                    xxox4 = 0 '全て
+                    wMEISAI_SU = 0 '明細
+                    wSYUKEIBI_TENKEN_SU = 0 '該当前日点検
+                    wGAITOU_SU = 0 '該当
+                    wKAKO_URIAGE_SU = 0 '全て
                     SQL = ""
                     SQL = SQL & "SELECT D0270"
                     SQL = SQL & "  FROM D_UMEI"
@@ -320,11 +320,11 @@ Partial Module mod21点検精算_レポート集計
                     SQL = SQL & "   And D1000 =  '" & Replace(D_UMEI.D1000, "'", "''") & "'"    'カード番号が同じ
                     SQL = SQL & "   AND D1020 =   " & D_UMEI.D1020          'JANコードが同じ
                     SQL = SQL & "   AND D1090 =  '0'"                       'データ有り
-                    ' xxox1 is the D0270 of the first unflagged correction line for this card and
+                    ' wMEISAI_SU is the D0270 of the first unflagged correction line for this card and
                     ' JAN, on any date. It stays 0 when there is none.
                     RS = MSTDB.Execute(SQL)                                 '（過去該当点検分）前日未点検残
                     If Not RS.EOF Then
-                        xxox1 = If(IsDBNull(RS.Fields("D0270").Value), 0, RS.Fields("D0270").Value)
+                        wMEISAI_SU = If(IsDBNull(RS.Fields("D0270").Value), 0, RS.Fields("D0270").Value)
                     End If
                     RS.Close()
                     SQL = ""
@@ -337,16 +337,16 @@ Partial Module mod21点検精算_レポート集計
                     SQL = SQL & "   AND D0030 = 88888"
                     SQL = SQL & "   AND D1000 = '" & Replace(D_UMEI.D1000, "'", "''") & "'"   'カード
                     SQL = SQL & "   AND D1020 =  " & D_UMEI.D1020         'JANコード
-                    ' xxox2 is the correction quantity for this card and JAN on the totalling
+                    ' wSYUKEIBI_TENKEN_SU is the correction quantity for this card and JAN on the totalling
                     ' date. D1230 and D1240 take the sums of D1180 and D1190 from the same rows.
                     RS1 = MSTDB.Execute(SQL)                              '(全量点検)
                     If Not RS1.EOF Then
-                        xxox2 = If(IsDBNull(RS1.Fields("T0270").Value), 0, CInt(CStr(RS1.Fields("T0270").Value)))
+                        wSYUKEIBI_TENKEN_SU = If(IsDBNull(RS1.Fields("T0270").Value), 0, CInt(CStr(RS1.Fields("T0270").Value)))
                         D_UMEI.D1230 = If(IsDBNull(RS1.Fields("T1180").Value), 0, CInt(CStr(RS1.Fields("T1180").Value)))
                         D_UMEI.D1240 = If(IsDBNull(RS1.Fields("T1190").Value), 0, CInt(CStr(RS1.Fields("T1190").Value)))
                     End If
                     RS1.Close()
-                    xxox3 = xxox1 - xxox2
+                    wGAITOU_SU = wMEISAI_SU - wSYUKEIBI_TENKEN_SU
                     SQL = ""
                     SQL = SQL & "SELECT"
                     SQL = SQL & "  SUM(D_UMEI.D0270) As T0270"
@@ -356,24 +356,24 @@ Partial Module mod21点検精算_レポート集計
                     SQL = SQL & "  AND  D_UMEI.D1020 =   " & D_UMEI.D1020            'JANコード
                     SQL = SQL & "  AND  D_UMEI.D1090 =  '0'"                         'データ有り
                     SQL = SQL & "  AND (D_URIF.D0040 < '" & Replace(D_URIF.D0010, "'", "''") & "')"      '当日より前
-                    ' xxox4 is the quantity already sold for this card and JAN on earlier sale
+                    ' wKAKO_URIAGE_SU is the quantity already sold for this card and JAN on earlier sale
                     ' lines.
                     RS2 = MSTDB.Execute(SQL)                                         '全量点検数量
                     If Not RS2.EOF Then
-                        xxox4 = If(IsDBNull(RS2.Fields("T0270").Value), 0, RS2.Fields("T0270").Value)
+                        wKAKO_URIAGE_SU = If(IsDBNull(RS2.Fields("T0270").Value), 0, RS2.Fields("T0270").Value)
                     End If
                     RS2.Close()
-                    ' The inspected quantity still open is xxox3 - xxox4. If xxox3 = 10 and xxox4
+                    ' The inspected quantity still open is wGAITOU_SU - wKAKO_URIAGE_SU. If wGAITOU_SU = 10 and wKAKO_URIAGE_SU
                     ' = 4, then 6 remain. A line of 8 gets D1110 = 2 uninspected, and a line of 5
                     ' gets D1110 = 0.
-                    If xxox3 = xxox4 Then
+                    If wGAITOU_SU = wKAKO_URIAGE_SU Then
                         D_UMEI.D1110 = D_UMEI.D0270                                                                     '内税額(点検なし)
                         D_UMEI.D1210 = "0"                                                                              '1:点検あり
-                    ElseIf xxox3 - xxox4 >= D_UMEI.D0270 Then
+                    ElseIf wGAITOU_SU - wKAKO_URIAGE_SU >= D_UMEI.D0270 Then
                         D_UMEI.D1110 = 0                                                                                '内税額(点検なし)
                         D_UMEI.D1210 = "1"                                                                              '1:点検あり
                     Else
-                        D_UMEI.D1110 = D_UMEI.D0270 - (xxox3 - xxox4)                                                   '内税額(点検なし)
+                        D_UMEI.D1110 = D_UMEI.D0270 - (wGAITOU_SU - wKAKO_URIAGE_SU)                                                   '内税額(点検なし)
                         D_UMEI.D1210 = "1"                                                                              '1:点検あり
                     End If
                     ' For D0050 = 999, D1220 comes from the matching correction line. It defaults
