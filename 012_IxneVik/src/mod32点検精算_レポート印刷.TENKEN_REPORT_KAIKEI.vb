@@ -13,7 +13,7 @@ Partial Module mod32点検精算_レポート印刷
         Dim Kami As Integer
         Dim SInji As String
         Dim S2 As String
-        Dim Buickeng As Integer
+        Dim ToriSyoukei As Integer
         Dim S1 As Integer
         Dim Query As String
         Dim SubQuery As String
@@ -1025,10 +1025,10 @@ Partial Module mod32点検精算_レポート印刷
                 Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 9000, 0, 0, 0, SYS_TENKEN_KOMOKU)
                 Call A4PRINT_KOMOKU("", SYS_TENKEN_KOMOKU, "", "", "", "")
                 S1 = 0
-                ' Kami and Buickeng start at -1 so that the first row opens a group without
+                ' Kami and ToriSyoukei start at -1 so that the first row opens a group without
                 ' printing a subtotal.
                 Kami = -1
-                Buickeng = -1
+                ToriSyoukei = -1
                 ' Byoui is declared 0 to 3 in each dimension, but only rows and columns 0 to 2
                 ' are zeroed and used.
                 Dim Byoui(3, 3) As Integer
@@ -1046,24 +1046,24 @@ Partial Module mod32点検精算_レポート印刷
                     ' time Tori changes. Rows for one transaction that are not adjacent
                     ' produce separate subtotals.
                     If Kami <> PRTBukeData(i).Tori Then
-                        If Buickeng <> -1 Then
+                        If ToriSyoukei <> -1 Then
                             ' Before a new transaction starts, the previous one gets its
                             ' CHOSEI adjustment added to the subtotal. The ※調整 line prints
                             ' only when that adjustment is nonzero.
-                            Buickeng = Buickeng + KAIKEI_CHOSEI_PRINT(Kami)
+                            ToriSyoukei = ToriSyoukei + KAIKEI_CHOSEI_PRINT(Kami)
                             SYS_TENKEN_KOMOKU = " ** 小計"
                             SInji = SYS_TENKEN_KOMOKU & Space(17)
-                            SInji = SInji & SUJI_HENSYU(Buickeng, 7)
+                            SInji = SInji & SUJI_HENSYU(ToriSyoukei, 7)
                             Call REPORT_WRT_CHG(SInji, "")
                             ' The record key is 9000 plus the transaction code, for example
                             ' 9003 for code 3. Sub-key 99 marks the subtotal line; detail
                             ' lines use the department code.
-                            Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 9000 + Kami, 99, 0, Buickeng, SYS_TENKEN_KOMOKU)
-                            Call A4PRINT_KOMOKU("", SYS_TENKEN_KOMOKU, "", "", Buickeng, "")
-                            S1 = S1 + Buickeng
+                            Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 9000 + Kami, 99, 0, ToriSyoukei, SYS_TENKEN_KOMOKU)
+                            Call A4PRINT_KOMOKU("", SYS_TENKEN_KOMOKU, "", "", ToriSyoukei, "")
+                            S1 = S1 + ToriSyoukei
                         End If
                         Kami = PRTBukeData(i).Tori
-                        Buickeng = 0
+                        ToriSyoukei = 0
                         Call REPORT_WRT_CHG(" " & PRTBukeData(i).ToriNm, "")
                         Call A4PRINT_KOMOKU("L", " " & PRTBukeData(i).ToriNm, "", "", "", "")
                     End If
@@ -1086,7 +1086,7 @@ Partial Module mod32点検精算_レポート印刷
                     Call REPORT_WRT_CHG(SInji, "")
                     Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 9000 + Kami, PRTBukeData(i).Bmn, 0, PRTBukeData(i).Kin, SYS_TENKEN_KOMOKU)
                     Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", PRTBukeData(i).Kin, "")
-                    Buickeng = Buickeng + PRTBukeData(i).Kin
+                    ToriSyoukei = ToriSyoukei + PRTBukeData(i).Kin
                     ' When PARA3 is "1", transactions 1, 2, 6 and 7 in departments 1 to 3 are
                     ' split into three parts. Today's payment is D0090 '0' with D0130 '0',
                     ' past payment is D0090 '1' with D0130 '0', and refund is D0130 '1'.
@@ -1175,14 +1175,14 @@ Partial Module mod32点検精算_レポート印刷
                 Next
                 ' This closes the last transaction's group, which the loop never reaches
                 ' through a change of Tori.
-                Buickeng = Buickeng + KAIKEI_CHOSEI_PRINT(Kami)
+                ToriSyoukei = ToriSyoukei + KAIKEI_CHOSEI_PRINT(Kami)
                 SYS_TENKEN_KOMOKU = " ** 小計"
                 SInji = SYS_TENKEN_KOMOKU & Space(15)
-                SInji = SInji & SUJI_HENSYU(Buickeng, 9)
+                SInji = SInji & SUJI_HENSYU(ToriSyoukei, 9)
                 Call REPORT_WRT_CHG(SInji, "")
-                Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 9000 + Kami, 99, 0, Buickeng, SYS_TENKEN_KOMOKU)
-                Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", Buickeng, "")
-                S1 = S1 + Buickeng
+                Call SET_KAIKEI_KOMOKU(TENKEN_KIKAN_FROM, 9000 + Kami, 99, 0, ToriSyoukei, SYS_TENKEN_KOMOKU)
+                Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", ToriSyoukei, "")
+                S1 = S1 + ToriSyoukei
                 '
                 SYS_TENKEN_KOMOKU = " ** 合計"
                 SInji = SYS_TENKEN_KOMOKU & Space(15)
@@ -1329,22 +1329,22 @@ Partial Module mod32点検精算_レポート印刷
                 Call A4PRINT_KOMOKU("", "■取引別保険種別別金額", "", "", "", "")
                 S1 = 0
                 Kami = -1
-                Buickeng = -1
+                ToriSyoukei = -1
                 For i = 0 To PRTHokeMeisaiCount - 1
                     ' PRTHokeData must be ordered by Tori, for the same subtotal-on-change
                     ' rule as the department section. These lines are not recorded with
                     ' SET_KAIKEI_KOMOKU.
                     If Kami <> PRTHokeData(i).Tori Then
-                        If Buickeng <> -1 Then
+                        If ToriSyoukei <> -1 Then
                             SYS_TENKEN_KOMOKU = Space(1) & "** 小計"
                             SInji = SYS_TENKEN_KOMOKU & Space(17)
-                            SInji = SInji & SUJI_HENSYU(Buickeng, 7)
+                            SInji = SInji & SUJI_HENSYU(ToriSyoukei, 7)
                             Call REPORT_WRT_CHG(SInji, "")
-                            Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", Buickeng, "")
-                            S1 = S1 + Buickeng
+                            Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", ToriSyoukei, "")
+                            S1 = S1 + ToriSyoukei
                         End If
                         Kami = PRTHokeData(i).Tori
-                        Buickeng = 0
+                        ToriSyoukei = 0
                         Call REPORT_WRT_CHG(" " & PRTHokeData(i).ToriNm, "")
                         Call A4PRINT_KOMOKU("L", " " & PRTHokeData(i).ToriNm, "", "", "", "")
                     End If
@@ -1357,14 +1357,14 @@ Partial Module mod32点検精算_レポート印刷
                     SInji = SYS_TENKEN_KOMOKU & SUJI_HENSYU(PRTHokeData(i).Kin, 7)
                     Call REPORT_WRT_CHG(SInji, "")
                     Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", PRTHokeData(i).Kin, "")
-                    Buickeng = Buickeng + PRTHokeData(i).Kin
+                    ToriSyoukei = ToriSyoukei + PRTHokeData(i).Kin
                 Next
                 SYS_TENKEN_KOMOKU = Space(1) & "** 小計"
                 SInji = SYS_TENKEN_KOMOKU & Space(17)
-                SInji = SInji & SUJI_HENSYU(Buickeng, 7)
+                SInji = SInji & SUJI_HENSYU(ToriSyoukei, 7)
                 Call REPORT_WRT_CHG(SInji, "")
-                Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", Buickeng, "")
-                S1 = S1 + Buickeng
+                Call A4PRINT_KOMOKU("L", SYS_TENKEN_KOMOKU, "", "", ToriSyoukei, "")
+                S1 = S1 + ToriSyoukei
                 SYS_TENKEN_KOMOKU = Space(1) & "** 合計"
                 SInji = SYS_TENKEN_KOMOKU & Space(17)
                 SInji = SInji & SUJI_HENSYU(S1, 7)
