@@ -25,7 +25,7 @@ Partial Module mod72MPOSDAT
     Public Function GENZAI_ZAIKO_GET(strKISYU As String, strZAIKO As String, Optional ByVal intSIIRE As Integer = 0, Optional ByVal strJANCD As String = "", Optional ByVal strTANAKBN As String = "", Optional ByVal intBUMON As Integer = 0, Optional ByVal intNARABI As Integer = 0, Optional ByVal strKUBUN As String = "") As Boolean
 
         Dim SQLSTR As String
-        Dim RS_Renamed As ADODB.Recordset
+        Dim RS As ADODB.Recordset
         Dim strCOMSQL As String
         Dim INDEX As Integer          'レコードアクセスカウンタ
 
@@ -87,8 +87,8 @@ Partial Module mod72MPOSDAT
             INDEX = 0
             ' RS_D_TZAI is shared at module level, so each call replaces the recordset left by the
             ' previous one.
-            RS_Renamed = RS_D_TZAI
-            Do Until RS_Renamed.EOF
+            RS = RS_D_TZAI
+            Do Until RS.EOF
 
                 ' INDEX only advances for rows that are kept, so a skipped row's slot is
                 ' overwritten by the next row. The array can end with one extra element holding a
@@ -97,100 +97,100 @@ Partial Module mod72MPOSDAT
                 ReDim Preserve D_TZAI_TB(INDEX)
 
                 '取得項目テーブルセット
-                If IsDBNull(RS_Renamed.Fields("JANCD").Value) Then
+                If IsDBNull(RS.Fields("JANCD").Value) Then
                     D_TZAI_TB(INDEX).JANCD = ""
                 Else
-                    D_TZAI_TB(INDEX).JANCD = RS_Renamed.Fields("JANCD").Value
+                    D_TZAI_TB(INDEX).JANCD = RS.Fields("JANCD").Value
                 End If
 
                 ' Missing stock quantity counts as zero.
-                If IsDBNull(RS_Renamed.Fields("ZAIKO").Value) Then
+                If IsDBNull(RS.Fields("ZAIKO").Value) Then
                     D_TZAI_TB(INDEX).ZAIKO = 0
                 Else
-                    D_TZAI_TB(INDEX).ZAIKO = RS_Renamed.Fields("ZAIKO").Value
+                    D_TZAI_TB(INDEX).ZAIKO = RS.Fields("ZAIKO").Value
                 End If
 
                 '未登録データはスルー()
-                If Not IsDBNull(RS_Renamed.Fields("M0020").Value) Then
+                If Not IsDBNull(RS.Fields("M0020").Value) Then
 
-                    D_TZAI_TB(INDEX).M0020 = RS_Renamed.Fields("M0020").Value
+                    D_TZAI_TB(INDEX).M0020 = RS.Fields("M0020").Value
 
-                    If IsDBNull(RS_Renamed.Fields("M0050").Value) Then
+                    If IsDBNull(RS.Fields("M0050").Value) Then
                         D_TZAI_TB(INDEX).M0050 = 0
                     Else
-                        D_TZAI_TB(INDEX).M0050 = CInt(RS_Renamed.Fields("M0050").Value)
+                        D_TZAI_TB(INDEX).M0050 = CInt(RS.Fields("M0050").Value)
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0060").Value) Then
+                    If IsDBNull(RS.Fields("M0060").Value) Then
                         D_TZAI_TB(INDEX).M0060 = 0
                     Else
-                        D_TZAI_TB(INDEX).M0060 = RS_Renamed.Fields("M0060").Value
+                        D_TZAI_TB(INDEX).M0060 = RS.Fields("M0060").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0070").Value) Then
+                    If IsDBNull(RS.Fields("M0070").Value) Then
                         D_TZAI_TB(INDEX).M0070 = 0
                     Else
-                        D_TZAI_TB(INDEX).M0070 = RS_Renamed.Fields("M0070").Value
+                        D_TZAI_TB(INDEX).M0070 = RS.Fields("M0070").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0090").Value) Then
+                    If IsDBNull(RS.Fields("M0090").Value) Then
                         D_TZAI_TB(INDEX).M0090 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0090 = RS_Renamed.Fields("M0090").Value
+                        D_TZAI_TB(INDEX).M0090 = RS.Fields("M0090").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0150").Value) Then
+                    If IsDBNull(RS.Fields("M0150").Value) Then
                         D_TZAI_TB(INDEX).M0150 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0150 = RS_Renamed.Fields("M0150").Value
+                        D_TZAI_TB(INDEX).M0150 = RS.Fields("M0150").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0160").Value) Then
+                    If IsDBNull(RS.Fields("M0160").Value) Then
                         D_TZAI_TB(INDEX).M0160 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0160 = RS_Renamed.Fields("M0160").Value
+                        D_TZAI_TB(INDEX).M0160 = RS.Fields("M0160").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0170").Value) Then
+                    If IsDBNull(RS.Fields("M0170").Value) Then
                         D_TZAI_TB(INDEX).M0170 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0170 = RS_Renamed.Fields("M0170").Value
+                        D_TZAI_TB(INDEX).M0170 = RS.Fields("M0170").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0180").Value) Then
+                    If IsDBNull(RS.Fields("M0180").Value) Then
                         D_TZAI_TB(INDEX).M0180 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0180 = RS_Renamed.Fields("M0180").Value
+                        D_TZAI_TB(INDEX).M0180 = RS.Fields("M0180").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0190").Value) Then
+                    If IsDBNull(RS.Fields("M0190").Value) Then
                         D_TZAI_TB(INDEX).M0190 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0190 = RS_Renamed.Fields("M0190").Value
+                        D_TZAI_TB(INDEX).M0190 = RS.Fields("M0190").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0190").Value) Then
+                    If IsDBNull(RS.Fields("M0190").Value) Then
                         D_TZAI_TB(INDEX).M0190 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0190 = RS_Renamed.Fields("M0190").Value
+                        D_TZAI_TB(INDEX).M0190 = RS.Fields("M0190").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0230").Value) Then
+                    If IsDBNull(RS.Fields("M0230").Value) Then
                         D_TZAI_TB(INDEX).M0230 = ""
                     Else
-                        D_TZAI_TB(INDEX).M0230 = RS_Renamed.Fields("M0230").Value
+                        D_TZAI_TB(INDEX).M0230 = RS.Fields("M0230").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("M0240").Value) Then
+                    If IsDBNull(RS.Fields("M0240").Value) Then
                         D_TZAI_TB(INDEX).M0240 = 0
                     Else
-                        D_TZAI_TB(INDEX).M0240 = RS_Renamed.Fields("M0240").Value
+                        D_TZAI_TB(INDEX).M0240 = RS.Fields("M0240").Value
                     End If
 
-                    If IsDBNull(RS_Renamed.Fields("ZEIRT").Value) Then
+                    If IsDBNull(RS.Fields("ZEIRT").Value) Then
                         D_TZAI_TB(INDEX).ZEIRT = 0
                     Else
-                        D_TZAI_TB(INDEX).ZEIRT = RS_Renamed.Fields("ZEIRT").Value
+                        D_TZAI_TB(INDEX).ZEIRT = RS.Fields("ZEIRT").Value
                     End If
 
                     '削除データはスルー
@@ -216,14 +216,14 @@ Partial Module mod72MPOSDAT
                 End If
 
 RS_NEXT:
-                RS_Renamed.MoveNext()
+                RS.MoveNext()
             Loop
-            RS_Renamed.Close()
+            RS.Close()
             D_TZAI_CNT = INDEX
             ' True means the query ran, even when no rows matched. False comes only from an
             ' exception, and then D_TZAI_CNT is not updated.
             GENZAI_ZAIKO_GET = True
-            RS_Renamed = Nothing
+            RS = Nothing
 
         Catch SLQEX As Exception
             ' Errors are reported here instead of thrown. The caller sees only False, and
@@ -251,7 +251,7 @@ RS_NEXT:
                                   Optional ByVal intNYUSYUKKO As Integer = 0) As Boolean
 
         Dim SQLSTR As String
-        Dim RS_Renamed As ADODB.Recordset
+        Dim RS As ADODB.Recordset
         ' Short caps the count at 32767 rows. Beyond that the increment raises an overflow, which
         ' is caught, and the function returns False.
         Dim intRowCount As Short   'Recordset RowCount
@@ -281,9 +281,9 @@ RS_NEXT:
 
             RS_D_IOSU = MSTDB.Execute(SQLSTR)
             ' RS_D_IOSU is shared with D_IOSU_GET_INDEX. Each call replaces and closes it.
-            RS_Renamed = RS_D_IOSU
+            RS = RS_D_IOSU
 
-            With RS_Renamed
+            With RS
                 intRowCount = 0
                 Do Until .EOF
 
@@ -383,15 +383,15 @@ RS_NEXT:
                 .Close()
             End With
             D_IOSU_CNT = intRowCount
-            RS_Renamed = Nothing
+            RS = Nothing
             D_IOSU_GETALL = True
 
         Catch SLQEX As Exception
             Call ERROR_MESSAGE("", "D_IOSU_GETALL", SLQEX.Message)
-            If Not RS_Renamed Is Nothing AndAlso RS_Renamed.State <> ADODB.ObjectStateEnum.adStateClosed Then
-                RS_Renamed.Close()
+            If Not RS Is Nothing AndAlso RS.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                RS.Close()
             End If
-            RS_Renamed = Nothing
+            RS = Nothing
         End Try
 
     End Function
@@ -408,7 +408,7 @@ RS_NEXT:
     Public Function D_IOSU_GET_INDEX() As Integer
 
         Dim SQLSTR As String
-        Dim RS_Renamed As ADODB.Recordset
+        Dim RS As ADODB.Recordset
         Dim intRowMAX As Integer   'Recordset RowCount MAX
 
         D_IOSU_GET_INDEX = 0
@@ -418,9 +418,9 @@ RS_NEXT:
             SQLSTR = "SELECT MAX(D0010) AS MAXNO FROM D_IOSU"
 
             RS_D_IOSU = MSTDB.Execute(SQLSTR)
-            RS_Renamed = RS_D_IOSU
+            RS = RS_D_IOSU
 
-            With RS_Renamed
+            With RS
 
                 If Not .EOF Then
                     If IsDBNull(.Fields("MAXNO").Value) Then
@@ -431,7 +431,7 @@ RS_NEXT:
                 End If
 
                 .Close()
-                RS_Renamed = Nothing
+                RS = Nothing
             End With
 
             ' The next number is the highest D0010 plus one, so an empty table gives 1. Nothing
