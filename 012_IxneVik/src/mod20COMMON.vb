@@ -507,10 +507,10 @@ Module mod20COMMON
 		strDATE = Mid(strHIDUKE, 1, 4) & "/" & Mid(strHIDUKE, 5, 2) & "/" & Mid(strHIDUKE, 7, 2)
 		
 		Dim strDATE1 As String
-		strDATE1 = CStr(strDATE.ToString("yyyyMMdd"))
+		strDATE1 = strDATE.ToString("yyyyMMdd")
 		Dim strDATE2 As String
 		' "ddd" gives the day abbreviation of the current culture.
-		strDATE2 = CStr(strDATE.ToString("ddd"))
+		strDATE2 = strDATE.ToString("ddd")
 		
 		HIDUKE_HENSYU2 = Mid(strHIDUKE, 1, 4) & "年" & Mid(strHIDUKE, 5, 2) & "月" & Mid(strHIDUKE, 7, 2) & "日 (" & strDATE2 & ")"
 	End Function
