@@ -689,7 +689,7 @@ Module mod57CashCommon
                         GRY_EMSG = "返金額がマイナスです"
                         Exit Function
                     Case Else
-                        dispense = CInt(intKINGAKU)
+                        dispense = intKINGAKU
                 End Select
 
                 AxOPOSCashChanger1.CurrentExit = 1
