@@ -1002,10 +1002,8 @@ Module mod05COMMON
             ' applies. An empty password gives an empty SecureString.
             objPSI.UserName = strUserName
             Dim objSEC As New System.Security.SecureString
-            Dim objTMP As String
             For Each c As Char In strPassword.ToCharArray
-                objTMP = c
-                objSEC.AppendChar(CType(objTMP, System.Char))
+                objSEC.AppendChar(c)
             Next
             'ユーザー名のパスワード
             objPSI.Password = objSEC
