@@ -67,17 +67,17 @@ Partial Module mod21点検精算_レポート集計
                     PRTBumonData(wInt).BumonMeisyou = wRs.Fields("A0020").Value
                 End If
                 If (IsDBNull(wRs.Fields("A0040").Value)) Then
-                    PRTBumonData(wInt).Uriage = CInt(0)
+                    PRTBumonData(wInt).Uriage = 0
                 Else
                     PRTBumonData(wInt).Uriage = wRs.Fields("A0040").Value
                 End If
                 If (IsDBNull(wRs.Fields("A0030").Value)) Then
-                    PRTBumonData(wInt).UtiZei = CInt(0)
+                    PRTBumonData(wInt).UtiZei = 0
                 Else
                     PRTBumonData(wInt).UtiZei = wRs.Fields("A0030").Value
                 End If
                 If (IsDBNull(wRs.Fields("A0050").Value)) Then
-                    PRTBumonData(wInt).Tensuu = CInt(0)
+                    PRTBumonData(wInt).Tensuu = 0
                 Else
                     PRTBumonData(wInt).Tensuu = wRs.Fields("A0050").Value
                 End If
@@ -178,17 +178,17 @@ Partial Module mod21点検精算_レポート集計
                     PRTBumonData(wInt).BumonMeisyou = wRs.Fields("A0020").Value
                 End If
                 If (IsDBNull(wRs.Fields("A0040").Value)) Then
-                    PRTBumonData(wInt).Uriage = CInt(0)
+                    PRTBumonData(wInt).Uriage = 0
                 Else
                     PRTBumonData(wInt).Uriage = wRs.Fields("A0040").Value
                 End If
                 If (IsDBNull(wRs.Fields("A0030").Value)) Then
-                    PRTBumonData(wInt).UtiZei = CInt(0)
+                    PRTBumonData(wInt).UtiZei = 0
                 Else
                     PRTBumonData(wInt).UtiZei = wRs.Fields("A0030").Value
                 End If
                 If (IsDBNull(wRs.Fields("A0050").Value)) Then
-                    PRTBumonData(wInt).Tensuu = CInt(0)
+                    PRTBumonData(wInt).Tensuu = 0
                 Else
                     PRTBumonData(wInt).Tensuu = wRs.Fields("A0050").Value
                 End If
