@@ -62,7 +62,7 @@ Partial Module mod30OTCレシート印刷
 		End Select
 		
 		'一部負担金
-		PRT_FUTAN = CStr(DM_RZPT_PRT.D0040) & "%"
+		PRT_FUTAN = DM_RZPT_PRT.D0040 & "%"
 		
 		'本人,家族
 		PRT_HONKA = ""
