@@ -477,7 +477,7 @@ Partial Module mod72MPOSDAT
             wkstrSQL = wkstrSQL & "     , D0070 =  " & CStr(D_SIRE.D0070)    '取消区分
             wkstrSQL = wkstrSQL & "     , D0080 =  " & CStr(D_SIRE.D0080)    '照合済区分
             wkstrSQL = wkstrSQL & "     , D0090 =  " & CStr(D_SIRE.D0090)    '入力区分
-            wkstrSQL = wkstrSQL & "     , D0100 = '" & D_SIRE_SQLSTR(CStr(D_SIRE.D0100)) & "'"    ' 登録パターン
+            wkstrSQL = wkstrSQL & "     , D0100 = '" & D_SIRE_SQLSTR(D_SIRE.D0100) & "'"    ' 登録パターン
             wkstrSQL = wkstrSQL & "     , D0110 =  " & CStr(D_SIRE.D0110)    '伝票単位値引額
             wkstrSQL = wkstrSQL & "     , D0120 = '" & D_SIRE_SQLSTR(D_SIRE.D0120) & "'"    'ﾒｰｶｰ返品伝票no
             wkstrSQL = wkstrSQL & "     , D0130 = '" & D_SIRE_SQLSTR(D_SIRE.D0130) & "'"    '登録日付
