@@ -6,7 +6,7 @@ Partial Module mod72MPOSDAT
     Public Function D_UREG_SEISAN_KAIJYO() As Boolean
         D_UREG_SEISAN_KAIJYO = False
         Try
-            PARAM_EXECUTE("UPDATE D_UREG SET D0070 = '', D0080 = '', D0090 = '0' WHERE D0010 = ? AND D0020 = ? AND D0025 = ? AND D0070 <> ''", SYS_EDATE, CInt(SYS_POS_NO), CInt(SYS_KAISETSU))
+            PARAM_EXECUTE("UPDATE D_UREG SET D0070 = '', D0080 = '', D0090 = '0' WHERE D0010 = ? AND D0020 = ? AND D0025 = ? AND D0070 <> ''", SYS_EDATE, CInt(SYS_POS_NO), SYS_KAISETSU)
             D_UREG_SEISAN_KAIJYO = True
         Catch ex As Exception
             ERROR_MESSAGE("", "D_UREG_SEISAN_KAIJYO", ex.Message)

@@ -9,7 +9,7 @@ Partial Module mod72MPOSDAT
             If SYS_POS_OYA = 1 Then
                 PARAM_EXECUTE("UPDATE D_UREG SET D0160 = ? WHERE D0010 = ?", CStr(intKUBUN), SYS_EDATE)
             Else
-                PARAM_EXECUTE("UPDATE D_UREG SET D0160 = ? WHERE D0010 = ? AND D0020 = ? AND D0025 = ?", CStr(intKUBUN), SYS_EDATE, CInt(SYS_POS_NO), CInt(SYS_KAISETSU))
+                PARAM_EXECUTE("UPDATE D_UREG SET D0160 = ? WHERE D0010 = ? AND D0020 = ? AND D0025 = ?", CStr(intKUBUN), SYS_EDATE, CInt(SYS_POS_NO), SYS_KAISETSU)
             End If
         Catch ex As Exception
             ERROR_MESSAGE("", "D_UREG_UPD_SUBPOS", ex.Message)
