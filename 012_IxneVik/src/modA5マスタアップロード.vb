@@ -385,8 +385,8 @@ SVR_SYAIN_UPLORD_ONE_END:
                 MySQL_SQL = MySQL_SQL & " WHERE chain =  " & M_ONPOSUSR.CHAIN
             End If
 
-            Dim frmO9 As New frm09IxneVikDB
-            frmO9.ShowDialog()
+            Dim frm09 As New frm09IxneVikDB
+            frm09.ShowDialog()
             If MySQL_REC(0) = MySQL_OK Then
             Else
                 GoTo SVR_SYAIN_UPLORD_ERR
