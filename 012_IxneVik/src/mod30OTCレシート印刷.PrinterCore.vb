@@ -103,8 +103,8 @@ Partial Module mod30OTCレシート印刷
                 ' Only lines with EJNFLG below 2 are counted, and the dialog opens only for two or
                 ' more of them, so a one-line slip never shows it.
                 If intCOUNT > 1 Then
-                    Dim fom As New frm32PRINT
-                    fom.ShowDialog()
+                    Dim frm32 As New frm32PRINT
+                    frm32.ShowDialog()
                 End If
             End If
             PRINTER_PRINT = True
