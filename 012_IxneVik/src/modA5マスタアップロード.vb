@@ -111,9 +111,9 @@ M_MSTUPD_UPD_ERR:
             iCnt2 = 0
             For iCnt = 1 To 300
                 If Mid(KOMOKU_INFO(iCnt), 1, 1) = "1" Then
-                    Dim tb_test As String()
-                    tb_test = KOMOKU_INFO(iCnt).Split(","c)
-                    M_SYSF_TB(iCnt).KNAME = tb_test(2)
+                    Dim wKOMOKU_TB As String()
+                    wKOMOKU_TB = KOMOKU_INFO(iCnt).Split(","c)
+                    M_SYSF_TB(iCnt).KNAME = wKOMOKU_TB(2)
                     W_SYSF_TB(iCnt2) = M_SYSF_TB(iCnt)
                     iCnt2 += 1
                 End If
