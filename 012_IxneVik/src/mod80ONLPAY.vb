@@ -5,9 +5,7 @@ Module mod80ONLPAY
     '返り値　：False
     '########################################################################
     Public Function ONLPAY_SEND() As Boolean
-        Dim RC As Boolean
-        RC = False
-        Return RC
+        Return False
     End Function
     '########################################################################
     '２ｘｘ／ＯＮＬインメール１－１　処理名：ONLPAY_SEND2
