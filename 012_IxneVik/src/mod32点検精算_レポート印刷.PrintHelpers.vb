@@ -6,7 +6,6 @@ Partial Module mod32点検精算_レポート印刷
             Dim strLINE As String
             Dim i As Short
             Dim iKINGAKU As Integer ' 2009/01/11
-            Dim iMSG As String
             Dim wSUM As Single
             Dim DPER As Single
 
@@ -16,8 +15,7 @@ Partial Module mod32点検精算_レポート印刷
             REPORT_CLEAR()
 
             'タイトル印字　中分類売上
-            iMSG = "中分類売上"
-            REPORT_TITLE(iMSG)
+            REPORT_TITLE("中分類売上")
 
             REPORT_WRITE("", 0, "", 0)
             'NEW  TEN MEI
