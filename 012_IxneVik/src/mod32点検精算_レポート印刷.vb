@@ -130,7 +130,6 @@ Partial Module mod32点検精算_レポート印刷
                                 , ByRef strR_JRNL As String)
         Dim j As Integer
         Dim WK_TRKEY As String
-        Dim WK_SUB5 As String
         Dim WK_GRP As String
         Dim WK_ERRFLG As Boolean
 
@@ -231,8 +230,7 @@ Partial Module mod32点検精算_レポート印刷
                 If strR_PLU = "1" And WK_ERRFLG = False Then
                     SYS_TENKEN_REPORT_NO = 22
                     SYS_TENKEN_REPORT_NAME = "単品売上"
-                    WK_SUB5 = "0"
-                    TENKEN_REPORT_PLU(WK_SUB5, 0)
+                    TENKEN_REPORT_PLU("0", 0)
                     PRINT_IKKATU()
                 End If
             End If
