@@ -43,7 +43,6 @@ Partial Module mod30OTCレシート印刷
     Public Sub URIAGE_RECEIPT_RYUSYU_PRINT()
         Try
             Dim DM_CNT As Short
-            Dim SYOUHOU_KBN As String
 
             Dim RZPT_GOUKEI1, RZPT_GOUKEI2 As Integer
             Dim str As String
@@ -212,8 +211,7 @@ Partial Module mod30OTCレシート印刷
                         End If
                     End If
                     Call REPORT_WRITE(KUGIRI_LINE, 1, "", 0)
-                    SYOUHOU_KBN = ""
-                    Call REPORT_WRITE(SYOUHOU_KBN, 1, "", 0)
+                    Call REPORT_WRITE("", 1, "", 0)
                 End If
             Next
             ' This grand total covers only the lines with D0050 = 1 or 999.
