@@ -127,7 +127,6 @@ Partial Module mod72MPOSDAT
     '配送データ更新
     Public Function D_UMX2_INS(Optional ByVal LOG As Integer = 0) As Boolean
         Dim strSQL As String
-        Dim wkErrMSG As String
 
         ' The result stays False unless the insert runs without an exception. Errors are reported
         ' through ERROR_MESSAGE and not rethrown.
@@ -198,8 +197,7 @@ Partial Module mod72MPOSDAT
         Catch exp As Exception
 
             'デバッグ
-            wkErrMSG = exp.Message
-            Call ERROR_MESSAGE("", "D_UMX2_INS", wkErrMSG)
+            Call ERROR_MESSAGE("", "D_UMX2_INS", exp.Message)
 
         End Try
 
@@ -208,7 +206,6 @@ Partial Module mod72MPOSDAT
     '配送データ削除
     Public Function D_UMX2_DEL() As Boolean
         Dim strSQL As String
-        Dim wkErrMSG As String
 
         D_UMX2_DEL = False
 
@@ -228,8 +225,7 @@ Partial Module mod72MPOSDAT
         Catch exp As Exception
 
             'デバッグ
-            wkErrMSG = exp.Message
-            Call ERROR_MESSAGE("", "D_UMX2_DEL", wkErrMSG)
+            Call ERROR_MESSAGE("", "D_UMX2_DEL", exp.Message)
 
         End Try
 
