@@ -66,7 +66,6 @@ Partial Module mod32点検精算_レポート印刷
 	
 	'   ۭ  KAISETSU_TITLE	Լݽ
 	Public Sub KAISETSU_TITLE(ByRef wREPORT_NAME As String)
-        Dim wSTR As String
         Dim wKAISETSU_TEXT As String
         Try
             ' Store accounting reports never print the register or opening numbers.
@@ -97,8 +96,7 @@ Partial Module mod32点検精算_レポート印刷
 
             ' If neither part applies, nothing is written, not even the blank spacer line.
             If wKAISETSU_TEXT <> "" Then
-                wSTR = ""
-                Call REPORT_WRITE(wSTR, 1, "", 0)
+                Call REPORT_WRITE("", 1, "", 0)
                 Call REPORT_WRITE(wKAISETSU_TEXT, 1, "", 0)
             End If
 
