@@ -1198,11 +1198,11 @@ Module mod73DBRecovery
             With RS_D_UMEI
                 LOOP_CNT = 0
                 Do While Not (.EOF)
-                    Dim strD0040 As Integer
+                    Dim intD0040 As Integer
                     If IsDBNull(.Fields("D0040").Value) Then
-                        strD0040 = 0
+                        intD0040 = 0
                     Else
-                        strD0040 = CInt(.Fields("D0040").Value)
+                        intD0040 = CInt(.Fields("D0040").Value)
                     End If
                     If IsDBNull(.Fields("D0270").Value) Then
                         D_UMEI.D0270 = 0
@@ -1244,7 +1244,7 @@ Module mod73DBRecovery
                         strSQL = strSQL & "   AND D0030 =  " & strRESNO
                         ' D0040 identifies the row within the receipt here, captured before the
                         ' update.
-                        strSQL = strSQL & "   AND D0040 =  " & strD0040
+                        strSQL = strSQL & "   AND D0040 =  " & intD0040
                         MSTDB.Execute(strSQL)
                     End If
                     .MoveNext()
