@@ -501,16 +501,16 @@ Module mod20COMMON
 	'-----------------------------------------------------------------------------
 	Public Function HIDUKE_HENSYU2(ByRef strHIDUKE As String) As String
 		
-		Dim strDATE As Date
+		Dim dtDATE As Date
 		' strHIDUKE must be yyyyMMdd. An invalid date throws here, and nothing in this function
 		' catches it.
-		strDATE = Mid(strHIDUKE, 1, 4) & "/" & Mid(strHIDUKE, 5, 2) & "/" & Mid(strHIDUKE, 7, 2)
+		dtDATE = Mid(strHIDUKE, 1, 4) & "/" & Mid(strHIDUKE, 5, 2) & "/" & Mid(strHIDUKE, 7, 2)
 		
 		Dim strDATE1 As String
-		strDATE1 = strDATE.ToString("yyyyMMdd")
+		strDATE1 = dtDATE.ToString("yyyyMMdd")
 		Dim strDATE2 As String
 		' "ddd" gives the day abbreviation of the current culture.
-		strDATE2 = strDATE.ToString("ddd")
+		strDATE2 = dtDATE.ToString("ddd")
 		
 		HIDUKE_HENSYU2 = Mid(strHIDUKE, 1, 4) & "年" & Mid(strHIDUKE, 5, 2) & "月" & Mid(strHIDUKE, 7, 2) & "日 (" & strDATE2 & ")"
 	End Function
