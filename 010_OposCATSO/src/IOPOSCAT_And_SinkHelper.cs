@@ -27,9 +27,9 @@ namespace OposCAT_SO {
         /// The ref arguments are passed through so that a handler can change the data and string
         /// returned to the device. With no handler they go back unchanged.
         /// </summary>
-        public void DirectIOEvent(int a, ref int b, ref string c) {
+        public void DirectIOEvent(int EventNumber, ref int pData, ref string pString) {
             if(m_DirectIOEventDelegate != null) {
-                m_DirectIOEventDelegate(a, ref b, ref c);
+                m_DirectIOEventDelegate(EventNumber, ref pData, ref pString);
                 return;
             }
         }
@@ -37,9 +37,9 @@ namespace OposCAT_SO {
         /// A handler may set the last argument to tell the device how to respond to the error. If
         /// nobody subscribes, the value the device sent in is what it gets back.
         /// </summary>
-        public void ErrorEvent(int a, int b, int c, ref int d) {
+        public void ErrorEvent(int ResultCode, int ResultCodeExtended, int ErrorLocus, ref int pErrorResponse) {
             if(m_ErrorEventDelegate != null) {
-                m_ErrorEventDelegate(a, b, c, ref d);
+                m_ErrorEventDelegate(ResultCode, ResultCodeExtended, ErrorLocus, ref pErrorResponse);
                 return;
             }
         }
@@ -47,21 +47,21 @@ namespace OposCAT_SO {
         /// Each callback checks its own slot for null, because an event may arrive for which no
         /// handler was ever attached.
         /// </summary>
-        public void OutputCompleteEvent(int a) {
+        public void OutputCompleteEvent(int OutputID) {
             if(m_OutputCompleteEventDelegate != null) {
-                m_OutputCompleteEventDelegate(a);
+                m_OutputCompleteEventDelegate(OutputID);
                 return;
             }
         }
-        public void StatusUpdateEvent(int a) {
+        public void StatusUpdateEvent(int Data) {
             if(m_StatusUpdateEventDelegate != null) {
-                m_StatusUpdateEventDelegate(a);
+                m_StatusUpdateEventDelegate(Data);
                 return;
             }
         }
-        public void ContinueEvent(int a) {
+        public void ContinueEvent(int OutputID) {
             if(m_ContinueEventDelegate != null) {
-                m_ContinueEventDelegate(a);
+                m_ContinueEventDelegate(OutputID);
                 return;
             }
         }
