@@ -32,9 +32,9 @@ namespace torbeLix
 		private void Init()
 		{
 			IConnectionPoint tmpConnectionPoint = null;
-			Guid CLSID__DpCATWebConnectorActiveXEvents = new System.Guid(new byte[] {0x7c, 0x58, 0x55, 0x99, 0x34, 0x54, 0x27, 0x4d, 0xa8, 0x4b, 0x1f, 0xb0, 0xc2, 0xdf, 0xdd, 0xd4});
+			Guid IID__DpCATWebConnectorActiveXEvents = new System.Guid(new byte[] {0x7c, 0x58, 0x55, 0x99, 0x34, 0x54, 0x27, 0x4d, 0xa8, 0x4b, 0x1f, 0xb0, 0xc2, 0xdf, 0xdd, 0xd4});
 			// If this throws, m_ConnectionPoint stays null and the next add tries again.
-			m_ConnectionPointContainer.FindConnectionPoint(ref CLSID__DpCATWebConnectorActiveXEvents, out tmpConnectionPoint);
+			m_ConnectionPointContainer.FindConnectionPoint(ref IID__DpCATWebConnectorActiveXEvents, out tmpConnectionPoint);
 			m_ConnectionPoint = tmpConnectionPoint;
 
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
