@@ -7,7 +7,7 @@ namespace AxOposCAT_SO
     /// never runs and ocx stays null. The constructor then takes ocx from the class that stands in
     /// for this CLSID: Microsoft.VisualBasic's CreateObject finds it by
     /// [ProgId("{7dd012f2-e69e-4eb7-b64f-833b27bf87b5}")] in the assemblies beside the program.
-    /// With no such class ocx stays null, as before.
+    /// With no such class ocx stays null.
     /// </summary>
     public partial class AxOPOSCAT
     {

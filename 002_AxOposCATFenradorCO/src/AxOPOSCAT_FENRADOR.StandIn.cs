@@ -8,7 +8,7 @@ namespace AxOposCAT_FenradorCO {
     /// that stands in for this CLSID: Microsoft.VisualBasic's CreateObject finds it by
     /// [ProgId("{bcd90052-b81e-11d2-ab74-0040054c3719}")] in the assemblies beside the program.
     /// Events are connected as CreateSink would: the multicaster is advised on the object's
-    /// _IOPOSCATEvents connection point. With no such class ocx stays null, as before.
+    /// _IOPOSCATEvents connection point. With no such class ocx stays null.
     /// </summary>
     public partial class AxOPOSCAT_FENRADOR {
 
