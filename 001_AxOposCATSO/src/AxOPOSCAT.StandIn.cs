@@ -19,7 +19,7 @@ namespace AxOposCAT_SO
             {
                 this.ocx = ((OposCAT_SO.IOPOSCAT_IXROLIX)(Microsoft.VisualBasic.Interaction.CreateObject("{7dd012f2-e69e-4eb7-b64f-833b27bf87b5}")));
             }
-            catch (System.Exception e)
+            catch (System.Exception)
             {
             }
         }

@@ -441,7 +441,7 @@ namespace AxOposCAT_SO
                 // value.
                 this.ocx = ((OposCAT_SO.IOPOSCAT_IXROLIX)(this.GetOcx()));
             }
-            catch (System.Exception e)
+            catch (System.Exception)
             {
             }
         }
