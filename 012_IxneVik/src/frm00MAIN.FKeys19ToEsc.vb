@@ -110,8 +110,8 @@ Partial Public Class frm00MAIN
                             frm91KAKUNIN_MSG2 = ""
                             frm91KAKUNIN_MSG3 = ""
                             SYS_BLACK1100_FORM = "frm91KAKUNIN"
-                            Dim b2 = New frm03BACKFRM2()
-                            b2.ShowDialog()
+                            Dim frmBACK = New frm03BACKFRM2()
+                            frmBACK.ShowDialog()
 
                         Catch ex As Exception
 
@@ -127,8 +127,8 @@ Partial Public Class frm00MAIN
                             frm91KAKUNIN_MSG2 = ex.Message
                             frm91KAKUNIN_MSG3 = ""
                             SYS_BLACK1100_FORM = "frm91KAKUNIN"
-                            Dim b3 = New frm03BACKFRM2()
-                            b3.ShowDialog()
+                            Dim frmBACK = New frm03BACKFRM2()
+                            frmBACK.ShowDialog()
 
                         End Try
                     End If
