@@ -82,8 +82,8 @@ Public Class frm25調剤領収証印刷
                 frm91KAKUNIN_MSG2 = "見つかりません。"
                 frm91KAKUNIN_MSG3 = ""
                 SYS_BLACKBACK_FORM = "frm91KAKUNIN"
-                Dim obj1 As New frm01BACKFORM()
-                obj1.ShowDialog()
+                Dim frmBACK As New frm01BACKFORM()
+                frmBACK.ShowDialog()
                 Exit Sub
             End If
         Else
@@ -93,8 +93,8 @@ Public Class frm25調剤領収証印刷
                 frm91KAKUNIN_MSG2 = "見つかりません。"
                 frm91KAKUNIN_MSG3 = ""
                 SYS_BLACKBACK_FORM = "frm91KAKUNIN"
-                Dim obj2 As New frm01BACKFORM()
-                obj2.ShowDialog()
+                Dim frmBACK As New frm01BACKFORM()
+                frmBACK.ShowDialog()
                 Exit Sub
             End If
         End If
@@ -120,8 +120,8 @@ Public Class frm25調剤領収証印刷
             frm91KAKUNIN_MSG2 = Mid(ex.Message, 1, 40)
             frm91KAKUNIN_MSG3 = Mid(ex.Message, 41)
             SYS_BLACKBACK_FORM = "frm91KAKUNIN"
-            Dim obj As New frm01BACKFORM()
-            obj.ShowDialog()
+            Dim frmBACK As New frm01BACKFORM()
+            frmBACK.ShowDialog()
         End Try
         Cursor = System.Windows.Forms.Cursors.Default
         '2014.06.26  UPD E N D
@@ -168,8 +168,8 @@ Public Class frm25調剤領収証印刷
             frm91KAKUNIN_MSG2 = "見つかりません。"
             frm91KAKUNIN_MSG3 = ""
             SYS_BLACKBACK_FORM = "frm91KAKUNIN"
-            Dim objF As New frm01BACKFORM()
-            objF.ShowDialog()
+            Dim frmBACK As New frm01BACKFORM()
+            frmBACK.ShowDialog()
             Exit Sub
         End If
 
@@ -185,8 +185,8 @@ Public Class frm25調剤領収証印刷
             frm91KAKUNIN_MSG2 = Mid(ex.Message, 1, 40)
             frm91KAKUNIN_MSG3 = Mid(ex.Message, 41)
             SYS_BLACKBACK_FORM = "frm91KAKUNIN"
-            Dim obj As New frm01BACKFORM()
-            obj.ShowDialog()
+            Dim frmBACK As New frm01BACKFORM()
+            frmBACK.ShowDialog()
         End Try
 
         TraceOut("調剤領収証　印刷終了", 0)
