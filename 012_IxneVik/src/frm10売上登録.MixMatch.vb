@@ -292,22 +292,22 @@ Partial Public Class frm10売上登録
                                     ByVal wTX1B_CNT As Int16, _
                                     ByVal wTAX2_CNT As Int16)
         Try
-            Dim aa As Long
-            Dim bb As Long
-            Dim cc As Long
-            Dim dd As Long
-            Dim ee As Long
+            Dim wGOUKEI12_KN0A As Long
+            Dim wGOUKEI12_KN0B As Long
+            Dim wGOUKEI12_KN1A As Long
+            Dim wGOUKEI12_KN1B As Long
+            Dim wGOUKEI12_KIN2 As Long
             Dim tax0A_Sum As Int16
             Dim tax0B_Sum As Int16
             Dim tax1A_Sum As Int16
             Dim tax1B_Sum As Int16
             Dim tax2_Sum As Int16
             Dim w_total As Integer
-            Dim xx As Integer
-            Dim yy As Integer
-            Dim zz As Integer
-            Dim ww As Integer
-            Dim vv As Integer
+            Dim wAN0A_NE As Integer
+            Dim wAN0B_NE As Integer
+            Dim wAN1A_NE As Integer
+            Dim wAN1B_NE As Integer
+            Dim wAN2_NE As Integer
 
 
             ' No subtotal discount clears every line's share, deleted lines included, and stops
@@ -324,11 +324,11 @@ Partial Public Class frm10売上登録
             tax1A_Sum = 0
             tax1B_Sum = 0
             tax2_Sum = 0
-            aa = 0
-            bb = 0
-            cc = 0
-            dd = 0
-            ee = 0
+            wGOUKEI12_KN0A = 0
+            wGOUKEI12_KN0B = 0
+            wGOUKEI12_KN1A = 0
+            wGOUKEI12_KN1B = 0
+            wGOUKEI12_KIN2 = 0
 
             w_total = wGOUKEI2_KN0A + _
                       wGOUKEI2_KN0B + _
@@ -341,32 +341,33 @@ Partial Public Class frm10売上登録
                 ' Splits SHONB across the five tax buckets in proportion to their totals,
                 ' truncating each share. With SHONB 100 and totals 1, 1, 1, 0, 0, each of the
                 ' first three gets 33.
-                aa = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN0A / w_total)
-                bb = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN0B / w_total)
-                cc = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN1A / w_total)
-                dd = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN1B / w_total)
-                ee = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KIN2 / w_total)
+                wGOUKEI12_KN0A = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN0A / w_total)
+                wGOUKEI12_KN0B = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN0B / w_total)
+                wGOUKEI12_KN1A = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN1A / w_total)
+                wGOUKEI12_KN1B = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KN1B / w_total)
+                wGOUKEI12_KIN2 = Fix(CDec(URIAGE_MAIN.SHONB) * wGOUKEI2_KIN2 / w_total)
 
-                ' The first nonzero bucket in the order aa to ee takes the remainder so the
-                ' buckets sum to SHONB. In the example above, aa becomes 100 - 33 - 33 = 34.
-                If aa <> 0 Then
-                    aa = URIAGE_MAIN.SHONB - bb - cc - dd - ee
-                ElseIf bb <> 0 Then
-                    bb = URIAGE_MAIN.SHONB - cc - dd - ee
-                ElseIf cc <> 0 Then
-                    cc = URIAGE_MAIN.SHONB - dd - ee
-                ElseIf dd <> 0 Then
-                    dd = URIAGE_MAIN.SHONB - ee
+                ' The first nonzero bucket in the order wGOUKEI12_KN0A to wGOUKEI12_KIN2 takes the
+                ' remainder so the buckets sum to SHONB. In the example above, wGOUKEI12_KN0A becomes
+                ' 100 - 33 - 33 = 34.
+                If wGOUKEI12_KN0A <> 0 Then
+                    wGOUKEI12_KN0A = URIAGE_MAIN.SHONB - wGOUKEI12_KN0B - wGOUKEI12_KN1A - wGOUKEI12_KN1B - wGOUKEI12_KIN2
+                ElseIf wGOUKEI12_KN0B <> 0 Then
+                    wGOUKEI12_KN0B = URIAGE_MAIN.SHONB - wGOUKEI12_KN1A - wGOUKEI12_KN1B - wGOUKEI12_KIN2
+                ElseIf wGOUKEI12_KN1A <> 0 Then
+                    wGOUKEI12_KN1A = URIAGE_MAIN.SHONB - wGOUKEI12_KN1B - wGOUKEI12_KIN2
+                ElseIf wGOUKEI12_KN1B <> 0 Then
+                    wGOUKEI12_KN1B = URIAGE_MAIN.SHONB - wGOUKEI12_KIN2
                 Else
-                    ee = URIAGE_MAIN.SHONB
+                    wGOUKEI12_KIN2 = URIAGE_MAIN.SHONB
                 End If
             End If
 
-            xx = 0
-            yy = 0
-            zz = 0
-            ww = 0
-            vv = 0
+            wAN0A_NE = 0
+            wAN0B_NE = 0
+            wAN1A_NE = 0
+            wAN1B_NE = 0
+            wAN2_NE = 0
 
             For II = 0 To (URIAGE_MEISAI_CNT - 1)
                 If URIAGE_MEISAI(II).DELFG = "0" Then
@@ -384,25 +385,25 @@ Partial Public Class frm10売上登録
                                     Case 8
                                         tax0A_Sum += 1
                                         If wTX0A_CNT = tax0A_Sum Then
-                                            URIAGE_MEISAI(II).SYONE = aa - xx
+                                            URIAGE_MEISAI(II).SYONE = wGOUKEI12_KN0A - wAN0A_NE
                                         Else
                                             If wGOUKEI2_KN0A = 0 Then
                                                 URIAGE_MEISAI(II).SYONE = 0
                                             Else
-                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(aa) * w_total / wGOUKEI2_KN0A)
-                                                xx = xx + URIAGE_MEISAI(II).SYONE
+                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(wGOUKEI12_KN0A) * w_total / wGOUKEI2_KN0A)
+                                                wAN0A_NE = wAN0A_NE + URIAGE_MEISAI(II).SYONE
                                             End If
                                         End If
                                     Case 10
                                         tax0B_Sum += 1
                                         If wTX0B_CNT = tax0B_Sum Then
-                                            URIAGE_MEISAI(II).SYONE = bb - yy
+                                            URIAGE_MEISAI(II).SYONE = wGOUKEI12_KN0B - wAN0B_NE
                                         Else
                                             If wGOUKEI2_KN0B = 0 Then
                                                 URIAGE_MEISAI(II).SYONE = 0
                                             Else
-                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(bb) * w_total / wGOUKEI2_KN0B)
-                                                yy = yy + URIAGE_MEISAI(II).SYONE
+                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(wGOUKEI12_KN0B) * w_total / wGOUKEI2_KN0B)
+                                                wAN0B_NE = wAN0B_NE + URIAGE_MEISAI(II).SYONE
                                             End If
                                         End If
                                 End Select
@@ -411,38 +412,38 @@ Partial Public Class frm10売上登録
                                     Case 8
                                         tax1A_Sum = tax1A_Sum + 1
                                         If wTX1A_CNT = tax1A_Sum Then
-                                            URIAGE_MEISAI(II).SYONE = cc - zz
+                                            URIAGE_MEISAI(II).SYONE = wGOUKEI12_KN1A - wAN1A_NE
                                         Else
                                             If wGOUKEI2_KN1A = 0 Then
                                                 URIAGE_MEISAI(II).SYONE = 0
                                             Else
-                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(cc) * w_total / wGOUKEI2_KN1A)
-                                                zz = zz + URIAGE_MEISAI(II).SYONE
+                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(wGOUKEI12_KN1A) * w_total / wGOUKEI2_KN1A)
+                                                wAN1A_NE = wAN1A_NE + URIAGE_MEISAI(II).SYONE
                                             End If
                                         End If
                                     Case 10
                                         tax1B_Sum = tax1B_Sum + 1
                                         If wTX1B_CNT = tax1B_Sum Then
-                                            URIAGE_MEISAI(II).SYONE = dd - ww
+                                            URIAGE_MEISAI(II).SYONE = wGOUKEI12_KN1B - wAN1B_NE
                                         Else
                                             If wGOUKEI2_KN1B = 0 Then
                                                 URIAGE_MEISAI(II).SYONE = 0
                                             Else
-                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(dd) * w_total / wGOUKEI2_KN1B)
-                                                ww = ww + URIAGE_MEISAI(II).SYONE
+                                                URIAGE_MEISAI(II).SYONE = Fix(CDec(wGOUKEI12_KN1B) * w_total / wGOUKEI2_KN1B)
+                                                wAN1B_NE = wAN1B_NE + URIAGE_MEISAI(II).SYONE
                                             End If
                                         End If
                                 End Select
                             Case "2"
                                 tax2_Sum = tax2_Sum + 1
                                 If wTAX2_CNT = tax2_Sum Then
-                                    URIAGE_MEISAI(II).SYONE = ee - vv
+                                    URIAGE_MEISAI(II).SYONE = wGOUKEI12_KIN2 - wAN2_NE
                                 Else
                                     If wGOUKEI2_KIN2 = 0 Then
                                         URIAGE_MEISAI(II).SYONE = 0
                                     Else
-                                        URIAGE_MEISAI(II).SYONE = Fix(CDec(ee) * w_total / wGOUKEI2_KIN2)
-                                        vv = vv + URIAGE_MEISAI(II).SYONE
+                                        URIAGE_MEISAI(II).SYONE = Fix(CDec(wGOUKEI12_KIN2) * w_total / wGOUKEI2_KIN2)
+                                        wAN2_NE = wAN2_NE + URIAGE_MEISAI(II).SYONE
                                     End If
                                 End If
                         End Select
