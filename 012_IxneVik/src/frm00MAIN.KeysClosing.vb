@@ -332,7 +332,7 @@ Partial Public Class frm00MAIN
 
             '売上計上長が一日に亘る計上を行う場合、営業・業務日ベースでの日付情報を表す必要がある。
             'これに対し、一般業務は物理日ベースになっている為、その差異を調整する為のの時刻を入れておく
-            DDH = DateAdd(DateInterval.Day, 1, CDate(CStr(y) & "/" & m & "/" & d)).ToString("yyyyMMdd")
+            DDH = DateAdd(DateInterval.Day, 1, CDate(y & "/" & m & "/" & d)).ToString("yyyyMMdd")
 
             ' The result is the next day as yyyyMMdd followed by the text in PARA1 of row 33.
             SYS_KIRIKAE_TIME = DDH & M_SYSF_TB(33).PARA1
