@@ -301,10 +301,10 @@ Partial Public Class frm10売上登録
 
             If ANBUN_LOG_DSP = True Then
                 ' intSAGA is added back here so the log shows the tax for the whole group.
-                TraceOut("値引前売上金額" & intGOKEI & vbTab & "内税：" & CInt(intZEI + intSAGA), 1)
-                TraceOut("　値引禁止売上" & CInt(intGOKEI - intKINGD) & vbTab & "内税：" & CInt(intSAGA), 1)
+                TraceOut("値引前売上金額" & intGOKEI & vbTab & "内税：" & (intZEI + intSAGA), 1)
+                TraceOut("　値引禁止売上" & (intGOKEI - intKINGD) & vbTab & "内税：" & intSAGA, 1)
                 TraceOut("　値引可能売上" & intKINGD & vbTab & "内税：" & intZEI, 1)
-                TraceOut("明細計算内税計" & intKINZEI & vbTab & "端数：" & CInt(intZEI - intKINZEI), 1)
+                TraceOut("明細計算内税計" & intKINZEI & vbTab & "端数：" & (intZEI - intKINZEI), 1)
 
                 Dim strTMP As String
 
