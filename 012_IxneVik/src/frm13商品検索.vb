@@ -129,7 +129,7 @@ Public Class frm13商品検索
 
                     ' The first column has width 0, so code, name and price sit at indexes 1 to 3.
                     ' The price format turns 12345 into "12,345".
-                    lvwMasterList.Items.Add(New ListViewItem(New String() {CStr(""), CStr(M_ITEM_TB(I).D0010), CStr(M_ITEM_TB(I).D0020), TANKA.ToString("#,0")}))
+                    lvwMasterList.Items.Add(New ListViewItem(New String() {"", M_ITEM_TB(I).D0010, M_ITEM_TB(I).D0020, TANKA.ToString("#,0")}))
 
                 Next I
 
