@@ -406,10 +406,8 @@ Partial Public Class frm10売上登録
             D_URIF.D0390 = (URIAGE_MAIN.TAXG1A + URIAGE_MAIN.RCTAX) * SYS_FUGOU     'ADD 2018.02.22
             D_URIF.D0395 = (URIAGE_MAIN.TAXG1B + URIAGE_MAIN.RCTAX) * SYS_FUGOU     'ADD 2018.02.22
 
-            ' CInt rounds halves to even and throws above Integer range. That error is caught by
-            ' the handler at the end, leaving the screen partly redrawn.
-            D_URIF.D0410 = CInt(URIAGE_MAIN.MISYU) * SYS_FUGOU        '0update 2005.04.05 CLng_add 2005/01/19
-            D_URIF.D0412 = CInt(URIAGE_MAIN.MISY2) * SYS_FUGOU        '0update 2005.04.05 CLng_add 2005/01/19
+            D_URIF.D0410 = URIAGE_MAIN.MISYU * SYS_FUGOU        '0update 2005.04.05 CLng_add 2005/01/19
+            D_URIF.D0412 = URIAGE_MAIN.MISY2 * SYS_FUGOU        '0update 2005.04.05 CLng_add 2005/01/19
 
 
             'FORM**************************************************************
