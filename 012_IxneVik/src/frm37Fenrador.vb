@@ -391,8 +391,7 @@ Public Class frm37Fenrador
                     ' AccessDailyLog is assigned to FENRADOR_KESSAI_RET.
                     AxOP.PaymentMedia = CAT_MEDIA_NONDEFINE
                     AxOP.SetParameterInformation("Type", TYPEKBN)
-                    Dim cssa As Double = AxOP.AccessDailyLog(TYPEKBN, BRANKBN, DATAKBN)
-                    FENRADOR_KESSAI_RET = CInt(cssa)
+                    FENRADOR_KESSAI_RET = AxOP.AccessDailyLog(TYPEKBN, BRANKBN, DATAKBN)
 
 
             End Select
