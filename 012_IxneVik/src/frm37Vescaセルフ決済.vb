@@ -556,7 +556,7 @@ Public Class frm37Vescaセルフ決済
                     AxOP.PaymentMedia = CAT_MEDIA_NONDEFINE
 
                     AxOP.SetParameterInformation("Type", 1)
-                    Dim ans As Double = AxOP.AccessDailyLog(buncodeDateKey, buncodeSalesCount, buncodeNumeric)
+                    AxOP.AccessDailyLog(buncodeDateKey, buncodeSalesCount, buncodeNumeric)
 
             End Select
 
