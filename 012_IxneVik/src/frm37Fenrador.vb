@@ -294,7 +294,7 @@ Public Class frm37Fenrador
 
             ' The receipt number obtained here is passed as the sequence number to every terminal
             ' call below.
-            Dim SC As Integer = mod72MPOSDAT.GET_RECEIPT_NO(40, False)
+            Dim seq As Integer = mod72MPOSDAT.GET_RECEIPT_NO(40, False)
 
             ' TrainingMode False makes every request below a live transaction.
             AxOP.TrainingMode = False
@@ -308,19 +308,19 @@ Public Class frm37Fenrador
                     AxOP.PaymentMedia = 1
                     Select Case FENRADOR_KESSAI_KINOU
                         Case "売上"
-                            TraceOut("AuthorizeSales(" & SC & "," & FENRADOR_KESSAI_AMOUNT & "," & FENRADOR_KESSAI_OTHERS & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.AuthorizeSales(SC, FENRADOR_KESSAI_AMOUNT, FENRADOR_KESSAI_OTHERS, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("AuthorizeSales(" & seq & "," & FENRADOR_KESSAI_AMOUNT & "," & FENRADOR_KESSAI_OTHERS & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.AuthorizeSales(seq, FENRADOR_KESSAI_AMOUNT, FENRADOR_KESSAI_OTHERS, FENRADOR_KESSAI_TIMOUT)
                         Case "事前承認"
-                            TraceOut("AuthorizePreSales(" & SC & "," & FENRADOR_KESSAI_AMOUNT & "," & FENRADOR_KESSAI_OTHERS & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.AuthorizePreSales(SC, FENRADOR_KESSAI_AMOUNT, FENRADOR_KESSAI_OTHERS, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("AuthorizePreSales(" & seq & "," & FENRADOR_KESSAI_AMOUNT & "," & FENRADOR_KESSAI_OTHERS & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.AuthorizePreSales(seq, FENRADOR_KESSAI_AMOUNT, FENRADOR_KESSAI_OTHERS, FENRADOR_KESSAI_TIMOUT)
                         Case "取消"
                             ' A refund needs the original date and slip number set as parameters
                             ' before AuthorizeRefund is called.
                             AxOP.SetParameterInformation("Type", "ManualRefund")
                             AxOP.SetParameterInformation("Date", FENRADOR_KESSAI_DATE)
                             AxOP.SetParameterInformation("SlipNumber", FENRADOR_KESSAI_SLIPNO)
-                            TraceOut("AuthorizeRefund(" & SC & "," & FENRADOR_KESSAI_AMOUNT & "," & FENRADOR_KESSAI_OTHERS & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.AuthorizeRefund(SC, FENRADOR_KESSAI_AMOUNT, FENRADOR_KESSAI_OTHERS, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("AuthorizeRefund(" & seq & "," & FENRADOR_KESSAI_AMOUNT & "," & FENRADOR_KESSAI_OTHERS & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.AuthorizeRefund(seq, FENRADOR_KESSAI_AMOUNT, FENRADOR_KESSAI_OTHERS, FENRADOR_KESSAI_TIMOUT)
                         Case Else
                             Me.lblERRMSG.Text = "クレジット　機能指定エラー"
                             ' 999 is not one of the codes FENRADOR_ERRMSG knows, so the Finally block
@@ -335,19 +335,19 @@ Public Class frm37Fenrador
 
                     Select Case FENRADOR_KESSAI_KINOU
                         Case "チャージ"
-                            TraceOut("AddValue(" & SC & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.AddValue(SC, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("AddValue(" & seq & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.AddValue(seq, FENRADOR_KESSAI_TIMOUT)
                         Case "売上"
-                            TraceOut("SubtractValue(" & SC & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.SubtractValue(SC, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("SubtractValue(" & seq & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.SubtractValue(seq, FENRADOR_KESSAI_TIMOUT)
 
                         Case "直前取消"
-                            TraceOut("CancelValue(" & SC & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.CancelValue(SC, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("CancelValue(" & seq & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.CancelValue(seq, FENRADOR_KESSAI_TIMOUT)
 
                         Case "残高照会"
-                            TraceOut("ReadValue(" & SC & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.ReadValue(SC, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("ReadValue(" & seq & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.ReadValue(seq, FENRADOR_KESSAI_TIMOUT)
                         Case Else
                             Me.lblERRMSG.Text = "電子マネー　機能指定エラー"
                             FENRADOR_KESSAI_RET = 999
@@ -366,8 +366,8 @@ Public Class frm37Fenrador
                             RET = AxOP.SetParameterInformation("qrCodeMode", "CPM")
                             RET = AxOP.SetParameterInformation("validTime", "5")
 
-                            TraceOut("SubtractValue(" & SC & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.SubtractValue(SC, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("SubtractValue(" & seq & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.SubtractValue(seq, FENRADOR_KESSAI_TIMOUT)
                         Case "取消"
                             ' The cancel reuses the settled amount (D0090) and transaction number
                             ' (D0140) that the event handlers stored from the earlier payment.
@@ -375,8 +375,8 @@ Public Class frm37Fenrador
                             RET = AxOP.SetParameterInformation("ServiceName", "QRPayment")
                             RET = AxOP.SetParameterInformation("cancelType", "2")
                             RET = AxOP.SetParameterInformation("cancelTransactionNumber", D_VCAT.D0140)
-                            TraceOut("CancelValue(" & SC & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
-                            FENRADOR_KESSAI_RET = AxOP.CancelValue(SC, FENRADOR_KESSAI_TIMOUT)
+                            TraceOut("CancelValue(" & seq & "," & FENRADOR_KESSAI_TIMOUT & ")", 0)
+                            FENRADOR_KESSAI_RET = AxOP.CancelValue(seq, FENRADOR_KESSAI_TIMOUT)
                         Case Else
                             Me.lblERRMSG.Text = "QRｺｰﾄﾞ決済　機能指定エラー"
                             FENRADOR_KESSAI_RET = 999
