@@ -74,15 +74,15 @@ Partial Public Class frm18患者検索
     End Sub
     'まだ患者が選択されていない場合、予め患者データを幾つか読み出す。
     Private Sub KANJYA_KENSAKU()
-        Dim obj As String
-        obj = frm18患者検索_KUBUN
-        Select Case obj
+        Dim strKUBUN As String
+        strKUBUN = frm18患者検索_KUBUN
+        Select Case strKUBUN
             Case "ポイント会員検索", "ポイント会員設定"
 
                 btnKAKUTEI.Image = btnPOINT.Image
                 btnBARCDSET.Visible = True
 
-                If obj = "ポイント会員設定" Then
+                If strKUBUN = "ポイント会員設定" Then
                     lblHDMSG.Text = "設定変更する会員を選んでください。"
                 Else
                     lblHDMSG.Text = "ポイント加減する会員を選んでください。"
@@ -521,10 +521,10 @@ Partial Public Class frm18患者検索
     ''' and the page count is taken from the old DM_KNJA_CNT.
     ''' </summary>
     Private Sub btnKENSAKU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKENSAKU.Click
-        Dim obj As String
+        Dim strKUBUN As String
         Dim cmbbdat As String
-        obj = frm18患者検索_KUBUN
-        Select Case obj
+        strKUBUN = frm18患者検索_KUBUN
+        Select Case strKUBUN
             Case "ポイント会員検索"
 
                 btnKAKUTEI.Image = btnPOINT.Image
