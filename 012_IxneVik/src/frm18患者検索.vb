@@ -271,8 +271,8 @@ Partial Public Class frm18患者検索
     Private Sub URIAGECHU_KANJYA()
 
         Dim idx As Integer
-        Dim controu As Integer
-        controu = 0
+        Dim intCNT As Integer
+        intCNT = 0
         For idx = 0 To URIAGE_MEISAI_CNT - 1
 
             If URIAGE_MEISAI(idx).D1020 = 0 Then Continue For
@@ -281,11 +281,11 @@ Partial Public Class frm18患者検索
                 Continue For
             End If
             '売上明細中の患者を患者テーブルに追加
-            ReDim Preserve DM_KNJA_TB(controu)
-            DM_KNJA_TB(controu) = KAKE_KNJA
-            controu = controu + 1
+            ReDim Preserve DM_KNJA_TB(intCNT)
+            DM_KNJA_TB(intCNT) = KAKE_KNJA
+            intCNT = intCNT + 1
         Next idx
-        DM_KNJA_CNT = controu
+        DM_KNJA_CNT = intCNT
     End Sub
 
     Private Sub lblKANJYA_Click(ByVal sender As Object, ByVal e As EventArgs)
