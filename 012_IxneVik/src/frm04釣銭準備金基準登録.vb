@@ -114,7 +114,7 @@ Public Class frm04釣銭準備金基準登録
         End Try
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm04釣銭準備金基準登録_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         ' KeyData includes modifier keys, so only the bare Escape, keypad plus and F12 keys match.
         Select Case e.KeyData

@@ -156,7 +156,7 @@ Public Class frm07OperationManual
     ''' <summary>
     ''' KeyPreview is set on the form, so Escape closes it even when a child control has focus.
     ''' </summary>
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm07OperationManual_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyData
             Case Keys.Escape
                 Call picEND_Click(sender, e)

@@ -151,7 +151,7 @@ Public Class frm11売掛_施設
 
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm11売掛_施設_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
 
         Select Case e.KeyData

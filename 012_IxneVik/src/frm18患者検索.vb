@@ -252,7 +252,7 @@ Partial Public Class frm18患者検索
         End Try
     End Sub
     '画面キー設定
-    Private Sub frm41ARIDAKA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm18患者検索_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyData must match exactly, so Shift or Ctrl combinations do nothing. The filter screens
         ' turn KeyPreview off so typing in the text boxes does not fire these keys.
         Select Case e.KeyData

@@ -135,7 +135,7 @@ Public Class frm36StarPay
         End Try
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm36StarPay_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
             Case Keys.Escape
                 btnCANCEL_Click(sender, e)
