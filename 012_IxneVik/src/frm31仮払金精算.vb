@@ -374,8 +374,8 @@ Public Class frm31仮払金精算
                 End If
                 SYS_BLACKBACK_FORM = "frm64納品書印刷"
                 SYS_CANCEL_KUBUN = 0
-                Dim w105 As New frm01BACKFORM
-                w105.ShowDialog()
+                Dim w01backform As New frm01BACKFORM
+                w01backform.ShowDialog()
 
             Else
                 MAEGARI_SEISAN_REPORT_PRINT()
