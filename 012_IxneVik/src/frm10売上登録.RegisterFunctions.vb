@@ -186,8 +186,8 @@ Partial Public Class frm10売上登録
             ' ShowDialog.
             SYS_BLACKBACK_FORM = "frm13商品検索"
             frm13KENSAKU_MODE = "売価単価"
-            Dim frmTEST As New frm01BACKFORM
-            frmTEST.ShowDialog()
+            Dim frmBACK As New frm01BACKFORM
+            frmBACK.ShowDialog()
             '商品検索結果アリの場合
             If SYS_KANAKEY_RET = "Enter" Then
                 txtINDATA.Text = SYS_KANAKEY_VAL
@@ -222,8 +222,8 @@ Partial Public Class frm10売上登録
                 frm92KAKUNIN_MSG3 = "　　いいえ：売上を続ける"
 
                 SYS_BLACKBACK_FORM = "frm92KAKUNIN"
-                Dim frmTEST As New frm01BACKFORM
-                frmTEST.ShowDialog()
+                Dim frmBACK As New frm01BACKFORM
+                frmBACK.ShowDialog()
 
                 If frm92KAKUNIN_STS = "YES" Then
                     Call POINT_KAIIN_KENSAKU()
@@ -286,8 +286,8 @@ Partial Public Class frm10売上登録
             ' unchanged.
             SYS_TAXHEN_RET = ""
 
-            Dim frmTEST As New frm01BACKFORM
-            frmTEST.ShowDialog()
+            Dim frmBACK As New frm01BACKFORM
+            frmBACK.ShowDialog()
             If SYS_TAXHEN_RET = "OK" Then
                 URIAGE_MEISAI(strSEL_MEISAI - 1).D0110 = SYS_TAXHEN_KUBUN
                 ' CInt throws on a non-numeric rate; the Catch below reports it.
@@ -341,8 +341,8 @@ Partial Public Class frm10売上登録
         SYS_NYUSYUKIN_TORIKESHI = 0
         SYS_BLACKBACK_FORM = "frm30入出金登録"
 
-        Dim frmTEST As New frm01BACKFORM
-        frmTEST.ShowDialog()
+        Dim frmBACK As New frm01BACKFORM
+        frmBACK.ShowDialog()
         ' SYS_TANTOU is restored from SYS_TANTOU_BACK after the dialog closes.
         SYS_TANTOU = SYS_TANTOU_BACK
 
@@ -365,8 +365,8 @@ Partial Public Class frm10売上登録
         SYS_BLACKBACK_FORM = "frm30入出金登録"
         ' Only cash out clears SYS_CTL_SYUKIN before the dialog opens.
         SYS_CTL_SYUKIN = ""
-        Dim frmTEST As New frm01BACKFORM
-        frmTEST.ShowDialog()
+        Dim frmBACK As New frm01BACKFORM
+        frmBACK.ShowDialog()
         SYS_TANTOU = SYS_TANTOU_BACK
 
 
@@ -410,8 +410,8 @@ Partial Public Class frm10売上登録
 
             SYS_BLACKBACK_FORM = "frm14レシート取消"
 
-            Dim frmTEST As New frm01BACKFORM
-            frmTEST.ShowDialog()
+            Dim frmBACK As New frm01BACKFORM
+            frmBACK.ShowDialog()
 
             If frm14TORIKESHI_RET <> "OK" Then
                 Exit Sub
@@ -431,8 +431,8 @@ Partial Public Class frm10売上登録
                     SYS_NYUSYUKIN_TORIKESHI = 1
                     SYS_BLACKBACK_FORM = "frm30入出金登録"
 
-                    Dim frmTEST1 As New frm01BACKFORM
-                    frmTEST1.ShowDialog()
+                    Dim frmBACK1 As New frm01BACKFORM
+                    frmBACK1.ShowDialog()
                     SYS_TANTOU = SYS_TANTOU_BACK
 
                     ' The counts are zeroed so that no receipt or prescription lines are left
@@ -485,8 +485,8 @@ Partial Public Class frm10売上登録
 
                     SYS_BLACKBACK_FORM = "frm92KAKUNIN"
 
-                    Dim frmTEST2 As New frm01BACKFORM
-                    frmTEST2.ShowDialog()
+                    Dim frmBACK2 As New frm01BACKFORM
+                    frmBACK2.ShowDialog()
                     '頭に戻す
                     If frm92KAKUNIN_STS = "NO" Then
                         lblSYORI.Visible = False
