@@ -486,32 +486,32 @@ Partial Public Class frm00MAIN
     End Sub
 
     Private Sub timBackgroundWorker_Tick(sender As Object, e As EventArgs) Handles timBackgroundWorker.Tick
-        Dim piles As String()
+        Dim files As String()
         timBackgroundWorker.Enabled = False
-        piles = Directory.GetFiles("C:\IxneVik\FIL", "DATA_*", SearchOption.AllDirectories)
-        If piles.Length > 0 Then
-            Call TraceOut("timBackgroundWorker 件数=" & piles.Length, 0)
-            For i As Integer = 0 To piles.Length - 1
+        files = Directory.GetFiles("C:\IxneVik\FIL", "DATA_*", SearchOption.AllDirectories)
+        If files.Length > 0 Then
+            Call TraceOut("timBackgroundWorker 件数=" & files.Length, 0)
+            For i As Integer = 0 To files.Length - 1
                 ' RunWorkerAsync makes IsBusy true at once, so at most one file starts per tick.
                 ' Files skipped here are found again on a later tick.
                 If BackgroundWorker1.IsBusy = False Then
-                    BackgroundWorker1.RunWorkerAsync(piles(i))
+                    BackgroundWorker1.RunWorkerAsync(files(i))
                 End If
             Next
         End If
         timBackgroundWorker.Enabled = True
     End Sub
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Dim piles As String = e.Argument
+        Dim fileName As String = e.Argument
         Dim datas As String
-        Call TraceOut("BackgroundWorker1 開始　" & piles, 0)
-        Dim reader = New System.IO.StreamReader(piles, System.Text.Encoding.GetEncoding("shift_jis"))
+        Call TraceOut("BackgroundWorker1 開始　" & fileName, 0)
+        Dim reader = New System.IO.StreamReader(fileName, System.Text.Encoding.GetEncoding("shift_jis"))
         datas = reader.ReadToEnd
         reader.Close()
         Call TraceOut("BackgroundWorker1 DATAE:" & datas, 0)
         ' The file is deleted only after it has been read. If reading throws, the file stays and
         ' the error goes to the worker's completed event.
-        File.Delete(piles)
+        File.Delete(fileName)
         e.Result = "処理完了"
         Call TraceOut("BackgroundWorker1 終了", 0)
     End Sub
