@@ -162,13 +162,13 @@ Public Class frm06VERSIONUP
                         '新しいシステムの解凍
                         lblProgressMSG.Text = "ダウンロードファイルを解凍しています。"
 
-                        Dim N1 As String = SYS_SYS_PATH & "\UPD\Down"
+                        Dim strDOWN As String = SYS_SYS_PATH & "\UPD\Down"
 
-                        If System.IO.Directory.Exists(N1 & "\" & SYS_SYS_NAME) Then
-                            System.IO.Directory.Delete((N1 & "\" & SYS_SYS_NAME), True)
+                        If System.IO.Directory.Exists(strDOWN & "\" & SYS_SYS_NAME) Then
+                            System.IO.Directory.Delete((strDOWN & "\" & SYS_SYS_NAME), True)
                         End If
-                        System.IO.Compression.ZipFile.ExtractToDirectory(N1 & "\" & SYS_VARUP_FILENAME, N1 & "\" & SYS_SYS_NAME, System.Text.Encoding.GetEncoding("shift_jis"))
-                        System.IO.File.Delete((N1 & "\" & SYS_VARUP_FILENAME))
+                        System.IO.Compression.ZipFile.ExtractToDirectory(strDOWN & "\" & SYS_VARUP_FILENAME, strDOWN & "\" & SYS_SYS_NAME, System.Text.Encoding.GetEncoding("shift_jis"))
+                        System.IO.File.Delete((strDOWN & "\" & SYS_VARUP_FILENAME))
 
                         Call TraceOut("◆ダウンロード解凍完了", 0)
                     Catch ex As Exception
@@ -185,10 +185,10 @@ Public Class frm06VERSIONUP
                     '新しいシステムへコピー
                     lblProgressMSG.Text = "データベースを移行しています。"
 
-                    Dim N2 As String = SYS_SYS_PATH & "\UPD\Down\" & SYS_SYS_NAME & "\DB"
-                    If System.IO.Directory.Exists(N2) Then
+                    Dim strNEW_DB As String = SYS_SYS_PATH & "\UPD\Down\" & SYS_SYS_NAME & "\DB"
+                    If System.IO.Directory.Exists(strNEW_DB) Then
 
-                        System.IO.File.Copy(SYS_SYS_PATH & "\DB\" & SYS_SYS_NAME & ".accdb", N2 & "\" & SYS_SYS_NAME & ".accdb", True)
+                        System.IO.File.Copy(SYS_SYS_PATH & "\DB\" & SYS_SYS_NAME & ".accdb", strNEW_DB & "\" & SYS_SYS_NAME & ".accdb", True)
                         Call TraceOut("◆ＤＢコピー完了", 0)
                         Call TraceOut("◆ＤＢ移行完了", 0)
 
