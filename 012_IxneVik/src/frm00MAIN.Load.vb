@@ -609,14 +609,14 @@ Partial Public Class frm00MAIN
             '運用開始日前のデータ整理
             Try
                 Dim D0010 As String
-                Dim sw As Object
+                Dim RecordsAffected As Object
                 Dim strSQL As String
 
                 ' This takes the earliest sales date in D_URIF. If the stored start date in slot
                 ' 282 sorts before it, the start date is moved forward to that date and saved. The
                 ' check is a string comparison, so it only works while both values use the same
                 ' date format. An empty table or a NULL minimum leaves the start date unchanged.
-                RS_D_URIF = MSTDB.Execute("SELECT MIN(D0010) AS S0010 FROM D_URIF", sw)
+                RS_D_URIF = MSTDB.Execute("SELECT MIN(D0010) AS S0010 FROM D_URIF", RecordsAffected)
                 With RS_D_URIF
                     If .EOF = False Then
                         If IsDBNull(.Fields("S0010").Value) = False Then
@@ -642,7 +642,7 @@ Partial Public Class frm00MAIN
                 ' four key columns D0010 to D0040. This has to happen before the D_UMEI delete
                 ' further down, because those rows are where the keys are read from. Null keys
                 ' become "" or 0, so such a row only matches D_UMX2 rows holding those values.
-                RS_D_UMEI = MSTDB.Execute("SELECT * FROM D_UMEI WHERE D_UMEI.D1000 <> '' AND D1200 < '" & Replace(M_SYSF_TB(282).PARA3, "'", "''") & "'", sw)
+                RS_D_UMEI = MSTDB.Execute("SELECT * FROM D_UMEI WHERE D_UMEI.D1000 <> '' AND D1200 < '" & Replace(M_SYSF_TB(282).PARA3, "'", "''") & "'", RecordsAffected)
                 With RS_D_UMEI
                     Do Until .EOF
                         If IsDBNull(.Fields("D0010").Value) = True Then
@@ -666,7 +666,7 @@ Partial Public Class frm00MAIN
                             D_UMEI.D0040 = .Fields("D0040").Value
                         End If
                         strSQL = "DELETE FROM D_UMX2 WHERE D0010 = '" & Replace(D_UMEI.D0010, "'", "''") & "' AND D0020 = " & D_UMEI.D0020 & " AND D0030 = " & D_UMEI.D0030 & " AND D0040 = " & D_UMEI.D0040
-                        MSTDB.Execute(strSQL, sw)
+                        MSTDB.Execute(strSQL, RecordsAffected)
                         .MoveNext()
                     Loop
                     .Close()
