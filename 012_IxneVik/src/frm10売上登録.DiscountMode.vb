@@ -286,7 +286,6 @@ Partial Public Class frm10売上登録
                 db = (URIAGE_MEISAI(GYONO).D0100)
             End If
 
-            db = db
             If Fix(db) < db Then
                 db = Fix(db) + 1
             End If
