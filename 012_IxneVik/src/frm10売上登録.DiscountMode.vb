@@ -279,26 +279,26 @@ Partial Public Class frm10売上登録
         Try
             '下限値を計算する（下げ幅禁の場合)
             'D0110 が1の場合 課税率UP
-            Dim db As Double
+            Dim dblGENDO As Double
             If URIAGE_MEISAI(GYONO).D0110 = "1" Then
-                db = (URIAGE_MEISAI(GYONO).D0100) * 1.1
+                dblGENDO = (URIAGE_MEISAI(GYONO).D0100) * 1.1
             Else
-                db = (URIAGE_MEISAI(GYONO).D0100)
+                dblGENDO = (URIAGE_MEISAI(GYONO).D0100)
             End If
 
-            If Fix(db) < db Then
-                db = Fix(db) + 1
+            If Fix(dblGENDO) < dblGENDO Then
+                dblGENDO = Fix(dblGENDO) + 1
             End If
 
             ' If the price after the discount would fall below that limit, the cashier is asked to
             ' cap the discount. Example: price 150, limit 105, discount 60 leaves 90, so the
             ' discount offered is 45.
-            If (URIAGE_MEISAI(GYONO).D0090 - intNEBUKI) < db Then
+            If (URIAGE_MEISAI(GYONO).D0090 - intNEBUKI) < dblGENDO Then
                 SPKBEEP(4)
                 frm92KAKUNIN_DEFAULT = "YES"
                 frm92KAKUNIN_TITLE = "確認"
-                frm92KAKUNIN_MSG1 = "売単価が \" & Format(db, "##,###,##0") & " を下回る値引はできません。"
-                frm92KAKUNIN_MSG2 = "\" & Format(URIAGE_MEISAI(GYONO).D0090 - db, "##,###,##0") & " の値引でよろしいですか？"
+                frm92KAKUNIN_MSG1 = "売単価が \" & Format(dblGENDO, "##,###,##0") & " を下回る値引はできません。"
+                frm92KAKUNIN_MSG2 = "\" & Format(URIAGE_MEISAI(GYONO).D0090 - dblGENDO, "##,###,##0") & " の値引でよろしいですか？"
                 frm92KAKUNIN_MSG3 = ""
                 SYS_BLACKBACK_FORM = "frm92KAKUNIN"
                 Dim frm01 As New frm01BACKFORM
@@ -312,7 +312,7 @@ Partial Public Class frm10売上登録
                 If frm92KAKUNIN_STS = "NO" Then
                     Exit Function
                 End If
-                intNEBUKI = CInt((URIAGE_MEISAI(GYONO).D0090 - db))
+                intNEBUKI = CInt((URIAGE_MEISAI(GYONO).D0090 - dblGENDO))
             End If
 
             NEBIKI_GENDO_CHECK = True
