@@ -132,8 +132,7 @@ Partial Public Class frm23処方せん照会
 
                     lblCYODT(ii).Text = CYODT_STRING
                     lblUKENO(ii).Text = UKENO_STRING
-                    Dim wk_ID As Integer = KANJA_TEST(CInt(D_MISYU_TB(intWk).KANJA))
-                    lblKANID(ii).Text = CStr(wk_ID)
+                    lblKANID(ii).Text = CStr(KANJA_TEST(CInt(D_MISYU_TB(intWk).KANJA)))
                     lblNAMBK(ii).Text = ""
                     lblNAMKA(ii).Text = D_MISYU_TB(intWk).KANKA
                     lblKANNA(ii).Text = D_MISYU_TB(intWk).KANNA
