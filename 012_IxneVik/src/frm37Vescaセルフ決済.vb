@@ -910,7 +910,7 @@ Public Class frm37Vescaセルフ決済
         Try
 
             TraceOut("AxOP_ErrorEvent", 0)
-            e.pErrorResponse = 12
+            e.pErrorResponse = OposCAT_SO.OposCATConstControl.OPOS_ER_CLEAR
 
             D_VCAT.D0040 = FENRADOR_KESSAI_MODE
             D_VCAT.D0050 = FENRADOR_KESSAI_BRAND
@@ -1081,9 +1081,9 @@ Public Class frm37Vescaセルフ決済
 
             End If
 
-            ' 12 is the UnifiedPOS clear response, so the service drops the failed request instead
-            ' of retrying it.
-            e.pErrorResponse = 12
+            ' OPOS_ER_CLEAR is the UnifiedPOS clear response, so the service drops the failed
+            ' request instead of retrying it.
+            e.pErrorResponse = OposCAT_SO.OposCATConstControl.OPOS_ER_CLEAR
 
         Catch ex As System.AccessViolationException
             Call ERROR_MESSAGE("AxOP_ErrorEvent", "AccessViolationException", ex.Message)
