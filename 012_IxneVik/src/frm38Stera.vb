@@ -700,7 +700,7 @@ SKIP:
             btnCANCEL.Enabled = True
 
             ' Handed back to the control as the error response once this handler returns.
-            e.pErrorResponse = 12
+            e.pErrorResponse = OposCAT_SO.OposCATConstControl.OPOS_ER_CLEAR
 
         Catch apex As AccessViolationException
             ERROR_MESSAGE("AxOP_ErrorEvent", "AccessViolationException", apex.Message)
