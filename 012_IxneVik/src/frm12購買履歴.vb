@@ -133,15 +133,15 @@ Public Class frm12購買履歴
             WK_Kingk = (D_UMEI_KOBAI(i).D0090 - D_UMEI_KOBAI(i).D0180) * D_UMEI_KOBAI(i).D0080
             ' The first column is hidden at width 0. Row i of the list is always record i of
             ' D_UMEI_KOBAI, and the click handler relies on that to map a row to its record.
-            lvwUriage.Items.Add(New ListViewItem(New String() {New String(CType("", Char())),
-                                                                New String(CType(WK_HIZUKE, Char())),
-                                                                New String(CType(D_UMEI_KOBAI(i).D0070, Char())),
-                                                                New String(CType(D_UMEI_KOBAI(i).D0090.ToString("#,0"), Char())),
-                                                                New String(CType(D_UMEI_KOBAI(i).D0180.ToString("#,#"), Char())),
-                                                                New String(CType(D_UMEI_KOBAI(i).D0080.ToString("#,0"), Char())),
-                                                                New String(CType(WK_Kingk.ToString("#,0"), Char())),
-                                                                New String(CType(WK_UCHISOTO, Char())),
-                                                                New String(CType("", Char()))}))
+            lvwUriage.Items.Add(New ListViewItem(New String() {"",
+                                                                WK_HIZUKE,
+                                                                D_UMEI_KOBAI(i).D0070,
+                                                                D_UMEI_KOBAI(i).D0090.ToString("#,0"),
+                                                                D_UMEI_KOBAI(i).D0180.ToString("#,#"),
+                                                                D_UMEI_KOBAI(i).D0080.ToString("#,0"),
+                                                                WK_Kingk.ToString("#,0"),
+                                                                WK_UCHISOTO,
+                                                                ""}))
         Next
 
     End Sub
