@@ -439,12 +439,12 @@ Partial Public Class frm10売上登録
 
             End With
 
-            ' The co-payment is posted before strSEL_MEISAI takes the new line count. NEXT_STEP
+            ' The co-payment is posted before intSEL_MEISAI takes the new line count. NEXT_STEP
             ' runs last, so an exception while posting leaves the screen step unchanged.
             If D_SYOHO_CNT > 0 Then
                 Call FUTANKIN_URIKAKE_KEIJYO()
                 Call SIPSUP_WRIGHT()
-                strSEL_MEISAI = URIAGE_MEISAI_CNT
+                intSEL_MEISAI = URIAGE_MEISAI_CNT
                 GAMEN_HYOUJI(0)
                 INPUT_MODE = 0
                 Call KINOU_KIRIKAE(1)

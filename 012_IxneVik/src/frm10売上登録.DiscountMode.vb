@@ -2,8 +2,8 @@ Partial Public Class frm10売上登録
     Inherits System.Windows.Forms.Form
 
     Private strGAMEN_MODE As String
-    Private strSEL_MEISAI As Short
-    Private strSEL_TORICD As Short
+    Private intSEL_MEISAI As Short
+    Private intSEL_TORICD As Short
 
     '現在入力中の情報ののStatusを表す
     Private INPUT_MODE As Short
@@ -153,7 +153,7 @@ Partial Public Class frm10売上登録
 
             If INPUT_NEBIKI = 8 Then
                 '従業員値引の場合
-                If URIAGE_MEISAI(strSEL_MEISAI - 1).D0060 = "" Then
+                If URIAGE_MEISAI(intSEL_MEISAI - 1).D0060 = "" Then
                     DISP_ERRMSG("ＯＴＣ商品マスタに登録されていません。", "Error")
                     Exit Function
                 End If
@@ -162,7 +162,7 @@ Partial Public Class frm10売上登録
                 Dim iUri As Integer                     '売値
                 Dim iKjUri As Integer                   '基準値
 
-                iSir = URIAGE_MEISAI(strSEL_MEISAI - 1).D0100
+                iSir = URIAGE_MEISAI(intSEL_MEISAI - 1).D0100
                 If iSir <= 0 Then
                     '仕入価格がマスターに登録されていない場合
                     DISP_ERRMSG("従業員値引（仕入価格未設定）", "Error")
@@ -170,7 +170,7 @@ Partial Public Class frm10売上登録
                 End If
 
                 '売単価
-                iUri = URIAGE_MEISAI(strSEL_MEISAI - 1).D0090
+                iUri = URIAGE_MEISAI(intSEL_MEISAI - 1).D0090
                 If iUri <= iSir Then
                     DISP_ERRMSG("従業員値引（仕入価格不正）", "Error")
                     Exit Function
@@ -212,12 +212,12 @@ Partial Public Class frm10売上登録
                     iNebKin = M_NEBI.D0060
                     ' A fixed discount larger than the unit price is refused. A discount equal to
                     ' the unit price is allowed.
-                    If iNebKin > URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 Then
+                    If iNebKin > URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 Then
                         DISP_ERRMSG("売単価を超える値引はできません。", "Error")
                         Exit Function
                     End If
 
-                    If MEISAI_NEBIKI_KEISAN(strSEL_MEISAI - 1, INPUT_NEBIKI, iNebKin) = False Then
+                    If MEISAI_NEBIKI_KEISAN(intSEL_MEISAI - 1, INPUT_NEBIKI, iNebKin) = False Then
                         Exit Function
                     End If
                     Call GAMEN_HYOUJI(0)
@@ -229,9 +229,9 @@ Partial Public Class frm10売上登録
                     Dim iNebKin As Integer
                     ' Percentage of the unit price, cut down to whole yen. Example: price 150 at
                     ' 15 gives 22.
-                    iNebKin = (URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 * M_NEBI.D0060) \ 100
+                    iNebKin = (URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 * M_NEBI.D0060) \ 100
                     '2:対象単価に対する割引率（％）
-                    If MEISAI_NEBIKI_KEISAN(strSEL_MEISAI - 1, INPUT_NEBIKI, iNebKin) = False Then
+                    If MEISAI_NEBIKI_KEISAN(intSEL_MEISAI - 1, INPUT_NEBIKI, iNebKin) = False Then
                         Exit Function
                     End If
                     Call GAMEN_HYOUJI(0)
@@ -365,7 +365,7 @@ Partial Public Class frm10売上登録
 
                                 strGAMEN_MODE = "SHIHARAI"
                                 INPUT_MODE = 0
-                                strSEL_TORICD = -1
+                                intSEL_TORICD = -1
                                 '取引キー情報をクリア
                                 For i As Integer = 0 To TORIKEY_CNT - 1
                                     TORIKEY(i).SIYO = 0

@@ -74,7 +74,7 @@ Partial Public Class frm10売上登録
                 INPUT_MODE = 0
             Else
 
-                strSEL_MEISAI = URIAGE_MEISAI_CNT
+                intSEL_MEISAI = URIAGE_MEISAI_CNT
                 ' ''' 画面表示
                 Call GAMEN_HYOUJI(0)
 
@@ -229,7 +229,7 @@ Partial Public Class frm10売上登録
             Call KINGAKU_KEISAN()
 
             ''' ポインタクリア
-            strSEL_MEISAI = -1
+            intSEL_MEISAI = -1
 
             ' ''' 画面表示
             Call GAMEN_HYOUJI(0)
@@ -557,7 +557,7 @@ Partial Public Class frm10売上登録
 
 
             ''' ポインタクリア
-            strSEL_MEISAI = -1
+            intSEL_MEISAI = -1
 
             ''' 画面表示
             GAMEN_HYOUJI(0)

@@ -64,7 +64,7 @@ Partial Public Class frm10売上登録
     Private lblTRIKIN() As Label '取引金額名称（1～3）
 
     Private strGAMEN_SUB_MODE As String
-    Private strSEL_BUMON As Short
+    Private intSEL_BUMON As Short
 
     ''' <summary>
     ''' As a Short this holds -32,768 to 32,767, and assigning a larger value throws

@@ -576,7 +576,7 @@ Partial Public Class frm10売上登録
                     Next
                     Call FUTANKIN_URIKAKE_KEIJYO()
                     Call SIPSUP_WRIGHT()
-                    strSEL_MEISAI = URIAGE_MEISAI_CNT
+                    intSEL_MEISAI = URIAGE_MEISAI_CNT
                     Call GAMEN_HYOUJI(0)
                     INPUT_MODE = 0
                 End If

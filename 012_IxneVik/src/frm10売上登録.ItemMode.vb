@@ -119,12 +119,12 @@ Partial Public Class frm10売上登録
 
                                         ' Moving to payment resets the cash check, the selected
                                         ' line, and each payment key's use, amount and change.
-                                        ' strSEL_TORICD -1 means no payment key is selected.
+                                        ' intSEL_TORICD -1 means no payment key is selected.
                                         GENKIN_KAKUNIN = 0
-                                        strSEL_MEISAI = 0
+                                        intSEL_MEISAI = 0
                                         strGAMEN_MODE = "SHIHARAI"
                                         INPUT_MODE = 0
-                                        strSEL_TORICD = -1
+                                        intSEL_TORICD = -1
                                         For i As Integer = 0 To TORIKEY_CNT - 1
                                             TORIKEY(i).SIYO = 0
                                             TORIKEY(i).SKIN = 0
@@ -235,9 +235,9 @@ Partial Public Class frm10売上登録
                                     INPUT_MODE = 0
                                     Exit Function
                                 End If
-                                ' Selects the new line. strSEL_MEISAI is 1-based, and array access
-                                ' uses strSEL_MEISAI - 1.
-                                strSEL_MEISAI = URIAGE_MEISAI_CNT
+                                ' Selects the new line. intSEL_MEISAI is 1-based, and array access
+                                ' uses intSEL_MEISAI - 1.
+                                intSEL_MEISAI = URIAGE_MEISAI_CNT
 
                             Catch ex As Exception
                                 ' Any exception during registration is logged and shown, a line
@@ -294,7 +294,7 @@ CONTINUE1:
                                 KINGAKU_KEISAN() '合計計算
                                 Exit Function
                             End If
-                            strSEL_MEISAI = URIAGE_MEISAI_CNT
+                            intSEL_MEISAI = URIAGE_MEISAI_CNT
                             Call GAMEN_HYOUJI(0)  '画面表示
 
                             INPUT_MODE = 0
@@ -323,20 +323,20 @@ CONTINUE1:
 
                             ' The old quantity is kept so it can be restored if the total
                             ' calculation fails.
-                            wKEEP = URIAGE_MEISAI(strSEL_MEISAI - 1).D0080 '数量
+                            wKEEP = URIAGE_MEISAI(intSEL_MEISAI - 1).D0080 '数量
 
-                            URIAGE_MEISAI(strSEL_MEISAI - 1).D0080 = CShort(txtINDATA.Text)
+                            URIAGE_MEISAI(intSEL_MEISAI - 1).D0080 = CShort(txtINDATA.Text)
 
                             ' Amount is unit price times quantity. For example, 120 × 3 = 360. The
                             ' 4-digit limit keeps the quantity within Short.
-                            URIAGE_MEISAI(strSEL_MEISAI - 1).KINGK = URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 * URIAGE_MEISAI(strSEL_MEISAI - 1).D0080
+                            URIAGE_MEISAI(intSEL_MEISAI - 1).KINGK = URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 * URIAGE_MEISAI(intSEL_MEISAI - 1).D0080
 
                             KEKKA = KINGAKU_KEISAN() '合計計算
                             If KEKKA = False Then
 
-                                URIAGE_MEISAI(strSEL_MEISAI - 1).D0080 = wKEEP
+                                URIAGE_MEISAI(intSEL_MEISAI - 1).D0080 = wKEEP
 
-                                URIAGE_MEISAI(strSEL_MEISAI - 1).KINGK = URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 * URIAGE_MEISAI(strSEL_MEISAI - 1).D0080
+                                URIAGE_MEISAI(intSEL_MEISAI - 1).KINGK = URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 * URIAGE_MEISAI(intSEL_MEISAI - 1).D0080
 
                                 KINGAKU_KEISAN() '合計計算
                                 Exit Function
@@ -364,9 +364,9 @@ CONTINUE1:
                             ' Code 0 removes an existing line discount, or only reports that none
                             ' is set.
                             If CLng(txtINDATA.Text) = 0 Then
-                                If URIAGE_MEISAI(strSEL_MEISAI - 1).NEBCD <> 0 Then
+                                If URIAGE_MEISAI(intSEL_MEISAI - 1).NEBCD <> 0 Then
                                     '解除処理
-                                    If MEISAI_NEBIKI_KEISAN(strSEL_MEISAI - 1, 0, 0) = False Then Exit Function
+                                    If MEISAI_NEBIKI_KEISAN(intSEL_MEISAI - 1, 0, 0) = False Then Exit Function
                                     Call DISP_ERRMSG("値引を解除しました。", "Error")
                                 Else
                                     Call DISP_ERRMSG("値引が設定されていません。", "Error")
@@ -401,14 +401,14 @@ CONTINUE1:
 
                             ' A discount amount larger than the line's unit price D0090 is
                             ' refused.
-                            If CLng(txtINDATA.Text) > URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 Then
+                            If CLng(txtINDATA.Text) > URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 Then
                                 Call DISP_ERRMSG("値引金額は売単価以下で入力してください。", "Error")
                                 Exit Function
                             End If
 
                             NEBIKIGK = CInt(txtINDATA.Text)
 
-                            If MEISAI_NEBIKI_KEISAN(strSEL_MEISAI - 1, INPUT_NEBIKI, NEBIKIGK) = False Then Exit Function
+                            If MEISAI_NEBIKI_KEISAN(intSEL_MEISAI - 1, INPUT_NEBIKI, NEBIKIGK) = False Then Exit Function
                             Call GAMEN_HYOUJI(0)  '画面表示
 
                             INPUT_MODE = 0
@@ -443,9 +443,9 @@ CONTINUE1:
 
                             ' The rate applies to the unit price, and integer division truncates.
                             ' For example, 398 × 15 \ 100 = 59.
-                            NEBIKIGK = URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 * CLng(txtINDATA.Text) \ 100
+                            NEBIKIGK = URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 * CLng(txtINDATA.Text) \ 100
 
-                            If MEISAI_NEBIKI_KEISAN(strSEL_MEISAI - 1, INPUT_NEBIKI, NEBIKIGK) = False Then Exit Function
+                            If MEISAI_NEBIKI_KEISAN(intSEL_MEISAI - 1, INPUT_NEBIKI, NEBIKIGK) = False Then Exit Function
                             Call GAMEN_HYOUJI(0)  '画面表示
 
                             INPUT_MODE = 0
@@ -471,16 +471,16 @@ CONTINUE1:
                                 Exit Function
                             End If
 
-                            If CLng(txtINDATA.Text) > URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 Then
+                            If CLng(txtINDATA.Text) > URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 Then
                                 Call DISP_ERRMSG("売価変更金額は売単価以下で入力してください。", "Error")
                                 Exit Function
                             End If
 
                             ' A price change is stored as a discount of the difference. For
                             ' example, unit price 500 changed to 380 gives a discount of 120.
-                            NEBIKIGK = URIAGE_MEISAI(strSEL_MEISAI - 1).D0090 - CInt(txtINDATA.Text)
+                            NEBIKIGK = URIAGE_MEISAI(intSEL_MEISAI - 1).D0090 - CInt(txtINDATA.Text)
 
-                            If MEISAI_NEBIKI_KEISAN(strSEL_MEISAI - 1, INPUT_NEBIKI, NEBIKIGK) = False Then Exit Function
+                            If MEISAI_NEBIKI_KEISAN(intSEL_MEISAI - 1, INPUT_NEBIKI, NEBIKIGK) = False Then Exit Function
                             Call GAMEN_HYOUJI(0)  '画面表示
 
                             INPUT_MODE = 0
@@ -506,19 +506,19 @@ CONTINUE1:
                         Exit Function
                     End If
 
-                    ' strSEL_MEISAI 0 means no line is selected, and the key is ignored without a
+                    ' intSEL_MEISAI 0 means no line is selected, and the key is ignored without a
                     ' message.
-                    If strSEL_MEISAI <= 0 Then
+                    If intSEL_MEISAI <= 0 Then
                         Exit Function
                     End If
 
                     ' Lines with RCNFG "1" cannot have their quantity changed or be cancelled.
-                    If URIAGE_MEISAI(strSEL_MEISAI - 1).RCNFG = "1" Then
+                    If URIAGE_MEISAI(intSEL_MEISAI - 1).RCNFG = "1" Then
                         Call DISP_ERRMSG("この商品は数量入力できません。", "Error")
                         Exit Function
                     End If
 
-                    If URIAGE_MEISAI(strSEL_MEISAI - 1).DELFG = "1" Then
+                    If URIAGE_MEISAI(intSEL_MEISAI - 1).DELFG = "1" Then
                         Call DISP_ERRMSG("取消行は数量入力できません。", "Error")
                         Exit Function
                     End If
@@ -544,18 +544,18 @@ CONTINUE1:
                         Exit Function
                     End If
 
-                    If strSEL_MEISAI <= 0 Then
+                    If intSEL_MEISAI <= 0 Then
                         Exit Function
                     End If
 
-                    If URIAGE_MEISAI(strSEL_MEISAI - 1).DELFG = "1" Then
+                    If URIAGE_MEISAI(intSEL_MEISAI - 1).DELFG = "1" Then
                         Call DISP_ERRMSG("取消行は値引入力できません。", "Error")
                         Exit Function
                     End If
 
                     '#251 付番商品は値引不可 それ以外は可 対応
                     '弁当詰め合わせやケーキ詰め合わせ等の商品は「付番-1」なので起動する
-                    If Mid(URIAGE_MEISAI(strSEL_MEISAI - 1).D0120, 1, 1) = "1" Then
+                    If Mid(URIAGE_MEISAI(intSEL_MEISAI - 1).D0120, 1, 1) = "1" Then
                         Call DISP_ERRMSG("この商品は値引ができません。", "Error")
                         Exit Function
                     End If
@@ -579,7 +579,7 @@ CONTINUE1:
                             ' In amount-entry mode, the pending department line is dropped. If
                             ' that leaves no lines, the whole sale buffer is cleared.
                             URIAGE_MEISAI_CNT = URIAGE_MEISAI_CNT - 1
-                            strSEL_MEISAI = URIAGE_MEISAI_CNT
+                            intSEL_MEISAI = URIAGE_MEISAI_CNT
                             If URIAGE_MEISAI_CNT = 0 Then
                                 Call URIAGE_BUFF_CLEAR(0)  '売上バッファクリア
                             End If
@@ -602,24 +602,24 @@ CONTINUE1:
                         Exit Function
                     End If
 
-                    If strSEL_MEISAI <= 0 Then
+                    If intSEL_MEISAI <= 0 Then
                         Exit Function
                     End If
 
-                    If URIAGE_MEISAI(strSEL_MEISAI - 1).RCNFG = "1" Then
+                    If URIAGE_MEISAI(intSEL_MEISAI - 1).RCNFG = "1" Then
                         Call DISP_ERRMSG("この商品は取消できません。", "Error")
                         Exit Function
                     End If
 
-                    If URIAGE_MEISAI(strSEL_MEISAI - 1).DELFG = "1" Then
+                    If URIAGE_MEISAI(intSEL_MEISAI - 1).DELFG = "1" Then
                         Call DISP_ERRMSG("取消済みです。", "Error")
                         Exit Function
                     End If
 
                     ' Cancellation is logical. The line stays in the array with DELFG "1" and
                     ' quantity 0, so it still counts toward URIAGE_MEISAI_CNT.
-                    URIAGE_MEISAI(strSEL_MEISAI - 1).DELFG = "1"
-                    URIAGE_MEISAI(strSEL_MEISAI - 1).D0080 = 0
+                    URIAGE_MEISAI(intSEL_MEISAI - 1).DELFG = "1"
+                    URIAGE_MEISAI(intSEL_MEISAI - 1).D0080 = 0
 
                     Call KINGAKU_KEISAN() '合計計算
                     Call GAMEN_HYOUJI(0)  '画面表示

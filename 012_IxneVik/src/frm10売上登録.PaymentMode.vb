@@ -641,7 +641,7 @@ GAMEN_MODE_SHIHARAI_PROC:
                     Else
                         'メニュー戻り画面の設定
                         strGAMEN_MODE = "SYOHIN"
-                        strSEL_MEISAI = URIAGE_MEISAI_CNT
+                        intSEL_MEISAI = URIAGE_MEISAI_CNT
                         Call GAMEN_MODE_NEBIKI_CLEAR()
                         GAMEN_MODE_SHIHARAI = 1
                     End If

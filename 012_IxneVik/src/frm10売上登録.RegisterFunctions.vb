@@ -278,9 +278,9 @@ Partial Public Class frm10売上登録
         Try
 
             SYS_BLACKBACK_FORM = "frm22税区分変更"
-            ' strSEL_MEISAI must point at an existing line, counted from 1.
-            SYS_TAXHEN_KUBUN = URIAGE_MEISAI(strSEL_MEISAI - 1).D0110
-            SYS_TAXHEN_RITSU = CStr(URIAGE_MEISAI(strSEL_MEISAI - 1).D0115)
+            ' intSEL_MEISAI must point at an existing line, counted from 1.
+            SYS_TAXHEN_KUBUN = URIAGE_MEISAI(intSEL_MEISAI - 1).D0110
+            SYS_TAXHEN_RITSU = CStr(URIAGE_MEISAI(intSEL_MEISAI - 1).D0115)
 
             ' The result is cleared first, so closing the dialog without OK leaves the line
             ' unchanged.
@@ -289,9 +289,9 @@ Partial Public Class frm10売上登録
             Dim frmBACK As New frm01BACKFORM
             frmBACK.ShowDialog()
             If SYS_TAXHEN_RET = "OK" Then
-                URIAGE_MEISAI(strSEL_MEISAI - 1).D0110 = SYS_TAXHEN_KUBUN
+                URIAGE_MEISAI(intSEL_MEISAI - 1).D0110 = SYS_TAXHEN_KUBUN
                 ' CInt throws on a non-numeric rate; the Catch below reports it.
-                URIAGE_MEISAI(strSEL_MEISAI - 1).D0115 = CInt(SYS_TAXHEN_RITSU)
+                URIAGE_MEISAI(intSEL_MEISAI - 1).D0115 = CInt(SYS_TAXHEN_RITSU)
                 KINGAKU_KEISAN()
                 Call GAMEN_HYOUJI(0)
             End If
@@ -474,7 +474,7 @@ Partial Public Class frm10売上登録
                         URIAGE_MAIN.CPNT2 = URIAGE_MAIN.CPNT2 * -1
                         URIAGE_MAIN.CPNT3 = URIAGE_MAIN.CPNT3 * -1
                     End If
-                    strSEL_MEISAI = -1                  '行セレクト初期化
+                    intSEL_MEISAI = -1                  '行セレクト初期化
                     Call GAMEN_HYOUJI(0)
 
                     frm92KAKUNIN_DEFAULT = "YES"

@@ -178,7 +178,7 @@ Partial Public Class frm10売上登録
                         lblMODE.Text = "一括返品"
                         lblMODE.ForeColor = Color.White
                         lblMODE.BackColor = Color.Red
-                        strSEL_MEISAI = -1
+                        intSEL_MEISAI = -1
                         Call GAMEN_HYOUJI(0)
                         Call KINGAKU_KEISAN()
                         ' Points are taken again from the receipt after KINGAKU_KEISAN. When FLAG2
@@ -190,7 +190,7 @@ Partial Public Class frm10売上登録
                             URIAGE_MAIN.CPNT2 = URIAGE_MAIN.CPNT2 * -1
                             URIAGE_MAIN.CPNT3 = URIAGE_MAIN.CPNT3 * -1
                         End If
-                        strSEL_MEISAI = -1
+                        intSEL_MEISAI = -1
                         Call GAMEN_HYOUJI(0)
                         frm92KAKUNIN_DEFAULT = "YES"
                         frm92KAKUNIN_TITLE = "確認"

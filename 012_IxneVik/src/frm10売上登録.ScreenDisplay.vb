@@ -260,8 +260,8 @@ Partial Public Class frm10売上登録
 
                 ' The selected row's yellow background overrides the alternating stripe set just
                 ' above.
-                If strSEL_MEISAI > 0 Then
-                    If (strSEL_MEISAI - 1) = i Then        '選択行
+                If intSEL_MEISAI > 0 Then
+                    If (intSEL_MEISAI - 1) = i Then        '選択行
                         fColor = Color.Yellow
                         bColor = Color.Black
                     End If
@@ -366,10 +366,10 @@ Partial Public Class frm10売上登録
             Next
 
             'スクロールする
-            If strSEL_MEISAI > 0 Then
+            If intSEL_MEISAI > 0 Then
                 ' With no selection, the last row is scrolled into view so the newest line stays
                 ' visible.
-                lvwUriage.EnsureVisible(strSEL_MEISAI - 1)
+                lvwUriage.EnsureVisible(intSEL_MEISAI - 1)
 
             Else
 
@@ -506,10 +506,10 @@ Partial Public Class frm10売上登録
                 Dim idx As Integer = lvwUriage.SelectedItems(0).Index
 
                 ' Rows at or past URIAGE_MEISAI_CNT are mix/set discount rows or blank padding, so
-                ' they cannot be selected. strSEL_MEISAI is 1-based, and 0 means nothing is
+                ' they cannot be selected. intSEL_MEISAI is 1-based, and 0 means nothing is
                 ' selected.
                 If idx < URIAGE_MEISAI_CNT Then
-                    strSEL_MEISAI = CShort(idx + 1)
+                    intSEL_MEISAI = CShort(idx + 1)
 
                     Call GAMEN_HYOUJI()
 

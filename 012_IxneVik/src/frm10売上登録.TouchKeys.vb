@@ -347,8 +347,8 @@ Partial Public Class frm10売上登録
 			SYS_CASHLESS_OFFLINE = "" 'SUIKA OFFLINEに
 			lblHEAD4.Text = ""
 			'ENKI(D_ENKIMOD関連)
-			strSEL_BUMON = -1
-			strSEL_TORICD = -1
+			intSEL_BUMON = -1
+			intSEL_TORICD = -1
 
 			Dim wCNT As Short
 			' Clears use flags and amounts on every subtotal discount and transaction key, so none
@@ -395,7 +395,7 @@ Partial Public Class frm10売上登録
 			lblHEAD3.Text = ""
 			lblHEAD4.Text = ""
 			'カレントライン解除
-			strSEL_MEISAI = 0
+			intSEL_MEISAI = 0
 			'21/1/20
 			frm20レジ袋確認_HYOUJI = ""
 
