@@ -206,11 +206,11 @@ Partial Public Class frm18患者検索
     '*　処理概要　：　キーボード表示処理
     '***************************************************************
     Private Function KEYBORD_HYOUJI(KUBUN As String) As Boolean
-        Dim strRETU As Boolean = False
+        Dim blnRETU As Boolean = False
 
         ' Unless system setting 17 has PARA1 = "1", no keypad is shown and False is returned, so
         ' the caller keeps normal typing.
-        If M_SYSF_TB(17).PARA1 <> "1" Then Return strRETU
+        If M_SYSF_TB(17).PARA1 <> "1" Then Return blnRETU
 
         Select Case KUBUN
             Case 0
@@ -225,7 +225,7 @@ Partial Public Class frm18患者検索
 
                 If SYS_TENKEY_RET = "Enter" Then
                     Me.txtINDATA.Text = SYS_TENKEY_VAL
-                    strRETU = True
+                    blnRETU = True
                 End If
 
             Case 1
@@ -242,7 +242,7 @@ Partial Public Class frm18患者検索
                     Me.txtINDATA.Text = SYS_KANAKEY_VAL
                     Me.txtINDATA.SelectionStart = Me.txtINDATA.Text.Length
                     Me.txtINDATA.SelectionLength = 0
-                    strRETU = True
+                    blnRETU = True
 
                 End If
 
@@ -269,7 +269,7 @@ Partial Public Class frm18患者検索
                         Me.txtINMM.Text = Mid(SYS_TENKEY_VAL, 1, 2)
                         Me.txtINDD.Text = Mid(SYS_TENKEY_VAL, 3, 2)
                     End If
-                    strRETU = True
+                    blnRETU = True
                 End If
 
 
@@ -285,14 +285,14 @@ Partial Public Class frm18患者検索
 
                 If SYS_TENKEY_RET = "Enter" Then
                     Me.txtINDATA.Text = SYS_TENKEY_VAL
-                    strRETU = True
+                    blnRETU = True
                 End If
 
             Case Else
 
         End Select
 
-        Return strRETU
+        Return blnRETU
     End Function
 
     '***************************************************************
