@@ -205,7 +205,7 @@ Public Class frm24お薬手帳有無変更
         '-------------------------------------------------------------------------------
 
         '変更年月
-        Dim strHenkouYMD As Date = Mid$(DM_RZPT_PRT.D0060, 1, 4) & "/" & Mid$(DM_RZPT_PRT.D0060, 5, 2) & "/" & Mid$(DM_RZPT_PRT.D0060, 7, 2)
+        Dim dtHenkouYMD As Date = Mid$(DM_RZPT_PRT.D0060, 1, 4) & "/" & Mid$(DM_RZPT_PRT.D0060, 5, 2) & "/" & Mid$(DM_RZPT_PRT.D0060, 7, 2)
 
         '保険証の生年月日を編集
         strBDAY = Mid$(DM_KNJA.D0050, 1, 4) & "/" & Mid$(DM_KNJA.D0050, 5, 2) & "/" & Mid$(DM_KNJA.D0050, 7, 2)
@@ -215,8 +215,8 @@ Public Class frm24お薬手帳有無変更
         If Date.TryParse(strBDAY, dtBDAY) Then
 
             '年齢（歳）を計算
-            Dim intAGE As Integer = strHenkouYMD.Year - dtBDAY.Year
-            If strHenkouYMD < dtBDAY.AddYears(intAGE) Then intAGE -= 1
+            Dim intAGE As Integer = dtHenkouYMD.Year - dtBDAY.Year
+            If dtHenkouYMD < dtBDAY.AddYears(intAGE) Then intAGE -= 1
 
             '算定レコードへ保存
             DM_RZPT_PRT.D1030 = intAGE
