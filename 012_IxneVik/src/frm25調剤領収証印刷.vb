@@ -764,20 +764,20 @@ Public Class frm25調剤領収証印刷
                     Call PRINT_STRING(e, DM_RZPT_PRT.D0180.ToString("#,0") & " 円", font16S, "RIGHT", 485, wrkY + 103, 34, 210)
                 Else
 
-                    Dim waa As Integer
-                    ' waa is the running total minus the amount already held. If it equals FUTAN,
+                    Dim wAZUKARI As Integer
+                    ' wAZUKARI is the running total minus the amount already held. If it equals FUTAN,
                     ' only that one figure is printed. Otherwise both appear on two lines: D0180
-                    ' 5000 and FUTA2 2000 give waa 3000; with FUTAN 2500 this prints "3,000 円 _"
+                    ' 5000 and FUTA2 2000 give wAZUKARI 3000; with FUTAN 2500 this prints "3,000 円 _"
                     ' above "（ 今回 2,500 円 ）".
-                    waa = (DM_RZPT_PRT.D0180 - DM_RZPT_PRT.FUTA2)
+                    wAZUKARI = (DM_RZPT_PRT.D0180 - DM_RZPT_PRT.FUTA2)
                     Call PRINT_STRING(e, "お預額", font12, "CENTER", 405, wrkY + 105, 15, 70)
                     Call PRINT_STRING(e, "合　計", font12, "CENTER", 405, wrkY + 120, 15, 70)
-                    If waa = DM_RZPT_PRT.FUTAN Then
+                    If wAZUKARI = DM_RZPT_PRT.FUTAN Then
                         Call PRINT_STRING(e, DM_RZPT_PRT.FUTAN.ToString("#,0") & " 円", font16S, "RIGHT", 485, wrkY + 103, 34, 210)
                     Else
                         ' font16 (11 pt) is used here instead of font16S (14 pt) so that the two
                         ' lines fit inside the 34-unit-high cell.
-                        Call PRINT_STRING(e, waa.ToString("#,0") & " 円　_" & vbCrLf & "（ 今回　" & DM_RZPT_PRT.FUTAN.ToString("#,0") & " 円 ）", font16, "RIGHT", 485, wrkY + 103, 34, 210)
+                        Call PRINT_STRING(e, wAZUKARI.ToString("#,0") & " 円　_" & vbCrLf & "（ 今回　" & DM_RZPT_PRT.FUTAN.ToString("#,0") & " 円 ）", font16, "RIGHT", 485, wrkY + 103, 34, 210)
                     End If
                 End If
                 Call PRINT_LINE(e, 2, 400, wrkY + 140, 700, wrkY + 140)						'―下
