@@ -340,7 +340,7 @@ Public Class frm38Stera
 
                     AxOP.TrainingMode = False
                     AxOP.PaymentMedia = CAT_MEDIA_NONDEFINE
-                    Dim RET As Double = AxOP.AccessDailyLog(ACDaType, ACDetail, ACAuthoLine)
+                    AxOP.AccessDailyLog(ACDaType, ACDetail, ACAuthoLine)
 
 
             End Select
