@@ -680,12 +680,12 @@ Public Class frm37Vescaセルフ決済
                     ' right now. An unplugged adapter therefore fails here, not at ClaimDevice.
                     ports = My.Computer.Ports.SerialPortNames
 
-                    Dim count As String
+                    Dim port As String
 
                     serialPORT = ""
 
-                    For Each count In ports
-                        If count = M_SYSF_TB(78).PARA1 Then
+                    For Each port In ports
+                        If port = M_SYSF_TB(78).PARA1 Then
                             serialPORT = M_SYSF_TB(78).PARA1
                             Exit For
                         End If
