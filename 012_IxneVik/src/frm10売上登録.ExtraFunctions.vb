@@ -188,7 +188,7 @@ Partial Public Class frm10売上登録
 
             KINOU_KIRIKAE(1)
 
-            KUNOU_KEY_HYOUJI(6)
+            KUNOU_KEY_HYOUJI(FUNCTION_KEY_MODE.M_Minumori)
 
         Catch ex As Exception
             ERROR_MESSAGE(Me.Name, "KINOU_HENPIN_TOUROKU", ex.Message)

@@ -571,7 +571,7 @@ CONTINUE1:
                     If txtINDATA.Text <> "" Then
                         txtINDATA.Text = ""
                     Else
-                        Call KUNOU_KEY_HYOUJI(1)
+                        Call KUNOU_KEY_HYOUJI(FUNCTION_KEY_MODE.M_SYOHIN)
                         If INPUT_MODE = 3 Then
                             Call GAMEN_MODE_NEBIKI_CLEAR()
                         End If

@@ -299,7 +299,7 @@ NEXT_PO2:
                             intRESULT = GAMEN_MODE_SYOHIN("/")
                             strGAMEN_MODE = "SHIHARAI"
                             Call DISP_GUID()
-                            Call KUNOU_KEY_HYOUJI(2)
+                            Call KUNOU_KEY_HYOUJI(FUNCTION_KEY_MODE.M_NEBIKI)
                         Case Else
                             intRESULT = GAMEN_MODE_NEBIKI(istrKeyName)
                     End Select
