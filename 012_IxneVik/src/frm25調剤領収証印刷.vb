@@ -453,12 +453,12 @@ Public Class frm25調剤領収証印刷
                 Call PRINT_STRING(e, DM_RZPT_PRT.D0100.ToString("#,0") & "点", F(13, "M", ""), "CENTER", 210, wrkY + 25, 20, 100)
                 Call PRINT_STRING(e, DM_RZPT_PRT.D0110.ToString("#,0") & "点", F(13, "M", ""), "CENTER", 315, wrkY + 25, 20, 150)
 
-                Dim ww As Integer
+                Dim wGOUKEI_TEN As Integer
                 ' The four point fields printed under 調剤技術料, 薬学管理料, 薬剤料 and 特定保険医療材料料 are summed
                 ' for the total. 100 + 50 + 300 + 0 prints as "450点"; "#,0" adds separators, so
                 ' 1234 prints as "1,234点".
-                ww = DM_RZPT_PRT.D0080 + DM_RZPT_PRT.D0090 + DM_RZPT_PRT.D0100 + DM_RZPT_PRT.D0110
-                Call PRINT_STRING(e, ww.ToString("#,0") & "点", F(13, "M", ""), "CENTER", 470, wrkY + 25, 20, 100)
+                wGOUKEI_TEN = DM_RZPT_PRT.D0080 + DM_RZPT_PRT.D0090 + DM_RZPT_PRT.D0100 + DM_RZPT_PRT.D0110
+                Call PRINT_STRING(e, wGOUKEI_TEN.ToString("#,0") & "点", F(13, "M", ""), "CENTER", 470, wrkY + 25, 20, 100)
 
                 Call PRINT_STRING(e, "患者負担割", F(11, "M", ""), "CENTER", 0, wrkY + 47, 20, 100)
                 Call PRINT_STRING(e, "定率負担金", F(11, "M", ""), "CENTER", 105, wrkY + 47, 20, 100)
@@ -535,16 +535,16 @@ Public Class frm25調剤領収証印刷
                 Call PRINT_STRING(e, "特定保険医療材料料", F(11, "M", ""), "CENTER", 0, wrkY + 106, 20, 150)
                 Call PRINT_STRING(e, "合　　　計", F(11, "M", ""), "CENTER", 0, wrkY + 140, 20, 150)
 
-                Dim ww As Integer
+                Dim wGOUKEI_TEN As Integer
                 ' This is the same four-field point total as in the EM layout, shown in the 合計
                 ' row.
-                ww = DM_RZPT_PRT.D0080 + DM_RZPT_PRT.D0090 + DM_RZPT_PRT.D0100 + DM_RZPT_PRT.D0110
+                wGOUKEI_TEN = DM_RZPT_PRT.D0080 + DM_RZPT_PRT.D0090 + DM_RZPT_PRT.D0100 + DM_RZPT_PRT.D0110
 
                 Call PRINT_STRING(e, DM_RZPT_PRT.D0080.ToString("#,0") & "点", F(11, "M", ""), "RIGHT", 150, wrkY + 10, 20, 140)
                 Call PRINT_STRING(e, DM_RZPT_PRT.D0090.ToString("#,0") & "点", F(11, "M", ""), "RIGHT", 150, wrkY + 42, 20, 140)
                 Call PRINT_STRING(e, DM_RZPT_PRT.D0100.ToString("#,0") & "点", F(11, "M", ""), "RIGHT", 150, wrkY + 74, 20, 140)
                 Call PRINT_STRING(e, DM_RZPT_PRT.D0110.ToString("#,0") & "点", F(11, "M", ""), "RIGHT", 150, wrkY + 106, 20, 140)
-                Call PRINT_STRING(e, ww.ToString("#,0") & "点", F(11, "M", ""), "RIGHT", 150, wrkY + 140, 20, 140)
+                Call PRINT_STRING(e, wGOUKEI_TEN.ToString("#,0") & "点", F(11, "M", ""), "RIGHT", 150, wrkY + 140, 20, 140)
 
                 wrkY = 300
                 Call PRINT_TATE_LINE(e, 1, wrkY, 128, 0, "")
