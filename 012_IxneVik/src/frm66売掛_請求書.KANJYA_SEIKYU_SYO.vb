@@ -245,8 +245,8 @@ Partial Public Class frm66売掛_請求書
         If m_Ryosyu = 0 Then
             LRS = Now.ToString("yyyy年M月d日")
             If IsDate(M_SYSF_TB(294).PARA1) Then
-                Dim xxxd As Integer = DateDiff(DateInterval.Day, CDate(M_SYSF_TB(294).PARA1), Now)
-                If xxxd < 15 And xxxd > -15 Then
+                Dim w_days As Integer = DateDiff(DateInterval.Day, CDate(M_SYSF_TB(294).PARA1), Now)
+                If w_days < 15 And w_days > -15 Then
                     LRS = M_SYSF_TB(294).PARA1
                 End If
             End If
