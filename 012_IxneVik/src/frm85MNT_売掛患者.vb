@@ -849,8 +849,8 @@ Public Class frm85MNT_売掛患者
         ' frm01BACKFORM opens the form named here over a darkened background.
         SYS_BLACKBACK_FORM = "frm85MNT_患者_移動"
 
-        Dim doa As New frm01BACKFORM
-        doa.ShowDialog()
+        Dim frm As New frm01BACKFORM
+        frm.ShowDialog()
 
         'システムステータスセット
         SYS_FORM_NAME = Me.Name
@@ -885,8 +885,8 @@ Public Class frm85MNT_売掛患者
         SYS_KAKE_MODE = "施設退所"
         SYS_BLACKBACK_FORM = "frm85MNT_患者_移動"
 
-        Dim doa As New frm01BACKFORM
-        doa.ShowDialog()
+        Dim frm As New frm01BACKFORM
+        frm.ShowDialog()
 
         'システムステータスセット
         SYS_FORM_NAME = Me.Name
@@ -964,8 +964,8 @@ Public Class frm85MNT_売掛患者
             SYS_IMP_KOMOKU(7) = "宛名"
 
             SYS_BLACKBACK_FORM = "frm94IMPORT"
-            Dim fmsk As New frm01BACKFORM
-            fmsk.ShowDialog()
+            Dim frm As New frm01BACKFORM
+            frm.ShowDialog()
 
         Catch ex As Exception
             'エラー処理
