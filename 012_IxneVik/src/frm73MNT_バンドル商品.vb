@@ -209,8 +209,8 @@ Public Class frm73MNT_バンドル商品
     Private Sub btnKENSAKU_Click(sender As Object, e As EventArgs) Handles btnKENSAKU.Click
         SYS_BLACKBACK_FORM = "frm13商品検索"
         frm13KENSAKU_MODE = "売価単価"
-        Dim id As New frm01BACKFORM
-        id.ShowDialog()
+        Dim frm As New frm01BACKFORM
+        frm.ShowDialog()
 
         txtCODE.Focus()
         ' When the search dialog returns "Enter", its chosen code in SYS_KANAKEY_VAL is loaded;
@@ -335,8 +335,8 @@ Public Class frm73MNT_バンドル商品
         frm92KAKUNIN_MSG1 = "この商品をバンドルの対象から削除しますか？"
         frm92KAKUNIN_MSG2 = ""
         SYS_BLACKBACK_FORM = "frm92KAKUNIN"
-        Dim id As New frm01BACKFORM
-        id.ShowDialog()
+        Dim frm As New frm01BACKFORM
+        frm.ShowDialog()
         If frm92KAKUNIN_STS = "YES" Then
             If M_MIX2_DEL() Then
                 If M_MIX2_GETALL(M_MIX1.D0010) Then
