@@ -223,7 +223,7 @@ Partial Public Class frm58月間実績帳票
 
                 Dim strSQL As String = ""
                 Dim LINE_A_U As String = ""
-                Dim AAA As String
+                Dim STR_WORK As String
                 Dim SHOHINA As Short
                 ' Single quotes are doubled because the date is pasted into SQL text as a quoted
                 ' literal; every query below uses this value.
@@ -309,9 +309,9 @@ Partial Public Class frm58月間実績帳票
                     Call REPORT_WRITE("", 0, "", 0)     '印刷イメージ
                     Call REPORT_WRITE("", 0, "", 0)  '項目
                 Else
-                    AAA = ""
-                    AAA = "患者名　　　　 保険種別 調剤日　　金額 区分"
-                    Call REPORT_WRT_CHG(AAA, "")
+                    STR_WORK = ""
+                    STR_WORK = "患者名　　　　 保険種別 調剤日　　金額 区分"
+                    Call REPORT_WRT_CHG(STR_WORK, "")
                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
 
                     Dim SUM As Integer = 0
@@ -387,33 +387,33 @@ Partial Public Class frm58月間実績帳票
                                 S0140 = .Fields("S0140").Value
                             End If
 
-                            AAA = ""
+                            STR_WORK = ""
                             If SNAME = "" Then
                                 If M_BUMN_GET(SURYO) Then
-                                    AAA += "ＯＴＣ（" & MidB(W_BUMN.D0030 & Space(20), 1, 20) & "）" & Space(1)
+                                    STR_WORK += "ＯＴＣ（" & MidB(W_BUMN.D0030 & Space(20), 1, 20) & "）" & Space(1)
                                 Else
-                                    AAA += "ＯＴＣ　　　　　　　　　　　　" & Space(1)
+                                    STR_WORK += "ＯＴＣ　　　　　　　　　　　　" & Space(1)
                                 End If
                                 ' Amounts are right-aligned in 7 characters, and a longer
                                 ' formatted value keeps only its right end: "12,345,678" prints as
                                 ' "345,678". Totals use 8 characters.
-                                AAA += Strings.Right(Space(8) & STANKA.ToString("#,0"), 7)
-                                AAA += " " & SHOKI
-                                Call REPORT_WRT_CHG(AAA, "")
+                                STR_WORK += Strings.Right(Space(8) & STANKA.ToString("#,0"), 7)
+                                STR_WORK += " " & SHOKI
+                                Call REPORT_WRT_CHG(STR_WORK, "")
                             ElseIf S0140 = "1" Or (S0140 <> "1" And S0110 = "") Then  '2015/09/29
-                                AAA += LeftB(SNAME & Space(20), 18) & Space(1)
-                                AAA += 保険種別(SITEN)
+                                STR_WORK += LeftB(SNAME & Space(20), 18) & Space(1)
+                                STR_WORK += 保険種別(SITEN)
                                 ' Expects a yyyyMMdd string, whose characters 5 to 8 become MM/dd.
                                 ' Nothing is shown when it equals the report date or is empty.
                                 If STEKK <> SYS_PRINT_SDATE And STEKK <> "" Then
-                                    AAA += Mid(STEKK, 5, 2) & "/" & Mid(STEKK, 7, 2) & " "
+                                    STR_WORK += Mid(STEKK, 5, 2) & "/" & Mid(STEKK, 7, 2) & " "
                                 Else
-                                    AAA += Space(6)
+                                    STR_WORK += Space(6)
                                 End If
 
-                                AAA += Strings.Right(Space(8) & STANKA.ToString("#,0"), 7)
-                                AAA += " " & SHOKI
-                                Call REPORT_WRT_CHG(AAA, "")
+                                STR_WORK += Strings.Right(Space(8) & STANKA.ToString("#,0"), 7)
+                                STR_WORK += " " & SHOKI
+                                Call REPORT_WRT_CHG(STR_WORK, "")
                             Else   '普通の処方箋に紐づく類似品
                                 ' For a grouped row, each distinct name, insurance type and date
                                 ' in the group gets a line. Only a line made from the first row
@@ -441,24 +441,24 @@ Partial Public Class frm58月間実績帳票
                                             SSNMCHK = Convert.ToString(.Fields("S0010").Value)
                                             SNMB = Convert.ToString(.Fields("S0020").Value)
                                             SNYU = Convert.ToString(.Fields("S0025").Value)
-                                            AAA = ""
-                                            AAA += LeftB(SSNMCHK & Space(20), 18) & Space(1)
-                                            AAA += 保険種別(SNMB)
+                                            STR_WORK = ""
+                                            STR_WORK += LeftB(SSNMCHK & Space(20), 18) & Space(1)
+                                            STR_WORK += 保険種別(SNMB)
                                             If SNYU <> SYS_PRINT_SDATE And SNYU <> "" Then
-                                                AAA += Mid(SNYU, 5, 2) & "/" & Mid(SNYU, 7, 2) & " "
+                                                STR_WORK += Mid(SNYU, 5, 2) & "/" & Mid(SNYU, 7, 2) & " "
                                             Else
-                                                AAA += Space(6)
+                                                STR_WORK += Space(6)
                                             End If
                                             ' iSUMCNT counts rows read, not lines printed, so the
                                             ' amount appears only on a line produced by the first
                                             ' row.
                                             If iSUMCNT = 0 Then
-                                                AAA += Strings.Right(Space(8) & STANKA.ToString("#,0"), 7)
-                                                AAA += " " & SHOKI
-                                                Call REPORT_WRT_CHG(AAA, "")
+                                                STR_WORK += Strings.Right(Space(8) & STANKA.ToString("#,0"), 7)
+                                                STR_WORK += " " & SHOKI
+                                                Call REPORT_WRT_CHG(STR_WORK, "")
                                             Else
-                                                AAA += "　 ↓"
-                                                Call REPORT_WRT_CHG(AAA, "")
+                                                STR_WORK += "　 ↓"
+                                                Call REPORT_WRT_CHG(STR_WORK, "")
                                             End If
                                         End If
                                         .MoveNext()
@@ -478,10 +478,10 @@ Partial Public Class frm58月間実績帳票
                     End With
                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)                             '項目見出し２
 
-                    AAA = ""
-                    AAA += "合計" & Space(26)
-                    AAA += Strings.Right(Space(8) & SUM.ToString("#,0"), 8)
-                    Call REPORT_WRT_CHG(AAA, "")
+                    STR_WORK = ""
+                    STR_WORK += "合計" & Space(26)
+                    STR_WORK += Strings.Right(Space(8) & SUM.ToString("#,0"), 8)
+                    Call REPORT_WRT_CHG(STR_WORK, "")
 
                     Call REPORT_WRITE("", 0, "", 0)  '項目
                     SYS_REPO_SYOKEI += SUM
@@ -514,8 +514,8 @@ Partial Public Class frm58月間実績帳票
                             ' The heading is written only when the first row arrives, so an empty
                             ' result prints only the placeholder.
                             If ICNT = 0 Then                           '売掛項目見出し２
-                                AAA = "患者名　　　　 保険種別 　　金額 調剤日"
-                                Call REPORT_WRT_CHG(AAA, "")
+                                STR_WORK = "患者名　　　　 保険種別 　　金額 調剤日"
+                                Call REPORT_WRT_CHG(STR_WORK, "")
 
                                 Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
                             End If
@@ -531,17 +531,17 @@ Partial Public Class frm58月間実績帳票
 
                                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)                             '項目見出し２
 
-                                    AAA = ""
-                                    AAA += WSH.ToString("D3") & Space(1)
+                                    STR_WORK = ""
+                                    STR_WORK += WSH.ToString("D3") & Space(1)
                                     If M_SSET_GET(WSH) Then
-                                        AAA += MidB(M_SSET.D0020 + Space(14), 1, 14)
+                                        STR_WORK += MidB(M_SSET.D0020 + Space(14), 1, 14)
                                     Else
-                                        AAA += Space(14)
+                                        STR_WORK += Space(14)
                                     End If
-                                    AAA += " 合計 "
+                                    STR_WORK += " 合計 "
 
-                                    AAA += Strings.Right(Space(8) & SUMT.ToString("#,0"), 8)
-                                    Call REPORT_WRT_CHG(AAA, "")
+                                    STR_WORK += Strings.Right(Space(8) & SUMT.ToString("#,0"), 8)
+                                    Call REPORT_WRT_CHG(STR_WORK, "")
                                     SUMY += SUMT
 
                                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)                             '項目見出し２
@@ -576,14 +576,14 @@ Partial Public Class frm58月間実績帳票
                                 W_UMEI.D1200 = .Fields("S1200").Value
                             End If
 
-                            AAA = ""
-                            AAA += LeftB(W_UMEI.KNAME & Space(20), 18) & Space(1)
-                            AAA += 保険種別(W_UMEI.D1150)
-                            AAA += Strings.Right(Space(8) & W_UMEI.D0270.ToString("#,0"), 7)
+                            STR_WORK = ""
+                            STR_WORK += LeftB(W_UMEI.KNAME & Space(20), 18) & Space(1)
+                            STR_WORK += 保険種別(W_UMEI.D1150)
+                            STR_WORK += Strings.Right(Space(8) & W_UMEI.D0270.ToString("#,0"), 7)
                             If W_UMEI.D1200 <> SYS_PRINT_SDATE And W_UMEI.D1200 <> "" Then
-                                AAA += " " & Mid(W_UMEI.D1200, 5, 2) & "/" & Mid(W_UMEI.D1200, 7, 2)
+                                STR_WORK += " " & Mid(W_UMEI.D1200, 5, 2) & "/" & Mid(W_UMEI.D1200, 7, 2)
                             End If
-                            Call REPORT_WRT_CHG(AAA, "")
+                            Call REPORT_WRT_CHG(STR_WORK, "")
                             ICNT += 1
                             .MoveNext()
                         End While
@@ -600,23 +600,23 @@ Partial Public Class frm58月間実績帳票
                         Call REPORT_WRITE(LINE_A_U, 1, "U", 0)                             '項目見出し２
 
                         '１処方箋合計行の印刷
-                        AAA = ""
-                        AAA += WSH.ToString("D3") & Space(1)
+                        STR_WORK = ""
+                        STR_WORK += WSH.ToString("D3") & Space(1)
                         If M_SSET_GET(WSH) Then
-                            AAA += MidB(M_SSET.D0020 + Space(20), 1, 14)
+                            STR_WORK += MidB(M_SSET.D0020 + Space(20), 1, 14)
                         Else
-                            AAA += Space(14)
+                            STR_WORK += Space(14)
                         End If
-                        AAA += " 合計 "
+                        STR_WORK += " 合計 "
 
-                        AAA += Strings.Right(Space(8) & SUMT.ToString("#,0"), 8)
-                        Call REPORT_WRT_CHG(AAA, "")
+                        STR_WORK += Strings.Right(Space(8) & SUMT.ToString("#,0"), 8)
+                        Call REPORT_WRT_CHG(STR_WORK, "")
                         SUMY += SUMT
 
-                        AAA = ""
-                        AAA += "合計" & Space(20)
-                        AAA += Strings.Right(Space(8) & SUMY.ToString("#,0"), 8)
-                        Call REPORT_WRT_CHG(AAA, "")
+                        STR_WORK = ""
+                        STR_WORK += "合計" & Space(20)
+                        STR_WORK += Strings.Right(Space(8) & SUMY.ToString("#,0"), 8)
+                        Call REPORT_WRT_CHG(STR_WORK, "")
 
                         Call REPORT_WRITE("", 0, "", 0)  '項目
                         SYS_REPO_SYOKEI += SUMY
@@ -688,19 +688,19 @@ Partial Public Class frm58月間実績帳票
                     Call REPORT_WRITE("", 0, "", 0)     '印刷イメージ
                     Call REPORT_WRITE("", 0, "", 0)  '項目
                 Else
-                    AAA = ""
-                    AAA = "患者名　　　　 保険種別 　　金額 調剤日"
-                    Call REPORT_WRT_CHG(AAA, "")
+                    STR_WORK = ""
+                    STR_WORK = "患者名　　　　 保険種別 　　金額 調剤日"
+                    Call REPORT_WRT_CHG(STR_WORK, "")
 
                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
 
                     Dim TGK As Integer = 0
                     For SHOHINA = 0 To W_UMEI_COUNT - 1
-                        AAA = ""
-                        AAA += LeftB(W_UMEI_TB(SHOHINA).KNAME & Space(20), 18) & Space(1)
-                        AAA += 保険種別(W_UMEI_TB(SHOHINA).D1150)
-                        AAA += Strings.Right(Space(8) & W_UMEI_TB(SHOHINA).D0270.ToString("#,0"), 7)
-                        Call REPORT_WRT_CHG(AAA, "")
+                        STR_WORK = ""
+                        STR_WORK += LeftB(W_UMEI_TB(SHOHINA).KNAME & Space(20), 18) & Space(1)
+                        STR_WORK += 保険種別(W_UMEI_TB(SHOHINA).D1150)
+                        STR_WORK += Strings.Right(Space(8) & W_UMEI_TB(SHOHINA).D0270.ToString("#,0"), 7)
+                        Call REPORT_WRT_CHG(STR_WORK, "")
                         TGK = TGK + W_UMEI_TB(SHOHINA).D0270
                         '===========================================
                         Dim strNAME As String = ""
@@ -744,10 +744,10 @@ Partial Public Class frm58月間実績帳票
                     Next
                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
 
-                    AAA = ""
-                    AAA += "合計" & Space(20)
-                    AAA += Strings.Right(Space(8) & TGK.ToString("#,0"), 8)
-                    Call REPORT_WRT_CHG(AAA, "")
+                    STR_WORK = ""
+                    STR_WORK += "合計" & Space(20)
+                    STR_WORK += Strings.Right(Space(8) & TGK.ToString("#,0"), 8)
+                    Call REPORT_WRT_CHG(STR_WORK, "")
 
                     Call REPORT_WRITE("", 0, "", 0)  '項目
 
@@ -789,8 +789,8 @@ Partial Public Class frm58月間実績帳票
                     Dim D0070 As String = ""
                     Do Until .EOF
                         If W = 0 Then
-                            AAA = "出金理由／摘要　　　　　　　金額"
-                            Call REPORT_WRT_CHG(AAA, "")
+                            STR_WORK = "出金理由／摘要　　　　　　　金額"
+                            Call REPORT_WRT_CHG(STR_WORK, "")
                             Call REPORT_WRITE(LINE_A_U, 1, "U", 0)                             '項目見出し２
                         End If
 
@@ -810,29 +810,29 @@ Partial Public Class frm58月間実績帳票
                         Else
                             D0070 = .Fields("D0070").Value
                         End If
-                        AAA = ""
+                        STR_WORK = ""
                         If M_RIYU_GET("4", D0030) Then
-                            AAA += LeftB(M_RIYU.D0030 & Space(22), 22)
+                            STR_WORK += LeftB(M_RIYU.D0030 & Space(22), 22)
                         Else
-                            AAA += Space(22)
+                            STR_WORK += Space(22)
                         End If
-                        AAA += (RightB(Space(10) & D0440.ToString("#,0"), 10))
+                        STR_WORK += (RightB(Space(10) & D0440.ToString("#,0"), 10))
                         ' Remarks under 11 bytes follow the amount on the same line. Under 51
                         ' bytes they get their own line, and longer ones are split at 50 bytes
                         ' across two lines.
                         If LenB(D0070) < 11 Then
-                            AAA += Space(2) & D0070
-                            Call REPORT_WRT_CHG(AAA, "")
+                            STR_WORK += Space(2) & D0070
+                            Call REPORT_WRT_CHG(STR_WORK, "")
                         ElseIf LenB(D0070) < 51 Then  '２行目
-                            Call REPORT_WRT_CHG(AAA, "")
-                            AAA = D0070
-                            Call REPORT_WRT_CHG(AAA, "")
+                            Call REPORT_WRT_CHG(STR_WORK, "")
+                            STR_WORK = D0070
+                            Call REPORT_WRT_CHG(STR_WORK, "")
                         Else
-                            Call REPORT_WRT_CHG(AAA, "")
-                            AAA = MidB(D0070, 1, 50)
-                            Call REPORT_WRT_CHG(AAA, "")
-                            AAA = MidB(D0070, 51, 0)
-                            Call REPORT_WRT_CHG(AAA, "")
+                            Call REPORT_WRT_CHG(STR_WORK, "")
+                            STR_WORK = MidB(D0070, 1, 50)
+                            Call REPORT_WRT_CHG(STR_WORK, "")
+                            STR_WORK = MidB(D0070, 51, 0)
+                            Call REPORT_WRT_CHG(STR_WORK, "")
                         End If
                         PRT_DATA_KAIKEI += D0440
                         W += 1
@@ -846,10 +846,10 @@ Partial Public Class frm58月間実績帳票
                     Call REPORT_WRITE("", 0, "", 0)
                 Else
                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)                             '項目見出し２
-                    AAA = ""
-                    AAA += "合計" & Space(20)
-                    AAA += Strings.Right(Space(8) & PRT_DATA_KAIKEI.ToString("#,0"), 8)
-                    Call REPORT_WRT_CHG(AAA, "")
+                    STR_WORK = ""
+                    STR_WORK += "合計" & Space(20)
+                    STR_WORK += Strings.Right(Space(8) & PRT_DATA_KAIKEI.ToString("#,0"), 8)
+                    Call REPORT_WRT_CHG(STR_WORK, "")
                     Call REPORT_WRITE("", 0, "", 0)  '項目
                     SYS_REPO_SYOKEI += PRT_DATA_KAIKEI
                 End If
@@ -932,22 +932,22 @@ Partial Public Class frm58月間実績帳票
                     Call REPORT_WRITE("", 0, "", 0)     '印刷イメージ
                     Call REPORT_WRITE("", 0, "", 0)  '項目
                 Else
-                    AAA = "返金理由／摘要　　　　　　　金額"
-                    Call REPORT_WRT_CHG(AAA, "")
+                    STR_WORK = "返金理由／摘要　　　　　　　金額"
+                    Call REPORT_WRT_CHG(STR_WORK, "")
 
                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
 
                     Dim TGK As Integer = 0
                     Dim WK As Integer
                     For SHOHINA = 0 To W_UMEI_COUNT - 1
-                        AAA = ""
-                        AAA += LeftB(W_UMEI_TB(SHOHINA).KNAME & Space(20), 18) & Space(1)
-                        AAA += 保険種別(W_UMEI_TB(SHOHINA).D1150)
+                        STR_WORK = ""
+                        STR_WORK += LeftB(W_UMEI_TB(SHOHINA).KNAME & Space(20), 18) & Space(1)
+                        STR_WORK += 保険種別(W_UMEI_TB(SHOHINA).D1150)
                         ' Refund sums are negative in the data, so they are negated to print and
                         ' total as positive amounts: -1,500 prints as 1,500.
                         WK = W_UMEI_TB(SHOHINA).D0270 * -1
-                        AAA += Strings.Right(Space(8) & WK.ToString("#,0"), 7)
-                        Call REPORT_WRT_CHG(AAA, "")
+                        STR_WORK += Strings.Right(Space(8) & WK.ToString("#,0"), 7)
+                        Call REPORT_WRT_CHG(STR_WORK, "")
                         TGK += WK
                         Dim rs As ADODB.Recordset
                         rs = MSTDB.Execute("Select D1120 FROM DM_RZPT WHERE D0010 = " & W_UMEI_TB(SHOHINA).D1020 & " AND D0020 = '" & Replace(W_UMEI_TB(SHOHINA).D1000, "'", "''") & "'")
@@ -971,10 +971,10 @@ Partial Public Class frm58月間実績帳票
                     Next
                     Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
 
-                    AAA = ""
-                    AAA += "合計" & Space(20)
-                    AAA += Strings.Right(Space(8) & TGK.ToString("#,0"), 8)
-                    Call REPORT_WRT_CHG(AAA, "")
+                    STR_WORK = ""
+                    STR_WORK += "合計" & Space(20)
+                    STR_WORK += Strings.Right(Space(8) & TGK.ToString("#,0"), 8)
+                    Call REPORT_WRT_CHG(STR_WORK, "")
 
                     Call REPORT_WRITE("", 0, "", 0)  '項目
 
@@ -1044,24 +1044,24 @@ Partial Public Class frm58月間実績帳票
                         Call REPORT_WRITE("過去未収変更の内訳", 0, "", 0)
                         Call REPORT_WRITE("※過去の負担金を本日変更（本日の売上に計上）", 0, "S", 0)  '項目
 
-                        AAA = "患者名　　　　 保険種別 　　金額"
-                        Call REPORT_WRT_CHG(AAA, "")
+                        STR_WORK = "患者名　　　　 保険種別 　　金額"
+                        Call REPORT_WRT_CHG(STR_WORK, "")
                         Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
 
                         For SHOHINA = 0 To W_UMEX_CNT - 1 '処方箋情報
-                            AAA = ""
-                            AAA += LeftB(W_UMEX_TB(SHOHINA).KNAME & Space(20), 18) & Space(1)
-                            AAA += 保険種別(W_UMEX_TB(SHOHINA).D0070)
+                            STR_WORK = ""
+                            STR_WORK += LeftB(W_UMEX_TB(SHOHINA).KNAME & Space(20), 18) & Space(1)
+                            STR_WORK += 保険種別(W_UMEX_TB(SHOHINA).D0070)
                             Dim SSSS As Integer = W_UMEX_TB(SHOHINA).D0100
-                            AAA += Strings.Right(Space(8) & SSSS.ToString("#,0"), 7)
-                            AAA += " " & W_UMEX_TB(SHOHINA).D0140
-                            Call REPORT_WRT_CHG(AAA, "")
+                            STR_WORK += Strings.Right(Space(8) & SSSS.ToString("#,0"), 7)
+                            STR_WORK += " " & W_UMEX_TB(SHOHINA).D0140
+                            Call REPORT_WRT_CHG(STR_WORK, "")
                         Next
                         Call REPORT_WRITE(LINE_A_U, 1, "U", 0)
-                        AAA = ""
-                        AAA += "合計" & Space(20)
-                        AAA += Strings.Right(Space(8) & sumgk.ToString("#,0"), 8)
-                        Call REPORT_WRT_CHG(AAA, "")
+                        STR_WORK = ""
+                        STR_WORK += "合計" & Space(20)
+                        STR_WORK += Strings.Right(Space(8) & sumgk.ToString("#,0"), 8)
+                        Call REPORT_WRT_CHG(STR_WORK, "")
                         Call REPORT_WRITE("", 0, "", 0)  '項目
                         SYS_REPO_SYOKEI += sumgk
                     End If
