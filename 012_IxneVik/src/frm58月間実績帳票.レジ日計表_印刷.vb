@@ -1052,8 +1052,7 @@ Partial Public Class frm58月間実績帳票
                             STR_WORK = ""
                             STR_WORK += LeftB(W_UMEX_TB(SHOHINA).KNAME & Space(20), 18) & Space(1)
                             STR_WORK += 保険種別(W_UMEX_TB(SHOHINA).D0070)
-                            Dim SSSS As Integer = W_UMEX_TB(SHOHINA).D0100
-                            STR_WORK += Strings.Right(Space(8) & SSSS.ToString("#,0"), 7)
+                            STR_WORK += Strings.Right(Space(8) & W_UMEX_TB(SHOHINA).D0100.ToString("#,0"), 7)
                             STR_WORK += " " & W_UMEX_TB(SHOHINA).D0140
                             Call REPORT_WRT_CHG(STR_WORK, "")
                         Next
