@@ -345,11 +345,11 @@ Partial Public Class frm74MNT_商品
                 BUF = objReader.ReadLine()     ' １行を読込
                 ' データを配列に設定
                 Do While objReader.Peek >= 0
-                    Dim mee As String = objReader.ReadLine()     ' １行を読込
+                    Dim strLINE As String = objReader.ReadLine()     ' １行を読込
                     ' Columns are read by position only. str(0)..str(22) must follow the export's
                     ' field order, and a row with fewer than 23 fields raises an error that ends
                     ' the whole import. Rows already written stay in the table.
-                    Dim str As String() = mee.Split(",")
+                    Dim str As String() = strLINE.Split(",")
                     ' Codes shorter than 13 characters are left-padded with zeros, for example
                     ' "4912345" becomes "0000004912345". This matches the keys that a 13-character
                     ' stored code exports unchanged.
