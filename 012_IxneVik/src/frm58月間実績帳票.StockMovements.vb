@@ -215,11 +215,11 @@ Partial Public Class frm58月間実績帳票
             高さ += 4
 
             Dim I As Integer
-            Dim its As Integer
-            For its = 0 To PRT_PRTDATA_GYOSU - 1
+            Dim iGYO As Integer
+            For iGYO = 0 To PRT_PRTDATA_GYOSU - 1
                 ' This is the page's first row plus its offset. For example, page 2 at 35 rows per
                 ' page starts at row 35.
-                I = (m_Page - 1) * PRT_PRTDATA_GYOSU + its
+                I = (m_Page - 1) * PRT_PRTDATA_GYOSU + iGYO
                 ' Stops early on the last, partly filled page.
                 If I = PRT_PRTDATA_CNT Then
                     Exit For
