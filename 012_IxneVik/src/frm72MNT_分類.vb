@@ -7,7 +7,7 @@ Public Class frm72MNT_分類
         Return M_BRUI_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_BRUI_TB(I).D0010), CStr(M_BRUI_TB(I).D0020)}
+        Return New String() {"", CStr(M_BRUI_TB(I).D0010), M_BRUI_TB(I).D0020}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtCODE.Text = CStr(M_BRUI_TB(I).D0010)

@@ -7,7 +7,7 @@ Public Class frm72MNT_部門
         Return M_BUMN_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_BUMN_TB(I).D0010), CStr(M_BUMN_TB(I).D0030), CStr(M_BUMN_TB(I).D0070)}
+        Return New String() {"", CStr(M_BUMN_TB(I).D0010), M_BUMN_TB(I).D0030, CStr(M_BUMN_TB(I).D0070)}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtCODE.Text = CStr(M_BUMN_TB(I).D0010)

@@ -7,7 +7,7 @@ Public Class frm72MNT_部門集計区分
         Return M_BSKB_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_BSKB_TB(I).D0010), CStr(M_BSKB_TB(I).D0020)}
+        Return New String() {"", CStr(M_BSKB_TB(I).D0010), M_BSKB_TB(I).D0020}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtCODE.Text = CStr(M_BSKB_TB(I).D0010)

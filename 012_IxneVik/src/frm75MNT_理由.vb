@@ -7,7 +7,7 @@ Public Class frm75MNT_理由
         Return M_RIYU_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_RIYU_TB(I).D0020), CStr(M_RIYU_TB(I).D0030), M_RIYU_TB(I).D0010}
+        Return New String() {"", CStr(M_RIYU_TB(I).D0020), M_RIYU_TB(I).D0030, M_RIYU_TB(I).D0010}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtSUB.Text = M_RIYU_TB(I).D0010

@@ -7,7 +7,7 @@ Public Class frm76MNT_施設
         Return M_SSET_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_SSET_TB(I).D0010), CStr(M_SSET_TB(I).D0020), M_SSET_TB(I).D0090}
+        Return New String() {"", CStr(M_SSET_TB(I).D0010), M_SSET_TB(I).D0020, M_SSET_TB(I).D0090}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtCODE.Text = CStr(M_SSET_TB(I).D0010)

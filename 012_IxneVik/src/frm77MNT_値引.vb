@@ -7,11 +7,11 @@ Public Class frm77MNT_値引
         Return M_NEBI_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_NEBI_TB(I).D0020), CStr(M_NEBI_TB(I).D0030), CStr(M_NEBI_TB(I).D0010)}
+        Return New String() {"", M_NEBI_TB(I).D0020, M_NEBI_TB(I).D0030, CStr(M_NEBI_TB(I).D0010)}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtSUB.Text = CStr(M_NEBI_TB(I).D0010)
-        Me.txtCODE.Text = CStr(M_NEBI_TB(I).D0020)
+        Me.txtCODE.Text = M_NEBI_TB(I).D0020
     End Sub
     Protected Overrides Function MST_GET() As Boolean
         If M_NEBI_GET(CInt(Me.txtSUB.Text), CInt(Me.txtCODE.Text)) Then Return True
@@ -21,7 +21,7 @@ Public Class frm77MNT_値引
     Protected Overrides Function MST_HYOJI() As String
         Me.txtNAME.Text = M_NEBI.D0030
         Me.txtSUB2.Text = CStr(M_NEBI.D0060)
-        Return CStr(M_NEBI.D0020)
+        Return M_NEBI.D0020
     End Function
     Protected Overrides Function MST_KOUSIN(ByVal SHINKI As Boolean) As Boolean
         M_NEBI.D0010 = CShort(Me.txtSUB.Text)

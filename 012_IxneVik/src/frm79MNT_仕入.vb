@@ -7,7 +7,7 @@ Public Class frm79MNT_仕入
         Return M_SIRE_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(M_SIRE_TB(I).D0010), CStr(M_SIRE_TB(I).D0020)}
+        Return New String() {"", CStr(M_SIRE_TB(I).D0010), M_SIRE_TB(I).D0020}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtCODE.Text = CStr(M_SIRE_TB(I).D0010)

@@ -7,7 +7,7 @@ Public Class frm89MNT_患者
         Return DM_KNJA_CNT
     End Function
     Protected Overrides Function MST_ICHIRAN(ByVal I As Integer) As String()
-        Return New String() {"", CStr(DM_KNJA_TB(I).D0010), CStr(DM_KNJA_TB(I).D0030)}
+        Return New String() {"", CStr(DM_KNJA_TB(I).D0010), DM_KNJA_TB(I).D0030}
     End Function
     Protected Overrides Sub MST_SENTAKU(ByVal I As Integer)
         Me.txtCODE.Text = CStr(DM_KNJA_TB(I).D0010)
