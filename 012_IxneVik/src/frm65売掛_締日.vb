@@ -56,7 +56,7 @@ Public Class frm65売掛_締日
             Exit Sub
         End If
         Dim IDX As Integer = Me.lvwICHIRAN.SelectedItems(0).Index
-        SYS_KAKE_SIMEBI = CStr(M_SSET_TB2(IDX).S1000)
+        SYS_KAKE_SIMEBI = M_SSET_TB2(IDX).S1000
         SYS_KAKE_SIME_SELECT = Me.lvwICHIRAN.Items(IDX).Text
         KAKE_SSET.S1010 = M_SSET_TB2(IDX).S1010
         KAKE_SSET.S1020 = M_SSET_TB2(IDX).S1020

@@ -278,7 +278,7 @@ Public Class frm85MNT_売掛患者
             End If
 
             ' The first column has width 0 and is always empty.
-            lvwICHIRAN.Items.Add(New ListViewItem(New String() {New String(CStr("")), New String(CStr(DM_KNJA_TB(ii).D0010)), New String(CStr(DM_KNJA_TB(ii).D0030)), New String(CStr(sKATURIKUMI))}))
+            lvwICHIRAN.Items.Add(New ListViewItem(New String() {New String(""), New String(CStr(DM_KNJA_TB(ii).D0010)), New String(DM_KNJA_TB(ii).D0030), New String(sKATURIKUMI)}))
 
             '削除済みは背景色変更
             If DM_KNJA_TB(ii).D0050 <> "" Then
