@@ -234,9 +234,9 @@ Partial Public Class frm58月間実績帳票
 
 
                 KOMOKU(Row) = "　　調剤負担金"
-                PRT_PRTDATA(0, Row) = CStr("0")
+                PRT_PRTDATA(0, Row) = "0"
                 ' This adds nothing. With Option Strict Off, the string is converted to a number.
-                BB1 = BB1 + (CStr("0"))
+                BB1 = BB1 + "0"
                 PRINT(Row) = 0
 
                 Row = Row + 1
