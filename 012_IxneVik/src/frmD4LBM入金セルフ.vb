@@ -45,7 +45,7 @@ Public Class frmD4LBM入金セルフ
             btnCANCEL.Top = 420
             btnCANCEL.Left = sw_width
             btnCANCEL.Width = sw_left
-            btnKANRYO.Top = btnCANCEL.Top + CInt(sw_left)
+            btnKANRYO.Top = btnCANCEL.Top + sw_left
             btnKANRYO.Left = sw_width
             btnKANRYO.Width = sw_left
 
@@ -62,10 +62,10 @@ Public Class frmD4LBM入金セルフ
             lblURIMEI.Width = sw_left
             lblNYUMEI.Width = sw_left
             lblZANMEI.Width = sw_left
-            lblURIAGE.Width = CInt(sw_left) + 3
-            lblNYUKIN.Width = CInt(sw_left) + 3
-            lblZANKIN.Width = CInt(sw_left) + 3
-            Panel5.Width = CInt(sw_left) - 2
+            lblURIAGE.Width = sw_left + 3
+            lblNYUKIN.Width = sw_left + 3
+            lblZANKIN.Width = sw_left + 3
+            Panel5.Width = sw_left - 2
         End If
 
         ' Panel2 sits exactly over Panel1. Only one of them is shown, chosen by the scaling
