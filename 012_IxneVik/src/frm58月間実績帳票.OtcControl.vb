@@ -122,7 +122,7 @@ Partial Public Class frm58月間実績帳票
             " FROM (M_ITEM LEFT JOIN (" & sUMEI & ") C_UMEI ON M_ITEM.D0010 = C_UMEI.T0060) LEFT JOIN (" & sSMEI & ") C_SMEI ON M_ITEM.D0010 = C_SMEI.T0030" &
             " WHERE (C_UMEI.T0060 IS NOT NULL OR C_SMEI.T0030 IS NOT NULL)"
         If iKUBUN <> 0 Then
-            sSQL &= " AND M_ITEM.D0070 IN (SELECT D0010 FROM M_BUMN WHERE D0150 = " & CInt(iKUBUN) & ")"
+            sSQL &= " AND M_ITEM.D0070 IN (SELECT D0010 FROM M_BUMN WHERE D0150 = " & iKUBUN & ")"
         End If
         Return sSQL & " ORDER BY M_ITEM.D0150, M_ITEM.D0040, M_ITEM.D0010"
     End Function
