@@ -167,7 +167,7 @@ Partial Public Class frm58月間実績帳票
                         End If
                         ' An eight-character date gives "34/56/78" from "12345678"; a null gives
                         ' "//".
-                        PRT_PRTDATA(iGYO, 0) = CStr(Mid(iNAME, 3, 2) & "/" & Mid(iNAME, 5, 2) & "/" & Mid(iNAME, 7, 2))
+                        PRT_PRTDATA(iGYO, 0) = Mid(iNAME, 3, 2) & "/" & Mid(iNAME, 5, 2) & "/" & Mid(iNAME, 7, 2)
 
                         '患者番号
                         If IsDBNull(.Fields("K0030").Value) = True Then

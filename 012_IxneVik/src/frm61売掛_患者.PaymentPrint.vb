@@ -16,9 +16,9 @@ Partial Public Class frm61売掛_患者
         D2_KNJA_TB(KNJAIDX).入金金額 = KAKE_KNJA.入金金額
         D2_KNJA_TB(KNJAIDX).売掛残高 = KAKE_KNJA.売掛残高
 
-        lvwICHIRAN.Items(KNJAIDX).SubItems(5).Text = CStr(KAKE_KNJA.売掛金額.ToString("#,#"))
-        lvwICHIRAN.Items(KNJAIDX).SubItems(6).Text = CStr(KAKE_KNJA.入金金額.ToString("#,#"))
-        lvwICHIRAN.Items(KNJAIDX).SubItems(7).Text = CStr(KAKE_KNJA.売掛残高.ToString("#,#"))
+        lvwICHIRAN.Items(KNJAIDX).SubItems(5).Text = KAKE_KNJA.売掛金額.ToString("#,#")
+        lvwICHIRAN.Items(KNJAIDX).SubItems(6).Text = KAKE_KNJA.入金金額.ToString("#,#")
+        lvwICHIRAN.Items(KNJAIDX).SubItems(7).Text = KAKE_KNJA.売掛残高.ToString("#,#")
 
         ' SELSEQ is the row's index in DM_KNJA_TB. The row is copied back there because the footer
         ' below is summed from DM_KNJA_TB, not from the list.
@@ -125,8 +125,8 @@ Partial Public Class frm61売掛_患者
                     lblKIN3.Text = KAKE_SSET.S1020.ToString("#,0")
                     lblKIN4.Text = KAKE_SSET.S1030.ToString("#,0")
 
-                    lvwICHIRAN.Items(KNJAIDX).SubItems(6).Text = CStr(KAKE_KNJA.入金金額.ToString("#,#"))
-                    lvwICHIRAN.Items(KNJAIDX).SubItems(7).Text = CStr(KAKE_KNJA.売掛残高.ToString("#,#"))
+                    lvwICHIRAN.Items(KNJAIDX).SubItems(6).Text = KAKE_KNJA.入金金額.ToString("#,#")
+                    lvwICHIRAN.Items(KNJAIDX).SubItems(7).Text = KAKE_KNJA.売掛残高.ToString("#,#")
 
                     D2_KNJA_TB(KNJAIDX).入金金額 = KAKE_KNJA.入金金額
                     D2_KNJA_TB(KNJAIDX).売掛残高 = KAKE_KNJA.売掛残高
@@ -553,7 +553,7 @@ Partial Public Class frm61売掛_患者
         ' The past balance from the closing-date dialog goes into DM_KNJA_TB at the row's SELSEQ
         ' and into column 8 of the list at KNJAIDX.
         DM_KNJA_TB(D2_KNJA_TB(KNJAIDX).SELSEQ).過去残高 = SYS_KAKE_ZANGAKU
-        lvwICHIRAN.Items(KNJAIDX).SubItems(8).Text = CStr(SYS_KAKE_ZANGAKU.ToString("#,#"))
+        lvwICHIRAN.Items(KNJAIDX).SubItems(8).Text = SYS_KAKE_ZANGAKU.ToString("#,#")
 
     End Sub
 
