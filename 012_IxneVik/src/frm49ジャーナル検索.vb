@@ -457,13 +457,13 @@ Friend Class frm49ジャーナル検索
     End Sub
     Private Sub JRNL_HYOJI()
         Dim I As Integer
-        Dim s1stls As System.Drawing.FontStyle
+        Dim fs As System.Drawing.FontStyle
 
         'Fontオブジェクトの作成
-        s1stls = lvwJNLDSP.Font.Style
+        fs = lvwJNLDSP.Font.Style
 
         Dim f As New System.Drawing.Font( _
-                          lvwJNLDSP.Font.Name, lvwJNLDSP.Font.Size, s1stls)
+                          lvwJNLDSP.Font.Name, lvwJNLDSP.Font.Size, fs)
 
         '----- 表示する
         lvwJNLDSP.Items.Clear()
@@ -523,30 +523,30 @@ Friend Class frm49ジャーナル検索
         btnFOCUS.Focus()
 
         If lvwJNLDSP.SelectedItems.Count = 0 Then Exit Sub
-        Dim spitsno As Short = CShort(lvwJNLDSP.SelectedItems(0).Tag)
-        If D_JRNL(spitsno).RSNO <> "" And D_JRNL(spitsno).RSNO <> "0000" Then
+        Dim idx As Short = CShort(lvwJNLDSP.SelectedItems(0).Tag)
+        If D_JRNL(idx).RSNO <> "" And D_JRNL(idx).RSNO <> "0000" Then
             ' A left click makes the clicked receipt the start of the range and widens the end if
             ' needed. A right click makes it the end and widens the start downward. Both clicks
             ' reset the type and text filters.
             If e.Button = MouseButtons.Left Then
-                txtRES1.Text = D_JRNL(spitsno).RSNO
+                txtRES1.Text = D_JRNL(idx).RSNO
                 If txtRES2.Text = "" Then
-                    txtRES2.Text = D_JRNL(spitsno).RSNO
+                    txtRES2.Text = D_JRNL(idx).RSNO
                 Else
-                    If CInt(D_JRNL(spitsno).RSNO) > CInt(txtRES2.Text) Then
+                    If CInt(D_JRNL(idx).RSNO) > CInt(txtRES2.Text) Then
 
-                        txtRES2.Text = D_JRNL(spitsno).RSNO
+                        txtRES2.Text = D_JRNL(idx).RSNO
                     End If
                 End If
                 cmbJYOKEN.SelectedIndex = 0
                 txtMOJI.Text = ""
             ElseIf e.Button = MouseButtons.Right Then
-                txtRES2.Text = D_JRNL(spitsno).RSNO
+                txtRES2.Text = D_JRNL(idx).RSNO
                 If txtRES1.Text = "" Then
-                    txtRES1.Text = D_JRNL(spitsno).RSNO
+                    txtRES1.Text = D_JRNL(idx).RSNO
                 Else
-                    If CInt(D_JRNL(spitsno).RSNO) < CInt(txtRES1.Text) Then
-                        txtRES1.Text = D_JRNL(spitsno).RSNO
+                    If CInt(D_JRNL(idx).RSNO) < CInt(txtRES1.Text) Then
+                        txtRES1.Text = D_JRNL(idx).RSNO
                     End If
                 End If
                 cmbJYOKEN.SelectedIndex = 0
