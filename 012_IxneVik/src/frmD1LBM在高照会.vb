@@ -155,7 +155,7 @@ Public Class frmD1LBM在高照会
         End If
 
         'ポート番号を指定してインスタンスを作成する
-        Dim localEP As New IPEndPoint(IPAddress.Loopback, Int32.Parse(2001))
+        Dim localEP As New IPEndPoint(IPAddress.Loopback, 2001)
         ' Binds loopback port 2001 for replies. The previous client must be closed first, or this
         ' second bind on the same port would fail.
         udpClient = New UdpClient(localEP)
@@ -173,7 +173,7 @@ Public Class frmD1LBM在高照会
 
         ' Requests go to the helper on port 2002. The reply comes back to port 2001 and is handled
         ' in ShowReceivedString.
-        udpClient.BeginSend(sendBytes, sendBytes.Length, "localhost", Int32.Parse(2002),
+        udpClient.BeginSend(sendBytes, sendBytes.Length, "localhost", 2002,
             New System.AsyncCallback(AddressOf SendCallback), udpClient)
 
 

@@ -328,7 +328,7 @@ Public Class frmD2LBM入金
         End If
 
 
-        Dim localEndPoint As System.Net.IPEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Loopback, Integer.Parse(2001))
+        Dim localEndPoint As System.Net.IPEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Loopback, 2001)
         udpClient = New UdpClient(localEndPoint)
         ' Receiving starts before the send so the reply to this message is not missed.
         udpClient.BeginReceive(AddressOf ReceiveCallback, udpClient)
@@ -337,7 +337,7 @@ Public Class frmD2LBM入金
         If udpClient Is Nothing Then
             udpClient = New UdpClient()
         End If
-        udpClient.BeginSend(sendBytes, sendBytes.Length, "localhost", Integer.Parse(2002), New AsyncCallback(AddressOf SendCallback), udpClient)
+        udpClient.BeginSend(sendBytes, sendBytes.Length, "localhost", 2002, New AsyncCallback(AddressOf SendCallback), udpClient)
 
     End Sub
 

@@ -658,7 +658,7 @@ Public Class frmD3LBM出金
         End If
 
         ' ソケットを生成
-        Dim localEP As IPEndPoint = New IPEndPoint(IPAddress.Loopback, Integer.Parse(2001))
+        Dim localEP As IPEndPoint = New IPEndPoint(IPAddress.Loopback, 2001)
         ' The local end is bound to loopback port 2001 before sending, because the controller's
         ' reply is read on this port.
         udpClient = New UdpClient(localEP)
@@ -674,7 +674,7 @@ Public Class frmD3LBM出金
 
         ' Requests go to port 2002 on the same machine. No reply arrives here; it comes back
         ' through ReceiveCallback.
-        udpClient.BeginSend(data, data.Length, "localhost", Integer.Parse(2002), New AsyncCallback(AddressOf SendCallback), udpClient)
+        udpClient.BeginSend(data, data.Length, "localhost", 2002, New AsyncCallback(AddressOf SendCallback), udpClient)
 
 
     End Sub

@@ -536,7 +536,7 @@ Public Class frmD4LBM入金セルフ
         End If
 
         '受信用のポートを開く
-        ipep = New IPEndPoint(IPAddress.Loopback, Int32.Parse(2001))
+        ipep = New IPEndPoint(IPAddress.Loopback, 2001)
 
         udpClient = New UdpClient(ipep)
         udpClient.BeginReceive(AddressOf ReceiveCallback, udpClient)
@@ -548,7 +548,7 @@ Public Class frmD4LBM入金セルフ
             udpClient = New UdpClient()
         End If
 
-        udpClient.BeginSend(sendBytes, sendBytes.Length, "localhost", Int32.Parse(2002), AddressOf SendCallback, udpClient)
+        udpClient.BeginSend(sendBytes, sendBytes.Length, "localhost", 2002, AddressOf SendCallback, udpClient)
     End Sub
 
     ''' <summary>

@@ -228,7 +228,7 @@ Public Class frmD5LBMセルフ精算入金
             TraceOut("udpClient.Close", 0)
         End If
         ' 送信元IPアドレスとポート番号を指定する場合は、以下のように変更する
-        Dim senderEndPoint As New IPEndPoint(IPAddress.Loopback, Int32.Parse(2001)) ' ループバックアドレスとポート番号
+        Dim senderEndPoint As New IPEndPoint(IPAddress.Loopback, 2001) ' ループバックアドレスとポート番号
         udpClient = New UdpClient(senderEndPoint) ' UDPクライアントをバインドして初期化
 
         ' 受信開始
@@ -241,7 +241,7 @@ Public Class frmD5LBMセルフ精算入金
             udpClient = New UdpClient()
         End If
 
-        udpClient.BeginSend(data, data.Length, "localhost", Int32.Parse(2002), New AsyncCallback(AddressOf SendCallback), udpClient)
+        udpClient.BeginSend(data, data.Length, "localhost", 2002, New AsyncCallback(AddressOf SendCallback), udpClient)
 
     End Sub
 
