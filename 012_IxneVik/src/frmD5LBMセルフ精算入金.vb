@@ -312,8 +312,8 @@ Public Class frmD5LBMセルフ精算入金
                             frm91KAKUNIN_MSG2 = "投入した金額を返金しますので釣銭を補充後に"
                             frm91KAKUNIN_MSG3 = "再度、操作してください。"
                             SYS_BLACKBACK_FORM = "frm91KAKUNIN"
-                            Dim Form26 As New frm01BACKFORM
-                            Form26.ShowDialog()
+                            Dim frm As New frm01BACKFORM
+                            frm.ShowDialog()
                             '自動釣銭機側に　在高不足時の処理を行うよう送信
                             TSURISENKI_SEND_DATA("(21)" & SCN_KINGAKU)
                             Exit Sub
@@ -329,8 +329,8 @@ Public Class frmD5LBMセルフ精算入金
                     frm91KAKUNIN_MSG2 = "電源が入っているか、パソコンとの接続ケーブルが"
                     frm91KAKUNIN_MSG3 = "外れていないかを確認して下さい。"
                     SYS_BLACKBACK_FORM = "frm91KAKUNIN"
-                    Dim Form26 As New frm01BACKFORM
-                    Form26.ShowDialog()
+                    Dim frm As New frm01BACKFORM
+                    frm.ShowDialog()
                     CASH_FORM_END = 1      '正常終了OK:自動釣銭機側の動きをNGに変更
                     SYS_CTLTRM_RET = "CANCEL"
                     Me.Close()
