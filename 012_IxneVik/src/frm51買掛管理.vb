@@ -200,14 +200,14 @@ Public Class frm51買掛管理
         End Try
     End Sub
 
-    Private Sub SIRE_LIST_SAKUSEI(strSIME As String, strSIRE As Integer)
+    Private Sub SIRE_LIST_SAKUSEI(strSIME As String, intSIRE As Integer)
         lblERRMSG.Text = ""
 
         lvwSIRDAT.Items.Clear()
         btnPRINT.Visible = False
         btnSIHARAI.Visible = False
 
-        If D_SIRE_GETALL(2, strSIME, strSIRE, "0") = True Then
+        If D_SIRE_GETALL(2, strSIME, intSIRE, "0") = True Then
             btnPRINT.Visible = True
             btnSIHARAI.Visible = True
             ' Payment entry stays enabled only while payable and paid differ.
@@ -226,8 +226,8 @@ Public Class frm51買掛管理
             SYS_PRINT_KOUSU = 9
             SYS_PRINT_GYOHABA = 5
             SYS_PRINT_GYOMAX = 40
-            SYS_PRINT_JOKEN = SYS_PRINT_TENMEI & "仕入先: " & CStr(strSIRE) & " "
-            If M_SIRE_GET(strSIRE) = True Then
+            SYS_PRINT_JOKEN = SYS_PRINT_TENMEI & "仕入先: " & CStr(intSIRE) & " "
+            If M_SIRE_GET(intSIRE) = True Then
                 SYS_PRINT_JOKEN = SYS_PRINT_JOKEN & " " & M_SIRE.D0020
             End If
             SYS_PRINT_JOKEN = SYS_PRINT_JOKEN & Space(10) & "買掛年月: " & strSIME
