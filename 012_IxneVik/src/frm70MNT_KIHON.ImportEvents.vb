@@ -97,7 +97,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     Private Sub txtFURIKAE3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFURIKAE3.KeyPress
-        If e.KeyChar = CType(ChrW(Keys.Return), Char) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             'エンターキー
             e.Handled = True
             lblFURIKAE4.Text = ""
@@ -117,7 +117,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     Private Sub txtFURIKAE5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFURIKAE5.KeyPress
-        If e.KeyChar = CType(ChrW(Keys.Return), Char) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             'エンターキー
             e.Handled = True
             lblFURIKAE6.Text = ""
@@ -138,7 +138,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     Private Sub txtFURIKAE7_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFURIKAE7.KeyPress
-        If e.KeyChar = CType(ChrW(Keys.Return), Char) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             'エンターキー
             e.Handled = True
             txtFURIKAE8.Focus()
@@ -151,7 +151,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     Private Sub txtFURIKAE8_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFURIKAE8.KeyPress
-        If e.KeyChar = CType(ChrW(Keys.Return), Char) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             'エンターキー
             e.Handled = True
             txtFURINYU1.Focus()
@@ -164,7 +164,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     Private Sub txtFURINYU1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFURINYU1.KeyPress
-        If e.KeyChar = CType(ChrW(Keys.Return), Char) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             'エンターキー
             e.Handled = True
             pnlKOUFURI.Focus()
@@ -177,7 +177,7 @@ Partial Public Class frm70MNT_KIHON
     End Sub
 
     Private Sub pnlKOUFURI_KeyPress(sender As Object, e As KeyPressEventArgs) Handles pnlKOUFURI.KeyPress
-        If e.KeyChar = CType(ChrW(Keys.Return), Char) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             'エンターキー
             e.Handled = True
             ' Enter keeps focus on the panel instead of moving on.
