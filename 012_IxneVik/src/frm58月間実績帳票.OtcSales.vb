@@ -504,9 +504,7 @@ Partial Public Class frm58月間実績帳票
 
             'CONDITION
             pPosY = pPosY + 22
-            Dim sCODT2 As String = SYS_PRINT_JYOKEN2
-
-            e.Graphics.DrawString(sCODT2, F(9, "", ""), Brushes.Black, LEF1, pPosY)
+            e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9, "", ""), Brushes.Black, LEF1, pPosY)
             e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7, "", ""), Brushes.Black, LEF2, pPosY, sf)
 
             pPosY = pPosY + 18

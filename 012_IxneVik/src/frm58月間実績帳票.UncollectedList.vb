@@ -140,8 +140,7 @@ Partial Public Class frm58月間実績帳票
             ' With SF set to Far, the timestamp ends at gd instead of starting there.
             e.Graphics.DrawString(Format(Now, "yyyy/MM/dd HH:mm"), F(6, "", ""), Brushes.Black, gd, PX, SF)
             gi += 22
-            Dim strDAY As String = SYS_PRINT_JYOKEN2
-            e.Graphics.DrawString(strDAY, F(9, "", ""), Brushes.Black, gx, gi)
+            e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9, "", ""), Brushes.Black, gx, gi)
             e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7, "", ""), Brushes.Black, gd, gi, SF)
             gi += 18
             e.Graphics.DrawLine(P1B, gx, gi, gd, gi)

@@ -33,8 +33,7 @@ Partial Public Class frm58月間実績帳票
                 e.Graphics.DrawString(Format(Now, "yyyy/MM/dd HH:mm"), F(6, "", ""), Brushes.Black, X0, YP, strFormat)
                 YP += 22
                 '２行目検索条件
-                Dim strSTITLE As String = SYS_PRINT_JYOKEN2
-                e.Graphics.DrawString(strSTITLE, F(9, "", ""), Brushes.Black, Y2, YP) '条件タイトル
+                e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9, "", ""), Brushes.Black, Y2, YP) '条件タイトル
                 YP += 18
                 '下線印刷**********************************
                 e.Graphics.DrawLine(P1B, Y2, YP, X0, YP)
