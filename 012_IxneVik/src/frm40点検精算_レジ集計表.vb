@@ -352,11 +352,10 @@ Public Class frm40点検精算_レジ集計表
         End Try
     End Sub
     Private Sub frm00MAIN_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        Dim KeyData As Keys = e.KeyData
 
         ' KeyPreview is on, so these keys work while a child control has focus. Both Add and F12
         ' run the aggregation, and F11 does nothing.
-        Select Case KeyData
+        Select Case e.KeyData
             Case Keys.F4    ' 印刷
                 btnPrint_Click(sender, e)
             Case Keys.F9    ' 当日
