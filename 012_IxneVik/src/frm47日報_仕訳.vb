@@ -174,8 +174,8 @@ Public Class frm47日報_仕訳
             frm91KAKUNIN_MSG3 = ""
 
             SYS_BLACK1100_FORM = "frm91KAKUNIN"
-            Dim BLD5 As New frm03BACKFRM2
-            BLD5.ShowDialog()
+            Dim frm As New frm03BACKFRM2
+            frm.ShowDialog()
 
         End If
 
