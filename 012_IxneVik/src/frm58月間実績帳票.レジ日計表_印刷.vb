@@ -16,10 +16,10 @@ Partial Public Class frm58月間実績帳票
             Dim strFormat As New StringFormat
             strFormat.Alignment = StringAlignment.Far
 
-            ' Y2 serves as the left X edge; X0 and Y0 are the right and bottom edges shared by the
+            ' X1 is the left X edge; X0 and Y0 are the right and bottom edges shared by the
             ' frame and all columns.
             Dim Y1 As Integer = 60          '検索条件Ｙ軸
-            Dim Y2 As Integer = 50          '左端Ｘ軸
+            Dim X1 As Integer = 50          '左端Ｘ軸
             Dim X0 As Integer = 785          '右端Ｘ軸
             Dim Y0 As Integer = 1100          '下端Ｙ軸
 
@@ -27,29 +27,29 @@ Partial Public Class frm58月間実績帳票
             Dim YP As Integer = Y1
             If strPRTKBN = 0 Then
                 '検索条件印刷**************************************
-                e.Graphics.DrawString("■" & SYS_PRINT_MODE, F(12, "", ""), Brushes.Black, Y2, YP) '帳票タイトル
+                e.Graphics.DrawString("■" & SYS_PRINT_MODE, F(12, "", ""), Brushes.Black, X1, YP) '帳票タイトル
                 e.Graphics.DrawString(SYS_PRINT_JYOKEN, F(9, "", ""), Brushes.Black, 225, YP + 3) '条件タイトル
                 ' Right-aligned at X0 because strFormat uses Far alignment.
                 e.Graphics.DrawString(Format(Now, "yyyy/MM/dd HH:mm"), F(6, "", ""), Brushes.Black, X0, YP, strFormat)
                 YP += 22
                 '２行目検索条件
-                e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9, "", ""), Brushes.Black, Y2, YP) '条件タイトル
+                e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9, "", ""), Brushes.Black, X1, YP) '条件タイトル
                 YP += 18
                 '下線印刷**********************************
-                e.Graphics.DrawLine(P1B, Y2, YP, X0, YP)
-                e.Graphics.DrawLine(P1G, Y2, YP, Y2, Y0)
-                e.Graphics.DrawLine(P1G, Y2 + SYS_TENKEN_WIDTH, YP, Y2 + SYS_TENKEN_WIDTH, Y0)
+                e.Graphics.DrawLine(P1B, X1, YP, X0, YP)
+                e.Graphics.DrawLine(P1G, X1, YP, X1, Y0)
+                e.Graphics.DrawLine(P1G, X1 + SYS_TENKEN_WIDTH, YP, X1 + SYS_TENKEN_WIDTH, Y0)
                 '項目区切り
                 If M_SYSF_TB(148).PARA4 = "1" Then
                     ' In the PARA4 = "1" layout the third column starts 40 further right. The
                     ' final print of that column uses 95 instead of 55 to match, and its rules are
                     ' shorter.
-                    e.Graphics.DrawLine(P1G, Y2 + SYS_TENKEN_WIDTH * 2 + 40, YP, Y2 + SYS_TENKEN_WIDTH * 2 + 40, Y0)
+                    e.Graphics.DrawLine(P1G, X1 + SYS_TENKEN_WIDTH * 2 + 40, YP, X1 + SYS_TENKEN_WIDTH * 2 + 40, Y0)
                 Else
-                    e.Graphics.DrawLine(P1G, Y2 + SYS_TENKEN_WIDTH * 2, YP, Y2 + SYS_TENKEN_WIDTH * 2, Y0)
+                    e.Graphics.DrawLine(P1G, X1 + SYS_TENKEN_WIDTH * 2, YP, X1 + SYS_TENKEN_WIDTH * 2, Y0)
                 End If
                 e.Graphics.DrawLine(P1G, X0, YP, X0, Y0)    '縦線
-                e.Graphics.DrawLine(P1B, Y2, Y0, X0, Y0)
+                e.Graphics.DrawLine(P1B, X1, Y0, X0, Y0)
                 ' This method never sets HasMorePages to True.
                 e.HasMorePages = False
             End If
