@@ -170,15 +170,15 @@ Partial Public Class frm58月間実績帳票
             '
             Dim 高さ As Integer
             Dim 左位置 As Integer
-            Dim x1 As Integer = SYS_PRINT_TOP
+            Dim y1 As Integer = SYS_PRINT_TOP
             Dim x2 As Integer = 50
             Dim x3 As Integer = 1120
             ' Fixed vertical position of the closing line, whatever the number of rows on the
             ' page.
-            Dim x4 As Integer = 755
+            Dim y2 As Integer = 755
 
             '見出し行‐出力
-            高さ = x1
+            高さ = y1
             e.Graphics.DrawString("■" & SYS_PRINT_MODE, F(12), Brushes.Black, x2, 高さ)
             '条件
             e.Graphics.DrawString(SYS_PRINT_JYOKEN, F(9), Brushes.Black, 225, 高さ + 3)
@@ -250,7 +250,7 @@ Partial Public Class frm58月間実績帳票
                 PRT_PRTDATA_START = I
             Next
             '
-            e.Graphics.DrawLine(P1B, x2, x4, x3, x4)
+            e.Graphics.DrawLine(P1B, x2, y2, x3, y2)
             '
         Catch ex As Exception
             ERROR_MESSAGE("", "入出庫一覧表_印刷", ex.Message)
