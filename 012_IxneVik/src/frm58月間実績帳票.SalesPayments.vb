@@ -19,16 +19,16 @@ Partial Public Class frm58月間実績帳票
             ' timestamp, the page number at X2 and right-aligned columns.
             sf.Alignment = StringAlignment.Far
 
-            Dim X0 As Integer = SYS_PRINT_TOP   '印刷開始トップX/Y
+            Dim YT As Integer = SYS_PRINT_TOP   '印刷開始トップX/Y
             Dim X1 As Integer = 50              '印刷開始レフトXp
             Dim X2 As Integer = 785             '印刷開始ライトXp
-            Dim XB As Integer = 1100             'データボトムY
+            Dim YB As Integer = 1100             'データボトムY
 
             Dim r As Integer
             Dim Y0 As Integer
             Dim X9 As Integer
 
-            Y0 = X0
+            Y0 = YT
 
             'タイトル
             e.Graphics.DrawString("■" & SYS_PRINT_MODE, F(12, "", ""), Brushes.Black, X1, Y0)
@@ -140,8 +140,8 @@ Partial Public Class frm58月間実績帳票
 
                 PRT_PRTDATA_START = wRow
             Next
-            ' The bottom rule is at the fixed Y of XB, whatever the number of rows printed.
-            e.Graphics.DrawLine(P1B, X1, XB, X2, XB)
+            ' The bottom rule is at the fixed Y of YB, whatever the number of rows printed.
+            e.Graphics.DrawLine(P1B, X1, YB, X2, YB)
 
             '------------------------------------------------------------------------------------------
             'データ
