@@ -707,15 +707,15 @@ Partial Public Class frm70MNT_KIHON
         ' For example, a start on the 1st of March gives Feb, Jan, Dec, Nov, while the 15th of
         ' March gives Mar, Feb, Jan, Dec.
         If Mid(swNSIPSDATE, 9, 2) = "01" Then
-            M_SYSF_TB(293).PARA1 = CDate(DateAdd(DateInterval.Month, -1, CDate(swNSIPSDATE))).ToString("yyyy/MM")
-            M_SYSF_TB(293).PARA2 = CDate(DateAdd(DateInterval.Month, -2, CDate(swNSIPSDATE))).ToString("yyyy/MM")
-            M_SYSF_TB(293).PARA3 = CDate(DateAdd(DateInterval.Month, -3, CDate(swNSIPSDATE))).ToString("yyyy/MM")
-            M_SYSF_TB(293).PARA4 = CDate(DateAdd(DateInterval.Month, -4, CDate(swNSIPSDATE))).ToString("yyyy/MM")
+            M_SYSF_TB(293).PARA1 = DateAdd(DateInterval.Month, -1, CDate(swNSIPSDATE)).ToString("yyyy/MM")
+            M_SYSF_TB(293).PARA2 = DateAdd(DateInterval.Month, -2, CDate(swNSIPSDATE)).ToString("yyyy/MM")
+            M_SYSF_TB(293).PARA3 = DateAdd(DateInterval.Month, -3, CDate(swNSIPSDATE)).ToString("yyyy/MM")
+            M_SYSF_TB(293).PARA4 = DateAdd(DateInterval.Month, -4, CDate(swNSIPSDATE)).ToString("yyyy/MM")
         Else
             M_SYSF_TB(293).PARA1 = CDate(swNSIPSDATE).ToString("yyyy/MM")
-            M_SYSF_TB(293).PARA2 = CDate(DateAdd(DateInterval.Month, -1, CDate(swNSIPSDATE))).ToString("yyyy/MM")
-            M_SYSF_TB(293).PARA3 = CDate(DateAdd(DateInterval.Month, -2, CDate(swNSIPSDATE))).ToString("yyyy/MM")
-            M_SYSF_TB(293).PARA4 = CDate(DateAdd(DateInterval.Month, -3, CDate(swNSIPSDATE))).ToString("yyyy/MM")
+            M_SYSF_TB(293).PARA2 = DateAdd(DateInterval.Month, -1, CDate(swNSIPSDATE)).ToString("yyyy/MM")
+            M_SYSF_TB(293).PARA3 = DateAdd(DateInterval.Month, -2, CDate(swNSIPSDATE)).ToString("yyyy/MM")
+            M_SYSF_TB(293).PARA4 = DateAdd(DateInterval.Month, -3, CDate(swNSIPSDATE)).ToString("yyyy/MM")
         End If
         'レセコン設定
         M_SYSF_TB(286).PARA1 = cmbRESECON.Text
