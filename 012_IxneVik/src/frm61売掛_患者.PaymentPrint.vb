@@ -233,8 +233,8 @@ Partial Public Class frm61売掛_患者
                         D2_KNJA_TB(WSARRAY2).入金金額 = D2_KNJA_TB(WSARRAY2).入金金額 + D2_KNJA_TB(WSARRAY2).売掛残高
                         D2_KNJA_TB(WSARRAY2).売掛残高 = 0
 
-                        lvwICHIRAN.Items(WSARRAY2).SubItems(6).Text = CStr(D2_KNJA_TB(WSARRAY2).入金金額.ToString("#,#"))
-                        lvwICHIRAN.Items(WSARRAY2).SubItems(7).Text = CStr(D2_KNJA_TB(WSARRAY2).売掛残高.ToString("#,#"))
+                        lvwICHIRAN.Items(WSARRAY2).SubItems(6).Text = D2_KNJA_TB(WSARRAY2).入金金額.ToString("#,#")
+                        lvwICHIRAN.Items(WSARRAY2).SubItems(7).Text = D2_KNJA_TB(WSARRAY2).売掛残高.ToString("#,#")
 
                         Try
                             '         ***** ＤＢへの書き込み *****

@@ -29,7 +29,7 @@ Public Class frm65売掛_締日
                 If M_SSET_GETALL_SHIMEBI(KAKE_SSET.D0010) = False Then Exit Sub
                 For I As Integer = 0 To M_SSET_CNT2 - 1
                     With M_SSET_TB2(I)
-                        Dim SIME As String = CStr(.S1000)
+                        Dim SIME As String = .S1000
                         ' yyyyMMdd shows as yyyy/MM/dd and yyyyMM (no closing day) as yyyy/MM.
                         SIME = Mid(SIME, 1, 4) & "/" & Mid(SIME, 5, 2) & If(SIME.Length = 8, "/" & Mid(SIME, 7, 2), "")
                         Me.lvwICHIRAN.Items.Add(New ListViewItem(New String() {SIME,
