@@ -26,10 +26,8 @@ Partial Public Class frm58月間実績帳票
             e.Graphics.DrawString(Format(Now, "yyyy/MM/dd HH:mm"), F(6), Brushes.Black, END_X, POS_GYO, sf)
 
             POS_GYO = POS_GYO + 22
-            Dim JYOKEN2 As String
-            JYOKEN2 = SYS_PRINT_JYOKEN2
 
-            e.Graphics.DrawString(JYOKEN2, F(9), Brushes.Black, NOW_X, POS_GYO)
+            e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9), Brushes.Black, NOW_X, POS_GYO)
             e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7), Brushes.Black, END_X, POS_GYO, sf)
 
 
@@ -338,12 +336,10 @@ Partial Public Class frm58月間実績帳票
             e.Graphics.DrawString(Format(Now, "yyyy/MM/dd HH:mm"), F(6), Brushes.Black, END_X, POS_GYO, sf)
 
             POS_GYO = POS_GYO + 22
-            Dim JYOKEN2 As String
-            JYOKEN2 = SYS_PRINT_JYOKEN2
 
             POS = NOW_X
 
-            e.Graphics.DrawString(JYOKEN2, F(9), Brushes.Black, POS, POS_GYO)
+            e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9), Brushes.Black, POS, POS_GYO)
             e.Graphics.DrawString("PAGE " & m_Page & "/" & m_Pmax, F(7), Brushes.Black, END_X, POS_GYO, sf)
 
             POS_GYO = POS_GYO + 18
