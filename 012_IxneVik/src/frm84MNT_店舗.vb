@@ -288,7 +288,6 @@ Public Class frm84MNT_店舗
         End If
     End Sub
     Private Sub btnDELETE_Click(sender As Object, e As EventArgs) Handles btnDELETE.Click
-        Dim RTN As String
 
         ' The confirmation dialog reads and returns its values through these shared variables. The
         ' default answer is NO.
@@ -300,8 +299,7 @@ Public Class frm84MNT_店舗
         Dim W_BLACKFORM As New frm01BACKFORM
         W_BLACKFORM.ShowDialog()
         W_BLACKFORM.Dispose()
-        RTN = frm92KAKUNIN_STS
-        If RTN = "YES" Then
+        If frm92KAKUNIN_STS = "YES" Then
             M_TENP.D0010 = CInt(Me.txtCODE.Text)
             If M_TENP_DEL() Then
                 SYS_MSTUPD_FLG = True
