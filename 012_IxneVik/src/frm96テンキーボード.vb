@@ -17,7 +17,7 @@ Public Class frm96テンキーボード
     ''' <summary>
     ''' Running total of the calculator, a Double despite its prefix.
     ''' </summary>
-    Dim intGOUKEI As Double
+    Dim dblGOUKEI As Double
 
     'クリア区分 （0：処理不要、1：次にクリア）
     Dim intCLRKBN As Integer
@@ -252,7 +252,7 @@ Public Class frm96テンキーボード
                     If SYS_TENKEY_KBN = "電卓" Then
                         btnCLEAR.Text = "Ｃ"
                         ' Once a digit is typed, the clear key becomes "C", which clears only the
-                        ' entry and keeps intGOUKEI.
+                        ' entry and keeps dblGOUKEI.
                         btnCAL_COLOR_SET(0)
                     End If
 
@@ -345,18 +345,18 @@ Public Class frm96テンキーボード
 
             Select Case strKEISAN
                 Case "+"
-                    intGOUKEI += CDbl(txtINDATA.Text)
-                    txtINDATA.Text = CStr(intGOUKEI)
+                    dblGOUKEI += CDbl(txtINDATA.Text)
+                    txtINDATA.Text = CStr(dblGOUKEI)
 
                 Case "-"
-                    intGOUKEI -= CDbl(txtINDATA.Text)
-                    txtINDATA.Text = CStr(intGOUKEI)
+                    dblGOUKEI -= CDbl(txtINDATA.Text)
+                    txtINDATA.Text = CStr(dblGOUKEI)
                 Case "*"
-                    intGOUKEI *= CDbl(txtINDATA.Text)
-                    txtINDATA.Text = CStr(intGOUKEI)
+                    dblGOUKEI *= CDbl(txtINDATA.Text)
+                    txtINDATA.Text = CStr(dblGOUKEI)
                 Case "/"
-                    intGOUKEI /= CDbl(txtINDATA.Text)
-                    txtINDATA.Text = intGOUKEI.ToString
+                    dblGOUKEI /= CDbl(txtINDATA.Text)
+                    txtINDATA.Text = dblGOUKEI.ToString
                     ' Keeps the first 12 characters of long quotients not shown in exponent form,
                     ' for example 10/3 → "3.3333333333".
                     If Not txtINDATA.Text.Contains("E") Then txtINDATA.Text = Mid(txtINDATA.Text, 1, 12)
@@ -395,7 +395,7 @@ Public Class frm96テンキーボード
                 Select Case btnCLEAR.Text
                     Case "ＡＣ"
                         txtINDATA.Text = ""
-                        intGOUKEI = 0
+                        dblGOUKEI = 0
                         strKEISAN = ""
                         btnCAL_COLOR_SET(0)
 
@@ -565,7 +565,7 @@ Public Class frm96テンキーボード
         strKEISAN = "+"
         btnCAL_COLOR_SET(1)
         ' The number on display becomes the left operand for the next operator.
-        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then dblGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub
@@ -582,7 +582,7 @@ Public Class frm96テンキーボード
 
         strKEISAN = "-"
         btnCAL_COLOR_SET(2)
-        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then dblGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub
@@ -597,7 +597,7 @@ Public Class frm96テンキーボード
 
         strKEISAN = "*"
         btnCAL_COLOR_SET(3)
-        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then dblGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub
@@ -612,7 +612,7 @@ Public Class frm96テンキーボード
 
         strKEISAN = "/"
         btnCAL_COLOR_SET(4)
-        If txtINDATA.Text <> "" Then intGOUKEI = CDbl(txtINDATA.Text)
+        If txtINDATA.Text <> "" Then dblGOUKEI = CDbl(txtINDATA.Text)
         intCLRKBN = 1
 
     End Sub
