@@ -26,7 +26,7 @@ Partial Public Class frm58月間実績帳票
     ''' <summary>
     ''' Declared Double despite the prefix, so fractional values are kept.
     ''' </summary>
-    Private intBAIRITSU As Double
+    Private dblBAIRITSU As Double
     Private OTCZAI_KAISHI As String = ""
     Private PRT_MODE As String
 

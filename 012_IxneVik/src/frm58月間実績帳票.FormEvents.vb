@@ -330,7 +330,7 @@ Partial Public Class frm58月間実績帳票
                 .StartPosition = FormStartPosition.CenterParent
                 ' Fills the screen's working area, excluding the taskbar.
                 .SetBounds(0, 0, rec.Width, rec.Height)
-                .PrintPreviewControl.Zoom = intBAIRITSU
+                .PrintPreviewControl.Zoom = dblBAIRITSU
                 .ShowDialog(Me)
             End With
             Me.Cursor = System.Windows.Forms.Cursors.Default

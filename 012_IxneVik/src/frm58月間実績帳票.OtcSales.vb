@@ -126,13 +126,13 @@ Partial Public Class frm58月間実績帳票
         lblBAI1.BackColor = System.Drawing.Color.LightPink
         lblBAI2.BackColor = System.Drawing.Color.SteelBlue
         lblBAI3.BackColor = System.Drawing.Color.SteelBlue
-        intBAIRITSU = 1
+        dblBAIRITSU = 1
     End Sub
     Private Sub lblBAI2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblBAI2.Click
         lblBAI1.BackColor = System.Drawing.Color.SteelBlue
         lblBAI2.BackColor = System.Drawing.Color.LightPink
         lblBAI3.BackColor = System.Drawing.Color.SteelBlue
-        intBAIRITSU = 1.5
+        dblBAIRITSU = 1.5
     End Sub
 
 
@@ -140,7 +140,7 @@ Partial Public Class frm58月間実績帳票
         lblBAI1.BackColor = System.Drawing.Color.SteelBlue
         lblBAI2.BackColor = System.Drawing.Color.SteelBlue
         lblBAI3.BackColor = System.Drawing.Color.LightPink
-        intBAIRITSU = 2
+        dblBAIRITSU = 2
     End Sub
 
 #Region " 集計処理 "
