@@ -425,13 +425,13 @@ Public Class frm54OTC店間移動
         D_IOSU.D0010 = D_IOSU_CNT + 1                 ' 行番号
         D_IOSU.D0020 = SEL_DATE                 ' 伝票日付
         D_IOSU.D0040 = "2"                      ' 入庫区分（取引区分）
-        Dim yan As String = txtJANCD.Text
-        If yan.Length < 13 Then
-            yan = Strings.Right("0000000000000" & yan, 13)
-        ElseIf yan.Length > 16 Then
-            yan = Strings.Left(yan, 16)
+        Dim jan As String = txtJANCD.Text
+        If jan.Length < 13 Then
+            jan = Strings.Right("0000000000000" & jan, 13)
+        ElseIf jan.Length > 16 Then
+            jan = Strings.Left(jan, 16)
         End If
-        D_IOSU.D0030 = yan                      ' ＪＡＮコード
+        D_IOSU.D0030 = jan                      ' ＪＡＮコード
         D_IOSU.D0050 = CInt(txtSURYO.Text)      ' 数量
         ' Date and time are stamped when the line is added, not when the slip is saved.
         D_IOSU.D0060 = Now.ToString("yyyyMMdd") ' 処理日付
@@ -767,8 +767,8 @@ Public Class frm54OTC店間移動
             For i = 0 To detaCnt - 1
                 ' The fields start at offsets 1, 17, 22 and 30 of each 31-character record,
                 ' matching the ToString("D5"), ("D8") and ("D2") formats used when saving.
-                Dim yan As String = Trim(Mid(ln, 1 + (i * 31), 16))
-                If M_ITEM_GET(yan) = False Then M_ITEM.D0020 = "登録無し" : M_ITEM.D0050 = 0
+                Dim jan As String = Trim(Mid(ln, 1 + (i * 31), 16))
+                If M_ITEM_GET(jan) = False Then M_ITEM.D0020 = "登録無し" : M_ITEM.D0050 = 0
                 Dim su1 As Integer = CInt(Mid(ln, 17 + (i * 31), 5))
                 Dim tan As Integer = CInt(Mid(ln, 22 + (i * 31), 8))
                 Dim ken As Integer = tan * su1
@@ -778,7 +778,7 @@ Public Class frm54OTC店間移動
                 If ze = 10 Then IOSU_ZEIRT1 = IOSU_ZEIRT1 + ken
                 If ze = 8 Then IOSU_ZEIRT2 = IOSU_ZEIRT2 + ken
 
-                D_IOSU_TB(i).D0030 = yan                ' 商品コード
+                D_IOSU_TB(i).D0030 = jan                ' 商品コード
                 D_IOSU_TB(i).SNAME = M_ITEM.D0020                 ' 商品名
                 D_IOSU_TB(i).D0120 = tan                ' 単価
                 D_IOSU_TB(i).D0050 = su1                ' 数量
