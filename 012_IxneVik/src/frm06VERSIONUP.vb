@@ -10,7 +10,7 @@ Public Class frm06VERSIONUP
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub frm00MAIN_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frm06VERSIONUP_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         '倍率変更
         If Not SYS_BAI_RITSU = 1 Then

@@ -16,7 +16,7 @@ Public Class frm37Vescaセルフ決済
 
     Private TESTKBN As Integer = 0
 
-    Private Sub frm37Fenrador_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm37Vescaセルフ決済_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
             ' Any other value keeps the designer position.
@@ -142,13 +142,13 @@ Public Class frm37Vescaセルフ決済
 
     End Sub
 
-    Private Sub frm37Fenrador_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frm37Vescaセルフ決済_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         Call TraceForm("END", Me)
 
     End Sub
 
-    Private Sub frm37Fenrador_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm37Vescaセルフ決済_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyData
             Case Keys.Escape

@@ -351,7 +351,7 @@ Public Class frm40点検精算_レジ集計表
             Call ERROR_MESSAGE(Me.Name, "REPORT_DATA_SAKUSEI", ex.Message)
         End Try
     End Sub
-    Private Sub frm00MAIN_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm40点検精算_レジ集計表_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview is on, so these keys work while a child control has focus. Both Add and F12
         ' run the aggregation, and F11 does nothing.

@@ -111,7 +111,7 @@ Public Class frm43点検精算_精算
     Private Sub ME_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         SYS_FORM_NAME = SYS_FORM_NAME_SAV2
     End Sub
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm43点検精算_精算_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview sends keys here first. These call the click handlers directly, whether or not
         ' the buttons are visible.

@@ -224,7 +224,7 @@ Public Class frm45日報
     ''' KeyPreview is on, so these keys reach the form from any control. The handlers are called
     ''' directly, so the keys act even while the buttons are disabled.
     ''' </summary>
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm45日報_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
             Case Keys.Escape
                 Call btnCLOSE_Click(sender, e)

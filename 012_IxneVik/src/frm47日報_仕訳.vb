@@ -73,7 +73,7 @@ Public Class frm47日報_仕訳
     End Sub
 
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm47日報_仕訳_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyData
             Case Keys.Escape

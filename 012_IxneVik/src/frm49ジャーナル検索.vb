@@ -6,7 +6,7 @@ Friend Class frm49ジャーナル検索
     Dim pCancelFlag As Boolean
     Dim pSKIP As Integer
 
-    Private Sub frm00MAIN_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frm49ジャーナル検索_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         Try
             SYS_FORM_NAME_SAV2 = SYS_FORM_NAME
@@ -174,7 +174,7 @@ Friend Class frm49ジャーナル検索
     ''' <summary>
     ''' The form sees these keys before its controls do because KeyPreview is set in the designer.
     ''' </summary>
-    Private Sub frm00MAIN_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm49ジャーナル検索_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
 
             Case Keys.Escape
@@ -202,7 +202,7 @@ Friend Class frm49ジャーナル検索
     ''' Enter moves focus through the fields in order. In the date pickers and receipt-number boxes
     ''' only digits and backspace get through.
     ''' </summary>
-    Private Sub frm00MAIN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frm49ジャーナル検索_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If dtpEIGYOU1.Focused Then
             If e.KeyChar = ControlChars.Cr Then
                 e.Handled = True

@@ -66,7 +66,7 @@ Public Class frm51買掛管理
         SYS_FORM_NAME = SYS_FORM_NAME_SAV2
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm51買掛管理_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
             Case Keys.Escape
                 btnCLOSE_Click(sender, e)

@@ -171,7 +171,7 @@ Public Class frm54OTC店間移動
             End If
         Next
     End Function
-    Private Sub frm54OTC入出庫_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm54OTC店間移動_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
             ' Esc closes the form when nothing is pending; otherwise it acts as the cancel button.
             Case Keys.Escape : If btnCLOSE.Visible = True Then btnCLOSE_Click(sender, e) Else btnCANCEL_Click(sender, e)

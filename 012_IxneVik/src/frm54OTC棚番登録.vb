@@ -9,7 +9,7 @@ Partial Public Class frm54OTC棚番登録
     ''' Prepares the screen: scales it, removes shelf records for unknown items, shows the
     ''' stocktaking date, and arranges controls for the current title.
     ''' </summary>
-    Private Sub frm54OTC棚卸_Load(ByVal sender As Object,
+    Private Sub frm54OTC棚番登録_Load(ByVal sender As Object,
                                   ByVal e As System.EventArgs) Handles MyBase.Load
         Dim SEL_STR As String
 

@@ -147,7 +147,7 @@ Partial Public Class frm62売掛_明細
     '---------------------------------------------------------------------------------------
     '   KEY PRESS
     '---------------------------------------------------------------------------------------
-    Private Sub frm41ARIDAKA_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm62売掛_明細_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' Each shortcut runs only while its button is visible, so the keys follow the current
         ' mode. KeyData includes modifiers, so Shift+F4 and similar combinations do not match.

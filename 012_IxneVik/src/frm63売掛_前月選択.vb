@@ -23,7 +23,7 @@ Public Class frm63売掛_前月選択
     ''' <summary>
     ''' KeyPreview lets the form see keys first: Esc cancels, F9 confirms.
     ''' </summary>
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm63売掛_前月選択_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case (e.KeyData)
             Case Keys.Escape
                 Call btnCLOSE_Click(sender, e)

@@ -117,7 +117,7 @@ Partial Public Class frm70MNT_KIHON
 
     End Sub
 #End Region
-    Private Sub frm41ARIDAKA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm70MNT_KIHON_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyData carries modifier keys, so Shift+F12 or Ctrl+Escape matches neither case.
         Select Case e.KeyData
             Case Keys.Escape

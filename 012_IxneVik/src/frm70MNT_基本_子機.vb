@@ -4,7 +4,7 @@ Partial Public Class frm70MNT_基本_子機
     ''' <summary>
     ''' 機能管理マスター 更新
     ''' </summary>
-    Private Sub frm70MNT_KIHON_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm70MNT_基本_子機_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             TraceOut("【" & Me.Name & "】" & "開始", 0)
 
@@ -459,7 +459,7 @@ Partial Public Class frm70MNT_基本_子機
 
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm70MNT_基本_子機_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         ' KeyData includes modifier keys, so Shift+F12 or Ctrl+Escape match no case. Keys.Add is
         ' the numeric keypad plus.

@@ -159,7 +159,7 @@ Partial Class frm74MNT_商品
         M_BUMN_GETALL("")
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm74MNT_商品_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
 
             Case Keys.Escape

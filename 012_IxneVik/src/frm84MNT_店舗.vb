@@ -54,7 +54,7 @@ Public Class frm84MNT_店舗
         SYS_FORM_NAME = SYS_FORM_NAME_SAV2
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm84MNT_店舗_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyData
             Case Keys.Escape
                 ' Escape cancels editing while the edit panel is open, and closes the screen only

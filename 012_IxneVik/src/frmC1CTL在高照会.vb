@@ -334,7 +334,7 @@ Public Class frmC1CTL在高照会
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub frm41ARIDAKA_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmC1CTL在高照会_KeyDown(ByVal sender As System.Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
 
         ' KeyPreview is on, so these keys reach the form whatever control has focus. Each key acts

@@ -18,7 +18,7 @@ Public Class frmD1LBM在高照会
 
     Private udpClient As UdpClient = Nothing
     ' 画面LOAD時
-    Private Sub frmC1CTL在高照会_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmD1LBM在高照会_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Saved here and restored on closing.
         SYS_FORM_NAME_SAV2 = SYS_FORM_NAME
         SYS_FORM_NAME = Me.Name
@@ -371,7 +371,7 @@ Public Class frmD1LBM在高照会
         SYS_FORM_NAME = SYS_FORM_NAME_SAV2
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmD1LBM在高照会_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyData
             Case Keys.Escape
                 If btnCANCEL.Visible = True AndAlso btnCANCEL.Enabled = True Then

@@ -31,7 +31,7 @@ Public Class frmD3LBM出金
     Private udpClient As UdpClient = Nothing
 
 
-    Private Sub frmC3CTL出金_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmD3LBM出金_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The caller's form name is kept so that FormClosing can restore it.
         mod00MAIN.SYS_FORM_NAME_SAV2 = mod00MAIN.SYS_FORM_NAME
@@ -200,7 +200,7 @@ Public Class frmD3LBM出金
 
     End Sub
 
-    Private Sub frmC3CTL出金_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmD3LBM出金_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' フォームが閉じる瞬間に処理を実行
         If CASH_FORM_END = 0 Then
             ' Closing is refused while CASH_FORM_END is 0. Every path that really ends the screen
@@ -274,7 +274,7 @@ Public Class frmD3LBM出金
 
     End Sub
 
-    Private Sub frmC3CTL出金_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress        '発行実行
+    Private Sub frmD3LBM出金_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress        '発行実行
 
         Try
             lblERRMSG.Text = ""

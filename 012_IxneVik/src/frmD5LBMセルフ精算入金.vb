@@ -8,7 +8,7 @@ Public Class frmD5LBMセルフ精算入金
     Dim udpClient As UdpClient = Nothing
 
 
-    Private Sub frmD2LBM入金_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmD5LBMセルフ精算入金_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         'フォーム名称
         SYS_FORM_NAME_SAV2 = SYS_FORM_NAME      '画面:強制終了ボタン/マウスクリックで活用
