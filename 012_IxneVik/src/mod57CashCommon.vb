@@ -48,7 +48,7 @@ Module mod57CashCommon
                         dblValue = 257
                         strValue = ""
                         lngResult = AxOPOSCashChanger1.DirectIO _
-                          (18, _
+                          (CHAN_DI_DEPOSITMODE, _
                            dblValue, _
                            strValue)
                         ' A failure here is only traced, and Open still returns True.
@@ -271,8 +271,8 @@ Module mod57CashCommon
                 SYS_CASH_CHECK1 = "000002aaa0000000000000000000000000000000000000002122120000000000"
                 SYS_CASH_CHECK2 = "000000002252220000000000000000000000000200000000000022222200ffff"
             Else
-                Call AxOPOSCashChanger1.DirectIO(10, 1, SYS_CASH_CHECK1)
-                Call AxOPOSCashChanger1.DirectIO(10, 128, SYS_CASH_CHECK2)
+                Call AxOPOSCashChanger1.DirectIO(CHAN_DI_STATUSREAD, 1, SYS_CASH_CHECK1)
+                Call AxOPOSCashChanger1.DirectIO(CHAN_DI_STATUSREAD, 128, SYS_CASH_CHECK2)
             End If
             TraceOut("■■CashChanger:DirectIO/CHECK1:" & SYS_CASH_CHECK1, 0)
             TraceOut("■■CashChanger:DirectIO/CHECK2:" & SYS_CASH_CHECK2, 0)
@@ -357,7 +357,7 @@ Module mod57CashCommon
             If i Then flags = (flags Or 458752)
 
             TraceOut("■■CashChanger:DirectIO CHAN_DI_COLLECT（全回収処理）", 0)
-            Result = AxOPOSCashChanger1.DirectIO(9, _
+            Result = AxOPOSCashChanger1.DirectIO(CHAN_DI_COLLECT, _
                                                  flags, _
                                                  "")
             TraceOut("■■CashChanger:DirectIO CHAN_DI_COLLECT RET=" & Result, 0)
