@@ -5,6 +5,7 @@ using System.Threading;
 using EMVCore.Common;
 using EMVCore.TorvovanTerminal.FlowState;
 using EMVCore.TorvovanTerminal.FlowState.Login;
+using EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert;
 using EMVCore.TorvovanTerminal.TorvovanManager;
 using Xunit;
 
@@ -58,6 +59,51 @@ namespace EMVCore.Tests
             }
             finally
             {
+                manager.CloseSession();
+                if (reader != null && !reader.HasExited) reader.Kill();
+                if (!socat.HasExited) socat.Kill();
+                Directory.Delete(dir, true);
+            }
+        }
+
+        [Fact]
+        public void CancelWithoutSettlementClosesTheCancelingIndicator()
+        {
+            string root = AppDomain.CurrentDomain.BaseDirectory;
+            while (!Directory.Exists(Path.Combine(root, "stubs")))
+            {
+                root = Path.GetDirectoryName(root.TrimEnd('/'));
+            }
+            string dir = Path.Combine(Path.GetTempPath(), "emvcore-tests-" + Process.GetCurrentProcess().Id);
+            Directory.CreateDirectory(dir);
+            string appPort = Path.Combine(dir, "app"), devPort = Path.Combine(dir, "dev");
+            Process socat = Process.Start(new ProcessStartInfo("socat", "pty,raw,echo=0,link=" + appPort + " pty,raw,echo=0,link=" + devPort) { UseShellExecute = false });
+            Process reader = null;
+            EAManager manager = new EAManager();
+            bool shown = false;
+            try
+            {
+                for (int i = 0; i < 50 && !File.Exists(devPort); i++) Thread.Sleep(100);
+                reader = Process.Start(new ProcessStartInfo("mono", Path.Combine(root, "stubs/EmvReader/bin/Debug/EmvReader.exe") + " --port " + devPort) { UseShellExecute = false, RedirectStandardOutput = true });
+                reader.OutputDataReceived += (s, e) => { };
+                reader.BeginOutputReadLine();
+                Assert.True(manager.OpenSession(appPort), "the reader's port did not open (is LD_PRELOAD set?)");
+
+                CallBack.ShowIndicatorProcessing = (message, cancel, canCancel, bar) => shown = true;
+                CallBack.CloseIndicatorProcessing = () => shown = false;
+                ManualResetEvent done = new ManualResetEvent(false);
+                FlowStateResult last = null;
+                // The cancel of a sale not yet settled: Abort, then ResetDevice, then the flow ends.
+                new SwipeOrInsertAbortTransactionNoSettlement().InitWithDelegate((flow, result) => { last = result; done.Set(); }, manager, null, new SwipeOrInsertStateArgs()).Execute();
+
+                Assert.True(done.WaitOne(30000), "no result from the cancel flow");
+                Assert.Equal(FlowStateResult.RequestState.ReceivedResponse, last.LastState);
+                Assert.False(shown, "the canceling indicator is still shown after the flow ended");
+            }
+            finally
+            {
+                CallBack.ShowIndicatorProcessing = null;
+                CallBack.CloseIndicatorProcessing = null;
                 manager.CloseSession();
                 if (reader != null && !reader.HasExited) reader.Kill();
                 if (!socat.HasExited) socat.Kill();

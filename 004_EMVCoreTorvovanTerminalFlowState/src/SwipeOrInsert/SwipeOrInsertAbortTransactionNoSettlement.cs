@@ -40,6 +40,7 @@ namespace EMVCore.TorvovanTerminal.FlowState.SwipeOrInsert
 		}
 		public override void SolicitedResponseDidReceive(ResponseData response)
 		{
+			CallBack.CloseIndicator();
 			// The abort reply is not checked, so even an error reply leads on to the device reset.
 			if (this.isAbortTransaction())
 			{
