@@ -286,6 +286,7 @@ Public Class frm45日報
                 RS_D_UREG = NIPO_DATE_EXECUTE(strSQL)
                 If RS_D_UREG.EOF = True Then
                     Call GAMEN_TITLE_HYOUJI(0, 1, 1, "")
+                    D_NIPO_COUNT = 0
                     lblERRMSG.Text = "表示するデータがありません"
                     btnPRINT.Enabled = False
                     btnKAKUTEI.Enabled = False

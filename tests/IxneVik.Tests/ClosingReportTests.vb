@@ -270,6 +270,27 @@ Public Class ClosingReportTests
         f.Close()
     End Sub
 
+    ' 日報 of a day with a sale, then the day before (no register opened) picked in the calendar: F12 finds
+    ' nothing to confirm instead of confirming the first day's lines under it.
+    <Fact>
+    Public Sub DailyReport_OfADayWithoutSalesHasNothingToConfirm()
+        Dim s As frm10売上登録 = SalesTests.NewSale(88)
+        SYS_EDATE = "20310423" : SYS_EDATE2 = "2031/04/23" : SYS_KAISETSU = 1
+        Open("20310423", 88)
+        SalesTests.Dept(77, "日報部門")
+        SalesTests.CashSale(s, 77, 800, 1000)
+        Dim f As New frm45日報
+        f.Show()
+        f.timSTART.Enabled = False
+        Run(f, "timSTART_Tick", f, EventArgs.Empty)
+        Answer(Of frm48日報_カレンダ)(Sub(w) Run(w, "DATE_Click", Enumerable.Range(0, 42).Select(Function(i) Ctl(Of Label)(w, "lblDATE" & i.ToString("00"))).First(Function(x) x.Text = "22"), EventArgs.Empty))
+        Raise(f, "btnHENKOU_Click")
+        Assert.Equal("2031/04/22", f.txtDATE.Text)
+        Answering(Sub() Run(f, "frm45日報_KeyDown", f, New KeyEventArgs(Keys.F12)), Sub(w) If TypeOf w Is frm91確認 Then w.Close())
+        Assert.Equal("作成するデータがありません", f.lblERRMSG.Text)
+        f.Close()
+    End Sub
+
     ' A cash sale through the sales screen of item 4900000<code>01 (1,000 yen, 10 % added tax, category
     ' <code>/1, supplier <code>) of department <code> less a line discount of 200 (M_NEBI 1/<code>): 880.
     Private Shared Function ItemSale(ByVal pos As Short, ByVal d As String, ByVal code As Integer, ByVal dept As String) As String
