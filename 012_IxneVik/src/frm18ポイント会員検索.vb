@@ -173,7 +173,8 @@ Partial Public Class frm18ポイント会員検索
                 If btnBARCDSET.Visible = True Then
                     Call btnBARCDSET_Click(sender, e)
                 End If
-            Case Keys.F12
+            ' Keys.Add (numeric keypad +) confirms the same way F12 does.
+            Case Keys.F12, Keys.Add
                 Call btnKAKUTEI_Click(sender, e)
 
             Case Keys.F10
@@ -400,7 +401,7 @@ Partial Public Class frm18ポイント会員検索
 
     End Sub
 
-    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm41ARIDAKA_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
 
         ''*************************************************************************** 
         ''*　機能：キー処理　　　　　　　　　　　　　　　　　　　　　　　　　　　　　*

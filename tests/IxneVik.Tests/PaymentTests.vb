@@ -256,6 +256,25 @@ Public Class PaymentTests
         f.Close()
     End Sub
 
+    ' Point member search (frm18): ESC while a merge is being chosen (統合) only leaves the merge; the
+    ' screen stays open.
+    <Fact>
+    Public Sub MemberSearch_EscapeDuringMerge_KeepsTheScreen()
+        Register()
+        Dim saved As M_SYSF_REC = M_SYSF_TB(221)
+        M_SYSF_TB(221).PARA3 = "1"                      '会員への患者コピーは済
+        Dim f As New frm18ポイント会員検索
+        f.Show()
+        M_SYSF_TB(221) = saved
+        POINT_KAIIN = New M_PMST_REC With {.D0010 = "1", .D0160 = ""}
+        Fire(f.btnTOUGOU)
+        Assert.Equal(1, M_PMST_ASSYUKU)
+        Fire(f, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.Equal(0, M_PMST_ASSYUKU)
+        Assert.False(f.IsDisposed)
+        f.Close()
+    End Sub
+
     ' The sales screen's calculator (電卓) on an empty display: + then 5 = shows 5.
     <Fact>
     Public Sub Calculator_OperatorOnEmptyDisplay_AddsToZero()
