@@ -87,6 +87,7 @@ Partial Public Class frm18ポイント会員検索
         If (M_PMST_ASSYUKU = 1) Then
 
             lblTOUGOU_MSG.Visible = False
+            M_PMST_ASSYUKU = 0
             Call btnKENSAKU_Click(sender, e)
         Else
             ' An empty member number tells the caller that no member was chosen.

@@ -275,6 +275,28 @@ Public Class PaymentTests
         f.Close()
     End Sub
 
+    ' Point member search (frm18): leaving a merge when the search finds one member selects that member
+    ' again and does not merge it into itself, so its points stay as they were.
+    <Fact>
+    Public Sub MemberSearch_CancelMergeWithOneHit_KeepsThePoints()
+        Register()
+        MSTDB.Execute("DELETE FROM M_PMST")
+        MSTDB.Execute("INSERT INTO M_PMST (D0010, D0020, D0030, D0120, D0160) VALUES ('1000110000000077', '山田　花子', 'ﾔﾏﾀﾞ ﾊﾅｺ', 100, '')")
+        Dim saved As M_SYSF_REC = M_SYSF_TB(221)
+        M_SYSF_TB(221).PARA3 = "1"                      '会員への患者コピーは済
+        Dim f As New frm18ポイント会員検索
+        f.Show()
+        M_SYSF_TB(221) = saved
+        f.picJYOEN1_ON.Visible = True                   'カナ名で絞込
+        f.txtINDATA.Text = "ﾔﾏﾀﾞ"
+        Fire(f.btnKENSAKU)
+        Fire(f.btnTOUGOU)
+        Fire(f.btnCANCEL)
+        Assert.Equal(100, CInt(Scalar("SELECT D0120 FROM M_PMST WHERE D0010 = '1000110000000077'")))
+        Assert.Equal("", Scalar("SELECT D0160 FROM M_PMST WHERE D0010 = '1000110000000077'").ToString())
+        f.Close()
+    End Sub
+
     ' The sales screen's calculator (電卓) on an empty display: + then 5 = shows 5.
     <Fact>
     Public Sub Calculator_OperatorOnEmptyDisplay_AddsToZero()
