@@ -36,7 +36,7 @@ Partial Public Class frm58月間実績帳票
             XP = MLP
             e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9), Brushes.Black, XP, YP)
             '頁の表示
-            e.Graphics.DrawString("PAGE " & (m_Page \ PRT_PRTDATA_GYOSU + 1) & " / " & m_Pmax, F(7), Brushes.Black, MRP, YP, TA)
+            e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7), Brushes.Black, MRP, YP, TA)
 
             YP = YP + 18
             e.Graphics.DrawLine(P1B, MLP, YP, MRP, YP)
@@ -68,7 +68,7 @@ Partial Public Class frm58月間実績帳票
             YP = YP + 4
             XP = MLP + 10
 
-            OLDKEY = PRT_URISHI(m_Page - 1).BGRP
+            OLDKEY = PRT_URISHI((m_Page - 1) * PRT_PRTDATA_GYOSU).BGRP
 
             PRT_URISHI_KEI.URI1 = 0
             PRT_URISHI_KEI.URI2 = 0
@@ -89,15 +89,14 @@ Partial Public Class frm58月間実績帳票
             PRT_URISHI_ZEN.GEN1 = 0
             PRT_URISHI_ZEN.ARA1 = 0
 
-            OLDKEY = PRT_URISHI(m_Page - 1).BGRP
+            OLDKEY = PRT_URISHI((m_Page - 1) * PRT_PRTDATA_GYOSU).BGRP
             ' At most PRT_PRTDATA_GYOSU detail rows are printed per page, plus the subtotal and
             ' total rows.
             For I As Integer = 0 To PRT_PRTDATA_GYOSU - 1
-                ' m_Page counts pages from 1, so page 1 starts at row 0.
-                DataIdx = m_Page - 1 + I
+                ' m_Page counts pages from 1, so page 1 starts at row 0 and page 2 at row 35.
+                DataIdx = (m_Page - 1) * PRT_PRTDATA_GYOSU + I
 
-                ' When the data runs out, DataIdx is stepped back to the last valid index, so that
-                ' m_Page = DataIdx + 1 at the end equals PRT_PRTDATA_CNT.
+                ' When the data runs out, DataIdx is stepped back to the last valid index.
                 If DataIdx = PRT_PRTDATA_CNT Then
                     DataIdx = DataIdx - 1
                     Exit For
@@ -370,9 +369,6 @@ Partial Public Class frm58月間実績帳票
             XP = XP + PRT_RETSU(17).RHABA + 5
             e.Graphics.DrawString(PRT_URISHI_ZEN.RIT6.ToString("0.0"), F(8), Brushes.Black, XP, YP, TA)
 
-            ' Moves m_Page to the first data row of the next page. An exception earlier in the Try
-            ' leaves it unchanged.
-            m_Page = DataIdx + 1
             ' The closing rule is drawn at the fixed height EN, not under the last printed row.
             e.Graphics.DrawLine(P1B, MLP, EN, MRP, EN) '横線
 

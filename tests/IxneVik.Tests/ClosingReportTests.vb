@@ -725,6 +725,36 @@ Public Class ClosingReportTests
         End Try
     End Sub
 
+    ' The pages a report of frm58 prints to the REPORT queue through its 印刷 button.
+    Private Shared Function PrintedPages(ByVal r As frm58月間実績帳票) As Integer
+        Dim pages As Integer = 0
+        AddHandler r.PrintDocument1.PrintPage, Sub() pages += 1
+        r.PrintDocument1.PrinterSettings.PrintToFile = True
+        r.PrintDocument1.PrinterSettings.PrintFileName = Path.Combine(IxneVikFixture.RunFolder, "pages.ps")
+        Run(r, "btnPRINT_Click", r, EventArgs.Empty)
+        r.Close()
+        Return pages
+    End Function
+
+    ' Reports of more lines than a page holds print every page: 売上仕入月報 with 45 more departments (35 lines
+    ' to a page).
+    <Fact>
+    Public Sub LongReports_PrintEveryPage()
+        IxneVikFixture.Init()
+        Dim kept As M_SYSF_REC = M_SYSF_TB(71)
+        M_SYSF_TB(71).PARA1 = "REPORT"
+        Exec("INSERT INTO M_BUMN (D0010, D0020, D0030) VALUES " & String.Join(", ", Enumerable.Range(701, 45).Select(Function(i) "(" & i & ", 2, '部門" & i & "')")))
+        Sale("20340720", 88, 1, 500, 0)
+        Try
+            Dim r As frm58月間実績帳票 = Report("売上仕入月報")
+            r.cmbYYMM1.SelectedItem = "2034年07月"
+            Assert.Equal(Math.Ceiling(Scalar("SELECT COUNT(*) FROM M_BUMN WHERE D0020 <> 0") / 35), PrintedPages(r))
+        Finally
+            Exec("DELETE FROM M_BUMN WHERE D0010 BETWEEN 701 AND 745")
+            M_SYSF_TB(71) = kept
+        End Try
+    End Sub
+
     ' 月間実績管理's 未収金一覧 by month end (all slips): the list of a month end with an unpaid slip, then of
     ' one without any, which comes out empty instead of repeating the first.
     <Fact>
