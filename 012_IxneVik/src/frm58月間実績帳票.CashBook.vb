@@ -316,7 +316,7 @@ Partial Public Class frm58月間実績帳票
 
             W_X3 = W_X
             e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9), Brushes.Black, W_X3, YENPOS)
-            e.Graphics.DrawString("PAGE " & (m_Page \ PRT_PRTDATA_GYOSU + 1) & " / " & m_Pmax, F(7), Brushes.Black, W_X2, YENPOS, sf)
+            e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7), Brushes.Black, W_X2, YENPOS, sf)
             YENPOS = YENPOS + 18
 
             e.Graphics.DrawLine(P1B, W_X, YENPOS, W_X2, YENPOS)
@@ -345,10 +345,9 @@ Partial Public Class frm58月間実績帳票
             YENPOS = YENPOS + 4
 
             For I = 0 To PRT_PRTDATA_GYOSU - 1
-                W_TLGNO = m_Page + I
-                ' At the end of the data, W_TLGNO steps back to the last row so m_Page ends equal
-                ' to PRT_PRTDATA_CNT. For example, with 120 rows, pages start at rows 0, 53 and
-                ' 106, and m_Page ends at 120.
+                W_TLGNO = (m_Page - 1) * PRT_PRTDATA_GYOSU + I
+                ' m_Page counts pages from 1. For example, with 120 rows, pages 1, 2 and 3 start at
+                ' rows 0, 53 and 106. At the end of the data, W_TLGNO steps back to the last row.
                 If W_TLGNO = PRT_PRTDATA_CNT Then
                     W_TLGNO = W_TLGNO - 1
                     Exit For
@@ -397,8 +396,6 @@ Partial Public Class frm58月間実績帳票
                     e.Graphics.DrawLine(P1B, W_X, YENPOS, W_X2, YENPOS)
                 End If
             Next
-            ' If the page is full, this moves m_Page on by 53.
-            m_Page = W_TLGNO + 1
             ' The bottom rule is always drawn at y = 1100, whatever the number of rows.
             e.Graphics.DrawLine(P1B, W_X, W_Y, W_X2, W_Y)
 

@@ -737,7 +737,7 @@ Public Class ClosingReportTests
     End Function
 
     ' Reports of more lines than a page holds print every page: 売上仕入月報 with 45 more departments (35 lines
-    ' to a page).
+    ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page).
     <Fact>
     Public Sub LongReports_PrintEveryPage()
         IxneVikFixture.Init()
@@ -749,6 +749,10 @@ Public Class ClosingReportTests
             Dim r As frm58月間実績帳票 = Report("売上仕入月報")
             r.cmbYYMM1.SelectedItem = "2034年07月"
             Assert.Equal(Math.Ceiling(Scalar("SELECT COUNT(*) FROM M_BUMN WHERE D0020 <> 0") / 35), PrintedPages(r))
+            Exec("INSERT INTO D_NIPO (D0010, D0015, D0020, D0025, D0030, D0080, D0090, D0095, D0150) VALUES " & String.Join(", ", Enumerable.Range(1, 60).Select(Function(i) "('203403" & (1 + i \ 3).ToString("00") & "', 1, 1, 0, " & (500 + i) & ", '雑収入', 100, 0, '')")))
+            r = Report("現金出納帳")
+            r.cmbYYMM1.SelectedItem = "2034年03月"
+            Assert.Equal(2, PrintedPages(r))
         Finally
             Exec("DELETE FROM M_BUMN WHERE D0010 BETWEEN 701 AND 745")
             M_SYSF_TB(71) = kept
