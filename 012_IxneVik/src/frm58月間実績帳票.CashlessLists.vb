@@ -335,7 +335,7 @@ TEST_JUMP:
         ' Example: 51 test rows give 1 page, and 120 rows give ceiling(120/53) = 3.
         m_Pmax = Math.Ceiling(PRT_PRTDATA_CNT / PRT_PRTDATA_GYOSU)
 
-        ' From here m_Page is the index of the next data row to print, not a page number.
+        ' Printing sets m_Page to its first page again.
         m_Page = 0
 
         ＱＲコード決済一覧表_集計 = rtn
@@ -370,7 +370,7 @@ TEST_JUMP:
             Y = Y + 22
             E_X = X
             e.Graphics.DrawString(SYS_PRINT_JYOKEN2, F(9, "", ""), Brushes.Black, E_X, Y)  'SYS_PRINT_JYOKEN
-            e.Graphics.DrawString("PAGE " & (m_Page \ PRT_PRTDATA_GYOSU + 1) & " / " & m_Pmax, F(7, "", ""), Brushes.Black, ED, Y, sft)
+            e.Graphics.DrawString("PAGE " & m_Page & " / " & m_Pmax, F(7, "", ""), Brushes.Black, ED, Y, sft)
             '罫線-----------------------------------------------------------------------------
             Y = Y + 18
             e.Graphics.DrawLine(P1B, X, Y, ED, Y)
@@ -399,9 +399,9 @@ TEST_JUMP:
             ' Each row uses 4 + 14 = 18 units, so 53 rows take 954 units below a header that ends
             ' at SYS_PRINT_TOP + 59.
             For L As Integer = 0 To PRT_PRTDATA_GYOSU - 1
-                i = m_Page + L
-                ' At the end of the data, i is stepped back so that m_Page becomes
-                ' PRT_PRTDATA_CNT. With zero rows, i becomes -1 and m_Page stays 0.
+                i = (m_Page - 1) * PRT_PRTDATA_GYOSU + L
+                ' m_Page counts pages from 1, so page 2 starts at row 53. At the end of the data,
+                ' i is stepped back to the last row.
                 If i = PRT_PRTDATA_CNT Then
                     i = i - 1
                     Exit For
@@ -427,8 +427,6 @@ TEST_JUMP:
                 Next
                 Y = Y + 14
             Next
-            ' A full page moves the start on by 53, for example from row 0 to row 53.
-            m_Page = i + 1
             '罫線-----------------------------------------------------------------------------
             e.Graphics.DrawLine(P1B, X, ED_Y, ED, ED_Y)
 

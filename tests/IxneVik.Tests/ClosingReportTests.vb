@@ -737,7 +737,7 @@ Public Class ClosingReportTests
     End Function
 
     ' Reports of more lines than a page holds print every page: 売上仕入月報 with 45 more departments (35 lines
-    ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page).
+    ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page), ＱＲコード決済一覧 of 60 payments.
     <Fact>
     Public Sub LongReports_PrintEveryPage()
         IxneVikFixture.Init()
@@ -752,6 +752,12 @@ Public Class ClosingReportTests
             Exec("INSERT INTO D_NIPO (D0010, D0015, D0020, D0025, D0030, D0080, D0090, D0095, D0150) VALUES " & String.Join(", ", Enumerable.Range(1, 60).Select(Function(i) "('203403" & (1 + i \ 3).ToString("00") & "', 1, 1, 0, " & (500 + i) & ", '雑収入', 100, 0, '')")))
             r = Report("現金出納帳")
             r.cmbYYMM1.SelectedItem = "2034年03月"
+            Assert.Equal(2, PrintedPages(r))
+            Register("20340405", 86)
+            Exec("INSERT INTO D_URIF (D0010, D0020, D0030) VALUES " & String.Join(", ", Enumerable.Range(1, 60).Select(Function(i) "('20340405', 86, " & i & ")")))
+            Exec("INSERT INTO D_QRPY (D0010, D0020, D0030, D0090) VALUES " & String.Join(", ", Enumerable.Range(1, 60).Select(Function(i) "('20340405', 86, " & i & ", 100)")))
+            r = Report("ＱＲコード決済一覧")
+            r.radTOUJITSU.Checked = True
             Assert.Equal(2, PrintedPages(r))
         Finally
             Exec("DELETE FROM M_BUMN WHERE D0010 BETWEEN 701 AND 745")
