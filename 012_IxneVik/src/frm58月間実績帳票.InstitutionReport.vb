@@ -214,7 +214,7 @@ Partial Public Class frm58月間実績帳票
             rs.Close()
             rs = Nothing
 
-            PRT_PRTDATA_CNT = 1
+            PRT_PRTDATA_CNT = HOUSYU_SYUKEI_CNT
             Return 0
 
         Catch ex As Exception

@@ -737,7 +737,8 @@ Public Class ClosingReportTests
     End Function
 
     ' Reports of more lines than a page holds print every page: 売上仕入月報 with 45 more departments (35 lines
-    ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page), ＱＲコード決済一覧 of 60 payments.
+    ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page), ＱＲコード決済一覧 of 60 payments,
+    ' 医療機関別実績 of 40 institutions and the store total (35 to a page).
     <Fact>
     Public Sub LongReports_PrintEveryPage()
         IxneVikFixture.Init()
@@ -758,6 +759,10 @@ Public Class ClosingReportTests
             Exec("INSERT INTO D_QRPY (D0010, D0020, D0030, D0090) VALUES " & String.Join(", ", Enumerable.Range(1, 60).Select(Function(i) "('20340405', 86, " & i & ", 100)")))
             r = Report("ＱＲコード決済一覧")
             r.radTOUJITSU.Checked = True
+            Assert.Equal(2, PrintedPages(r))
+            Exec("INSERT INTO DM_RZPT (D0060, D1050) VALUES " & String.Join(", ", Enumerable.Range(1, 40).Select(Function(i) "('20340702', '98" & i.ToString("00") & "')")))
+            r = Report("医療機関別実績")
+            r.cmbYYMM1.SelectedItem = "2034年07月" : r.cmbYYMM2.SelectedItem = "2034年07月"
             Assert.Equal(2, PrintedPages(r))
         Finally
             Exec("DELETE FROM M_BUMN WHERE D0010 BETWEEN 701 AND 745")
