@@ -219,7 +219,7 @@ Partial Public Class frm58月間実績帳票
                 .Close()
             End With
 
-            PRT_PRTDATA_CNT = 1
+            PRT_PRTDATA_CNT = HOUSYU_SYUKEI_CNT
 
             薬剤師別実績_集計 = 0
 

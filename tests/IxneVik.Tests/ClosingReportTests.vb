@@ -738,7 +738,7 @@ Public Class ClosingReportTests
 
     ' Reports of more lines than a page holds print every page: 売上仕入月報 with 45 more departments (35 lines
     ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page), ＱＲコード決済一覧 of 60 payments,
-    ' 医療機関別実績 of 40 institutions and the store total (35 to a page).
+    ' 医療機関別実績 and 薬剤師別実績 of 40 institutions and pharmacists and the store total (35 to a page).
     <Fact>
     Public Sub LongReports_PrintEveryPage()
         IxneVikFixture.Init()
@@ -760,10 +760,12 @@ Public Class ClosingReportTests
             r = Report("ＱＲコード決済一覧")
             r.radTOUJITSU.Checked = True
             Assert.Equal(2, PrintedPages(r))
-            Exec("INSERT INTO DM_RZPT (D0060, D1050) VALUES " & String.Join(", ", Enumerable.Range(1, 40).Select(Function(i) "('20340702', '98" & i.ToString("00") & "')")))
-            r = Report("医療機関別実績")
-            r.cmbYYMM1.SelectedItem = "2034年07月" : r.cmbYYMM2.SelectedItem = "2034年07月"
-            Assert.Equal(2, PrintedPages(r))
+            Exec("INSERT INTO DM_RZPT (D0060, D1050, D1070) VALUES " & String.Join(", ", Enumerable.Range(1, 40).Select(Function(i) "('20340702', '98" & i.ToString("00") & "', '98" & i.ToString("00") & "')")))
+            For Each mode As String In {"医療機関別実績", "薬剤師別実績"}
+                r = Report(mode)
+                r.cmbYYMM1.SelectedItem = "2034年07月" : r.cmbYYMM2.SelectedItem = "2034年07月"
+                Assert.Equal(2, PrintedPages(r))
+            Next
         Finally
             Exec("DELETE FROM M_BUMN WHERE D0010 BETWEEN 701 AND 745")
             M_SYSF_TB(71) = kept
