@@ -117,6 +117,8 @@ Partial Public Class frm58月間実績帳票
                 Call 入金一覧表_印刷(e)
             Case "仕入月報"
                 Call 仕入月報_印刷(e)
+                ' 仕入月報_印刷 turns the page (and prints its second half) itself.
+                Exit Sub
             Case "月間実績集計"
                 Call 月次実績集計_印刷(e)
             Case "売上仕入月報"

@@ -159,7 +159,7 @@ Partial Public Class frm58月間実績帳票
                 e.HasMorePages = True
             Else
                 m_Psub = 0
-                If m_Page < m_Pmax Then
+                If m_Page < m_Page_To Then
                     e.HasMorePages = True
                     m_Page += 1
                 Else
