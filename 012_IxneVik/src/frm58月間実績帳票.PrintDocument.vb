@@ -131,6 +131,8 @@ Partial Public Class frm58月間実績帳票
                 Call 年齢別性別受付状況_印刷(e)
             Case "企画実績集計表"
                 Call 企画実績集計表_印刷(e)
+                ' 企画実績集計表_印刷 starts a page for each campaign and turns the page itself.
+                Exit Sub
             Case "ポイント実績表"
                 Call ポイント実績表_印刷(e)
             Case "入出庫一覧表"

@@ -738,7 +738,8 @@ Public Class ClosingReportTests
 
     ' Reports of more lines than a page holds print every page: 売上仕入月報 with 45 more departments (35 lines
     ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page), ＱＲコード決済一覧 of 60 payments,
-    ' 医療機関別実績 and 薬剤師別実績 of 40 institutions and pharmacists and the store total (35 to a page).
+    ' 医療機関別実績 and 薬剤師別実績 of 40 institutions and pharmacists and the store total (35 to a page),
+    ' 企画実績集計表 of two campaigns (a page each).
     <Fact>
     Public Sub LongReports_PrintEveryPage()
         IxneVikFixture.Init()
@@ -750,6 +751,10 @@ Public Class ClosingReportTests
             Dim r As frm58月間実績帳票 = Report("売上仕入月報")
             r.cmbYYMM1.SelectedItem = "2034年07月"
             Assert.Equal(Math.Ceiling(Scalar("SELECT COUNT(*) FROM M_BUMN WHERE D0020 <> 0") / 35), PrintedPages(r))
+            Exec("INSERT INTO D_UMEI (D0010, D0020, D0030, D0040, D0060, D0140) VALUES ('20340720', 88, 1, 2, '4900000347201', 'K1'), ('20340720', 88, 1, 3, '4900000347202', 'K2')")
+            r = Report("企画実績集計表")
+            r.txtDATE1.Value = #2034/07/20#
+            Assert.Equal(2, PrintedPages(r))
             Exec("INSERT INTO D_NIPO (D0010, D0015, D0020, D0025, D0030, D0080, D0090, D0095, D0150) VALUES " & String.Join(", ", Enumerable.Range(1, 60).Select(Function(i) "('203403" & (1 + i \ 3).ToString("00") & "', 1, 1, 0, " & (500 + i) & ", '雑収入', 100, 0, '')")))
             r = Report("現金出納帳")
             r.cmbYYMM1.SelectedItem = "2034年03月"
