@@ -21,23 +21,13 @@ namespace EMVCore.Tests
         [Fact]
         public void LoginConnectsToTheReaderAndReadsItsSerial()
         {
-            string root = AppDomain.CurrentDomain.BaseDirectory;
-            while (!Directory.Exists(Path.Combine(root, "stubs")))
-            {
-                root = Path.GetDirectoryName(root.TrimEnd('/'));
-            }
             string dir = Path.Combine(Path.GetTempPath(), "emvcore-tests-" + Process.GetCurrentProcess().Id);
-            Directory.CreateDirectory(dir);
-            string appPort = Path.Combine(dir, "app"), devPort = Path.Combine(dir, "dev");
-            Process socat = Process.Start(new ProcessStartInfo("socat", "pty,raw,echo=0,link=" + appPort + " pty,raw,echo=0,link=" + devPort) { UseShellExecute = false });
-            Process reader = null;
+            string appPort = Path.Combine(dir, "app");
+            Process socat = null, reader = null;
             EAManager manager = new EAManager();
             try
             {
-                for (int i = 0; i < 50 && !File.Exists(devPort); i++) Thread.Sleep(100);
-                reader = Process.Start(new ProcessStartInfo("mono", Path.Combine(root, "stubs/EmvReader/bin/Debug/EmvReader.exe") + " --port " + devPort + " --serial TST-0042") { UseShellExecute = false, RedirectStandardOutput = true });
-                reader.OutputDataReceived += (s, e) => { };
-                reader.BeginOutputReadLine();
+                StartReader(dir, " --serial TST-0042", out socat, out reader);
 
                 // The host's device choice: the program side of the pair.
                 CallBack.SelectPriorityDeviceProcessing = (System.Collections.Generic.List<PortInfo> devices, ref string port, ref string id) => { port = appPort; id = appPort; return true; };
@@ -60,33 +50,21 @@ namespace EMVCore.Tests
             finally
             {
                 manager.CloseSession();
-                if (reader != null && !reader.HasExited) reader.Kill();
-                if (!socat.HasExited) socat.Kill();
-                Directory.Delete(dir, true);
+                StopReader(dir, socat, reader);
             }
         }
 
         [Fact]
         public void CancelWithoutSettlementClosesTheCancelingIndicator()
         {
-            string root = AppDomain.CurrentDomain.BaseDirectory;
-            while (!Directory.Exists(Path.Combine(root, "stubs")))
-            {
-                root = Path.GetDirectoryName(root.TrimEnd('/'));
-            }
             string dir = Path.Combine(Path.GetTempPath(), "emvcore-tests-" + Process.GetCurrentProcess().Id);
-            Directory.CreateDirectory(dir);
-            string appPort = Path.Combine(dir, "app"), devPort = Path.Combine(dir, "dev");
-            Process socat = Process.Start(new ProcessStartInfo("socat", "pty,raw,echo=0,link=" + appPort + " pty,raw,echo=0,link=" + devPort) { UseShellExecute = false });
-            Process reader = null;
+            string appPort = Path.Combine(dir, "app");
+            Process socat = null, reader = null;
             EAManager manager = new EAManager();
             bool shown = false;
             try
             {
-                for (int i = 0; i < 50 && !File.Exists(devPort); i++) Thread.Sleep(100);
-                reader = Process.Start(new ProcessStartInfo("mono", Path.Combine(root, "stubs/EmvReader/bin/Debug/EmvReader.exe") + " --port " + devPort) { UseShellExecute = false, RedirectStandardOutput = true });
-                reader.OutputDataReceived += (s, e) => { };
-                reader.BeginOutputReadLine();
+                StartReader(dir, "", out socat, out reader);
                 Assert.True(manager.OpenSession(appPort), "the reader's port did not open (is LD_PRELOAD set?)");
 
                 CallBack.ShowIndicatorProcessing = (message, cancel, canCancel, bar) => shown = true;
@@ -105,10 +83,33 @@ namespace EMVCore.Tests
                 CallBack.ShowIndicatorProcessing = null;
                 CallBack.CloseIndicatorProcessing = null;
                 manager.CloseSession();
-                if (reader != null && !reader.HasExited) reader.Kill();
-                if (!socat.HasExited) socat.Kill();
-                Directory.Delete(dir, true);
+                StopReader(dir, socat, reader);
             }
+        }
+
+        // Starts the card-reader stand-in on the device end of a socat pseudo-terminal pair in dir; the
+        // program opens the other end, dir/app.
+        static void StartReader(string dir, string options, out Process socat, out Process reader)
+        {
+            string root = AppDomain.CurrentDomain.BaseDirectory;
+            while (!Directory.Exists(Path.Combine(root, "stubs")))
+            {
+                root = Path.GetDirectoryName(root.TrimEnd('/'));
+            }
+            Directory.CreateDirectory(dir);
+            string devPort = Path.Combine(dir, "dev");
+            socat = Process.Start(new ProcessStartInfo("socat", "pty,raw,echo=0,link=" + Path.Combine(dir, "app") + " pty,raw,echo=0,link=" + devPort) { UseShellExecute = false });
+            for (int i = 0; i < 50 && !File.Exists(devPort); i++) Thread.Sleep(100);
+            reader = Process.Start(new ProcessStartInfo("mono", Path.Combine(root, "stubs/EmvReader/bin/Debug/EmvReader.exe") + " --port " + devPort + options) { UseShellExecute = false, RedirectStandardOutput = true });
+            reader.OutputDataReceived += (s, e) => { };
+            reader.BeginOutputReadLine();
+        }
+
+        static void StopReader(string dir, Process socat, Process reader)
+        {
+            if (reader != null && !reader.HasExited) reader.Kill();
+            if (socat != null && !socat.HasExited) socat.Kill();
+            if (Directory.Exists(dir)) Directory.Delete(dir, true);
         }
     }
 }
