@@ -1028,7 +1028,7 @@ Partial Public Class frm70MNT_KIHON
             If M_SYSF_TB(211).PARA2 = "10" Then
                 chkIMP_BUMN_HEN1.Checked = True
                 chkIMP_BUMN_HEN2.Checked = False
-            ElseIf M_SYSF_TB(211).PARA2 = "10" Then
+            ElseIf M_SYSF_TB(211).PARA2 = "100" Then
                 chkIMP_BUMN_HEN1.Checked = False
                 chkIMP_BUMN_HEN2.Checked = True
             Else

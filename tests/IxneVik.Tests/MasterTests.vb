@@ -115,6 +115,21 @@ Public Class MasterTests
         MSTDB.Execute("DELETE FROM M_BUMN WHERE D0010 IN (11, 9721)")
     End Sub
 
+    ' 基本設定 opened with the department import set to ＋100 (row 211, as the product import reads it) shows ＋100 ticked.
+    <Fact> Public Sub DepartmentImport_ShowsTheStoredPlus100()
+        IxneVikFixture.Init()
+        Dim kept As String = M_SYSF_TB(211).PARA2
+        M_SYSF_TB(211).PARA2 = "100"
+        Dim f As New frm70MNT_KIHON
+        Try
+            f.Show()
+            Assert.Equal({False, True}, {f.chkIMP_BUMN_HEN1.Checked, f.chkIMP_BUMN_HEN2.Checked})
+        Finally
+            M_SYSF_TB(211).PARA2 = kept
+            f.Close()
+        End Try
+    End Sub
+
     <Fact> Public Sub Category()
         Maintain(Of frm72MNT_分類)("", "9713", "")
     End Sub
