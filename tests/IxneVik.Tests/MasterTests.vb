@@ -323,6 +323,30 @@ Public Class MasterTests
         s.Close()
     End Sub
 
+    ' F12 at the promotion items (frm73MNT_企画商品) after an item is stored, with the code of another item of the
+    ' promotion typed but not shown: nothing is stored, the other item keeps its 200.
+    <Fact> Public Sub PromotionItem_F12WithNoItemShown_StoresNothing()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_KIK1 WHERE D0010 = '97303'")
+        MSTDB.Execute("DELETE FROM M_KIK2 WHERE D0010 = '97303'")
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4900000097303', '4900000097304')")
+        MSTDB.Execute("INSERT INTO M_KIK1 (D0010, D0020, D0030, D0040, D0050, D0060, D0070) VALUES ('97303', '試験企画', '20200101', '20301231', '2', 0, '')")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000097303', '試験品', 300, 100, 5, '000', '20000101', '29991231'), ('4900000097304', '試験品', 300, 100, 5, '000', '20000101', '29991231')")
+        MSTDB.Execute("INSERT INTO M_KIK2 (D0010, D0015, D0020, D0030, D0040, D0050, D0060, D0070) VALUES ('97303', '1', '4900000097304', '20200101', '20301231', 200, 0, '')")
+        Dim f As New frm73MNT_企画商品
+        f.Show()
+        f.cmbKIKAKU.SelectedIndex = f.cmbKIKAKU.Items.Cast(Of String)().ToList().FindIndex(Function(x) x.Contains("【 97303 "))
+        f.txtKUBUN.Text = "1" : f.txtCODE.Text = "4900000097303"
+        Raise(f, "btnHYOJI_Click")
+        f.txtHANBAI.Text = "250"
+        Fire(f, "OnKeyDown", New KeyEventArgs(Keys.F12))
+        Assert.Equal(250, CInt(Scalar("SELECT D0050 FROM M_KIK2 WHERE D0010 = '97303' AND D0020 = '4900000097303'")))
+        f.txtCODE.Text = "4900000097304"
+        Fire(f, "OnKeyDown", New KeyEventArgs(Keys.F12))
+        Assert.Equal(200, CInt(Scalar("SELECT D0050 FROM M_KIK2 WHERE D0010 = '97303' AND D0020 = '4900000097304'")))
+        f.Close()
+    End Sub
+
     ' 売価変更予約 (frm74MNT_商品_売価変更) opened again on the day the booked change is due: the screen
     ' opens with the booked prices on its first offered day, and the booking can be deleted.
     <Fact> Public Sub PriceChange_OpensOnItsDueDay()
