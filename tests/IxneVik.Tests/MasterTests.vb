@@ -461,6 +461,28 @@ Public Class MasterTests
         f.Close()
     End Sub
 
+    ' 商品 (frm74) with an item of category 97 / 1 shown and the list filtered by that category: the
+    ' ｲﾝｽﾄｱ検索 button clears the filter, and F12 then stores the item with its category kept.
+    <Fact> Public Sub Item_InStoreListKeepsTheShownCategory()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_BRUI WHERE D0010 = 97")
+        MSTDB.Execute("DELETE FROM M_BRU2 WHERE D0010 = 97")
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000097403'")
+        MSTDB.Execute("INSERT INTO M_BRUI (D0010, D0020) VALUES (97, '試験分類')")
+        MSTDB.Execute("INSERT INTO M_BRU2 (D0010, D0020, D0030) VALUES (97, 1, '試験小分類')")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0075, D0076, D0090, D0100, D0110) VALUES ('4900000097403', '試験品', 300, 100, 5, 97, 1, '000', '20000101', '29991231')")
+        Dim f As New frm74MNT_商品
+        f.Show()
+        f.cmbBUNRUI20.SelectedIndex = f.cmbBUNRUI20.Items.IndexOf("97 試験分類")
+        f.txtCODE.Text = "4900000097403"
+        Fire(f.txtCODE, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Fire(f.btnINSTORE)
+        Assert.Equal(-1, f.cmbBUNRUI20.SelectedIndex)
+        Fire(f, "OnKeyDown", New KeyEventArgs(Keys.F12))
+        Assert.Equal(1, CInt(Scalar("SELECT D0076 FROM M_ITEM WHERE D0010 = '4900000097403'")))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub PointSubtraction_OfANegativeNumber_IsRefused()
         IxneVikFixture.Init()
