@@ -499,4 +499,24 @@ Public Class MasterTests
         Assert.Null(Scalar("SELECT D0060 FROM D_UPNT WHERE D0070 = '7800001'"))
         f.Close()
     End Sub
+
+    ' 店舗 (frm84): store 9841 (表示区分 1) shown and left with 中止, then the new store 9842 entered and
+    ' stored: its 表示区分 is empty, not store 9841's.
+    <Fact> Public Sub Store_NewAfterAnotherKeepsNoneOfItsFields()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_TENP WHERE D0010 IN (9841, 9842)")
+        MSTDB.Execute("INSERT INTO M_TENP (D0010, D0020, D0030, D0040, D0050) VALUES (9841, '試験店', 'ｼｹﾝ', '', '1')")
+        Dim f As New frm84MNT_店舗
+        f.Show()
+        f.txtCODE.Text = "9841"
+        Raise(f, "btnHYOJI_Click")
+        Assert.Equal("1", f.txtDISP.Text)
+        Raise(f, "btnCANCEL_Click")
+        f.txtCODE.Text = "9842"
+        Raise(f, "btnHYOJI_Click")
+        f.txtNAME.Text = "新店"
+        Raise(f, "btnUPDATE_Click")
+        Assert.Equal("", Scalar("SELECT D0050 FROM M_TENP WHERE D0010 = 9842"))
+        f.Close()
+    End Sub
 End Class
