@@ -186,6 +186,9 @@ Partial Public Class frm74MNT_商品
                 M_ITEM.D0076 = 0
                 M_ITEM.D0078 = 0
             Else
+                ' The list's category filter loads its own second level into M_BRU2_TB, so the
+                ' level of the category chosen here is read again.
+                Call M_BRU2_GETALL(M_ITEM.D0075)
                 M_ITEM.D0076 = M_BRU2_TB(cmbBUNRUI2.SelectedIndex - 1).D0020 'D0076:分類２
                 If cmbBUNRUI3.SelectedIndex = 0 Then
                     M_ITEM.D0078 = 0

@@ -483,6 +483,26 @@ Public Class MasterTests
         f.Close()
     End Sub
 
+    ' 商品 (frm74) with an item of category 97 / 2 shown and the list then filtered by category 98 (whose
+    ' second level holds 1 and 5): F12 stores the item with its 2 kept, not 98's 5.
+    <Fact> Public Sub Item_ListFilterKeepsTheShownSubcategory()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_BRUI WHERE D0010 IN (97, 98)")
+        MSTDB.Execute("DELETE FROM M_BRU2 WHERE D0010 IN (97, 98)")
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000097403'")
+        MSTDB.Execute("INSERT INTO M_BRUI (D0010, D0020) VALUES (97, '試験分類'), (98, '試験分類二')")
+        MSTDB.Execute("INSERT INTO M_BRU2 (D0010, D0020, D0030) VALUES (97, 1, '小一'), (97, 2, '小二'), (98, 1, '小一'), (98, 5, '小五')")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0075, D0076, D0090, D0100, D0110) VALUES ('4900000097403', '試験品', 300, 100, 5, 97, 2, '000', '20000101', '29991231')")
+        Dim f As New frm74MNT_商品
+        f.Show()
+        f.txtCODE.Text = "4900000097403"
+        Fire(f.txtCODE, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        f.cmbBUNRUI20.SelectedIndex = f.cmbBUNRUI20.Items.IndexOf("98 試験分類二")
+        Fire(f, "OnKeyDown", New KeyEventArgs(Keys.F12))
+        Assert.Equal(2, CInt(Scalar("SELECT D0076 FROM M_ITEM WHERE D0010 = '4900000097403'")))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub PointSubtraction_OfANegativeNumber_IsRefused()
         IxneVikFixture.Init()
