@@ -351,6 +351,13 @@ Partial Public Class frm58月間実績帳票
             Next
             ' The bottom rule sits at a fixed 1100, whatever the row count.
             e.Graphics.DrawLine(P1B, pLeft, pBOTM, pRight, pBOTM)
+            ' Pages go on while rows are left, however many the line count alone would give.
+            If (PRT_PRTDATA_START + 1 < PRT_PRTDATA_CNT) Then
+                m_Page = m_Page + 1
+                e.HasMorePages = True
+            Else
+                e.HasMorePages = False
+            End If
 
         Catch ex As Exception
             '//エラーログ出力

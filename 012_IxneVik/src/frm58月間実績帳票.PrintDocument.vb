@@ -105,6 +105,8 @@ Partial Public Class frm58月間実績帳票
                 Call ＯＴＣ管理表_印刷(e)
             Case "ＯＴＣ仕入先別集計表"
                 Call ＯＴＣ仕入先別集計表_印刷(e)
+                ' ＯＴＣ仕入先別集計表_印刷 starts a page for each supplier and turns the page itself.
+                Exit Sub
             Case "売上入金管理表"
                 Call 売上入金管理表_印刷(e)
             Case "売掛金一覧", "患者売上一覧"

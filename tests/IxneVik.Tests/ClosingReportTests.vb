@@ -739,7 +739,7 @@ Public Class ClosingReportTests
     ' Reports of more lines than a page holds print every page: 売上仕入月報 with 45 more departments (35 lines
     ' to a page), 現金出納帳 of 60 entries and its two carry-over lines (53 to a page), ＱＲコード決済一覧 of 60 payments,
     ' 医療機関別実績 and 薬剤師別実績 of 40 institutions and pharmacists and the store total (35 to a page),
-    ' 企画実績集計表 of two campaigns (a page each).
+    ' 企画実績集計表 of two campaigns (a page each), ＯＴＣ仕入先別集計表 of all suppliers (a page or more each).
     <Fact>
     Public Sub LongReports_PrintEveryPage()
         IxneVikFixture.Init()
@@ -755,6 +755,9 @@ Public Class ClosingReportTests
             r = Report("企画実績集計表")
             r.txtDATE1.Value = #2034/07/20#
             Assert.Equal(2, PrintedPages(r))
+            Exec("INSERT INTO M_ITEM (D0010, D0020, D0090, D0150) VALUES ('4900000347301', '仕入品１', '0000', '901'), ('4900000347302', '仕入品２', '0000', '902')")
+            Dim pages As Integer = PrintedPages(Report("ＯＴＣ仕入先別集計表"))
+            Assert.Equal(Enumerable.Range(0, PRT_PRTDATA_CNT).GroupBy(Function(x) PRT_PRTDATA(x, 8)).Sum(Function(g) (g.Count() + 52) \ 53), pages)
             Exec("INSERT INTO D_NIPO (D0010, D0015, D0020, D0025, D0030, D0080, D0090, D0095, D0150) VALUES " & String.Join(", ", Enumerable.Range(1, 60).Select(Function(i) "('203403" & (1 + i \ 3).ToString("00") & "', 1, 1, 0, " & (500 + i) & ", '雑収入', 100, 0, '')")))
             r = Report("現金出納帳")
             r.cmbYYMM1.SelectedItem = "2034年03月"
@@ -773,6 +776,7 @@ Public Class ClosingReportTests
             Next
         Finally
             Exec("DELETE FROM M_BUMN WHERE D0010 BETWEEN 701 AND 745")
+            Exec("DELETE FROM M_ITEM WHERE D0010 IN ('4900000347301', '4900000347302')")
             M_SYSF_TB(71) = kept
         End Try
     End Sub
