@@ -265,35 +265,37 @@ Partial Public Class frm94IMPORT
               End If
               If FLG = "INS" Then
                 M_ITEM.D0200 = ""
+                M_ITEM.D0250 = 0
+                M_ITEM.D0260 = CStr(0)
               End If
 
-              '在庫管理対象
+              'ＪＡＮ箱
               If Trim(txtKOUMOKU(14).Text) = "" Then
                 If FLG = "INS" Then
-                  M_ITEM.D0250 = 0
+                  M_ITEM.D0170 = ""
                 End If
               Else
                 work = CInt(txtKOUMOKU(14).Text) - 1
                 M_ITEM.D0170 = strCSVDATA(work)
               End If
 
-              '分類番号
-              If Trim(txtKOUMOKU(14).Text) = "" Then
+              'ＪＡＮバラ
+              If Trim(txtKOUMOKU(15).Text) = "" Then
                 If FLG = "INS" Then
-                  M_ITEM.D0260 = CStr(0)
+                  M_ITEM.D0210 = ""
                 End If
               Else
-                work = CInt(txtKOUMOKU(14).Text) - 1
+                work = CInt(txtKOUMOKU(15).Text) - 1
                 M_ITEM.D0210 = strCSVDATA(work)
               End If
 
-              '変更前の内容
-              If Trim(txtKOUMOKU(15).Text) = "" Then
+              '備考
+              If Trim(txtKOUMOKU(16).Text) = "" Then
                 If FLG = "INS" Then
                   M_ITEM.D0230 = ""
                 End If
               Else
-                work = CInt(txtKOUMOKU(15).Text) - 1
+                work = CInt(txtKOUMOKU(16).Text) - 1
                 M_ITEM.D0230 = strCSVDATA(work)
               End If
 

@@ -1,4 +1,4 @@
-' The master screens of 基礎情報設定 (list, add, change, delete through each screen's own
+﻿' The master screens of 基礎情報設定 (list, add, change, delete through each screen's own
 ' buttons) and the system setting edit of frmA1/frmA2, with the sales routines reading what they store.
 Imports System.Reflection
 
@@ -128,6 +128,31 @@ Public Class MasterTests
             M_SYSF_TB(211).PARA2 = kept
             f.Close()
         End Try
+    End Sub
+
+    ' 基本設定's OTC item import (frm94) with the ＪＡＮ箱 and ＪＡＮバラ columns set: a new item stores
+    ' each in its own field, the box code where the item screen shows ＪＡＮ箱, and keeps its 備考 empty.
+    <Fact> Public Sub ItemImport_BoxAndLooseCodes()
+        IxneVikFixture.Init()
+        Dim fname As String = IO.Path.Combine(IxneVikFixture.RunFolder, "items.csv")
+        IO.File.WriteAllLines(fname, {"JAN,商品名,売価,部門,箱,バラ", "4999999999721,試験品,300,1,4999999999722,4999999999723"}, Text.Encoding.Default)
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4999999999721'")
+        SYS_IMP_TITLE = "ＯＴＣ商品マスタインポート"
+        SYS_IMP_SYSFKEY = 208
+        SYS_IMP_KOMOKU_CNT = 16
+        SYS_IMP_KOMOKU = New String(16) {}
+        SYS_IMP_HABA = New Integer(16) {}
+        M_SYSF_TB(208).PARA1 = fname & ",0"
+        M_SYSF_TB(208).PARA3 = "1,2,,3,,,4,,,,,,,,5,6,"
+        M_SYSF_TB(208).PARA4 = New String(","c, 16)
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        Dim f As New frm94IMPORT
+        f.Show()
+        Raise(f, "btnHOZON_Click")
+        f.Dispose()
+        Assert.True(M_ITEM_GET("4999999999721"))
+        Assert.Equal({"4999999999722", "4999999999723", ""}, {M_ITEM.D0170, M_ITEM.D0210, M_ITEM.D0230})
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4999999999721'")
     End Sub
 
     <Fact> Public Sub Category()
