@@ -265,6 +265,7 @@ Partial Public Class frm94IMPORT
               End If
               If FLG = "INS" Then
                 M_ITEM.D0200 = ""
+                M_ITEM.D0220 = ""
                 M_ITEM.D0250 = 0
                 M_ITEM.D0260 = CStr(0)
               End If
