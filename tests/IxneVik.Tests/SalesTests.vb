@@ -292,6 +292,19 @@ Public Class SalesTests
         f.Dispose()                                     '売上中は閉じない
     End Sub
 
+    ' The search's kana keyboard (frm97) switched to letters, then to capitals: a key for each of A to Z.
+    <Fact>
+    Public Sub KanaKeyboard_Capitals_HaveEveryLetter()
+        IxneVikFixture.Init()
+        Dim k As New frm97カナキーボード
+        k.Show()
+        k.btnABC123.PerformClick()
+        k.btnABC123.PerformClick()
+        Dim letters As String = String.Concat(ReceivablesTests.Inner(k).OfType(Of Button)().Select(Function(b) b.Text).Where(Function(t) t.Length = 1 AndAlso t >= "A" AndAlso t <= "Z").OrderBy(Function(t) t))
+        k.Dispose()
+        Assert.Equal("ABCDEFGHIJKLMNOPQRSTUVWXYZ", letters)
+    End Sub
+
     <Fact>
     Public Sub Receipts_AreNumberedInTurn_OnTheRegistersCounter()
         Dim f As frm10売上登録 = NewSale(2)                '２号機：D_CTRL のキー 3
