@@ -270,7 +270,7 @@ Partial Public Class frm61売掛_患者
             Case Keys.Escape
                 btnCLOSE_Click(sender, e)
             Case Keys.F3
-                If Me.btnCHOSEI.Enabled = True And Me.btnCHOSEI.Visible = True Then btnKURIKOSHI_Click(sender, e)
+                If Me.btnCHOSEI.Enabled = True And Me.btnCHOSEI.Visible = True Then btnCHOSEI_Click(sender, e)
             Case Keys.F4
                 If Me.btnPRINT.Enabled = True Then btnPRINT_Click(sender, e)
             Case Keys.F7

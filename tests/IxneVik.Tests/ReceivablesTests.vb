@@ -456,6 +456,28 @@ Public Class ReceivablesTests
         Assert.Equal({1800, 0}, {KAKE_KNJA.入金金額, KAKE_KNJA.売掛残高})
     End Sub
 
+    ' F3 (調整) in 売掛患者 (frm61) on a closing day more than two months back, answered YES: the
+    ' balance is booked as an adjustment, not carried over.
+    <Fact>
+    Public Sub AdjustmentKey_BooksAnAdjustment()
+        Book()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                      " VALUES (909, '北ケアホーム２', '北ケアホーム２', '', '', '', '25日', '0', '0', '1', '0', '0')")
+        Patient(99091, 909, "北　十一郎")
+        Sale("20200317", 9901, 909, 99091, 1600)
+        SelectFacility(909, "20200325")
+        Dim f As New frm61売掛_患者
+        Try
+            f.Show()
+            f.lvwICHIRAN.Items(0).Selected = True
+            Raise(f, "lvwICHIRAN_Click")
+            Answering(Sub() Raise(f, "frm62売掛_患者_KeyDown", New KeyEventArgs(Keys.F3)))
+        Finally
+            f.Dispose()
+        End Try
+        Assert.Equal(3000, CInt(Scalar("SELECT MIN(D0040) FROM D_KAIG WHERE D0020 = 909 AND D0030 = 99091")))
+    End Sub
+
     ' 請求書 of frm60 for a facility billed as one payer (個別): the invoice row carries the facility's own
     ' billed, paid and remaining amounts, not those of a patient looked at before.
     <Fact>
