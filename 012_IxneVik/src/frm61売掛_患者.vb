@@ -359,11 +359,13 @@ Partial Public Class frm61売掛_患者
 
         '画面のレベルから比較する場合、以下の処理を追記
 
+        ' A kana filter lists only part of the facility, so its rows are not written back.
+        If strKANA <> "" Then Exit Sub
+
         Dim SQLSTR As String
 
         ' D_KAKE rows with D0020 = '2' for this period and facility are replaced by the rows now
-        ' listed. After a kana filter, only the filtered patients are written back. A failed
-        ' delete is ignored, and the inserts still run.
+        ' listed. A failed delete is ignored, and the inserts still run.
         Try
             'D_KAKE の削除
             SQLSTR = ""

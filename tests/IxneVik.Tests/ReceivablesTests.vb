@@ -478,6 +478,32 @@ Public Class ReceivablesTests
         Assert.Equal(3000, CInt(Scalar("SELECT MIN(D0040) FROM D_KAIG WHERE D0020 = 909 AND D0030 = 99091")))
     End Sub
 
+    ' 売掛患者 (frm61) narrowed to one patient by kana: the balances saved for the closing day keep the
+    ' patient left out, so the next closing day's past balance of the facility still holds both.
+    <Fact>
+    Public Sub KanaSearch_KeepsTheBalancesOfThePatientsLeftOut()
+        Book()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                      " VALUES (911, '東ケアホーム２', '東ケアホーム２', '', '', '', '25日', '0', '0', '1', '0', '0')")
+        Patient(99111, 911, "東　十二郎")
+        Patient(99112, 911, "東　十三郎")
+        MSTDB.Execute("UPDATE DM_KNJA SET D0020 = 'ﾋｶﾞｼ' WHERE D0010 = 99111")
+        Sale("20310318", 9911, 911, 99111, 700)
+        Sale("20310319", 9912, 911, 99112, 900)
+        SelectFacility(911, "20310325")
+        Dim f As New frm61売掛_患者
+        Try
+            f.Show()
+            f.txtINDATA.Text = "ﾋ"
+            Raise(f, "btnKENSAKU_Click")
+            Assert.Equal(1, f.lvwICHIRAN.Items.Count)
+        Finally
+            f.Dispose()
+        End Try
+        Assert.True(M_SSET_GETALL_URIKAKE("25日", "20310425"))
+        Assert.Equal(1600, Facility(911).S1040)              '過去売掛残高
+    End Sub
+
     ' 請求書 of frm60 for a facility billed as one payer (個別): the invoice row carries the facility's own
     ' billed, paid and remaining amounts, not those of a patient looked at before.
     <Fact>
