@@ -296,7 +296,7 @@ Public Class frmD3LBM出金
         End Try
 
     End Sub
-    Private Sub btnHENKIN_Click(sender As Object, e As EventArgs) Handles btnHENKIN.Click, btnHENKIN.Click
+    Private Sub btnHENKIN_Click(sender As Object, e As EventArgs) Handles btnHENKIN.Click
 
         Try
             ' JYUFUKU_CHECK blocks re-entry while one request is being built, since the Enter key
