@@ -130,13 +130,15 @@ Public Class MasterTests
         End Try
     End Sub
 
-    ' 基本設定's OTC item import (frm94) with the ＪＡＮ箱 and ＪＡＮバラ columns set: a new item stores
-    ' each in its own field, the box code where the item screen shows ＪＡＮ箱, and keeps its 備考 empty.
-    <Fact> Public Sub ItemImport_BoxAndLooseCodes()
+    ' 基本設定's OTC item import (frm94) with the ＪＡＮ箱 and ＪＡＮバラ columns set, a known item with a 商品説明
+    ' first: the new item stores each code in its own field, the box code where the item screen shows
+    ' ＪＡＮ箱, and keeps its 備考 and 商品説明 empty.
+    <Fact> Public Sub ItemImport_NewItemAfterAKnownOne_TakesItsOwnColumns()
         IxneVikFixture.Init()
         Dim fname As String = IO.Path.Combine(IxneVikFixture.RunFolder, "items.csv")
-        IO.File.WriteAllLines(fname, {"JAN,商品名,売価,部門,箱,バラ", "4999999999721,試験品,300,1,4999999999722,4999999999723"}, Text.Encoding.Default)
-        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4999999999721'")
+        IO.File.WriteAllLines(fname, {"JAN,商品名,売価,部門,箱,バラ", "4999999999724,既存品,300,1,,", "4999999999721,試験品,300,1,4999999999722,4999999999723"}, Text.Encoding.Default)
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4999999999721', '4999999999724')")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110, D0220) VALUES ('4999999999724', '既存品', 300, 100, 1, '000', '20000101', '29991231', '既存品の説明')")
         SYS_IMP_TITLE = "ＯＴＣ商品マスタインポート"
         SYS_IMP_SYSFKEY = 208
         SYS_IMP_KOMOKU_CNT = 16
@@ -151,32 +153,8 @@ Public Class MasterTests
         Raise(f, "btnHOZON_Click")
         f.Dispose()
         Assert.True(M_ITEM_GET("4999999999721"))
-        Assert.Equal({"4999999999722", "4999999999723", ""}, {M_ITEM.D0170, M_ITEM.D0210, M_ITEM.D0230})
-        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4999999999721'")
-    End Sub
-
-    ' The same import of a known item with a 商品説明, then a new item: the new item has no 商品説明.
-    <Fact> Public Sub ItemImport_NewItemAfterAKnownOne_HasNoDescription()
-        IxneVikFixture.Init()
-        Dim fname As String = IO.Path.Combine(IxneVikFixture.RunFolder, "items.csv")
-        IO.File.WriteAllLines(fname, {"JAN,商品名,売価,部門", "4999999999724,既存品,300,1", "4999999999725,新商品,200,1"}, Text.Encoding.Default)
-        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4999999999724', '4999999999725')")
-        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110, D0220) VALUES ('4999999999724', '既存品', 300, 100, 1, '000', '20000101', '29991231', '既存品の説明')")
-        SYS_IMP_TITLE = "ＯＴＣ商品マスタインポート"
-        SYS_IMP_SYSFKEY = 208
-        SYS_IMP_KOMOKU_CNT = 16
-        SYS_IMP_KOMOKU = New String(16) {}
-        SYS_IMP_HABA = New Integer(16) {}
-        M_SYSF_TB(208).PARA1 = fname & ",0"
-        M_SYSF_TB(208).PARA3 = "1,2,,3,,,4" & New String(","c, 10)
-        M_SYSF_TB(208).PARA4 = New String(","c, 16)
-        Answer(Of frm91確認)(Sub(x) x.Close())
-        Dim f As New frm94IMPORT
-        f.Show()
-        Raise(f, "btnHOZON_Click")
-        f.Dispose()
-        Assert.Equal("", Scalar("SELECT D0220 FROM M_ITEM WHERE D0010 = '4999999999725'"))
-        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4999999999724', '4999999999725')")
+        Assert.Equal({"4999999999722", "4999999999723", "", ""}, {M_ITEM.D0170, M_ITEM.D0210, M_ITEM.D0230, M_ITEM.D0220})
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4999999999721', '4999999999724')")
     End Sub
 
     <Fact> Public Sub Category()
