@@ -435,9 +435,9 @@ Partial Module mod70MPOSMST
             Dim SQL As String
 
             SQL = "SELECT * FROM M_BRUI"
-            ' 0 means no filter, so every record is returned. Any other value filters on D0020.
+            ' 0 means no filter, so every record is returned. Any other value filters on D0010.
             If intBUMN <> 0 Then
-                SQL = SQL & " WHERE D0020 = " & intBUMN
+                SQL = SQL & " WHERE D0010 = " & intBUMN
             End If
             SQL = SQL & " ORDER BY D0010"
             RS_M_BRUI = MSTDB.Execute(SQL)

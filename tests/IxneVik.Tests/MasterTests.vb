@@ -530,6 +530,16 @@ Public Class MasterTests
         f.Close()
     End Sub
 
+    ' The category list asked for category 98 alone holds that category.
+    <Fact> Public Sub Category_ListOfOneCode()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_BRUI WHERE D0010 IN (97, 98)")
+        MSTDB.Execute("INSERT INTO M_BRUI (D0010, D0020) VALUES (97, '試験分類'), (98, '試験分類二')")
+        Assert.True(M_BRUI_GETALL(98))
+        Assert.Equal(1, M_BRUI_CNT)
+        Assert.Equal("試験分類二", M_BRUI_TB(0).D0020)
+    End Sub
+
     <Fact>
     Public Sub PointSubtraction_OfANegativeNumber_IsRefused()
         IxneVikFixture.Init()
