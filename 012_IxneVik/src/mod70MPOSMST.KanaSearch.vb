@@ -281,7 +281,8 @@ Partial Module mod70MPOSMST
         '---売上計算
         strSQL = ""
 
-        ' Only settings "1" and "2" build SQL. Any other PARA4 returns an empty string.
+        ' Only settings "1" and "2" keep stock figures. Any other PARA4 gives a query with no rows,
+        ' so every product's SURYO comes back null.
         Select Case M_SYSF_TB(83).PARA4    ' 在庫管理方法（単品／全部）
             Case "1", "2"
                 '    日付
@@ -291,6 +292,8 @@ Partial Module mod70MPOSMST
                 Dim strTO As String = Mid(SYS_EDATE, 1, 4) & "/" & Mid(SYS_EDATE, 5, 2) & "/" & Mid(SYS_EDATE, 7, 2)
 
                 strSQL = mod44在庫管理.GENZAI_ZAIKO_SQL(strFROM, strTO, "", "")
+            Case Else
+                strSQL = "SELECT D0020 AS JANCD, SUM(D0060) AS SURYO FROM D_ZMEI WHERE 1 = 0 GROUP BY D0020"
         End Select
 
         Return strSQL

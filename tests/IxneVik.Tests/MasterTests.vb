@@ -540,6 +540,21 @@ Public Class MasterTests
         Assert.Equal("試験分類二", M_BRUI_TB(0).D0020)
     End Sub
 
+    ' 商品 (frm74) searched by kana with 在庫 chosen while the stock setting (system setting 83) is
+    ' empty, as seeded: the item is listed, with no stock.
+    <Fact> Public Sub Item_KanaSearchByStockWithoutAStockSetting()
+        IxneVikFixture.Init()
+        MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 = '4900000097404'")
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0040, D0050, D0060, D0070, D0090, D0100, D0110) VALUES ('4900000097404', '試験品', 'ｼｹﾝﾋﾝ', 300, 100, 5, '000', '20000101', '29991231')")
+        Dim f As New frm74MNT_商品
+        f.Show()
+        f.cmbJISSEKI.SelectedIndex = 1
+        f.txtKENSAKU.Text = "ｼｹﾝﾋﾝ"
+        Fire(f.btnKENSAKU)
+        Assert.Equal("試験品", Listed(f, "4900000097404 "))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub PointSubtraction_OfANegativeNumber_IsRefused()
         IxneVikFixture.Init()
