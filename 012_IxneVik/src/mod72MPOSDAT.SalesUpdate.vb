@@ -168,9 +168,9 @@ Partial Module mod72MPOSDAT
             SQL = SQL & "UPDATE D_URIF"
             ' D0080 = '1' is the cancel mark that D_URIF_GETALL_NOUHIN excludes.
             SQL = SQL & "   SET D0080 = '1'"
-            ' Only the current business date is searched, and the match is on receipt number
-            ' alone. Every row of that date with this number is marked, whatever its POS number.
-            SQL = SQL & " WHERE D0010 = '" & SYS_EDATE & "' AND D0030 = " & CLng(strRESNO)
+            ' Only the current business date and this register's POS number are searched, so a
+            ' receipt of the same number from another register stays as it is.
+            SQL = SQL & " WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = " & SYS_POS_NO & " AND D0030 = " & CLng(strRESNO)
 
             ' Returns True even when no row matches.
             MSTDB.Execute(SQL)

@@ -213,6 +213,8 @@ Public Class SalesTests
         Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
         Assert.Equal(1188, D_URIF.D0440)
         Key(f.txtINDATA, "")                            '完了画面から次の売上へ
+        MSTDB.Execute("DELETE FROM D_URIF WHERE D0020 = 64")     '同じ営業日に別のレジが出した同じレシート番号
+        MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0080, D0090, D0095) VALUES ('" & SYS_EDATE & "', 64, " & resno & ", '0', 0, '')")
 
         '取消キー：frm14 で当日のレシートを選び、確認して取消伝票を計上する
         Answer(Of frm14レシート取消)(Sub(w)
@@ -223,6 +225,7 @@ Public Class SalesTests
         Click(f.btnKINOU13)
         Assert.True(D_URIF_GET(CStr(resno), SYS_EDATE, CStr(SYS_POS_NO)))
         Assert.Equal("1", D_URIF.D0080)
+        Assert.Equal("0", Scalar("SELECT D0080 FROM D_URIF WHERE D0020 = 64 AND D0030 = " & resno))
         Dim rs As ADODB.Recordset = MSTDB.Execute("SELECT D0440 FROM D_URIF WHERE D0010 = '" & SYS_EDATE & "' AND D0020 = 65 AND D0090 = " & resno)
         Assert.False(rs.EOF)
         Assert.Equal(-1188, CInt(rs.Fields("D0440").Value))
