@@ -1,4 +1,10 @@
+using System.Collections.Generic;
 using System.Text.RegularExpressions;
+using BelmeTia.Common;
+using BelmeTia.TorvovanTerminal.FlowState.Common.SendLog;
+using EMVCore.TorvovanTerminal.FlowState;
+using EMVCore.TorvovanTerminal.FlowState.Common.SendLog;
+using EMVCore.TorvovanTerminal.TorvovanManager;
 using Xunit;
 
 namespace BelmeTia.Tests
@@ -6,6 +12,7 @@ namespace BelmeTia.Tests
     /// <summary>
     /// One test a job: Connect's entry points as the example host calls them, against the
     /// card-reader and payment-server stand-ins; what the module hands back is what the host prints.
+    /// The sale's reader-log upload is also run alone, against a server that cannot be reached.
     /// </summary>
     public class ConnectTests
     {
@@ -72,6 +79,18 @@ namespace BelmeTia.Tests
                 Assert.Contains("<ReadType>MS</ReadType>", s.State);
                 Assert.Contains("<Status>C02</Status>", s.State);
             }
+        }
+
+        [Fact]
+        public void ReaderLogUploadToAnUnreachableServerEndsOnceWithAnError()
+        {
+            // The reader log that follows a sale, sent while the server cannot be reached.
+            PawAppDelegate.FrameworkURL = "http://127.0.0.1:1/";
+            PawAppDelegate.IsSendReaderLog = "1";
+            List<FlowStateResult.RequestState> results = new List<FlowStateResult.RequestState>();
+            new SendLogSendEx().InitWithDelegate((flow, result) => results.Add(result.LastState), new EAManager(), null,
+                new SendLogStateArgs { TerminalSerial = "TST-0042", LogFile = new byte[] { 1, 2, 3 } }).Execute();
+            Assert.Equal(FlowStateResult.RequestState.Error, Assert.Single(results));
         }
 
         [Fact]

@@ -76,11 +76,13 @@ namespace BelmeTia.TorvovanTerminal.FlowState.Common.SendLog
             {
                 this.Result.Continuation = true;
                 this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
+                return;
             }
             if (responseData.StatusCode == HttpStatusCode.RequestTimeout)
             {
                 this.Result.Continuation = true;
                 this.RaiseResultWithLastState(FlowStateResult.RequestState.Error);
+                return;
             }
 
             CallBack.CloseIndicator();
