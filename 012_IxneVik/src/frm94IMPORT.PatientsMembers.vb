@@ -404,7 +404,10 @@ Partial Public Class frm94IMPORT
                             M_PMST.D0150 = Trim(CSV_WORK(iXPos))
                         End If
 
-                        M_PMST_INS()
+                        If M_PMST_INS() = False Then
+                            ERR_KENSUU = ERR_KENSUU + 1
+                            objWriter.WriteLine(strLine)
+                        End If
 
                     End If
 

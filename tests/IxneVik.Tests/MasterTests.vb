@@ -157,6 +157,33 @@ Public Class MasterTests
         MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4999999999721', '4999999999724')")
     End Sub
 
+    ' 基本設定's point-member import (frm94) of a file whose first member is already stored: that row is not
+    ' added, and the confirmation counts it as an error and the error file beside the input holds it.
+    <Fact> Public Sub PointMemberImport_StoredMember_IsCountedAsAnError()
+        IxneVikFixture.Init()
+        Dim fname As String = IO.Path.Combine(IxneVikFixture.RunFolder, "members.csv")
+        IO.File.WriteAllLines(fname, {"ID,氏名", "781,会員　七八一", "782,会員　七八二"}, Text.Encoding.Default)
+        Dim key As String = SYS_USERID & "2" & "0000000781"
+        MSTDB.Execute("DELETE FROM M_PMST WHERE D0010 IN ('" & key & "', '" & SYS_USERID & "20000000782')")
+        MSTDB.Execute("INSERT INTO M_PMST (D0010, D0020, D0120) VALUES ('" & key & "', '会員　七八一', 0)")
+        SYS_IMP_TITLE = "ポイント会員マスタインポート"
+        SYS_IMP_SYSFKEY = 210
+        SYS_IMP_KOMOKU_CNT = 14
+        SYS_IMP_KOMOKU = New String(14) {}
+        SYS_IMP_HABA = New Integer(14) {}
+        M_SYSF_TB(210).PARA1 = fname & ",0"
+        M_SYSF_TB(210).PARA3 = "1,2" & New String(","c, 12)
+        M_SYSF_TB(210).PARA4 = New String(","c, 13)
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        Dim f As New frm94IMPORT
+        f.Show()
+        Raise(f, "btnHOZON_Click")
+        f.Dispose()
+        Assert.Equal("　読込み件数 2　　　　エラー件数 1", frm91KAKUNIN_MSG2)
+        Assert.Equal({"781,会員　七八一"}, IO.File.ReadAllLines(IO.Path.Combine(IxneVikFixture.RunFolder, "members_err.txt"), Text.Encoding.Default))
+        MSTDB.Execute("DELETE FROM M_PMST WHERE D0010 IN ('" & key & "', '" & SYS_USERID & "20000000782')")
+    End Sub
+
     <Fact> Public Sub Category()
         Maintain(Of frm72MNT_分類)("", "9713", "")
     End Sub
