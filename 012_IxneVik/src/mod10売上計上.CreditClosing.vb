@@ -301,8 +301,8 @@ Partial Module mod10売上計上
                     strSQL = strSQL & "   SET D1080 =  " & D_UMEI.D0270
                     strSQL = strSQL & "     , D1100 =  0"
                     strSQL = strSQL & "     , D1170 =  0"
-                    strSQL = strSQL & " WHERE D0010 = '" & D_UMEI.D1020 & "'"
-                    strSQL = strSQL & "   AND D0020 =  " & D_UMEI.D1000
+                    strSQL = strSQL & " WHERE D0010 =  " & D_UMEI.D1020
+                    strSQL = strSQL & "   AND D0020 = '" & Replace(D_UMEI.D1000, "'", "''") & "'"
                     MSTDB.Execute(strSQL)
 
                     D_URIF.D0150 = D_URIF.D0150 + 1

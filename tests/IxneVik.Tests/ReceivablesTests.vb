@@ -456,6 +456,23 @@ Public Class ReceivablesTests
         Assert.Equal({1800, 0}, {KAKE_KNJA.入金金額, KAKE_KNJA.売掛残高})
     End Sub
 
+    ' A patient's discharge (frm85 施設退所) the day before a sale on account without a prescription
+    ' number: the facility's line is reversed and written again at no amount, and the amount goes to
+    ' the walk-in receivables (88888).
+    <Fact>
+    Public Sub Discharge_MovesTheSaleOnAccountOffTheFacility()
+        Book()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0030, D0040, D0050, D0060, D0090, D0110, D0120, D0130, D0140, D0150)" &
+                      " VALUES (912, '西ケアホーム２', '西ケアホーム２', '', '', '', '25日', '0', '0', '1', '0', '0')")
+        Patient(91201, 912, "西　十四郎")
+        Sale("20310318", 9121, 912, 91201, 1400)
+        MSTDB.Execute("UPDATE D_UMEI SET D1090 = '0' WHERE D1020 = 91201")      '当振フラグ, as the register writes it
+        Assert.True(D_UMEI_GET_IDOU(91201, 912, "20310317", 0, "", ""))
+        URIKAKE_KAIJYO(912, 0)
+        Dim lines As String = "SELECT COUNT(*) FROM D_UMEI WHERE D0010 = '20310410' AND D1020 = 91201 AND D0270 = "
+        Assert.Equal({1, 1, 1}, {CInt(Scalar(lines & "-1400 AND D0030 = 10912")), CInt(Scalar(lines & "0 AND D0030 = 10912")), CInt(Scalar(lines & "1400 AND D0030 = 88888"))})
+    End Sub
+
     ' F3 (調整) in 売掛患者 (frm61) on a closing day more than two months back, answered YES: the
     ' balance is booked as an adjustment, not carried over.
     <Fact>
