@@ -65,6 +65,23 @@ Public Class MasterTests
                                                       End Sub)
     End Sub
 
+    ' A staff barcode read by M_TANT_GETBAR (the barcode login): the row's D0040 code 2 becomes setting
+    ' 125's PARA2, whatever the staff record read before it holds.
+    <Fact> Public Sub Staff_BarcodeCodeTakesItsSetting()
+        IxneVikFixture.Init()
+        Dim kept As M_SYSF_REC() = {M_SYSF_TB(125), M_SYSF_TB(132)}
+        M_SYSF_TB(125).PARA1 = "1000" : M_SYSF_TB(125).PARA2 = "0110" : M_SYSF_TB(132).PARA2 = "29"
+        MSTDB.Execute("INSERT INTO M_TANT (D0010, D0020, D0040, D0070) VALUES (9713, '試験一', '1', ''), (9714, '試験二', '2', '2900000097141')")
+        Try
+            Assert.True(M_TANT_GET("9713"))
+            Assert.True(M_TANT_GETBAR("2900000097141"))
+            Assert.Equal("0110", B_TANT.D0040)
+        Finally
+            M_SYSF_TB(125) = kept(0) : M_SYSF_TB(132) = kept(1)
+            MSTDB.Execute("DELETE FROM M_TANT WHERE D0010 IN (9713, 9714)")
+        End Try
+    End Sub
+
     ' A department put on a new slip by BUMON_CHECK (the master as the sales screen reads it) at 1,000 yen, the
     ' slip totalled by KINGAKU_KEISAN: its line.
     Private Shared Function SoldFor1000(ByVal code As Integer) As URIAGE_MEISAI_REC
