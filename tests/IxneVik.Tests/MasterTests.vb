@@ -532,6 +532,21 @@ Public Class MasterTests
         f.Close()
     End Sub
 
+    ' An item whose department is not in the master, looked up after one of a 10% department: it
+    ' keeps no tax class or rate of the item before.
+    <Fact> Public Sub Item_OfAMissingDepartment_TakesNoTaxOfTheItemBefore()
+        IxneVikFixture.Init()
+        MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0070) VALUES ('4900000097601', '試験品', 100, 5), ('4900000097602', '部門なし', 100, 9799)")
+        Try
+            Assert.True(M_ITEM_GET("4900000097601"))
+            Assert.Equal("10", M_ITEM.TAXRT)
+            Assert.True(M_ITEM_GET("4900000097602"))
+            Assert.Equal("|0", M_ITEM.D0080 & "|" & M_ITEM.TAXRT)
+        Finally
+            MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4900000097601', '4900000097602')")
+        End Try
+    End Sub
+
     ' 商品 (frm74) with an item of category 97 / 1 shown and the list filtered by that category: the
     ' ｲﾝｽﾄｱ検索 button clears the filter, and F12 then stores the item with its category kept.
     <Fact> Public Sub Item_InStoreListKeepsTheShownCategory()
