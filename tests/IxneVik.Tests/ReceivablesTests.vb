@@ -143,6 +143,22 @@ Public Class ReceivablesTests
         g.Dispose()
     End Sub
 
+    ' The facility search of the facilities not billed per patient (M_SSET_GETALL, strKOJIN "0"): a text
+    ' that is in no facility's name is looked for in D0100, and a facility billed per patient (個別) stays out.
+    <Fact>
+    Public Sub FacilitySearch_ByItsSecondName_LeavesOutThoseBilledPerPatient()
+        IxneVikFixture.Init()
+        MSTDB.Execute("INSERT INTO M_SSET (D0010, D0020, D0100, D0120) VALUES (9081, '施設Ａ', '検索寮', '0'), (9082, '施設Ｂ', '検索寮', '1')")
+        MSTDB.Execute("INSERT INTO DM_KNJA (D0010, D0120, D0270) VALUES (90811, 9081, '2999/12/31'), (90821, 9082, '2999/12/31')")
+        Try
+            Assert.True(M_SSET_GETALL("検索寮", "0"))
+            Assert.Equal({9081}, M_SSET_TB.Take(M_SSET_CNT).Select(Function(x) x.D0010))
+        Finally
+            MSTDB.Execute("DELETE FROM M_SSET WHERE D0010 IN (9081, 9082)")
+            MSTDB.Execute("DELETE FROM DM_KNJA WHERE D0010 IN (90811, 90821)")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StatementLines_AreThePatientsSalesOfTheClosingDay()
         Book()
