@@ -92,6 +92,7 @@ Public Class PaymentTests
         StoreVcat(8101)
         Assert.Equal(slip, D_VCAT.D0130)
         Assert.Equal("クレジット", D_VCAT.D0040)
+        Assert.Equal("売上", D_VCAT.D0055)
 
         ' frm30 (cancel of the receipt): amount, slip and date of the stored row, function 取消.
         FENRADOR_KESSAI_AMOUNT = D_VCAT.D0090
