@@ -439,6 +439,28 @@ Public Class SalesTests
         rs.Close()
     End Sub
 
+    ' The return screen lists each receipt's payment; an uncollected one (未収金) shows none, also
+    ' after a day whose first receipt was paid in cash was listed.
+    <Fact>
+    Public Sub ReturnList_ShowsNoPaymentForAnUncollectedReceipt()
+        IxneVikFixture.Init()
+        SYS_POS_NO = 7
+        For Each d As String() In {New String() {"20300625", "1"}, New String() {"20300626", "9"}}
+            MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0060, D0070, D0080, D0085, D0090, D0095, D0440) VALUES ('" & d(0) & "', 7, 1, '0', '0', '0', '0', 0, '', 500)")
+            MSTDB.Execute("INSERT INTO D_UTRI (D0010, D0020, D0030, D0040) VALUES ('" & d(0) & "', 7, 1, " & d(1) & ")")
+        Next
+        SYS_FORM_NAME_KUBUN = "返品・返金"
+        Dim w As New frm15返品
+        w.Show()
+        w.txtEDATEY.Text = "2030" : w.txtEDATEM.Text = "06"
+        Key(w.txtEDATED, "25")
+        Dim cash As String = w.lvwREST.Items(0).SubItems(5).Text
+        Key(w.txtEDATED, "26")
+        Dim uncollected As String = w.lvwREST.Items(0).SubItems(5).Text
+        w.Close()
+        Assert.Equal({"現金", ""}, {cash, uncollected})
+    End Sub
+
     <Fact>
     Public Sub CashIn_IsStored()
         Dim f As frm10売上登録 = NewSale(74)
