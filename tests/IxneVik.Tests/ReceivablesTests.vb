@@ -172,6 +172,18 @@ Public Class ReceivablesTests
         Assert.Equal(1000, D_KMEI_TB(0).売掛金額)
     End Sub
 
+    ' The ledger lines of a patient number are those of the facility asked for, not those of the
+    ' same number at another facility.
+    <Fact>
+    Public Sub LedgerLines_AreThoseOfTheFacilityAsked()
+        Book()
+        MSTDB.Execute("INSERT INTO D_URIF (D0010, D0020, D0030, D0060, D0080, D0085, D0090, D0095, D0440, D1010, D1020) VALUES ('20310615', 86, 9151, '1', '0', '0', 0, '', 700, 915, 91501), ('20310615', 86, 9161, '1', '0', '0', 0, '', 800, 916, 91501)")
+        MSTDB.Execute("INSERT INTO D_UMEI (D0010, D0020, D0030, D0270, D1000, D1010, D1020, D1030, D1090) VALUES ('20310615', 86, 9151, 700, '', 915, 91501, '20310625', '0'), ('20310615', 86, 9161, 800, '', 916, 91501, '20310625', '0')")
+        Assert.True(D_UMEI_GET_KAKE(916, 91501))
+        Assert.Equal(1, URIAGE_MEISAI_CNT)
+        Assert.Equal(916, URIAGE_MEISAI(0).D1010)
+    End Sub
+
     <Fact>
     Public Sub ClosingDay_IsTheNextClosingOnOrAfterTheSale()
         IxneVikFixture.Init()
