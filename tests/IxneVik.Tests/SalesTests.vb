@@ -461,6 +461,20 @@ Public Class SalesTests
         Assert.Equal({"現金", ""}, {cash, uncollected})
     End Sub
 
+    ' Two receipts' discounts loaded in turn (D_UNEB_GET, as the void and the return load them): the
+    ' second receipt, without a subtotal discount, keeps nothing of the first one's 150.
+    <Fact>
+    Public Sub ReceiptDiscounts_LoadedInTurn_KeepNothingOfTheEarlierReceipt()
+        NewSale(71)
+        SNEBKEY_CNT = 1 : SNEBKEY(0).CODE = 1
+        MSTDB.Execute("INSERT INTO D_UNEB (D0010, D0020, D0030, D0040, D0050, D0060) VALUES ('20300610', 71, 1, '2', 1, 150)")
+        Assert.True(D_UNEB_GET("1", "20300610", "71"))
+        Assert.Equal(150, SNEBKEY(0).NKIN)
+        Assert.True(D_UNEB_GET("2", "20300610", "71"))
+        Assert.Equal(0, CInt(SNEBKEY(0).SIYO))
+        Assert.Equal(0, SNEBKEY(0).NKIN)
+    End Sub
+
     <Fact>
     Public Sub CashIn_IsStored()
         Dim f As frm10売上登録 = NewSale(74)
