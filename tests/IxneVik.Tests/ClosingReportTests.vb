@@ -266,6 +266,7 @@ Public Class ClosingReportTests
         Dim lv As ListView = f.lvwNIPOU
         Dim rows As String = String.Join("|", lv.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(";", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))))
         Assert.Contains(";現金在高;つり銭準備金;10,000;", rows)
+        Assert.Contains("|6;;現金在高;", rows)
         Assert.Contains("880", rows)
         f.Close()
     End Sub
