@@ -164,6 +164,25 @@ Public Module IxneVikFixture
         Run(f, name, f, If(e, EventArgs.Empty))
     End Sub
 
+    ''' <summary>基本設定's import screen (frm94) for the setting row key, as its 保存 runs it: the row names the file
+    ''' (",0" with a title row, ",1" without), the CSV position of each of the cnt fields (PARA3) and their fixed
+    ''' values (PARA4), as the 基本設定 buttons set them up; the confirmation is closed.</summary>
+    Public Sub Import(ByVal title As String, ByVal key As Integer, ByVal cnt As Integer, ByVal file As String, ByVal fields As String, ByVal fixedValues As String)
+        SYS_IMP_TITLE = title
+        SYS_IMP_SYSFKEY = key
+        SYS_IMP_KOMOKU_CNT = cnt
+        SYS_IMP_KOMOKU = New String(cnt) {}
+        SYS_IMP_HABA = New Integer(cnt) {}
+        M_SYSF_TB(key).PARA1 = file
+        M_SYSF_TB(key).PARA3 = fields
+        M_SYSF_TB(key).PARA4 = fixedValues
+        Answer(Of frm91確認)(Sub(x) x.Close())
+        Dim f As New frm94IMPORT
+        f.Show()
+        Raise(f, "btnHOZON_Click")
+        f.Dispose()
+    End Sub
+
     ''' <summary>Raises an event (OnClick unless named) on the control itself, as a click or key on it does, so only handlers
     ''' the form has joined hear it (PictureBox, Label and CheckBox have no PerformClick).</summary>
     Public Sub Fire(ByVal c As Control, Optional ByVal name As String = "OnClick", Optional ByVal e As EventArgs = Nothing)

@@ -156,19 +156,7 @@ Public Class MasterTests
         IO.File.WriteAllLines(fname, {"JAN,商品名,売価,部門,箱,バラ", "4999999999724,既存品,300,1,,", "4999999999721,試験品,300,1,4999999999722,4999999999723"}, Text.Encoding.Default)
         MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4999999999721', '4999999999724')")
         MSTDB.Execute("INSERT INTO M_ITEM (D0010, D0020, D0050, D0060, D0070, D0090, D0100, D0110, D0220) VALUES ('4999999999724', '既存品', 300, 100, 1, '000', '20000101', '29991231', '既存品の説明')")
-        SYS_IMP_TITLE = "ＯＴＣ商品マスタインポート"
-        SYS_IMP_SYSFKEY = 208
-        SYS_IMP_KOMOKU_CNT = 16
-        SYS_IMP_KOMOKU = New String(16) {}
-        SYS_IMP_HABA = New Integer(16) {}
-        M_SYSF_TB(208).PARA1 = fname & ",0"
-        M_SYSF_TB(208).PARA3 = "1,2,,3,,,4,,,,,,,,5,6,"
-        M_SYSF_TB(208).PARA4 = New String(","c, 16)
-        Answer(Of frm91確認)(Sub(x) x.Close())
-        Dim f As New frm94IMPORT
-        f.Show()
-        Raise(f, "btnHOZON_Click")
-        f.Dispose()
+        Import("ＯＴＣ商品マスタインポート", 208, 16, fname & ",0", "1,2,,3,,,4,,,,,,,,5,6,", New String(","c, 16))
         Assert.True(M_ITEM_GET("4999999999721"))
         Assert.Equal({"4999999999722", "4999999999723", "", ""}, {M_ITEM.D0170, M_ITEM.D0210, M_ITEM.D0230, M_ITEM.D0220})
         MSTDB.Execute("DELETE FROM M_ITEM WHERE D0010 IN ('4999999999721', '4999999999724')")
@@ -183,19 +171,7 @@ Public Class MasterTests
         Dim key As String = SYS_USERID & "2" & "0000000781"
         MSTDB.Execute("DELETE FROM M_PMST WHERE D0010 IN ('" & key & "', '" & SYS_USERID & "20000000782')")
         MSTDB.Execute("INSERT INTO M_PMST (D0010, D0020, D0120) VALUES ('" & key & "', '会員　七八一', 0)")
-        SYS_IMP_TITLE = "ポイント会員マスタインポート"
-        SYS_IMP_SYSFKEY = 210
-        SYS_IMP_KOMOKU_CNT = 14
-        SYS_IMP_KOMOKU = New String(14) {}
-        SYS_IMP_HABA = New Integer(14) {}
-        M_SYSF_TB(210).PARA1 = fname & ",0"
-        M_SYSF_TB(210).PARA3 = "1,2" & New String(","c, 12)
-        M_SYSF_TB(210).PARA4 = New String(","c, 13)
-        Answer(Of frm91確認)(Sub(x) x.Close())
-        Dim f As New frm94IMPORT
-        f.Show()
-        Raise(f, "btnHOZON_Click")
-        f.Dispose()
+        Import("ポイント会員マスタインポート", 210, 14, fname & ",0", "1,2" & New String(","c, 12), New String(","c, 13))
         Assert.Equal("　読込み件数 2　　　　エラー件数 1", frm91KAKUNIN_MSG2)
         Assert.Equal({"781,会員　七八一"}, IO.File.ReadAllLines(IO.Path.Combine(IxneVikFixture.RunFolder, "members_err.txt"), Text.Encoding.Default))
         MSTDB.Execute("DELETE FROM M_PMST WHERE D0010 IN ('" & key & "', '" & SYS_USERID & "20000000782')")

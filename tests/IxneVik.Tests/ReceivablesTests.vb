@@ -707,24 +707,12 @@ Public Class ReceivablesTests
         IxneVikFixture.Init()
         Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "nyuko.csv")
         File.WriteAllLines(fname, {"JAN,数量", "4999999999991,5"}, Text.Encoding.Default)
-        SYS_IMP_TITLE = "入庫データインポート"
-        SYS_IMP_SYSFKEY = 215
-        SYS_IMP_KOMOKU_CNT = 3
-        SYS_IMP_KOMOKU = {"", "ＪＡＮコード", "入出庫数"}
-        SYS_IMP_HABA = {0, 0, 0}
-        M_SYSF_TB(215).PARA1 = fname & ",0"
-        M_SYSF_TB(215).PARA3 = "0,1,2"
-        M_SYSF_TB(215).PARA4 = ",,"
         Dim listed As String() = Nothing
-        Answer(Of frm91確認)(Sub(x) x.Close())
         Answer(Of frm94IMPORT_ERROR)(Sub(x)
                                       listed = x.lvwICHIRAN.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(1).Text & "|" & r.SubItems(2).Text).ToArray()
                                       x.Close()
                                   End Sub)
-        Dim f As New frm94IMPORT
-        f.Show()
-        Raise(f, "btnHOZON_Click")
-        f.Dispose()
+        Import("入庫データインポート", 215, 3, fname & ",0", "0,1,2", ",,")
         Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
     End Sub
 
@@ -735,24 +723,12 @@ Public Class ReceivablesTests
         IxneVikFixture.Init()
         Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "nyuko.csv")
         File.WriteAllLines(fname, {"4999999999991,5"}, Text.Encoding.Default)
-        SYS_IMP_TITLE = "入庫データインポート"
-        SYS_IMP_SYSFKEY = 215
-        SYS_IMP_KOMOKU_CNT = 3
-        SYS_IMP_KOMOKU = {"", "ＪＡＮコード", "入出庫数"}
-        SYS_IMP_HABA = {0, 0, 0}
-        M_SYSF_TB(215).PARA1 = fname & ",1"
-        M_SYSF_TB(215).PARA3 = "0,1,2"
-        M_SYSF_TB(215).PARA4 = ",,"
         Dim listed As String() = Nothing
-        Answer(Of frm91確認)(Sub(x) x.Close())
         Answer(Of frm94IMPORT_ERROR)(Sub(x)
                                       listed = x.lvwICHIRAN.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(1).Text & "|" & r.SubItems(2).Text).ToArray()
                                       x.Close()
                                   End Sub)
-        Dim f As New frm94IMPORT
-        f.Show()
-        Raise(f, "btnHOZON_Click")
-        f.Dispose()
+        Import("入庫データインポート", 215, 3, fname & ",1", "0,1,2", ",,")
         Assert.Equal({"■ＪＡＮコード未登録|4999999999991,5"}, listed)
     End Sub
 
@@ -763,19 +739,7 @@ Public Class ReceivablesTests
         IxneVikFixture.Init()
         Dim fname As String = Path.Combine(IxneVikFixture.RunFolder, "items.csv")
         File.WriteAllLines(fname, {"JAN,商品名,売価,部門", "4999999999992,試験品,abc,1"}, Text.Encoding.Default)
-        SYS_IMP_TITLE = "ＯＴＣ商品マスタインポート"
-        SYS_IMP_SYSFKEY = 208
-        SYS_IMP_KOMOKU_CNT = 16
-        SYS_IMP_KOMOKU = New String(16) {}
-        SYS_IMP_HABA = New Integer(16) {}
-        M_SYSF_TB(208).PARA1 = fname & ",0"
-        M_SYSF_TB(208).PARA3 = "1,2,,3,,,4" & New String(","c, 9)
-        M_SYSF_TB(208).PARA4 = New String(","c, 15)
-        Answer(Of frm91確認)(Sub(x) x.Close())
-        Dim f As New frm94IMPORT
-        f.Show()
-        Raise(f, "btnHOZON_Click")
-        f.Dispose()
+        Import("ＯＴＣ商品マスタインポート", 208, 16, fname & ",0", "1,2,,3,,,4" & New String(","c, 9), New String(","c, 15))
         Assert.False(M_ITEM_GET("4999999999992"))
         Assert.Equal("　※インポートに失敗したデータがあります。", frm91KAKUNIN_MSG2)
     End Sub
