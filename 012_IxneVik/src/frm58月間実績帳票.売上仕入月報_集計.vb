@@ -5,9 +5,10 @@ Partial Public Class frm58月間実績帳票
 
         ' Last year's bounds are made by taking one off the first four characters, e.g. "20240315"
         ' becomes "20230315". The result is a plain string, not a checked date, so "20240229"
-        ' gives "20230229", which still works as a bound in a string comparison.
+        ' gives "20230229", which still works as a bound in a string comparison. An empty end day
+        ' (a single day) stays empty.
         Dim strSDay As String = CInt(Mid(iSDay, 1, 4)) - 1 & Mid(iSDay, 5)
-        Dim strEDay As String = CInt(Mid(iEDay, 1, 4)) - 1 & Mid(iEDay, 5)
+        Dim strEDay As String = If(iEDay.Length = 0, "", CInt(Mid(iEDay, 1, 4)) - 1 & Mid(iEDay, 5))
         Dim i As Integer
 
         売上仕入月報_集計 = 0
