@@ -214,7 +214,7 @@ Partial Public Class frm58月間実績帳票
             PRT_PRTDATA_CNT = 0
             RS_M_PMST = MSTDB.Execute(iSQL2)
 
-            ' Holds rows 0 to 3000 and columns 0 to 10.
+            ' Holds rows 0 to 3000 and columns 0 to 10 at first.
             ReDim PRT_PRTDATA(3000, 10)
             ReDim PRT_PRTLINE(3000)
 
@@ -222,6 +222,15 @@ Partial Public Class frm58月間実績帳票
             With RS_M_PMST
 
                 Do Until .EOF
+
+                    ' A full list gets 3000 rows more. The columns stay, so the rows read so far
+                    ' copy over in place.
+                    If RSCNT > UBound(PRT_PRTDATA, 1) Then
+                        Dim wPRTDATA As Array = PRT_PRTDATA
+                        ReDim PRT_PRTDATA(RSCNT + 3000, 10)
+                        Array.Copy(wPRTDATA, PRT_PRTDATA, wPRTDATA.Length)
+                        ReDim Preserve PRT_PRTLINE(RSCNT + 3000)
+                    End If
 
                     ' Rows in the point list get no rule lines.
                     PRT_PRTLINE(RSCNT) = ""

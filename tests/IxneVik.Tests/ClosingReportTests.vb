@@ -454,6 +454,10 @@ Public Class ClosingReportTests
         Assert.Equal(0, r.売上仕入月報_集計("20310801", "20310831"))
         Dim u As PRT_URISHI_REC = PRT_URISHI.First(Function(x) x.BUMN = 75)
         Assert.Equal({800, 3000}, {u.URI1, u.SHI1})
+        ' An empty end day asks for the start day alone: the sale of the 5th, not the purchase of the 3rd.
+        Assert.Equal(0, r.売上仕入月報_集計("20310805", ""))
+        u = PRT_URISHI.First(Function(x) x.BUMN = 75)
+        Assert.Equal({800, 0}, {u.URI1, u.SHI1})
         r.Close()
         r = Report("売上入金管理表")
         Assert.Equal(0, r.売上入金管理表_集計("20310801", "20310831"))
@@ -480,6 +484,17 @@ Public Class ClosingReportTests
         Assert.Equal(0, r.ＯＴＣ値引管理表_集計("20310801", "20310831", 0))
         i = Row(0, jan)
         Assert.Equal({"800", "200"}, {PRT_PRTDATA(i, 5), PRT_PRTDATA(i, 12)})
+        r.Close()
+    End Sub
+
+    ' ポイント実績表 of more members than the 3,001 rows that its list starts with lists them all.
+    <Fact>
+    Public Sub PointList_ListsMoreMembersThanItsFirstRows()
+        IxneVikFixture.Init()
+        Exec("INSERT INTO M_PMST (D0010, D0020, D0120) VALUES " & String.Join(", ", Enumerable.Range(1, 3100).Select(Function(i) "('76" & i.ToString("00000") & "', '会員', " & i & ")")))
+        Dim r As frm58月間実績帳票 = Report("ポイント実績表")
+        Assert.Equal(0, r.ポイント実績表_集計("20310805", "20310806", False))
+        Assert.Equal("3,100", PRT_PRTDATA(Row(0, "7603100"), 5))
         r.Close()
     End Sub
 
