@@ -539,6 +539,23 @@ Public Class ClosingReportTests
         Assert.Equal({1, 1, 2}, {SEI_NENREI_SYUKEI(0, 4), SEI_NENREI_SYUKEI(1, 6), SEI_NENREI_SYUKEI(2, 8)})
     End Sub
 
+    ' 時間帯別実績 of store 1 (user ID 10001) before its one-time pass has filled the hour (D1010) of the
+    ' prescriptions of 2022/03/25 to 04/14 from their reception time (D0225): a prescription of those days without
+    ' a reception time makes the report fail (1), so the screen stops with its error instead of printing the counts.
+    <Fact>
+    Public Sub HourBandReport_FailsOnAPrescriptionWithoutReceptionTime()
+        IxneVikFixture.Init()
+        Dim kept As String() = {SYS_USERID, M_SYSF_TB(42).PARA1}
+        SYS_USERID = "10001" : M_SYSF_TB(42).PARA1 = ""
+        Exec("INSERT INTO DM_RZPT (D0010, D0020, D0030, D0060, D0225, D1050, D1070) VALUES (9711, '971101', '1', '20220401', '', '9701', '97')")
+        Try
+            Assert.Equal(1, New frm58月間実績帳票().時間帯別実績_集計("2022年04月", "2022年04月"))
+        Finally
+            Exec("DELETE FROM DM_RZPT WHERE D0010 = 9711")
+            SYS_USERID = kept(0) : M_SYSF_TB(42).PARA1 = kept(1)
+        End Try
+    End Sub
+
     ' The レジ点検・精算 menu's lists as its keys open them (frm00MAIN F10, F9, F15) and PrintDataSyukei
     ' totals them for the day: the cashless list (slot 75 "": 集計２), the sales on account of the chosen
     ' facility and the patients' sales in reception order (time before register).
