@@ -259,6 +259,37 @@ Public Class SalesTests
         f.Dispose()
     End Sub
 
+    ' Enter on an empty slip with point members on (setting 221) and 会員選択 (setting 225 PARA4): はい at
+    ' ポイント会員ではありませんか？ opens the member search (frm18), left with 戻る; the key was taken there,
+    ' and the department and amount keyed next land on the slip.
+    <Fact>
+    Public Sub Enter_TakenByMemberSelection_LeavesTheKeysWorking()
+        Dim f As frm10売上登録 = NewSale(97)
+        Dept(97, "会員部門")
+        M_BUMN_CNT = 0
+        Dim saved221 As M_SYSF_REC = M_SYSF_TB(221), saved225 As M_SYSF_REC = M_SYSF_TB(225)
+        M_SYSF_TB(221).PARA1 = "1" : M_SYSF_TB(221).PARA3 = "1"     '会員への患者コピーは済
+        M_SYSF_TB(225).PARA4 = "1"
+        f.Show()
+        Dim searched As Boolean = False
+        Answer(Of frm92選択)(Sub(w) w.btnYES.PerformClick())
+        Answer(Of frm18ポイント会員検索)(Sub(m)
+                                              searched = True
+                                              m.btnCANCEL.PerformClick()
+                                          End Sub)
+        Key(f.txtINDATA, "97")
+        M_SYSF_TB(225) = saved225
+        Assert.Null(Fault)
+        Assert.True(searched)
+        Assert.Equal(0, URIAGE_MEISAI_CNT)
+        Key(f.txtINDATA, "97")                          '部門キー、続けて金額
+        Key(f.txtINDATA, "480")
+        M_SYSF_TB(221) = saved221
+        Assert.Equal(1, URIAGE_MEISAI_CNT)
+        Assert.Equal(480, URIAGE_MEISAI(0).D0090)
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub MixLine_IsListedWithTheOthers()
         Dim f As frm10売上登録 = NewSale(96)
