@@ -376,4 +376,34 @@ Public Class NsipsTests
         Assert.False(File.Exists("C:\IxneVik\BIN\IxneVikns.end"))
     End Sub
 
+    ' The same timer on the server PC (SVR_POS_KBN4, as a start with DBM\server.txt sets it) runs the night work
+    ' (setting 41: PARA1 "1", PARA2 its minute, PARA3 the last run day) in the minute of PARA2, with the window
+    ' frm00MAIN_Load makes of it (strTIME3 two minutes before, strTIME1 one after). The wait file DBM\BACKUP.txt is
+    ' written first; when the backup folder C:\IxneVik\BUP is not there, listing its old backups fails, and the
+    ' wait file is removed, so that the other registers do not wait for a backup that has stopped.
+    <Fact>
+    Public Sub NightWork_FailingOnAMissingBackupFolder_RemovesTheWaitFile()
+        IxneVikFixture.Init()
+        Do While Now.Second >= 55 OrElse {"2359", "0000", "0001"}.Contains(Now.ToString("HHmm"))   ' a window that ends or wraps midnight meanwhile
+            Threading.Thread.Sleep(1000)
+        Loop
+        Dim main As frm00MAIN = START()
+        Dim saved As M_SYSF_REC = M_SYSF_TB(41)
+        Dim minute As Date = Now
+        Try
+            SVR_POS_KBN4 = 1
+            SYS_BUP_PATH = SYS_SYS_PATH & "\BUP"
+            If Directory.Exists(SYS_BUP_PATH) Then Directory.Delete(SYS_BUP_PATH, True)
+            M_SYSF_TB(41).PARA1 = "1" : M_SYSF_TB(41).PARA2 = minute.ToString("HHmm") : M_SYSF_TB(41).PARA3 = minute.AddDays(-1).ToString("yyyyMMdd")
+            main.strTIME1 = minute.AddMinutes(1).ToString("HHmm") : main.strTIME2 = M_SYSF_TB(41).PARA2 : main.strTIME3 = minute.AddMinutes(-2).ToString("HHmm")
+            Run(main, "timNSIPS_Tick", main, EventArgs.Empty)
+            Assert.Equal(minute.ToString("yyyyMMdd"), M_SYSF_TB(41).PARA3)     ' the night work began
+            Assert.False(File.Exists(SYS_SYS_PATH & "\DBM\BACKUP.txt"))
+        Finally
+            main.Dispose()
+            M_SYSF_TB(41) = saved : SVR_POS_KBN4 = 0 : SYS_BUP_PATH = ""
+            File.Delete(SYS_SYS_PATH & "\DBM\BACKUP.txt")
+        End Try
+    End Sub
+
 End Class
